@@ -1,0 +1,4 @@
+Partial Class confGasProChan
+    Inherits Crowcon.Controls.ConfigSection
+
+End Class
