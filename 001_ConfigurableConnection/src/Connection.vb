@@ -1,7 +1,7 @@
 Imports System.Xml.Linq
 
 Public NotInheritable Class Connection
-    Private Shared dir = "C:\ProgramData\Renriren\Portables-Pro"
+    Private Shared dir As String = "C:\ProgramData\Renriren\Portables-Pro"
 
     Shared Sub New()
         CreateConnectionFile()

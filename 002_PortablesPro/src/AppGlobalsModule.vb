@@ -1,4 +1,4 @@
-Imports Crowcon.Controls
+Imports Renriren.Controls
 
 ''' <summary>
 ''' Every member forwards to AppGlobals and the module keeps no state of its own, so values set here

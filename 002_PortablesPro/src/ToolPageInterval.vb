@@ -1,6 +1,6 @@
-Imports Crowcon.Controls
-Imports Crowcon.Device
-Imports Crowcon.Controls.LicenseManager
+Imports Renriren.Controls
+Imports Renriren.Device
+Imports Renriren.Controls.LicenseManager
 
 Public Class ToolPageInterval
     Inherits ToolPage

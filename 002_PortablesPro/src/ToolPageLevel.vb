@@ -1,5 +1,5 @@
-Imports Crowcon.Device
-Imports Crowcon.Controls
+Imports Renriren.Device
+Imports Renriren.Controls
 
 Public Class ToolPageLevel
     Private ReadOnly Property lvlItem(ByVal idx As Integer) As LevelItem

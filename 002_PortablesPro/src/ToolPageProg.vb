@@ -1,4 +1,4 @@
-Imports Crowcon.Device
+Imports Renriren.Device
 
 Public Class ToolPageProg
     Inherits Crowcon.Controls.ToolPage

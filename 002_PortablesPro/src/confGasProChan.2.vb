@@ -4,12 +4,12 @@ Imports System.Windows.Forms
 Imports System.Drawing
 Imports System.Collections.Generic
 Imports System.Runtime.InteropServices
-Imports Crowcon.Device
-Imports Crowcon.Detection
-Imports Crowcon.ReportXML
-Imports Crowcon.Controls
-Imports Crowcon.Plot
-Imports Crowcon
+Imports Renriren.Device
+Imports Renriren.Detection
+Imports Renriren.ReportXML
+Imports Renriren.Controls
+Imports Renriren.Plot
+Imports Renriren
 
 
 Partial Public Class confGasProChan

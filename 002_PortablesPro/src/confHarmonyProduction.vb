@@ -1,5 +1,5 @@
-Imports Crowcon.Device
-Imports Crowcon.Device.Portable
+Imports Renriren.Device
+Imports Renriren.Device.Portable
 Public Class confHarmonyProduction
   Inherits Crowcon.Controls.ConfigSection
 

@@ -1,6 +1,6 @@
 Imports PortablesPro.AppGlobalsModule
-Imports Crowcon.Device
-Imports Crowcon.Controls
+Imports Renriren.Device
+Imports Renriren.Controls
 
 Public Class confHarmonyUsers
     Inherits Crowcon.Controls.ConfigSection

@@ -4,8 +4,8 @@ Option Explicit On
 Imports System
 Imports System.Data.SqlTypes
 Imports System.ComponentModel
-Imports Crowcon.Controls
-Imports Crowcon.Device
+Imports Renriren.Controls
+Imports Renriren.Device
 
 ''' <summary>
 ''' Settings section for the general options of a T3, loaded from and written back to

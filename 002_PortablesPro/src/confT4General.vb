@@ -1,8 +1,8 @@
 Option Explicit On
 Option Strict On
 
-Imports Crowcon.Device
-Imports Crowcon.Controls
+Imports Renriren.Device
+Imports Renriren.Controls
 
 
 Public Class confT4General

@@ -1,8 +1,8 @@
-Imports Crowcon.Device
-Imports Crowcon.Device.Harmony.LoggingData
-Imports Crowcon.Controls
-Imports Crowcon.Device.Harmony
-Imports Crowcon.Controls.pgLogging
+Imports Renriren.Device
+Imports Renriren.Device.Harmony.LoggingData
+Imports Renriren.Controls
+Imports Renriren.Device.Harmony
+Imports Renriren.Controls.pgLogging
 Imports System.ComponentModel
 Imports System.Threading
 Public Class pgLogHarmony

@@ -1,5 +1,5 @@
-Imports Crowcon.Controls
-Imports Crowcon.Controls.pgServicing
+Imports Renriren.Controls
+Imports Renriren.Controls.pgServicing
 
 Public Class pgServiceHome
     Inherits ServiceWizard

@@ -1,4 +1,4 @@
-Imports Crowcon.Device
+Imports Renriren.Device
 Imports ConfigurableConnection
 Imports System.ComponentModel
 

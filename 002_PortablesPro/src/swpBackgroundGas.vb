@@ -1,4 +1,4 @@
-Imports Crowcon.Device
+Imports Renriren.Device
 
 Public Class swpBackgroundGas
     Inherits Crowcon.Controls.ServiceWizardPage

@@ -1,5 +1,5 @@
-Imports Crowcon.Device
-Imports Crowcon.Device.Harmony
+Imports Renriren.Device
+Imports Renriren.Device.Harmony
 
 Public Class swpBatteryAction
     Inherits Crowcon.Controls.ServiceWizardPage

@@ -1,6 +1,6 @@
 Imports System.ComponentModel
-Imports Crowcon.Device
-Imports Crowcon.Device.Harmony
+Imports Renriren.Device
+Imports Renriren.Device.Harmony
 
 Public Class swpPerformRemove
     Inherits Crowcon.Controls.ServiceWizardPage

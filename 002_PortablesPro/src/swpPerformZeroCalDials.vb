@@ -1,6 +1,6 @@
-Imports Crowcon.Device
-Imports Crowcon.Device.Harmony
-Imports Crowcon.Controls
+Imports Renriren.Device
+Imports Renriren.Device.Harmony
+Imports Renriren.Controls
 Imports PortablesPro.AppGlobalsModule
 
 Public Class swpPerformZeroCalDials

@@ -18,9 +18,9 @@ Namespace My
             Try
                 AppGlobalsModule.OutMsg("Unhandled exception occurred:" & Environment.NewLine & e.Exception.Message & Environment.NewLine & e.Exception.StackTrace, False)
                 If AppGlobalsModule.CrowconMessageBox(AppGlobalsModule.LoadStr("ClosedAbnormally"), AppGlobalsModule.LoadStr("Error"), MessageBoxButtons.YesNo, My.Resources.ic_error_red_18dp, False, "") = DialogResult.Yes Then
-                    Global.Crowcon.Controls.AppGlobals.SendSupportLogEmail(True)
+                    Global.Renriren.Controls.AppGlobals.SendSupportLogEmail(True)
                 End If
-                CType(AppGlobalsModule.AppSettings, Global.Crowcon.Device.XmlDocument).SaveSetting("Settings", "TidyUpComplete", CStr(False))
+                CType(AppGlobalsModule.AppSettings, Global.Renriren.Device.XmlDocument).SaveSetting("Settings", "TidyUpComplete", CStr(False))
             Catch ex As Exception
             End Try
         End Sub

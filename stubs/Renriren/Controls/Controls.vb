@@ -1,0 +1,413 @@
+' Stand-in for the framework's themed controls: WinForms controls that carry a translation key
+' (Identifier/Prefix/Suffix, applied by Language.Translate) and a licence requirement
+' (LicenseType/LicenseAction, applied by LicenseManager.Apply), plus the few members the program calls.
+Imports LicenseType = Renriren.Controls.LicenseManager.LicenseType
+Imports LicenseAction = Renriren.Controls.LicenseManager.LicenseAction
+
+Namespace Renriren.Controls
+    Public Class Label
+        Inherits System.Windows.Forms.Label
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property OverrideColor As Boolean
+    End Class
+
+    Public Class TextBox
+        Inherits System.Windows.Forms.TextBox
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property IsChanged As Boolean
+        Public Property IsError As Boolean
+        Public Property IsReadOnly As Boolean
+            Get
+                Return [ReadOnly]
+            End Get
+            Set(value As Boolean)
+                [ReadOnly] = value
+            End Set
+        End Property
+    End Class
+
+    Public Class Button
+        Inherits System.Windows.Forms.Button
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property AutosizeWidthOnText As Boolean
+        Public Property Flash As Boolean
+        Public Property MenuStyle As Boolean
+        Public Property MinimumAutosizeWidth As Integer
+        Public Property PadAutosizeWidth As Integer
+        Public Property Selected As Boolean
+    End Class
+
+    Public Class CheckButton
+        Inherits Button
+        Public Property Checked As Boolean
+        Protected Overrides Sub OnClick(e As EventArgs)
+            Checked = Not Checked
+            MyBase.OnClick(e)
+        End Sub
+    End Class
+
+    Public Class CheckBox
+        Inherits System.Windows.Forms.CheckBox
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property IsChanged As Boolean
+        Public Property WordWrap As Boolean
+        Private WithEvents _PartnerLabel As System.Windows.Forms.Label
+        ''' <summary>A label beside the box: clicking it toggles the box.</summary>
+        Public Property PartnerLabel As System.Windows.Forms.Label
+            Get
+                Return _PartnerLabel
+            End Get
+            Set(value As System.Windows.Forms.Label)
+                _PartnerLabel = value
+            End Set
+        End Property
+        Private Sub PartnerLabel_Click(sender As Object, e As EventArgs) Handles _PartnerLabel.Click
+            If Enabled Then Checked = Not Checked
+        End Sub
+        ''' <summary>Sets the starting value without marking the box changed.</summary>
+        Public Sub InitValue(value As Boolean, def As Boolean)
+            Checked = value
+            IsChanged = False
+        End Sub
+    End Class
+
+    Public Class RadioButton
+        Inherits System.Windows.Forms.RadioButton
+        Public Enum Level
+            None
+            Zero
+            Control
+            Section
+        End Enum
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property IsChanged As Boolean
+        Public Property GroupName As String
+        Public Property GroupNameLevel As Level
+        Private WithEvents _PartnerLabel As System.Windows.Forms.Label
+        ''' <summary>A label beside the button: clicking it selects the button.</summary>
+        Public Property PartnerLabel As System.Windows.Forms.Label
+            Get
+                Return _PartnerLabel
+            End Get
+            Set(value As System.Windows.Forms.Label)
+                _PartnerLabel = value
+            End Set
+        End Property
+        Private Sub PartnerLabel_Click(sender As Object, e As EventArgs) Handles _PartnerLabel.Click
+            If Enabled Then Checked = True
+        End Sub
+    End Class
+
+    Public Class ComboBox
+        Inherits System.Windows.Forms.ComboBox
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property IsChanged As Boolean
+        Public Property TextInputIsAllowed As Boolean
+        ''' <summary>The Tag of the selected item (items that carry a Tag), or selects the item whose Tag equals it.</summary>
+        Public Property SelectedTag As Object
+            Get
+                Dim i As Object = SelectedItem
+                If i Is Nothing Then Return Nothing
+                Dim p = i.GetType().GetProperty("Tag")
+                Return If(p Is Nothing, i, p.GetValue(i))
+            End Get
+            Set(value As Object)
+                For Each i As Object In Items
+                    Dim p = i.GetType().GetProperty("Tag")
+                    If Object.Equals(If(p Is Nothing, i, p.GetValue(i)), value) Then SelectedItem = i : Return
+                Next
+            End Set
+        End Property
+        ''' <summary>Selects the item at index without marking the box changed.</summary>
+        Public Sub InitValue(index As Integer, def As Integer)
+            SelectedIndex = If(index >= 0 AndAlso index < Items.Count, index, If(def < Items.Count, def, -1))
+            IsChanged = False
+        End Sub
+    End Class
+
+    Public Class NumericUpDown
+        Inherits System.Windows.Forms.NumericUpDown
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property IsChanged As Boolean
+        Public Property InError As Boolean
+        Public Property UnitString As String
+        ''' <summary>Decimal places and range.</summary>
+        Public Sub Setup(dp As Integer, min As Decimal, max As Decimal)
+            DecimalPlaces = Math.Max(0, dp)
+            Increment = CDec(Math.Pow(10, -DecimalPlaces))
+            Minimum = min
+            Maximum = max
+        End Sub
+        ''' <summary>Sets the starting value, kept within the range, without marking the box changed.</summary>
+        Public Sub InitValue(value As Decimal, def As Decimal)
+            Me.Value = Math.Min(Maximum, Math.Max(Minimum, value))
+            IsChanged = False
+        End Sub
+        Protected Overrides Sub UpdateEditText()
+            MyBase.UpdateEditText()
+            If Not String.IsNullOrEmpty(UnitString) Then Text = Text & " " & UnitString
+        End Sub
+    End Class
+
+    Public Class DateTimePicker
+        Inherits System.Windows.Forms.DateTimePicker
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property IsChanged As Boolean
+        Public Property IsReadOnly As Boolean
+    End Class
+
+    Public Class GroupBox
+        Inherits System.Windows.Forms.GroupBox
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property Collapsable As Boolean
+        Public Property Collapsed As Boolean
+        Public Property ListStyle As Boolean
+    End Class
+
+    Public Class TableLayoutPanel
+        Inherits System.Windows.Forms.TableLayoutPanel
+    End Class
+
+    Public Class FlowLayoutPanel
+        Inherits System.Windows.Forms.FlowLayoutPanel
+    End Class
+
+    Public Class PictureBox
+        Inherits System.Windows.Forms.PictureBox
+    End Class
+
+    Public Class Panel
+        Inherits System.Windows.Forms.Panel
+        Public Enum PanelBackgroundStyle
+            NotSet
+            None
+            Normal
+            Standard
+            Dark
+            Alt
+            Gradient
+            WholeBorder
+            OuterHighlight
+            Transparent
+            [in]
+            Style3DListBoxItem
+            Empty
+        End Enum
+        Public Property BackgroundStyle As PanelBackgroundStyle
+        Public Property BorderTop As Boolean
+        Public Property BorderBottom As Boolean
+        Public Property BorderLeft As Boolean
+        Public Property BorderRight As Boolean
+        Private _Highlight As Boolean
+        ''' <summary>Draws a border in the theme's primary colour.</summary>
+        Public Property Highlight As Boolean
+            Get
+                Return _Highlight
+            End Get
+            Set(value As Boolean)
+                _Highlight = value
+                Invalidate()
+            End Set
+        End Property
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim c As Color = If(Highlight, AppGlobals.ActiveColourTheme.Primary, AppGlobals.ActiveColourTheme.Border)
+            Using p As New Pen(c, If(Highlight, 2, 1))
+                If Highlight OrElse BackgroundStyle = PanelBackgroundStyle.WholeBorder Then e.Graphics.DrawRectangle(p, 0, 0, Width - 1, Height - 1)
+                If BorderTop Then e.Graphics.DrawLine(p, 0, 0, Width, 0)
+                If BorderBottom Then e.Graphics.DrawLine(p, 0, Height - 1, Width, Height - 1)
+                If BorderLeft Then e.Graphics.DrawLine(p, 0, 0, 0, Height)
+                If BorderRight Then e.Graphics.DrawLine(p, Width - 1, 0, Width - 1, Height)
+            End Using
+        End Sub
+    End Class
+
+    Public Class TabControl
+        Inherits System.Windows.Forms.TabControl
+        Public Property TabChangeLock As Boolean
+        Public Property TextAlign As ContentAlignment
+        Private ReadOnly Order As New List(Of System.Windows.Forms.TabPage)
+        ''' <summary>Hides or shows a page, keeping the pages' order.</summary>
+        Public Sub SetPageVisible(page As System.Windows.Forms.TabPage, visible As Boolean)
+            If Order.Count = 0 Then Order.AddRange(TabPages.Cast(Of System.Windows.Forms.TabPage))
+            If Not Order.Contains(page) Then Order.Add(page)
+            If visible = TabPages.Contains(page) Then Return
+            If Not visible Then
+                TabPages.Remove(page)
+            Else
+                Dim at As Integer = Order.Take(Order.IndexOf(page)).Count(Function(p) TabPages.Contains(p))
+                TabPages.Insert(at, page)
+            End If
+        End Sub
+    End Class
+
+    Public Class TabPage
+        Inherits System.Windows.Forms.TabPage
+        Public Property Identifier As Integer
+        Public Property TxtIdentifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+    End Class
+
+    Public Class ToolStripMenuItem
+        Inherits System.Windows.Forms.ToolStripMenuItem
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property LicenseType As LicenseType
+        Public Property LicenseAction As LicenseAction
+        Public Property MenuButtonType As MenuPanel.MenuButtonType
+    End Class
+
+    Public Class ProgressBar
+        Inherits Control
+        Public Enum ProgressBarMode
+            Normal
+            [Default]
+            Standard
+            Progress
+            Percentage
+            Continuous
+            Busy
+            Marquee
+            Horizontal
+            Strip
+            Quarters
+        End Enum
+        Public Property Identifier As String
+        Public Property Prefix As String
+        Public Property Suffix As String
+        Public Property HasBorder As Boolean
+        Private _Mode As ProgressBarMode
+        Private _Max As Integer = 100
+        Private _Value As Integer
+        Public Property Mode As ProgressBarMode
+            Get
+                Return _Mode
+            End Get
+            Set(value As ProgressBarMode)
+                _Mode = value
+                Invalidate()
+            End Set
+        End Property
+        Public Property Max As Integer
+            Get
+                Return _Max
+            End Get
+            Set(value As Integer)
+                _Max = Math.Max(1, value)
+                Invalidate()
+            End Set
+        End Property
+        ''' <summary>Kept within 0..Max.</summary>
+        Public Property Value As Integer
+            Get
+                Return _Value
+            End Get
+            Set(value As Integer)
+                _Value = Math.Min(_Max, Math.Max(0, value))
+                Invalidate()
+            End Set
+        End Property
+        Public Sub New()
+            DoubleBuffered = True
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            Dim busy As Boolean = Mode = ProgressBarMode.Busy OrElse Mode = ProgressBarMode.Marquee OrElse Mode = ProgressBarMode.Continuous
+            Using b As New SolidBrush(AppGlobals.ActiveColourTheme.Primary)
+                e.Graphics.FillRectangle(b, 0, 0, If(busy, Width, CInt(CLng(Width) * _Value \ _Max)), Height)
+            End Using
+            If Mode = ProgressBarMode.Percentage Then TextRenderer.DrawText(e.Graphics, (100L * _Value \ _Max) & "%", Font, ClientRectangle, ForeColor)
+            If HasBorder Then ControlPaint.DrawBorder(e.Graphics, ClientRectangle, AppGlobals.ActiveColourTheme.Border, ButtonBorderStyle.Solid)
+        End Sub
+    End Class
+
+    ''' <summary>A colour swatch; clicking it lets the user pick another colour.</summary>
+    Public Class ColourBox
+        Inherits Control
+        Public Property Index As Integer
+        Public Event ColourChanged As EventHandler
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
+            Using d As New ColorDialog With {.Color = BackColor}
+                If d.ShowDialog() = DialogResult.OK Then
+                    BackColor = d.Color
+                    RaiseEvent ColourChanged(Me, EventArgs.Empty)
+                End If
+            End Using
+        End Sub
+    End Class
+
+    ''' <summary>The round sensor ring drawn over an instrument picture.</summary>
+    Public Class Processing
+        Inherits Control
+        Public Property Dual As Boolean
+        Public Property GradientColorA As Color = Color.LimeGreen
+        Public Property GradientColorB As Color = Color.Green
+        Public Property GradientColorDualA As Color = Color.Orange
+        Public Property GradientColorDualB As Color = Color.DarkOrange
+        Public Property Thickness As Integer = 4
+        Private _DontDraw As Boolean
+        Public Property DontDraw As Boolean
+            Get
+                Return _DontDraw
+            End Get
+            Set(value As Boolean)
+                _DontDraw = value
+                Invalidate()
+            End Set
+        End Property
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.OptimizedDoubleBuffer, True)
+        End Sub
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If DontDraw Then Return
+            Dim r As New Rectangle(Thickness \ 2, Thickness \ 2, Width - Thickness - 1, Height - Thickness - 1)
+            Using p As New Pen(GradientColorA, Thickness)
+                e.Graphics.DrawEllipse(p, r)
+            End Using
+            If Dual Then
+                Using p As New Pen(GradientColorDualA, Thickness)
+                    e.Graphics.DrawArc(p, r, 90, 180)
+                End Using
+            End If
+        End Sub
+    End Class
+
+    Public Class MenuPanel
+        Inherits System.Windows.Forms.Panel
+        Public Enum MenuButtonType
+            Normal
+            Page
+        End Enum
+    End Class
+End Namespace

@@ -1,0 +1,71 @@
+' Stand-in for the framework's application settings: each public property below is kept under
+' <Settings><Name>value</Name></Settings> in the program's data folder and read back at start.
+Imports System.Reflection
+
+Namespace Renriren.Controls
+    Public Class Settings
+        Inherits Renriren.Device.XmlDocument
+
+        Public Property ScanOnStartup As Boolean = True
+        Public Property StopScanOnFirst As Boolean = False
+        Public Property AutoAcceptFirst As Boolean = False
+        Public Property MuteOnDetect As Boolean = False
+        Public Property DisableTransitions As Boolean = False
+        Public Property ScanAllPorts As Boolean = True
+        Public Property KeepAlive As Boolean = True
+        Public Property TemperatureFahrenheit As Boolean = False
+        Public Property DarkTheme As Boolean = False
+        Public Property CheckForUpdates As Boolean = False
+        Public Property AutoExportPDF As Boolean = False
+        Public Property AutoSaveLogsFolder As String = ""
+        Public Property Language As String = "English"
+        Public Property CompanyName As String = ""
+        Public Property CompanyAddress As String = ""
+        Public Property CompanyPhone As String = ""
+        Public Property CompanyEmail As String = ""
+        Public Property CompanyWebsite As String = ""
+        Public Property CompanyLogoPath As String = ""
+        Public Property CompanyConformity As String = ""
+        Public Property EngineerSignaturePath As String = ""
+        Public Property AutoExportPDFPath As String = ""
+        Public Property CynorelShipName As String = ""
+        Public Property CynorelIMO As String = ""
+        Public Property CynorelLocation As String = ""
+        Public Property MaxLogFiles As Integer = 10
+        Public Property COMPorts As New List(Of String)
+        Public Property BaudRates As New List(Of String) From {"9600", "14400", "19200", "28800", "38400"}
+        Public Property DontShow As New List(Of String)
+
+        Private Function Persisted() As IEnumerable(Of PropertyInfo)
+            Return GetType(Settings).GetProperties(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Where(Function(p) p.CanWrite)
+        End Function
+
+        Public Sub New(path As String)
+            MyBase.New(path)
+            For Each p In Persisted()
+                Dim v As String = GetSetting("Settings", p.Name, Nothing)
+                If v Is Nothing Then Continue For
+                If p.PropertyType Is GetType(List(Of String)) Then
+                    p.SetValue(Me, v.Split({";"c}, StringSplitOptions.RemoveEmptyEntries).ToList())
+                Else
+                    p.SetValue(Me, Convert.ChangeType(v, p.PropertyType))
+                End If
+            Next
+        End Sub
+
+        ''' <summary>Writes every setting to the file.</summary>
+        Public Sub SaveSettings()
+            For Each p In Persisted()
+                Dim v As Object = p.GetValue(Me)
+                SetSetting("Settings", p.Name, If(TypeOf v Is List(Of String), String.Join(";", CType(v, List(Of String))), CStr(v)))
+            Next
+            SaveFile()
+        End Sub
+
+        ''' <summary>Forgets every message box the user asked not to see again.</summary>
+        Public Sub ResetDontShow()
+            DontShow.Clear()
+            SaveSettings()
+        End Sub
+    End Class
+End Namespace

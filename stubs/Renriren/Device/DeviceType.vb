@@ -1,0 +1,46 @@
+' Stand-in for the framework's instrument kinds. pgSummary compares with 7 (GasPro), 13 (T4) and 15 (T3);
+' the other spellings of one family share its value.
+Namespace Renriren.Device
+    Public Enum DeviceType
+        None = 0
+        Portable = 1
+        Tetra = 2
+        Tetra4 = 3
+        TetraDuo = 4
+        Tetra500 = 5
+        Tetra2000 = 6
+        GasPro = 7
+        Gas_Pro = 7
+        T4GasPro = 7
+        Harmony = 7
+        HarmonyPro = 7
+        HAR_LIFE = 7
+        Harmony4 = 7
+        PP2Plus = 8
+        SmartPort = 9
+        SmartPortVII = 10
+        Quattro = 11
+        Palm = 12
+        T4 = 13
+        HAR_LIFE_V2 = 13
+        T3v2 = 14
+        T3 = 15
+        GasProTK = 16
+        GasProC = 17
+        RaeHarmony2 = 18
+        PSV30 = 19
+        Haven = 20
+        ECT = 21
+        NGD = 22
+        HGD = 23
+        S5000 = 24
+        S5000Wireless = 25
+        MX4 = 26
+        MX4Wireless = 27
+        CATALYST = 28
+        NC_8070CF = 29
+        HXG3 = 30
+        HWEL = 31
+        FlexorA4BoardType = 32
+    End Enum
+End Namespace
