@@ -2,6 +2,7 @@ Imports Renriren.Device
 Imports Renriren.Device.Harmony.LoggingData
 Imports Renriren.Controls
 Imports Renriren.Device.Harmony
+Imports Harmony = Renriren.Device.Harmony
 Imports Renriren.Controls.pgLogging
 Imports System.ComponentModel
 Imports System.Threading

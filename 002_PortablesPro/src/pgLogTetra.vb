@@ -88,7 +88,7 @@ Public Class pgLogTetra
     Private Sub btnEvtClear_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEvtClear.Click
 
         'Display the confirm dialog.
-        If (RenrirenMessageBox(LoadStr("ConfirmClearLogs"), "Confirm", MessageBoxButtons.YesNo, Nothing, False, "")) <> DialogResult.No Then
+        If (CrowconMessageBox(LoadStr("ConfirmClearLogs"), "Confirm", MessageBoxButtons.YesNo, Nothing, False, "")) <> DialogResult.No Then
             Me.Logging.Clear()
             Me.lvwReports.Visible = False
 
@@ -368,7 +368,7 @@ Public Class pgLogTetra
     Private Sub btnGasClear_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGasClear.Click
 
         'Display the confirm dialog.
-        If (RenrirenMessageBox(LoadStr("ConfirmClearLogs"), "Confirm", MessageBoxButtons.YesNo, Nothing, False, "")) <> DialogResult.No Then
+        If (CrowconMessageBox(LoadStr("ConfirmClearLogs"), "Confirm", MessageBoxButtons.YesNo, Nothing, False, "")) <> DialogResult.No Then
             Me.Logging.Clear()
             Me.Logging.SetMode(True)
             Me.lvwReports.Visible = False
@@ -442,8 +442,8 @@ Public Class pgLogTetra
                     ' Zero readings are left out of the series.
                     If value <> 0 Then
                         ser.AddPoint(time, value)
-                        time = time.AddSeconds(subsect.Interval)
                     End If
+                    time = time.AddSeconds(subsect.Interval)
                 Next
 
                 'Remove invalid sets.
@@ -467,6 +467,7 @@ Public Class pgLogTetra
 
         ' The start and end times set here are the ones AddSection shows in the list.
         newSect.CalculateTimes()
+        If events Then newSect.RetrieveEvents(Logging)
 
         Return newSect
 
@@ -502,7 +503,7 @@ Public Class pgLogTetra
 
         'Indicate to the user when the device holds no logs.
         If Not anyLogs Then
-            RenrirenMessageBox(MainForm, LoadStr("NoLogsOnDevice"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(MainForm, LoadStr("NoLogsOnDevice"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
         End If
 
         'Then refresh the database display.

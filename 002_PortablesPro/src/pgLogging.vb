@@ -96,7 +96,7 @@ Partial Public Class pgLogging
             DataLogging.ExportToCSV(path)
         End If
 
-        If RenrirenMessageBox(LoadStr("CSVExportSuccess"), "DEFAULT", MessageBoxButtons.YesNo, Nothing, False, "") = DialogResult.Yes Then
+        If CrowconMessageBox(LoadStr("CSVExportSuccess"), "DEFAULT", MessageBoxButtons.YesNo, Nothing, False, "") = DialogResult.Yes Then
             ' Opens the exported file with the application Windows associates with its extension.
             System.Diagnostics.Process.Start(path)
         End If
