@@ -132,6 +132,12 @@ Namespace Renriren.Controls
             Dim area As New Rectangle(40, 10, Width - 80, Height - 30)
             Dim g = e.Graphics
             g.DrawRectangle(Pens.Gray, area)
+            g.DrawString(LeftRange.Height.ToString("0.#"), Font, Brushes.Black, 2, area.Top)
+            g.DrawString(LeftRange.Width.ToString("0.#"), Font, Brushes.Black, 2, area.Bottom - Font.Height)
+            g.DrawString(RightRange.Height.ToString("0.#"), Font, Brushes.Black, area.Right + 2, area.Top)
+            g.DrawString(RightRange.Width.ToString("0.#"), Font, Brushes.Black, area.Right + 2, area.Bottom - Font.Height)
+            g.DrawString(t0.ToString("g"), Font, Brushes.Black, area.Left, area.Bottom + 2)
+            TextRenderer.DrawText(g, t1.ToString("g"), Font, New Rectangle(area.Left, area.Bottom + 2, area.Width, Font.Height + 2), Color.Black, TextFormatFlags.Right)
             Dim x = Function(t As Date) CSng(area.Left + area.Width * (t - t0).TotalSeconds / span)
             For Each sect In shown
                 For Each ser In sect.Series.Values
@@ -154,6 +160,7 @@ Namespace Renriren.Controls
                     Using p As New Pen(c) With {.DashStyle = Drawing2D.DashStyle.Dash}
                         g.DrawLine(p, x(ev.Time), area.Top, x(ev.Time), area.Bottom)
                     End Using
+                    g.DrawString(ev.Type.ToString(), Font, Brushes.Black, x(ev.Time) + 2, area.Top + 2)
                 Next
             Next
         End Sub
