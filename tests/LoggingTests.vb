@@ -6,6 +6,10 @@ Imports Renriren.Device
 
 ''' <summary>The event logging page (pgLogging with pgLogTetra / pgLogHarmony) against simulated instruments.</summary>
 Public Class LoggingTests
+    Public Sub New()
+        IO.Directory.CreateDirectory(TestSupport.DataFolder)   ' stored logs go to the tests' own data folder
+    End Sub
+
     Private Const T3Log As String =
         "<Instrument family='T3'><Channel name='CO' unit='ppm'/><Channel name='H2S' unit='ppm'/>" &
         "<EventLog>" &
