@@ -11,36 +11,36 @@ Public Class LoggingTests
     End Sub
 
     Private Const T3Log As String =
-        "<Instrument family='T3'><Channel name='CO' unit='ppm'/><Channel name='H2S' unit='ppm'/>" &
+        "<Instrument Family='T3'><Channel Index='1' Gas='CO' Units='ppm'/><Channel Index='2' Gas='H2S' Units='ppm'/>" &
         "<EventLog>" &
-        "<Event time='2026-03-02T08:00:00' id='PowerOn' channel='4'/>" &
-        "<Event time='2026-03-02T08:10:00' id='Alarm1On' channel='0' float='35.5'/>" &
-        "<Event time='2026-03-02T08:12:00' id='Alarm1Off' channel='0' float='12.25'/>" &
-        "<Event time='2026-03-02T08:20:00' id='UserMarker' channel='1'/>" &
-        "<Event time='2026-03-02T08:30:00' id='FaultOn' channel='0' byte='2'/>" &
-        "<Event time='2026-03-02T09:00:00' id='PowerOff' channel='4' int='3725'/>" &
-        "<Event time='2026-03-03T07:00:00' id='PowerOn' channel='4'/>" &
+        "<Event Time='2026-03-02T08:00:00' Id='PowerOn' Channel='4'/>" &
+        "<Event Time='2026-03-02T08:10:00' Id='Alarm1On' Channel='0' Float='35.5'/>" &
+        "<Event Time='2026-03-02T08:12:00' Id='Alarm1Off' Channel='0' Float='12.25'/>" &
+        "<Event Time='2026-03-02T08:20:00' Id='UserMarker' Channel='1'/>" &
+        "<Event Time='2026-03-02T08:30:00' Id='FaultOn' Channel='0' Byte='2'/>" &
+        "<Event Time='2026-03-02T09:00:00' Id='PowerOff' Channel='4' Int='3725'/>" &
+        "<Event Time='2026-03-03T07:00:00' Id='PowerOn' Channel='4'/>" &
         "</EventLog><DataLog>" &
-        "<Session start='2026-03-02T08:00:00' interval='60'><Channel name='CO' unit='ppm'/><Channel name='H2S' unit='ppm'/>" &
+        "<Session Start='2026-03-02T08:00:00' Interval='60'><Gas Name='CO' Units='ppm'/><Gas Name='H2S' Units='ppm'/>" &
         "<Reading>5 1</Reading><Reading>0 2</Reading><Reading>40 3</Reading></Session>" &
-        "<Session start='2026-03-03T07:00:00' interval='30'><Channel name='CO' unit='ppm'/><Channel name='H2S' unit='ppm'/>" &
+        "<Session Start='2026-03-03T07:00:00' Interval='30'><Gas Name='CO' Units='ppm'/><Gas Name='H2S' Units='ppm'/>" &
         "<Reading>2 4</Reading><Reading>3 5</Reading></Session>" &
         "</DataLog></Instrument>"
 
     Private Const T4Log As String =
-        "<Instrument family='T4'><Channel name='CO' unit='ppm'/><Channel name='CH4' unit='%LEL'/>" &
+        "<Instrument Family='T4'><Channel Index='1' Gas='CO' Units='ppm'/><Channel Index='2' Gas='CH4' Units='%LEL'/>" &
         "<EventLog>" &
-        "<Event time='2026-05-10T10:00:00' id='PowerOn' channel='5'/>" &
-        "<Event time='2026-05-10T10:01:00' id='High' channel='0'/>" &
-        "<Event time='2026-05-10T10:02:00' id='TWA' channel='0' float='12.5'/>" &
-        "<Event time='2026-05-10T10:03:00' id='ALARM_ACTIVATION' channel='1'/>" &
-        "<Event time='2026-05-10T10:04:00' id='COMMS_LOST' channel='0' int='9'/>" &
-        "<Event time='2026-05-10T10:05:00' id='SettingsEvent' channel='6'/>" &
-        "<Event time='2026-05-11T09:00:00' id='WarmupEvent' channel='5'/>" &
+        "<Event Time='2026-05-10T10:00:00' Id='PowerOn' Channel='5'/>" &
+        "<Event Time='2026-05-10T10:01:00' Id='High' Channel='0'/>" &
+        "<Event Time='2026-05-10T10:02:00' Id='TWA' Channel='0' Float='12.5'/>" &
+        "<Event Time='2026-05-10T10:03:00' Id='ALARM_ACTIVATION' Channel='1'/>" &
+        "<Event Time='2026-05-10T10:04:00' Id='COMMS_LOST' Channel='0' Int='9'/>" &
+        "<Event Time='2026-05-10T10:05:00' Id='SettingsEvent' Channel='6'/>" &
+        "<Event Time='2026-05-11T09:00:00' Id='WarmupEvent' Channel='5'/>" &
         "</EventLog><DataLog>" &
-        "<Session start='2026-05-10T10:00:00' interval='60'><Channel name='CO' unit='ppm'/><Channel name='CH4' unit='%LEL'/>" &
-        "<Reading>0 1.5</Reading><Reading>55 2</Reading><Gap time='2026-05-10T12:00:00'/><Reading>3 0</Reading></Session>" &
-        "<Session start='2026-05-11T09:00:00' interval='10'><Channel name='CO' unit='ppm'/><Channel name='CH4' unit='%LEL'/>" &
+        "<Session Start='2026-05-10T10:00:00' Interval='60'><Gas Name='CO' Units='ppm'/><Gas Name='CH4' Units='%LEL'/>" &
+        "<Reading>0 1.5</Reading><Reading>55 2</Reading><Gap Time='2026-05-10T12:00:00'/><Reading>3 0</Reading></Session>" &
+        "<Session Start='2026-05-11T09:00:00' Interval='10'><Gas Name='CO' Units='ppm'/><Gas Name='CH4' Units='%LEL'/>" &
         "<Reading>1 0</Reading><Reading>2 0</Reading></Session>" &
         "</DataLog></Instrument>"
 

@@ -1,7 +1,10 @@
 ' Stand-in for the framework's instrument log readers (TetraBase.LoggingData, Harmony.LoggingData) and
 ' their event enums. A simulated instrument keeps its logs in its <Instrument> element:
-'   <EventLog><Event time="2026-01-05T08:00:00" id="PowerOn" channel="0" int="0" float="0" byte="0" text=""/></EventLog>
-'   <DataLog><Session start="..." interval="60"><Channel name="CO" unit="ppm"/><Reading>0 4.5</Reading><Gap time="..."/></Session></DataLog>
+'   <EventLog><Event Time="2026-01-05T08:00:00" Id="PowerOn" Channel="0" Int="0" Float="0" Byte="0" Text=""/></EventLog>
+'     (Id: a TetraEventType name on a T3, a Harmony.EVENT_TYPE name on a T4/Gas-Pro; Channel: 0 = first;
+'      Int/Float/Byte/Text: the event's data; missing = 0 or empty)
+'   <DataLog><Session Start="..." Interval="60"><Gas Name="CO" Units="ppm"/>...<Reading>0 4.5</Reading><Gap Time="..."/></Session></DataLog>
+'     (one Gas per logged channel in order, one value per Gas in each Reading; Gap: the clock jumps to Time)
 ' A downloaded data log is written to the stored-log data store (Renriren.Controls.LogStore).
 Imports System.ComponentModel
 Imports System.Xml.Linq
@@ -107,7 +110,7 @@ Namespace Renriren.Device
         End Function
 
         Public Function RawOf(e As XElement, id As Integer) As String
-            Return RawRecord(id, CInt(Att(e, "channel")), CDate(e.@time), CInt(Att(e, "int")), CByte(Att(e, "byte")), CSng(Val(Att(e, "float"))), Att(e, "text", ""))
+            Return RawRecord(id, CInt(Att(e, "Channel")), CDate(e.@Time), CInt(Att(e, "Int")), CByte(Att(e, "Byte")), CSng(Val(Att(e, "Float"))), Att(e, "Text", ""))
         End Function
 
         ''' <summary>Writes a downloaded data log, with the instrument's event records, to the data store.</summary>
@@ -143,11 +146,11 @@ Namespace Renriren.Device
                     For i = 0 To sessions.Count - 1
                         If worker.CancellationPending Then Exit For
                         Dim s = sessions(i)
-                        Dim sect As New TetraLogSection With {.Time = CDate(s.@start)}
-                        Dim subs As New TetraLogSubSection With {.Interval = CInt(Att(s, "interval", "60"))}
-                        For Each c In s.Elements("Channel")
-                            subs.Name.Add(c.@name)
-                            subs.Unit.Add(c.@unit)
+                        Dim sect As New TetraLogSection With {.Time = CDate(s.@Start)}
+                        Dim subs As New TetraLogSubSection With {.Interval = CInt(Att(s, "Interval", "60"))}
+                        For Each c In s.Elements("Gas")
+                            subs.Name.Add(c.@Name)
+                            subs.Unit.Add(c.@Units)
                         Next
                         For Each r In s.Elements("Reading")
                             subs.Items.Add(New TetraDataLogItem With {.Value = Values(r)})
@@ -156,7 +159,7 @@ Namespace Renriren.Device
                         DataLogs.Sections.Add(sect)
                         worker.ReportProgress(100 * (i + 1) \ sessions.Count, sect)
                     Next
-                    Store(Dev, Function(e) CInt([Enum].Parse(GetType(TetraEventType), e.@id)))
+                    Store(Dev, Function(e) CInt([Enum].Parse(GetType(TetraEventType), e.@Id)))
                     Return DataLogs
                 End If
                 Dim items As New List(Of TetraEventLogItem)
@@ -164,9 +167,9 @@ Namespace Renriren.Device
                 For i = 0 To events.Count - 1
                     If worker.CancellationPending Then Exit For
                     Dim e = events(i)
-                    Dim itm As New TetraEventLogItem With {.Time = CDate(e.@time), .EventID = CType([Enum].Parse(GetType(TetraEventType), e.@id), TetraEventType),
-                        .Channel = CType(CInt(Att(e, "channel")), TetraEventLogItem.CHANNEL_TYPE), .IntData = CInt(Att(e, "int")), .EventByte = CByte(Att(e, "byte")),
-                        .FloatData = CSng(Val(Att(e, "float")))}
+                    Dim itm As New TetraEventLogItem With {.Time = CDate(e.@Time), .EventID = CType([Enum].Parse(GetType(TetraEventType), e.@Id), TetraEventType),
+                        .Channel = CType(CInt(Att(e, "Channel")), TetraEventLogItem.CHANNEL_TYPE), .IntData = CInt(Att(e, "Int")), .EventByte = CByte(Att(e, "Byte")),
+                        .FloatData = CSng(Val(Att(e, "Float")))}
                     itm.Raw = RawOf(e, itm.EventID)
                     items.Add(itm)
                     worker.ReportProgress(100 * (i + 1) \ events.Count, itm)
@@ -372,12 +375,12 @@ Namespace Renriren.Device
                     Dim count As Integer = 0
                     For Each s In SessionsOf(Dev.Instrument)
                         If worker.CancellationPending Then Exit For
-                        Dim sect As New HarmonyLogSection With {.Time = CDate(s.@start)}
-                        Dim subs As New HarmonyLogSubSection With {.Interval = CInt(Att(s, "interval", "60"))}
-                        Dim chans = s.Elements("Channel").ToList()
+                        Dim sect As New HarmonyLogSection With {.Time = CDate(s.@Start)}
+                        Dim subs As New HarmonyLogSubSection With {.Interval = CInt(Att(s, "Interval", "60"))}
+                        Dim chans = s.Elements("Gas").ToList()
                         For i = 0 To Math.Min(chans.Count, 8) - 1
-                            subs.Name(i) = chans(i).@name
-                            subs.Unit(i) = UnitCode(chans(i).@unit)
+                            subs.Name(i) = chans(i).@Name
+                            subs.Unit(i) = UnitCode(chans(i).@Units)
                         Next
                         For Each r In s.Elements()
                             If r.Name = "Reading" Then
@@ -386,7 +389,7 @@ Namespace Renriren.Device
                                 Array.Copy(read, v, Math.Min(8, read.Length))
                                 subs.Items.Add(New HarmonyDataLogItem With {.Type = HarmonyDataLogItem.LogItemType.Measurement, .Value = v})
                             ElseIf r.Name = "Gap" Then
-                                subs.Items.Add(New HarmonyDataLogItem With {.Type = HarmonyDataLogItem.LogItemType.TimeSeparator, .TimeStamp = CDate(r.@time)})
+                                subs.Items.Add(New HarmonyDataLogItem With {.Type = HarmonyDataLogItem.LogItemType.TimeSeparator, .TimeStamp = CDate(r.@Time)})
                             End If
                         Next
                         sect.SubSections.Add(subs)
@@ -394,16 +397,16 @@ Namespace Renriren.Device
                         count += sect.ItemCount
                         worker.ReportProgress(count, sect)
                     Next
-                    Store(Dev, Function(e) CInt([Enum].Parse(GetType(EVENT_TYPE), e.@id)))
+                    Store(Dev, Function(e) CInt([Enum].Parse(GetType(EVENT_TYPE), e.@Id)))
                     Return DataLogs
                 End If
                 Dim events = EventsOf(Dev.Instrument)
-                Dim records = events.Select(Function(e) RawOf(e, CInt([Enum].Parse(GetType(EVENT_TYPE), e.@id)))).ToList()
+                Dim records = events.Select(Function(e) RawOf(e, CInt([Enum].Parse(GetType(EVENT_TYPE), e.@Id)))).ToList()
                 Dim items As New List(Of HarmonyEventLogItem)
                 For i = 0 To records.Count - 1
                     If worker.CancellationPending Then Exit For
                     Dim itm = Decode(records(i).Split(","c).Select(Function(b) Byte.Parse(b)).ToArray())
-                    itm.StringData = Att(events(i), "text", "")
+                    itm.StringData = Att(events(i), "Text", "")
                     items.Add(itm)
                     worker.ReportProgress(100 * (i + 1) \ records.Count, itm)
                 Next

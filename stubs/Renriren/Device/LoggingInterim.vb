@@ -108,7 +108,7 @@ Namespace Renriren.Device
 
         ''' <summary>The unit of a channel (1-based), from the instrument's Channel elements.</summary>
         Public Function Unit(channel As Integer) As String
-            Return If(Instrument?.Elements("Channel").ElementAtOrDefault(channel - 1)?.@unit, "")
+            Return If(Instrument?.Elements("Channel").ElementAtOrDefault(channel - 1)?.@Units, "")
         End Function
     End Class
 End Namespace

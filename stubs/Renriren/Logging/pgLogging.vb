@@ -236,19 +236,19 @@ Namespace Renriren.Controls
             Dim first As Boolean = True
             For Each s In x.Element("DataLog").Elements("Session")
                 Dim sect As New LogSection With {.Type = type, .Serial = x.@serial}
-                Dim time As Date = CDate(s.@start)
-                Dim chans = s.Elements("Channel").ToList()
+                Dim time As Date = CDate(s.@Start)
+                Dim chans = s.Elements("Gas").ToList()
                 For Each r In s.Elements()
-                    If r.Name = "Gap" Then time = CDate(r.@time)
+                    If r.Name = "Gap" Then time = CDate(r.@Time)
                     If r.Name <> "Reading" Then Continue For
                     Dim v = r.Value.Split({" "c, ";"c}, StringSplitOptions.RemoveEmptyEntries)
                     For j = 0 To Math.Min(chans.Count, v.Length) - 1
                         Dim index As Integer = If(type = DeviceType.GasPro OrElse type = DeviceType.T4, j + 1, j)
-                        Dim ser = sect.GetSeries(chans(j).@name, chans(j).@unit, index)
+                        Dim ser = sect.GetSeries(chans(j).@Name, chans(j).@Units, index)
                         ser.Colour = AppGlobals.AppSettings.ChartGasColour(index)
                         ser.AddPoint(time, Single.Parse(v(j), Globalization.CultureInfo.InvariantCulture))
                     Next
-                    time = time.AddSeconds(CInt(If(s.@interval, "60")))
+                    time = time.AddSeconds(CInt(If(s.@Interval, "60")))
                 Next
                 If sect.Series.Count = 0 Then Continue For
                 sect.CalculateTimes()
