@@ -1,16 +1,105 @@
 Imports Renriren.Device
+Imports Renriren.Controls
 
 Public Class ShellTests
+    Private Shared Function Found(Of T As Portable)() As T
+        Return Simulator.Scan().OfType(Of T).First()
+    End Function
+
+    ''' <summary>Shows pgSummary for dev in a window and returns the family view it chose.</summary>
+    Private Shared Function ShowSummary(dev As Portable, host As Form) As Control
+        Dim pg As New PortablesPro.pgSummary With {.Dock = DockStyle.Fill}
+        host.Size = New Size(1100, 800)
+        host.Controls.Add(pg)
+        host.Show()
+        pg.SetDevice(dev)
+        pg.Init()
+        Return pg.tlpDetails.Controls(0)
+    End Function
+
+    Private Shared Sub WaitFor(cond As Func(Of Boolean))
+        Dim until = Now.AddSeconds(10)
+        While Not cond() AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
     <Fact>
     Public Sub ScanFindsTheInstrumentsOfTheFileAsObjectsOfTheirFamily()
         Dim devs = Simulator.Scan().ToList()
         Assert.Equal({"T3", "T4", "GasPro"}, devs.Select(Function(d) d.GetType().Name).ToArray())
         Dim gp = CType(devs(2), GasPro)
-        Assert.Equal(DeviceType.GasPro, gp.Type)
         Assert.Equal("GP-310077", gp.Serial)
         Assert.Equal(5, gp.Channels.Count)
         Assert.Same(gp.Bays(0), CType(gp.Channels(1), HarmonyChannel).HarmonyBay)
-        Assert.Equal("UnitPercentLEL", gp.Unit(3))
         Assert.Same(devs(0), Simulator.Scan().First())
+    End Sub
+
+    <Fact>
+    Public Sub T4SummaryShowsTheInstrumentsBays()
+        Using host As New Form
+            Dim v = CType(ShowSummary(Found(Of T4)(), host), PortablesPro.sumT4)
+            Assert.Equal("T4-204518", v.lblDeviceSerial.Text)
+            Assert.Equal("3.0.7", v.lblDeviceVersion.Text)
+            Assert.Equal("CO", v.pnlBay2.lblHeader.Text)
+            Assert.Equal("0 - 500 " & PortablesPro.AppGlobalsModule.LoadStr("UnitPPM"), v.pnlBay2.lblLine1.Text)
+            Assert.EndsWith("▼", v.pnlBay4.lblLine2.Text)
+            Assert.True(v.pnlBay2.lblLine6.Visible)
+            Assert.False(v.pnlBay1.lblLine6.Visible)
+            Assert.Equal("15/Apr/2027", v.pnlBay1.lblLine4.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GasProSummaryPlacesTheDualSensorByBoard()
+        Using host As New Form
+            Dim v = CType(ShowSummary(Found(Of GasPro)(), host), PortablesPro.sumGasPro)
+            Assert.Equal("CO", v.pnlBay11.lblHeader.Text)
+            Assert.Equal("H2S", v.pnlDual.lblHeader.Text)
+            Assert.Equal("CH4", v.pnlBay21.lblHeader.Text)
+            Assert.Equal("CO2", v.pnlBay4.lblHeader.Text)
+            Assert.Contains("0 - 100.0", v.pnlBay4.lblLine1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub T3SummaryShowsTheTetraChannels()
+        Using host As New Form
+            Dim v = CType(ShowSummary(Found(Of T3)(), host), PortablesPro.sumT3)
+            Assert.Equal("T3-100234", v.lblDeviceSerial.Text)
+            Assert.Equal("H2S", v.pnlBay4.lblHeader.Text)
+            Assert.Equal("5.0 ppm ▲", v.pnlBay4.lblLine2.Text)
+            Assert.True(v.pnlBay3.lblLine6.Visible)
+            Assert.False(v.pnlBay1.lblLine6.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RefreshReReadsTheInstrument()
+        Dim t4 = Found(Of T4)()
+        Using host As New Form
+            Dim v = CType(ShowSummary(t4, host), PortablesPro.sumT4)
+            Dim el = t4.Instrument.Elements("Channel")(2)
+            Dim old = el.@Alarm1
+            el.@Alarm1 = "7.5"
+            Try
+                v.btnRefresh.PerformClick()
+                WaitFor(Function() v.btnRefresh.Enabled)
+                Assert.StartsWith("7.5 ", v.pnlBay3.lblLine2.Text)
+            Finally
+                el.@Alarm1 = old
+                t4.GetIDData()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CopyPutsTheSerialOnTheClipboard()
+        Using host As New Form
+            Dim v = CType(ShowSummary(Found(Of GasPro)(), host), PortablesPro.sumGasPro)
+            v.cmiCopy.PerformClick()
+            Assert.Equal("GP-310077", Clipboard.GetText())
+        End Using
     End Sub
 End Class

@@ -134,7 +134,7 @@ Partial Public Class dlgSettings
         For i As Integer = 0 To lstBaud.Items.Count - 1
             ' Every listed rate starts checked whatever BaudRates holds, so saving without changes
             ' stores all five rates.
-            lstBaud.Items(i).Checked = True
+            lstBaud.Items(i).Checked = AppSettings.BaudRates.Contains(lstBaud.Items(i).Text)
         Next
 
         'Don't show again
@@ -242,7 +242,7 @@ Partial Public Class dlgSettings
     Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
         'Check directory exists
         If Not System.IO.Directory.Exists(txtOutput.Text) Then
-            RenrirenMessageBox(Me, LoadStr("NoOutputFolder"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
+            CrowconMessageBox(Me, LoadStr("NoOutputFolder"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
             ' The tab indices 0, 1 and 4 must follow the page order, or the jump lands away from
             ' the field that failed.
             tcSettings.SelectedIndex = 0
@@ -254,9 +254,9 @@ Partial Public Class dlgSettings
         ' stands.
         If chkAutoExport.Checked Then
             If Not System.IO.Directory.Exists(txtPDFFolder.Text) Then
-                RenrirenMessageBox(Me, LoadStr("NoOutputFolder"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
+                CrowconMessageBox(Me, LoadStr("NoOutputFolder"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
 
-                tcSettings.SelectedIndex = 4
+                tcSettings.SelectedIndex = 3
                 txtPDFFolder.Focus()
 
                 Return
@@ -265,14 +265,14 @@ Partial Public Class dlgSettings
 
         'Minimum COM port
         If chkAllCOM.Checked = False And lstCOMPorts.CheckedItems.Count = 0 Then
-            RenrirenMessageBox(Me, LoadStr("NoCOMPorts"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
+            CrowconMessageBox(Me, LoadStr("NoCOMPorts"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
             tcSettings.SelectedIndex = 1
             lstCOMPorts.Focus()
             Return
         End If
 
         If lstBaud.CheckedItems.Count = 0 Then
-            RenrirenMessageBox(Me, LoadStr("NoBaudRates"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
+            CrowconMessageBox(Me, LoadStr("NoBaudRates"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
             tcSettings.SelectedIndex = 1
             lstBaud.Focus()
             Return
@@ -283,16 +283,16 @@ Partial Public Class dlgSettings
             ' An empty logo or signature path is allowed and saved as empty. Only a non-empty path
             ' must point to an existing file.
             If Not System.IO.File.Exists(txtLogo.Text) Then
-                RenrirenMessageBox(Me, LoadStr("NoImageFile"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
-                tcSettings.SelectedIndex = 4
+                CrowconMessageBox(Me, LoadStr("NoImageFile"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
+                tcSettings.SelectedIndex = 3
                 txtLogo.Focus()
                 Return
             End If
         End If
         If txtSignature.Text <> "" Then
             If Not System.IO.File.Exists(txtSignature.Text) Then
-                RenrirenMessageBox(Me, LoadStr("NoImageFile"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
-                tcSettings.SelectedIndex = 4
+                CrowconMessageBox(Me, LoadStr("NoImageFile"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
+                tcSettings.SelectedIndex = 3
                 txtSignature.Focus()
                 Return
             End If

@@ -50,9 +50,9 @@ Public Class sumChannel
       Dim TypeString As String = String.Empty
       If CType(chan.Parent, CommsObject).Type = DeviceType.PP2Plus Then
         Select Case chan.HarmonyBay.SensorType
-          Case Harmony.BAYTYPE.FID
+          Case BAYTYPE.FID
             TypeString = " " & AppGlobalsModule.LoadStr("Type") & " II"
-          Case Harmony.BAYTYPE.PID
+          Case BAYTYPE.PID
             TypeString = " " & AppGlobalsModule.LoadStr("Type") & " I"
         End Select
       End If

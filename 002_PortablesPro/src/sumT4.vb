@@ -1,4 +1,5 @@
 Imports Renriren.Device
+Imports Renriren.Controls
 
 Public Class sumT4
     Inherits Page
