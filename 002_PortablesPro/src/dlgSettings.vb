@@ -206,7 +206,7 @@ Partial Public Class dlgSettings
 
         'Populate language options
         cmbLanguage.Items.Clear()
-        Dim langpath As String = Application.StartupPath & "\Languages"
+        Dim langpath As String = Language.Folder
 
         ' GetFiles throws if the Languages folder under the startup path does not exist.
         Dim di As New IO.DirectoryInfo(langpath)
@@ -301,6 +301,7 @@ Partial Public Class dlgSettings
         'Save settings...
         'Save Settings
         AppSettings.ScanOnStartup = chkScanOnStartup.Checked
+        AppSettings.AutoSaveLogsFolder = txtOutput.Text
         AppSettings.StopScanOnFirst = chkStopScan.Checked
         AppSettings.Language = Me.cmbLanguage.Text
         AppSettings.AutoAcceptFirst = chkAutoFirst.Checked

@@ -191,6 +191,15 @@ Namespace Renriren.Controls
 
     Public Class TableLayoutPanel
         Inherits System.Windows.Forms.TableLayoutPanel
+
+        ''' <summary>A span past the last column is cut to fit, as WinForms does (Mono's layout would throw).</summary>
+        Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
+            For Each c As Control In Controls
+                Dim col As Integer = GetColumn(c)
+                If ColumnCount > 0 AndAlso col >= 0 AndAlso col + GetColumnSpan(c) > ColumnCount Then SetColumnSpan(c, Math.Max(1, ColumnCount - col))
+            Next
+            MyBase.OnLayout(levent)
+        End Sub
     End Class
 
     Public Class FlowLayoutPanel

@@ -31,7 +31,7 @@ Namespace Renriren.Controls
         Public Property CynorelShipName As String = ""
         Public Property CynorelIMO As String = ""
         Public Property CynorelLocation As String = ""
-        Public Property MaxLogFiles As Integer = 10
+        Public Property MaxLogFiles As Integer = 50
         Public Property COMPorts As New List(Of String)
         Public Property BaudRates As New List(Of String) From {"9600", "14400", "19200", "28800", "38400"}
         Public Property DontShow As New List(Of String)
