@@ -205,6 +205,7 @@ Namespace Renriren.Controls
             pnlSideBar.SetActiveDevice()
             pnlMenu.SetActiveDevice()
             SetActivePage(If(dev Is Nothing, HomePage, pnlSideBar.btnStatus.Page))
+            If Not bgwTimeCheck.IsBusy Then bgwTimeCheck.RunWorkerAsync(dev)
         End Sub
 
         Protected Overridable Function GetSettingsDialog() As Dialog
