@@ -260,6 +260,20 @@ Namespace Renriren.Controls
         Inherits System.Windows.Forms.TabControl
         Public Property TabChangeLock As Boolean
         Public Property TextAlign As ContentAlignment
+
+        ''' <summary>Side tabs are drawn with level text (the selected one in the theme's primary colour).</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If Alignment = TabAlignment.Left OrElse Alignment = TabAlignment.Right Then DrawMode = TabDrawMode.OwnerDrawFixed
+        End Sub
+
+        Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+            Dim theme = AppGlobals.ActiveColourTheme
+            Using back As New SolidBrush(If(e.Index = SelectedIndex, theme.Primary, theme.BackGround)), fore As New SolidBrush(If(e.Index = SelectedIndex, Color.White, theme.ForeGround))
+                e.Graphics.FillRectangle(back, e.Bounds)
+                e.Graphics.DrawString(TabPages(e.Index).Text, Font, fore, e.Bounds, New StringFormat With {.LineAlignment = StringAlignment.Center})
+            End Using
+        End Sub
         Private ReadOnly Order As New List(Of System.Windows.Forms.TabPage)
         ''' <summary>Hides or shows a page, keeping the pages' order.</summary>
         Public Sub SetPageVisible(page As System.Windows.Forms.TabPage, visible As Boolean)

@@ -6,6 +6,13 @@ Namespace Renriren.Controls
         Public Sub New()
             Font = New Font("Segoe UI", 9.0!)
         End Sub
+
+        ''' <summary>Windows take the active theme's colours.</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            BackColor = AppGlobals.ActiveColourTheme.BackGround
+            ForeColor = AppGlobals.ActiveColourTheme.ForeGround
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class Dialog
