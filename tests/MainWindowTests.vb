@@ -39,6 +39,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ScanLooksOnlyAtTheChosenPortsAndRatesAndCanStopAtTheFirst()
+        Dim s = AppGlobals.AppSettings
+        Using f = Opened()
+            Try
+                s.ScanAllPorts = False : s.COMPorts = New List(Of String) From {"COM4", "COM5"} : s.BaudRates = New List(Of String) From {"19200", "38400"} : s.StopScanOnFirst = True
+                f.Scan()
+                Assert.Equal({"T4-204518"}, f.Devices.Select(Function(d) d.Serial).ToArray())
+                s.StopScanOnFirst = False : s.BaudRates.Remove("38400")
+                f.Scan()
+                Assert.Single(f.Devices)
+            Finally
+                s.ScanAllPorts = True : s.StopScanOnFirst = False : s.BaudRates = New List(Of String) From {"9600", "14400", "19200", "28800", "38400"}
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClockCheckOffersToSetAnInstrumentClockThatIsOut()
         Dim t4 = Simulator.Scan().OfType(Of T4).First()
         t4.SetDateTime(Now.AddHours(2))

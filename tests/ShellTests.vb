@@ -95,6 +95,20 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub HoveringASensorRingHighlightsItsBays()
+        Using host As New Form
+            Dim v = CType(ShowSummary(Found(Of GasPro)(), host), PortablesPro.sumGasPro)
+            Dim enter = GetType(Control).GetMethod("OnMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            enter.Invoke(v.prcSensor1, {EventArgs.Empty})
+            Assert.True(v.pnlBay11.Highlight And v.pnlDual.Highlight)
+            Assert.False(v.pnlBay21.Highlight)
+            Assert.False(v.prcSensor1.DontDraw)
+            GetType(Control).GetMethod("OnMouseLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.prcSensor1, {EventArgs.Empty})
+            Assert.False(v.pnlBay11.Highlight Or v.pnlDual.Highlight)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CopyPutsTheSerialOnTheClipboard()
         Using host As New Form
             Dim v = CType(ShowSummary(Found(Of GasPro)(), host), PortablesPro.sumGasPro)

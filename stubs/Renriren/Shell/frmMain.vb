@@ -171,12 +171,15 @@ Namespace Renriren.Controls
             page.Init()
         End Sub
 
-        ''' <summary>Looks for instruments as the settings say: stop at the first, mute each one found,
-        ''' select the first at once.</summary>
+        ''' <summary>Looks for instruments as the settings say: on the chosen ports (or all) and baud rates,
+        ''' stop at the first, mute each one found, select the first at once.</summary>
         Public Sub Scan()
             pnlMenu.lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("Scanning")
             Dim first As Portable = Nothing
+            Dim st = AppGlobals.AppSettings
             For Each d In Simulator.Scan()
+                If Not st.ScanAllPorts AndAlso Not st.COMPorts.Contains(d.Instrument.@Port) Then Continue For
+                If d.Instrument.@Baud IsNot Nothing AndAlso Not st.BaudRates.Contains(d.Instrument.@Baud) Then Continue For
                 If Not Devices.Contains(d) Then Devices.Add(d)
                 If AppGlobals.AppSettings.MuteOnDetect Then d.Mute()
                 If first Is Nothing Then first = d
