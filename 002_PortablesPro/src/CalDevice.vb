@@ -17,6 +17,10 @@ Public Class CalDevice
         Busy
         Pass
         Fail
+        Pending = Busy
+        Ignore = Idle
+        CalibrateSuccess = Pass
+        ChannelFail = Fail
     End Enum
 
     Sub New()

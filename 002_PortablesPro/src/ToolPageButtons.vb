@@ -105,7 +105,7 @@ Public Class ToolPageButtons
         Select Case Container.Type
             ' Only production zero and cal need a Yes. Every other type goes ahead without asking.
             Case FeatureType.ZeroProductionAuto, FeatureType.ZeroProductionManual, FeatureType.CalProductionAuto, FeatureType.CalProductionManual
-                If RenrirenMessageBox(LoadStr("ConfirmProdAction"), "Confirm", MessageBoxButtons.YesNo, Nothing, False, "") = Windows.Forms.DialogResult.No Then retval = False
+                If CrowconMessageBox(LoadStr("ConfirmProdAction"), "Confirm", MessageBoxButtons.YesNo, Nothing, False, "") = Windows.Forms.DialogResult.No Then retval = False
         End Select
 
         Return retval

@@ -130,7 +130,7 @@ Public Class ToolPageComplete
                     success = False
 
                     Select Case ActiveDevice.Type
-                        Case DeviceType.Harmony, DeviceType.GasPro
+                        Case DeviceType.Harmony, DeviceType.GasPro, DeviceType.T4, DeviceType.T3
 
                             Dim res As Harmony.CAL_RESULT = States(idx - 1)
 

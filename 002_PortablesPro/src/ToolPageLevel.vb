@@ -70,7 +70,7 @@ Public Class ToolPageLevel
     Private Sub btnContinue_Click(sender As Object, e As EventArgs) Handles btnContinue.Click
         With CType(Container.CalPage, pgCalibrate)
             For i As Integer = 1 To 8
-                .Level(i) = lvlItem(i).GasLevel
+                .GasLevel(i) = lvlItem(i).GasLevel
                 ' There may be fewer data containers than slots, and container i-1 belongs to slot
                 ' i.
                 If Container.DataContainers.Count >= i Then

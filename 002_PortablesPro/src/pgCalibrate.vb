@@ -454,11 +454,11 @@ Public Class pgCalibrate
         Dim InUse As Boolean = False
 
         Select Case Device.Type
-            Case DeviceType.SmartPortVII, DeviceType.SmartPort
+            Case DeviceType.SmartPortVII, DeviceType.SmartPort, DeviceType.GasPro, DeviceType.T4
                 If idx <= CType(Device, Portable).ChannelCount Then
                     If CType(CType(Device, Portable).Channels(idx - 1), HarmonyChannel).SensorID > 0 Then InUse = True
                 End If
-            Case DeviceType.GasPro, DeviceType.Quattro
+            Case DeviceType.T3, DeviceType.T3v2, DeviceType.Quattro
                 If idx <= CType(Device, Portable).ChannelCount Then
                     If CType(Device, TetraBase).TetraChannel(idx - 1).SensorID > 0 Then InUse = True
                 End If

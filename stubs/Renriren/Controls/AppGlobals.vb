@@ -2,7 +2,7 @@
 Imports System.Drawing.Imaging
 
 Namespace Renriren.Controls
-    Public Class AppGlobals
+    Partial Public Class AppGlobals
         Private Shared _Settings As Settings
         Private Shared _Language As Language
         Private Shared ReadOnly _License As New LicenseManager

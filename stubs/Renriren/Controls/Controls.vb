@@ -51,7 +51,18 @@ Namespace Renriren.Controls
 
     Public Class CheckButton
         Inherits Button
+        Private _Checked As Boolean
+        Public Event CheckedChanged As EventHandler
         Public Property Checked As Boolean
+            Get
+                Return _Checked
+            End Get
+            Set(value As Boolean)
+                If value = _Checked Then Return
+                _Checked = value
+                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
         Protected Overrides Sub OnClick(e As EventArgs)
             Checked = Not Checked
             MyBase.OnClick(e)
@@ -84,6 +95,10 @@ Namespace Renriren.Controls
         Public Sub InitValue(value As Boolean, def As Boolean)
             Checked = value
             IsChanged = False
+        End Sub
+        ''' <summary>Sets the text again from Identifier in the active language.</summary>
+        Public Sub LoadString()
+            AppGlobals.ActiveLanguage.SetControl(Me, Identifier, Prefix, Suffix)
         End Sub
     End Class
 
@@ -165,9 +180,13 @@ Namespace Renriren.Controls
             Me.Value = Math.Min(Maximum, Math.Max(Minimum, value))
             IsChanged = False
         End Sub
+        Private Updating As Boolean
         Protected Overrides Sub UpdateEditText()
+            If Updating Then Return
+            Updating = True
             MyBase.UpdateEditText()
             If Not String.IsNullOrEmpty(UnitString) Then Text = Text & " " & UnitString
+            Updating = False
         End Sub
     End Class
 
@@ -352,18 +371,21 @@ Namespace Renriren.Controls
     Public Class ColourBox
         Inherits Control
         Public Property Index As Integer
-        Public Event ColourChanged As EventHandler
+        Public Event ColorChanged As EventHandler
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         End Sub
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
-            Using d As New ColorDialog With {.Color = BackColor}
+            Using d As New ColorDialog With {.Color = ForeColor}
                 If d.ShowDialog() = DialogResult.OK Then
-                    BackColor = d.Color
-                    RaiseEvent ColourChanged(Me, EventArgs.Empty)
+                    ForeColor = d.Color
+                    RaiseEvent ColorChanged(Me, EventArgs.Empty)
                 End If
             End Using
+        End Sub
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            e.Graphics.Clear(ForeColor)
         End Sub
     End Class
 
@@ -376,13 +398,17 @@ Namespace Renriren.Controls
         Public Property GradientColorDualA As Color = Color.Orange
         Public Property GradientColorDualB As Color = Color.DarkOrange
         Public Property Thickness As Integer = 4
-        Private _DontDraw As Boolean
-        Public Property DontDraw As Boolean
+        Public Const CURPRI As Integer = 1
+        Public Const CURSEC As Integer = 2
+        Private ReadOnly _DontDraw(2) As Boolean
+        ''' <summary>Leaves out the primary ring (1), the second ring (2), or both (0).</summary>
+        Public Property DontDraw(Optional idx As Integer = 0) As Boolean
             Get
-                Return _DontDraw
+                Return If(idx = 0, _DontDraw(1) And _DontDraw(2), _DontDraw(idx))
             End Get
             Set(value As Boolean)
-                _DontDraw = value
+                If idx <> CURSEC Then _DontDraw(CURPRI) = value
+                If idx <> CURPRI Then _DontDraw(CURSEC) = value
                 Invalidate()
             End Set
         End Property
@@ -390,12 +416,13 @@ Namespace Renriren.Controls
             SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.OptimizedDoubleBuffer, True)
         End Sub
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            If DontDraw Then Return
             Dim r As New Rectangle(Thickness \ 2, Thickness \ 2, Width - Thickness - 1, Height - Thickness - 1)
-            Using p As New Pen(GradientColorA, Thickness)
-                e.Graphics.DrawEllipse(p, r)
-            End Using
-            If Dual Then
+            If Not DontDraw(CURPRI) Then
+                Using p As New Pen(GradientColorA, Thickness)
+                    e.Graphics.DrawEllipse(p, r)
+                End Using
+            End If
+            If Dual AndAlso Not DontDraw(CURSEC) Then
                 Using p As New Pen(GradientColorDualA, Thickness)
                     e.Graphics.DrawArc(p, r, 90, 180)
                 End Using

@@ -63,6 +63,7 @@ Namespace Renriren.Controls
         ''' <summary>What a control does when the current licence does not meet its LicenseType.</summary>
         Public Enum LicenseAction
             None
+            [Do]
             NoAction
             Normal
             AlwaysShow

@@ -62,11 +62,11 @@ Namespace Renriren.Controls
             InitLicensing()
         End Sub
 
-        Public Sub InitStrings()
+        Public Overridable Sub InitStrings()
             AppGlobals.ActiveLanguage.Translate(Me)
         End Sub
 
-        Public Sub InitLicensing()
+        Public Overridable Sub InitLicensing()
             AppGlobals.LicenseManager.Apply(Me)
         End Sub
     End Class

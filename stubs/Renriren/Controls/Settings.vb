@@ -3,7 +3,7 @@
 Imports System.Reflection
 
 Namespace Renriren.Controls
-    Public Class Settings
+    Partial Public Class Settings
         Inherits Renriren.Device.XmlDocument
 
         Public Property ScanOnStartup As Boolean = True
