@@ -8,6 +8,7 @@ Imports Renriren.Controls
 Public Class CalibrationTests
     ''' <summary>A simulated instrument of the family, its page built and shown.</summary>
     Private Function OpenPage(dev As Portable, ByRef form As Form) As PortablesPro.pgCalibrate
+        Assert.NotEmpty(TestSupport.DataFolder)
         AppGlobals.ActiveDevice = dev
         Dim pg As New PortablesPro.pgCalibrate With {.Dock = DockStyle.Fill}
         pg.SetDevice(dev)
@@ -94,6 +95,7 @@ Public Class CalibrationTests
         Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
         Assert.Equal("Passed", done.resItem1.Result)
         Assert.True(done.resItem2.Visible)
+        Assert.Equal(Color.ForestGreen, pg.cdevZero.prcBay1.GradientColorA)
         Click(done.btnFinish)
         Assert.IsType(Of ToolStart)(c.CurrentPage)
         f.Dispose()
@@ -137,12 +139,63 @@ Public Class CalibrationTests
         box.ForeColor = Color.FromArgb(255, 1, 2, 3)
         pg.GetType().GetMethod("colChan_ColorChanged", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pg, {box, EventArgs.Empty})
         Assert.Equal(Color.FromArgb(255, 1, 2, 3).ToArgb(), gas.Series(0).Color.ToArgb())
-        Dim saved As New Settings(IO.Path.Combine(AppGlobals.DataFolder, "AppSettings.xml"))
+        Dim saved As New Settings(AppGlobals.AppSettings.FilePath)
         Assert.Equal(Color.FromArgb(255, 1, 2, 3).ToArgb(), saved.ChartGasColour(1).ToArgb())
         Field(Of Renriren.Controls.NumericUpDown)(pg, "nudSecs").Value = 120
         Assert.Equal(120, AppGlobals.AppSettings.ChartHistory)
         WaitFor(Function() gas.ChartAreas(0).AxisX.Minimum > 0)
         Assert.InRange(Date.FromOADate(gas.ChartAreas(0).AxisX.Minimum), Now.AddSeconds(-122), Now.AddSeconds(-118))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub MuteButtonOnThePictureMutesAndUnmutesTheInstrument()
+        Dim f As Form = Nothing
+        Dim pg = OpenPage(TempInstruments.Make("T4"), f)
+        Dim was As Boolean = AppGlobals.Sidebar.ActiveControl.Muted
+        Click(pg.cdevCal.btnMute)
+        Assert.NotEqual(was, AppGlobals.Sidebar.ActiveControl.Muted)
+        Click(pg.cdevCal.btnMute)
+        Assert.Equal(was, AppGlobals.Sidebar.ActiveControl.Muted)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CalibrationWithNoGasFailsThatChannelAndMakesItDueNow()
+        Dim f As Form = Nothing
+        Dim dev As Portable = TempInstruments.Make("T4")
+        Dim pg = OpenPage(dev, f)
+        Dim c As ToolContainer = pg.CaliContainer
+        StartTool(c)
+        Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
+        lvl.lvlItem1.GasLevel = 0
+        lvl.lvlItem2.GasLevel = 100
+        Click(lvl.btnContinue)
+        Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
+        WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
+        Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
+        Assert.Equal("Failed: no gas detected", done.resItem1.Result)
+        Assert.False(done.resItem1.Success)
+        Assert.True(done.resItem2.Success)
+        Assert.Equal(Color.Firebrick, pg.cdevCal.prcBay1.GradientColorA)
+        Click(done.btnFinish)
+        WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+        Dim chans = dev.Instrument.Descendants("Channel").ToList()
+        Assert.Equal(Now.ToString("yyyy-MM-dd"), chans(0).@CalDue)
+        Assert.Equal(Now.AddDays(180).ToString("yyyy-MM-dd"), chans(1).@CalDue)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AFailedReadLeavesAGapAndIsLogged()
+        Dim f As Form = Nothing
+        Dim dev As Portable = TempInstruments.Make("T4")
+        dev.Instrument.SetAttributeValue("Present", "false")
+        Dim pg = OpenPage(dev, f)
+        Dim gas = Field(Of DataVisualization.Charting.Chart)(pg, "chrtGas")
+        Dim log As String = IO.Path.Combine(AppGlobals.DataFolder, "Log.txt")
+        WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains("Failed retrieving output values."))
+        Assert.True(gas.Series(0).Points.All(Function(p) p.IsEmpty))
         f.Dispose()
     End Sub
 End Class
