@@ -19,6 +19,15 @@ Public Class CalibrationTests
         Return pg
     End Function
 
+    ''' <summary>A fresh copy of the instruments file's instrument of the family (the tests change it).</summary>
+    Private Shared Function Instrument(family As String) As Portable
+        Dim el = Simulator.Instruments.Root.Elements("Instrument").First(Function(x) x.@Family = family)
+        Dim dev As Portable = Simulator.Create(CType([Enum].Parse(GetType(DeviceType), family), DeviceType))
+        dev.Instrument = New XElement(el)
+        dev.GetIDData()
+        Return dev
+    End Function
+
     Private Shared Sub Click(c As Control)
         c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
@@ -45,7 +54,7 @@ Public Class CalibrationTests
     <Fact>
     Public Sub LiveChartGetsAPointPerInUseChannelOnEachRead()
         Dim f As Form = Nothing
-        Dim dev As Portable = TempInstruments.Make("T4")
+        Dim dev As Portable = Instrument("T4")
         Dim pg = OpenPage(dev, f)
         Dim gas = Field(Of DataVisualization.Charting.Chart)(pg, "chrtGas")
         Dim before As Integer = gas.Series(0).Points.Count
@@ -65,7 +74,7 @@ Public Class CalibrationTests
     <InlineData("GasPro")>
     Public Sub CalibrateSendsTheEnteredLevelAndWritesResultAndDueDate(family As String)
         Dim f As Form = Nothing
-        Dim dev As Portable = TempInstruments.Make(family)
+        Dim dev As Portable = Instrument(family)
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.CaliContainer
         StartTool(c)
@@ -74,7 +83,7 @@ Public Class CalibrationTests
         Click(lvl.btnContinue)
         Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
         WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
-        Dim x As XElement = dev.Instrument.Descendants("Channel").First()
+        Dim x As XElement = dev.Instrument.Elements("Channel").First()
         Assert.Equal("25", x.@CalLevel)
         Assert.Equal(Now.AddDays(180).ToString("yyyy-MM-dd"), x.@CalDue)
         Click(CType(c.CurrentPage, PortablesPro.ToolPageComplete).btnFinish)
@@ -85,13 +94,12 @@ Public Class CalibrationTests
     <Fact>
     Public Sub ZeroTakesTheCleanAirReadingAsTheNewZeroAndShowsEachResult()
         Dim f As Form = Nothing
-        Dim dev As Portable = TempInstruments.Make("T3")
+        Dim dev As Portable = Instrument("T3")
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.ZeroContainer
         StartTool(c)
         WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
-        Dim x As XElement = dev.Instrument.Descendants("Channel").First()
-        Assert.Equal("1020", x.@ZeroADC)
+        Assert.Equal("512", dev.Instrument.Elements("Channel")(1).@ZeroADC)
         Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
         Assert.Equal("Passed", done.resItem1.Result)
         Assert.True(done.resItem2.Visible)
@@ -104,19 +112,19 @@ Public Class CalibrationTests
     <Fact>
     Public Sub BumpTestWritesTheIntervalAndBumpDueAndStoresTheResults()
         Dim f As Form = Nothing
-        Dim dev As Portable = TempInstruments.Make("T4")
+        Dim dev As Portable = Instrument("T4")
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.BumpContainer
         StartTool(c)
         Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
         Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
-        Assert.Equal(25D, lvl.lvlItem1.GasLevel)
+        Assert.Equal(50D, lvl.lvlItem1.GasLevel)
         Click(lvl.btnContinue)
         Dim interval = CType(c.CurrentPage, PortablesPro.ToolPageInterval)
         interval.nudInterval.Value = 30
         Click(interval.btnGo)
         WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
-        Dim x As XElement = dev.Instrument.Descendants("Channel").First()
+        Dim x As XElement = dev.Instrument.Elements("Channel").First()
         Assert.Equal(Now.AddDays(30).ToString("yyyy-MM-dd"), x.@BumpDue)
         Assert.Equal("30", x.@BumpInterval)
         Assert.Equal("Passed", CType(c.CurrentPage, PortablesPro.ToolPageComplete).resItem1.Result)
@@ -130,7 +138,7 @@ Public Class CalibrationTests
     <Fact>
     Public Sub ChartOptionsHideAChannelSaveItsColourAndSetTheHistory()
         Dim f As Form = Nothing
-        Dim dev As Portable = TempInstruments.Make("T4")
+        Dim dev As Portable = Instrument("T4")
         Dim pg = OpenPage(dev, f)
         Dim gas = Field(Of DataVisualization.Charting.Chart)(pg, "chrtGas")
         Field(Of Renriren.Controls.CheckBox)(pg, "chkGas2").Checked = False
@@ -151,7 +159,7 @@ Public Class CalibrationTests
     <Fact>
     Public Sub MuteButtonOnThePictureMutesAndUnmutesTheInstrument()
         Dim f As Form = Nothing
-        Dim pg = OpenPage(TempInstruments.Make("T4"), f)
+        Dim pg = OpenPage(Instrument("T4"), f)
         Dim was As Boolean = AppGlobals.Sidebar.ActiveControl.Muted
         Click(pg.cdevCal.btnMute)
         Assert.NotEqual(was, AppGlobals.Sidebar.ActiveControl.Muted)
@@ -163,7 +171,7 @@ Public Class CalibrationTests
     <Fact>
     Public Sub CalibrationWithNoGasFailsThatChannelAndMakesItDueNow()
         Dim f As Form = Nothing
-        Dim dev As Portable = TempInstruments.Make("T4")
+        Dim dev As Portable = Instrument("T4")
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.CaliContainer
         StartTool(c)
@@ -180,7 +188,7 @@ Public Class CalibrationTests
         Assert.Equal(Color.Firebrick, pg.cdevCal.prcBay1.GradientColorA)
         Click(done.btnFinish)
         WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
-        Dim chans = dev.Instrument.Descendants("Channel").ToList()
+        Dim chans = dev.Instrument.Elements("Channel").ToList()
         Assert.Equal(Now.ToString("yyyy-MM-dd"), chans(0).@CalDue)
         Assert.Equal(Now.AddDays(180).ToString("yyyy-MM-dd"), chans(1).@CalDue)
         f.Dispose()
@@ -189,7 +197,7 @@ Public Class CalibrationTests
     <Fact>
     Public Sub AFailedReadLeavesAGapAndIsLogged()
         Dim f As Form = Nothing
-        Dim dev As Portable = TempInstruments.Make("T4")
+        Dim dev As Portable = Instrument("T4")
         dev.Instrument.SetAttributeValue("Present", "false")
         Dim pg = OpenPage(dev, f)
         Dim gas = Field(Of DataVisualization.Charting.Chart)(pg, "chrtGas")

@@ -1,9 +1,11 @@
 ' Stand-in for the framework's instrument processes and live readings: Operational (gas value and raw counts
 ' per channel), SupportsFeature, the process-state calls that zero, calibrate and bump-test a simulated
 ' instrument, SetCalDueDate, and the enums these use (FeatureType, ProcessState, CAL_RESULT, BumpTestType).
-' Each channel's sensor is simulated from attributes of its <Channel> element: Baseline (counts in clean air),
-' Response (counts per unit of gas), ZeroADC/Sensitivity (the calibration the instrument holds) and Gas (the
-' gas on the sensor). Reading = (raw - ZeroADC) / Sensitivity, raw = Baseline + Gas * Response (+-1 count noise).
+' Each channel's sensor is simulated from attributes of its <Channel> element: Applied (the gas on the sensor),
+' Baseline (counts with no gas) and Response (counts per unit of gas) describe the sensor, ZeroADC and
+' Sensitivity the calibration the instrument holds. Counts = Baseline + Applied * Response (+-1 count of noise),
+' reading = (Counts - ZeroADC) / Sensitivity. Missing, Response is 10, Baseline follows from Counts, and the
+' calibration matches the sensor.
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
@@ -152,7 +154,17 @@ Namespace Renriren.Device
         ''' <summary>The instrument's &lt;Channel&gt; element for channel idx (1-based), or Nothing.</summary>
         Friend Function ChannelXml(idx As Integer) As XElement
             If Instrument Is Nothing OrElse idx < 1 Then Return Nothing
-            Return Instrument.Descendants("Channel").ElementAtOrDefault(idx - 1)
+            Return Instrument.Elements("Channel").ElementAtOrDefault(idx - 1)
+        End Function
+
+        ''' <summary>Channel idx's gas name (1-based).</summary>
+        Public Function GasName(idx As Integer) As String
+            Return CType(Me, Portable).Channels(idx - 1).Name
+        End Function
+
+        ''' <summary>Channel idx's full scale (1-based).</summary>
+        Public Function Range(idx As Integer) As Single
+            Return CType(Me, Portable).Channels(idx - 1).Range
         End Function
 
         ''' <summary>The instrument answers (it is still in the instruments file's scan).</summary>
@@ -189,18 +201,19 @@ Namespace Renriren.Device
         ''' process ends ProcessSeconds (instrument attribute, default 2) later with a result from the readings.</summary>
         Public Function SetProcessState(f As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
             If Instrument Is Nothing Then Return False
-            Dim chans As IEnumerable(Of XElement) = If(ch = 0, Instrument.Descendants("Channel"), {ChannelXml(ch)}).ToList()
+            Dim chans As IEnumerable(Of XElement) = If(ch = 0, Instrument.Elements("Channel"), {ChannelXml(ch)}).ToList()
             For Each x In chans
                 If x Is Nothing Then Return False
                 If state = 0 OrElse f = FeatureType.StopCalibrate Then
-                    x.SetAttributeValue("Process", Nothing) : x.SetAttributeValue("Gas", Nothing)
+                    EndProcess(x)
                     Continue For
                 End If
                 Dim kind As String = ProcessKind(f)
                 If kind Is Nothing Then Continue For
+                If x.@Process Is Nothing Then x.SetAttributeValue("Air", Num(x, "Applied", 0))
                 x.SetAttributeValue("Process", kind)
                 x.SetAttributeValue("Result", CInt(Harmony.CAL_RESULT.InProgress))
-                x.SetAttributeValue("Gas", If(kind = "Zero", 0, Num(x, "ProcessLevel", If(kind = "Bump", Num(x, "BumpTestLevel", 0), 0))))
+                x.SetAttributeValue("Applied", If(kind = "Zero", 0, Num(x, "ProcessLevel", If(kind = "Bump", Num(x, "BumpTestLevel", 0), 0))))
                 x.SetAttributeValue("ProcessEnd", Now.AddSeconds(Num(Instrument, "ProcessSeconds", 2)).ToString("o"))
             Next
             Return True
@@ -214,10 +227,17 @@ Namespace Renriren.Device
                 If Now < Date.Parse(x.@ProcessEnd, Nothing, Globalization.DateTimeStyles.RoundtripKind) Then Return CInt(Harmony.CAL_RESULT.InProgress)
                 x.SetAttributeValue("Result", CInt(Finish(x)))
                 Operational.ReadFromDevice()
-                x.SetAttributeValue("Process", Nothing) : x.SetAttributeValue("Gas", Nothing)
+                EndProcess(x)
             End If
             Return CInt(Num(x, "Result", 0))
         End Function
+
+        ''' <summary>The process's gas comes off: the sensor is back in the air it was in before.</summary>
+        Private Shared Sub EndProcess(x As XElement)
+            If x.@Process Is Nothing Then Return
+            x.SetAttributeValue("Applied", x.@Air)
+            x.SetAttributeValue("Process", Nothing) : x.SetAttributeValue("Air", Nothing)
+        End Sub
 
         Private Shared Function ProcessKind(f As FeatureType) As String
             Select Case f
@@ -238,16 +258,22 @@ Namespace Renriren.Device
 
         ''' <summary>The reading (in gas units) the sensor gives now with the calibration the instrument holds.</summary>
         Friend Shared Function Reading(x As XElement, raw As Double) As Double
-            Return (raw - Num(x, "ZeroADC", 1000)) / Num(x, "Sensitivity", 10)
+            Return (raw - Num(x, "ZeroADC", Baseline(x))) / Num(x, "Sensitivity", Num(x, "Response", 10))
         End Function
 
         Friend Shared Function Raw(x As XElement) As Double
-            Return Num(x, "Baseline", 1000) + Num(x, "Gas", 0) * Num(x, "Response", 10)
+            Return Baseline(x) + Num(x, "Applied", 0) * Num(x, "Response", 10)
+        End Function
+
+        ''' <summary>The sensor's counts with no gas: Baseline, else what Counts and Applied in the file imply.</summary>
+        Private Shared Function Baseline(x As XElement) As Double
+            If x.Attribute("Baseline") Is Nothing Then x.SetAttributeValue("Baseline", Num(x, "Counts", 1000) - Num(x, If(x.@Air Is Nothing, "Applied", "Air"), 0) * Num(x, "Response", 10))
+            Return Num(x, "Baseline", 1000)
         End Function
 
         ''' <summary>Ends a channel's process: computes its result from the sensor and records it on the instrument.</summary>
         Private Function Finish(x As XElement) As Harmony.CAL_RESULT
-            Dim r As Double = Raw(x), range As Double = Num(x, "Range", 100), applied As Double = Num(x, "Gas", 0)
+            Dim r As Double = Raw(x), range As Double = Num(x, "Range", 100), applied As Double = Num(x, "Applied", 0)
             Dim res As Harmony.CAL_RESULT
             Select Case x.@Process
                 Case "Zero"
@@ -255,8 +281,8 @@ Namespace Renriren.Device
                     res = If(drift > range / 10, Harmony.CAL_RESULT.CalResultBadZeroHighDrift, If(drift < -range / 10, Harmony.CAL_RESULT.CalResultBadZeroLowDrift, Harmony.CAL_RESULT.CalResultSuccess))
                     x.SetAttributeValue("ZeroADC", r)
                 Case "Span"
-                    Dim span As Double = (r - Num(x, "ZeroADC", 1000)) / Math.Max(applied, 0.000001)
-                    Dim gain As Double = span / Num(x, "Sensitivity", 10)
+                    Dim span As Double = (r - Num(x, "ZeroADC", Baseline(x))) / Math.Max(applied, 0.000001)
+                    Dim gain As Double = span / Num(x, "Sensitivity", Num(x, "Response", 10))
                     res = If(applied <= 0 OrElse span <= 0, Harmony.CAL_RESULT.CAL_RESULT_NO_GAS_PRESENT, If(gain < 0.5, Harmony.CAL_RESULT.GAIN_LOW, If(gain > 2, Harmony.CAL_RESULT.GAIN_HIGH, Harmony.CAL_RESULT.CalResultSuccess)))
                     x.SetAttributeValue("CalLevel", applied)
                     If res = Harmony.CAL_RESULT.CalResultSuccess Then
@@ -277,7 +303,7 @@ Namespace Renriren.Device
                             lo = applied - d : hi = applied + d
                         Case Else
                             lo = Num(x, "Alarm1", range / 10)
-                            If x.@Alarm1Type = "Descending" Then v = -v : lo = -lo
+                            If Num(x, "Alarm1Type", 1) = AlarmType.Descending Then v = -v : lo = -lo
                     End Select
                     res = If(v < lo, If(v < lo / 10, Harmony.CAL_RESULT.CAL_RESULT_NO_GAS_PRESENT, Harmony.CAL_RESULT.GAIN_LOW), If(v > hi, Harmony.CAL_RESULT.GAIN_HIGH, Harmony.CAL_RESULT.BumpResultSuccess))
                     x.SetAttributeValue("BumpLevel", applied)
@@ -289,6 +315,49 @@ Namespace Renriren.Device
             x.SetAttributeValue("LastResult", res.ToString())
             Return res
         End Function
+    End Class
+
+    Partial Public Class Portable
+        Public ReadOnly Property ChannelCount As Integer
+            Get
+                Return Channels.Count
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>A channel's bump-test settings, read from its element (BumpTestLevel, SerialBumpLimit and BumpLimit
+    ''' in percent, BumpInterval in days, BumpStabTime in seconds).</summary>
+    Partial Public Class Channel
+        Private _SerialBumpInterval As Short
+        Public ReadOnly Property BumpTestLevel As Single
+            Get
+                Return CSng(Device.Num(Node, "BumpTestLevel", Range / 2))
+            End Get
+        End Property
+        Public ReadOnly Property SerialBumpLimit As Single
+            Get
+                Return CSng(Device.Num(Node, "SerialBumpLimit", 20))
+            End Get
+        End Property
+        Public ReadOnly Property BumpLimit As Single
+            Get
+                Return CSng(Device.Num(Node, "BumpLimit", 20))
+            End Get
+        End Property
+        Public ReadOnly Property BumpStabTime As Integer
+            Get
+                Return CInt(Device.Num(Node, "BumpStabTime", 5))
+            End Get
+        End Property
+        ''' <summary>The interval chosen for the next bump test (kept in memory; the test sends it).</summary>
+        Public Property SerialBumpInterval As Short
+            Get
+                Return If(_SerialBumpInterval > 0, _SerialBumpInterval, CShort(Device.Num(Node, "BumpInterval", 1)))
+            End Get
+            Set(value As Short)
+                _SerialBumpInterval = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>The live readings of every channel, as sampled by ReadFromDevice (1-based).</summary>
@@ -325,6 +394,7 @@ Namespace Renriren.Device
                 End SyncLock
                 Raws(i) = r
                 Values(i) = CSng(Device.Reading(x, r))
+                x.SetAttributeValue("Counts", r)
             Next
             Return True
         End Function

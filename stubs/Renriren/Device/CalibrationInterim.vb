@@ -1,117 +1,105 @@
-' Stand-in (interim, until the shell area's device model and scan are merged) for the channel data, sidebar and
-' Harmony blocks the calibration page reads: channels built from an instrument's <Channel> elements.
+' Stand-in (interim, until the areas that own them are merged) for the device members the calibration page
+' reads beyond the shell's model: Harmony blocks, the physical channel order, the sidebar item and its mute.
 Imports System.Xml.Linq
 Namespace Renriren.Device
     Public Enum AlarmType
         Descending = 0
-        Ascending = 1
         FallingEdge = 0
+        Ascending = 1
     End Enum
-    Partial Public Class Portable
-        Public ReadOnly Property Channels As New List(Of Channel)
-        Public ReadOnly Property ChannelCount As Integer
-            Get
-                Return Channels.Count
-            End Get
-        End Property
-        Public Property DBComms As New DatabaseComms
+
+    Partial Public Class CommsObject
+        Public Property DBComms As UserDatabaseComms = New UserDatabaseComms
     End Class
-    Partial Public Class Device
-        Public Function GasName(i As Integer) As String
-            Return CType(Me, Portable).Channels(i - 1).Name
-        End Function
-        Public Function Unit(i As Integer) As String
-            Return "Unit" & CInt(CType(Me, Portable).Channels(i - 1).DisplayUnits)
-        End Function
-        Public Function Range(i As Integer) As Single
-            Return CType(Me, Portable).Channels(i - 1).Range
-        End Function
-    End Class
-    Partial Public Class Channel
-        Public Property Xml As XElement
-        Public Property Name As String
-        Public Property DisplayName As String
-        Public Property SensorID As Integer = 1
-        Public Property Range As Single
-        Public Property RequiredDP As Integer
-        Public Property DisplayUnits As Integer
-        Public Property Alarm1Type As AlarmType
-        Public Property Alarm1Level As Single
-        Public Property Alarm2Level As Single
-        Public Property BumpTestLevel As Single
-        Public Property SerialBumpLimit As Single = 20
-        Public Property BumpLimit As Single = 20
-        Public Property SerialBumpInterval As Short = 1
-        Public Property BumpStabTime As Integer = 5
-        Public Property CalDueDate As UInteger
-        Public Property BumpDueDate As UInteger
-        Public Property BumpDueDateTime As UInteger
-        Public Sub ReadFromDevice()
-            CalDueDate = Secs(Xml.@CalDue) : BumpDueDate = Secs(Xml.@BumpDue) : BumpDueDateTime = BumpDueDate
-        End Sub
-        Private Function Secs(s As String) As UInteger
-            If s Is Nothing Then Return 0
-            Return CUInt((Date.Parse(s) - #1/1/1970#).TotalSeconds)
-        End Function
-    End Class
+
     Partial Public Class HarmonyChannel
-        Public Property Index As Integer
-        Public Property Characterisation As New Characterisation
+        Public Property Characterisation As New Harmony.CharacterisationData
     End Class
-    Public Class Characterisation
-        Public Property IRLinearisation As New IRLin
+
+    Partial Public Class Device
+        Partial Public Class Harmony
+            Public Class CharacterisationData
+                Public Property IRLinearisation As New IRLinearisationData
+                Public Class IRLinearisationData
+                    Public Property LELCrossoverThreshold As Single
+                End Class
+            End Class
+        End Class
     End Class
-    Public Class IRLin
-        Public Property LELCrossoverThreshold As Single
-    End Class
-    Public Class HarmonyOperationalC
+
+    Public Class HarmonyOperationalData
         Public Property DualRangeUnits As String = ""
     End Class
+
     Partial Public Class GasPro
-        Public Property HarmonyOperational As New HarmonyOperationalC
+        Public ReadOnly Property HarmonyOperational As New HarmonyOperationalData
     End Class
-    Public Class HarmonyIdent
-        Public Property PCBVersion As Integer
-    End Class
-    Public Class HarmonyConf
-        Public Property BumpTestIntermittentInterval As Integer = 1
-    End Class
+
     Partial Public Class Harmony
-        Public Property HarmonyIdentification As New HarmonyIdent
-        Public Property HarmonyConfiguration As New HarmonyConf
-        Public Function HarmonyChannelPhysical(i As Integer) As HarmonyChannel
-            Return If(i < Channels.Count, CType(Channels(i), HarmonyChannel), Nothing)
+        Public ReadOnly Property HarmonyConfiguration As New ConfigurationData(Me)
+
+        Public Class ConfigurationData
+            Private ReadOnly Dev As Harmony
+            Public Sub New(dev As Harmony)
+                Me.Dev = dev
+            End Sub
+            ''' <summary>The bump-test interval (days) the instrument holds: BumpInterval of its first channel.</summary>
+            Public ReadOnly Property BumpTestIntermittentInterval As Integer
+                Get
+                    Return CInt(Simulator.Num(Dev.Instrument?.Element("Channel"), "BumpInterval", 1))
+                End Get
+            End Property
+        End Class
+
+        ''' <summary>The channel at physical position idx (0-based), Nothing past the last.</summary>
+        Public Function HarmonyChannelPhysical(idx As Integer) As HarmonyChannel
+            Return If(idx < Channels.Count, TryCast(Channels(idx), HarmonyChannel), Nothing)
         End Function
+
+        ''' <summary>Unlocks the instrument for processes (refused by an instrument that does not answer).</summary>
         Public Function SetProtect() As Boolean
-            Return True
+            Return AreYouThere()
         End Function
     End Class
+
     Partial Public Class TetraBase
-        Public Function TetraChannel(i As Integer) As TetraChannel
-            Return Channels(i)
-        End Function
-    End Class
-    Public Class DatabaseComms
-        Public Function GetLatestSensorBumpTest(serial As String, gas As String, due As UInteger) As List(Of Object)
-            Return New List(Of Object)
+        Public Function TetraChannel(idx As Integer) As TetraChannel
+            Return CType(Channels(idx), TetraChannel)
         End Function
     End Class
 End Namespace
+
 Namespace Renriren.Controls
+    ''' <summary>A device's sidebar item: mutes and unmutes its instrument.</summary>
     Public Class DeviceControl
-        Public Property Muted As Boolean
+        Public ReadOnly Property Device As Renriren.Device.Portable
+        Public Sub New(dev As Renriren.Device.Portable)
+            Device = dev
+        End Sub
+        Public ReadOnly Property Muted As Boolean
+            Get
+                Return Device IsNot Nothing AndAlso Device.IsMuted
+            End Get
+        End Property
         Public Sub HandleMute()
-            Muted = Not Muted
+            If Muted Then Device.Instrument.SetAttributeValue("Muted", Nothing) Else Device?.Mute()
         End Sub
     End Class
-    Public Class SidebarC
-        Public Property ActiveControl As New DeviceControl
+
+    Public Class SidebarPanel
+        Private ReadOnly Items As New Dictionary(Of Renriren.Device.Portable, DeviceControl)
+        ''' <summary>The active device's item.</summary>
+        Public ReadOnly Property ActiveControl As DeviceControl
+            Get
+                Dim d = AppGlobals.ActiveDevice
+                If d Is Nothing Then Return New DeviceControl(Nothing)
+                If Not Items.ContainsKey(d) Then Items(d) = New DeviceControl(d)
+                Return Items(d)
+            End Get
+        End Property
     End Class
-    Public Module SidebarHolder
-    End Module
-End Namespace
-Namespace Renriren.Controls
+
     Partial Public Class AppGlobals
-        Public Shared Property Sidebar As New SidebarC
+        Public Shared ReadOnly Property Sidebar As New SidebarPanel
     End Class
 End Namespace
