@@ -91,15 +91,20 @@ Public Class CalibrationTests
         f.Dispose()
     End Sub
 
-    <Fact>
-    Public Sub ZeroTakesTheCleanAirReadingAsTheNewZeroAndShowsEachResult()
+    <Theory>
+    <InlineData("T3")>
+    <InlineData("T4")>
+    <InlineData("GasPro")>
+    Public Sub ZeroTakesTheCleanAirReadingAsTheNewZeroAndShowsEachResult(family As String)
         Dim f As Form = Nothing
-        Dim dev As Portable = Instrument("T3")
+        Dim dev As Portable = Instrument(family)
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.ZeroContainer
         StartTool(c)
         WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
-        Assert.Equal("512", dev.Instrument.Elements("Channel")(1).@ZeroADC)
+        For Each x In dev.Instrument.Elements("Channel")
+            Assert.Equal(x.@Baseline, x.@ZeroADC)
+        Next
         Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
         Assert.Equal("Passed", done.resItem1.Result)
         Assert.True(done.resItem2.Visible)
@@ -109,16 +114,19 @@ Public Class CalibrationTests
         f.Dispose()
     End Sub
 
-    <Fact>
-    Public Sub BumpTestWritesTheIntervalAndBumpDueAndStoresTheResults()
+    <Theory>
+    <InlineData("T3")>
+    <InlineData("T4")>
+    <InlineData("GasPro")>
+    Public Sub BumpTestWritesTheIntervalAndBumpDueAndStoresTheResults(family As String)
         Dim f As Form = Nothing
-        Dim dev As Portable = Instrument("T4")
+        Dim dev As Portable = Instrument(family)
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.BumpContainer
         StartTool(c)
         Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
         Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
-        Assert.Equal(50D, lvl.lvlItem1.GasLevel)
+        Assert.Equal(CDec(dev.Channels(0).BumpTestLevel), lvl.lvlItem1.GasLevel)
         Click(lvl.btnContinue)
         Dim interval = CType(c.CurrentPage, PortablesPro.ToolPageInterval)
         interval.nudInterval.Value = 30
