@@ -214,4 +214,32 @@ Public Class CalibrationTests
         Assert.True(gas.Series(0).Points.All(Function(p) p.IsEmpty))
         f.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub ABumpOfSomeChannelsCanTakeTheOthersLatestStoredBump()
+        Dim f As Form = Nothing
+        Dim dev As Portable = Instrument("T4")
+        Dim pg = OpenPage(dev, f)
+        Dim c As ToolContainer = pg.BumpContainer
+        For run = 1 To 2
+            Click(CType(c.CurrentPage, ToolStart).btnStart)
+            Dim chans = CType(c.CurrentPage, ToolPageChannels)
+            If run = 2 Then CType(chans.flpChannels.Controls(1), System.Windows.Forms.CheckBox).Checked = False
+            Click(chans.btnNext)
+            Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
+            Click(CType(c.CurrentPage, PortablesPro.ToolPageLevel).btnContinue)
+            Click(CType(c.CurrentPage, PortablesPro.ToolPageInterval).btnGo)
+            WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
+            Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
+            done.chkExisting.Checked = True
+            Click(done.btnFinish)
+            WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+        Next
+        Dim rec = XDocument.Load(IO.Path.Combine(AppGlobals.DataFolder, "Calibrations.xml")).Root.Elements("Record").Last()
+        Dim co = rec.Elements("Channel").Single(Function(x) x.@Index = "2")
+        Assert.Equal("CO", co.@Gas)
+        Assert.Equal("BumpResultSuccess", co.@Result)
+        Assert.Equal("> 30", co.@BumpCriteria)
+        f.Dispose()
+    End Sub
 End Class

@@ -274,7 +274,7 @@ Public Class ToolPageComplete
                     ActiveDevice.SetCalDueDate(chIndex, Now)
                 End If
                 Select Case ActiveDevice.Type
-                    Case DeviceType.Harmony, DeviceType.GasPro
+                    Case DeviceType.Harmony, DeviceType.GasPro, DeviceType.T4
                         With CType(ActiveDevice, Harmony)
                             CType(Container.DataContainers(fbIndex - 1), CalDataContainer).CalDue = CalcDate(ch.CalDueDate)
                         End With
@@ -302,7 +302,7 @@ Public Class ToolPageComplete
                 ' Re-read so BumpDueDateTime reflects the test just done.
                 ch.ReadFromDevice()
                 Select Case ActiveDevice.Type
-                    Case DeviceType.Harmony, DeviceType.GasPro
+                    Case DeviceType.Harmony, DeviceType.GasPro, DeviceType.T4
                         With CType(ActiveDevice, Harmony)
                             CType(Container.DataContainers(fbIndex - 1), BumpDataContainer).BumpDue = CalcDate(ch.BumpDueDateTime)
                         End With

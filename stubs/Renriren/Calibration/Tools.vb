@@ -82,6 +82,11 @@ Namespace Renriren.Controls
             MyBase.OnVisibleChanged(e)
             If Not Visible Then tmrChart.Stop() : tmrScroll.Stop()
         End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then tmrChart.Dispose() : tmrScroll.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>One tool (zero, calibrate or bump test): its pages shown in turn in its tab, the sub-type chosen
@@ -94,6 +99,7 @@ Namespace Renriren.Controls
         Public ReadOnly Pages As List(Of ToolPage)
         Public ReadOnly Feature As FeatureType
         Private Current As Integer
+        Private ReadOnly Made As New List(Of ToolDataContainer)
         Public Event EnterTool As EventHandler
         Public Event ExitTool As EventHandler
 
@@ -131,6 +137,7 @@ Namespace Renriren.Controls
                 d.AlarmOne = ch.Alarm1Level : d.AlarmTwo = ch.Alarm2Level
                 DataContainers.Add(d)
             Next
+            Made.Clear() : Made.AddRange(DataContainers)
             RaiseEvent EnterTool(Me, EventArgs.Empty)
         End Sub
 
@@ -153,14 +160,15 @@ Namespace Renriren.Controls
             RaiseEvent ExitTool(Me, EventArgs.Empty)
         End Sub
 
-        ''' <summary>Keeps the tool's results: one record per run in Calibrations.xml in the data folder.</summary>
+        ''' <summary>Keeps the tool's results (channels done, and channels whose result a page brought in from the
+        ''' store): one record per run in Calibrations.xml in the data folder.</summary>
         Public Sub WriteData()
             Dim dev As Portable = CalPage.Device
             Dim file As String = IO.Path.Combine(AppGlobals.DataFolder, "Calibrations.xml")
             Dim doc As XDocument = If(IO.File.Exists(file), XDocument.Load(file), New XDocument(New XElement("Records")))
             Dim rec As New XElement("Record", New XAttribute("Serial", dev.Serial), New XAttribute("Type", Type.ToString()), New XAttribute("Date", Now.ToString("s")))
             For i = 1 To DataContainers.Count
-                If CalPage.ChannelDone(i) Then rec.Add(DataContainers(i - 1).ToXml(i))
+                If CalPage.ChannelDone(i) OrElse Not Made.Contains(DataContainers(i - 1)) Then rec.Add(DataContainers(i - 1).ToXml(i))
             Next
             doc.Root.Add(rec)
             IO.Directory.CreateDirectory(AppGlobals.DataFolder)
