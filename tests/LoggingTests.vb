@@ -44,8 +44,21 @@ Public Class LoggingTests
         "<Reading>1 0</Reading><Reading>2 0</Reading></Session>" &
         "</DataLog></Instrument>"
 
-    Private Shared Function Instrument(Of T As {Portable, New})(type As DeviceType, serial As String, xml As String) As T
-        Return New T With {.Type = type, .Serial = serial, .Instrument = XElement.Parse(xml)}
+    ''' <summary>A simulated instrument from this XML, read as a scan reads it.</summary>
+    Private Shared Function Instrument(Of T As Portable)(type As DeviceType, serial As String, xml As String) As T
+        Dim dev As Portable = Simulator.Create(type)
+        dev.Instrument = XElement.Parse(xml)
+        dev.Instrument.SetAttributeValue("Serial", serial)
+        dev.GetIDData()
+        Return CType(dev, T)
+    End Function
+
+    ''' <summary>A fresh copy of the instruments file's instrument of the family.</summary>
+    Private Shared Function FromFile(family As String) As Portable
+        Dim dev As Portable = Simulator.Create(CType([Enum].Parse(GetType(DeviceType), family), DeviceType))
+        dev.Instrument = New XElement(Simulator.Instruments.Root.Elements("Instrument").First(Function(x) x.@Family = family))
+        dev.GetIDData()
+        Return dev
     End Function
 
     ''' <summary>Builds the logging page for an instrument in a shown window, as the sidebar does.</summary>
@@ -127,6 +140,22 @@ Public Class LoggingTests
         Dim virt = OpenPage(New T4 With {.Type = DeviceType.T4, .Serial = "stored"})
         Assert.NotNull(Find(Of pgLogUnsupported)(virt))
         Assert.Null(Find(Of PortablesPro.pgLogHarmony)(virt))
+    End Sub
+
+    <Theory>
+    <InlineData("T3")>
+    <InlineData("T4")>
+    <InlineData("GasPro")>
+    Public Sub TheInstrumentsFileLogsAreReadAndDownloaded(family As String)
+        Dim dev = FromFile(family)
+        Dim page = OpenPage(dev)
+        Dim tetra = Find(Of PortablesPro.pgLogTetra)(page), harm = Find(Of PortablesPro.pgLogHarmony)(page)
+        Dim events = dev.Instrument.Element("EventLog").Elements().Count()
+        ReadEvents(If(tetra IsNot Nothing, tetra.btnEvtRead, harm.btnEvtRead))
+        Assert.Equal(events, page.GetListView().Items.Count)
+        Dim sessions = dev.Instrument.Element("DataLog").Elements().Count()
+        Download(If(tetra IsNot Nothing, tetra.btnGasRead, harm.btnGasRead), If(tetra IsNot Nothing, tetra.lvwReports, harm.lvwReports), sessions)
+        Assert.True(Find(Of pnlDataLog)(page).SectionSelected)
     End Sub
 
     <Fact>

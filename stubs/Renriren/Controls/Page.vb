@@ -6,6 +6,13 @@ Namespace Renriren.Controls
         Public Sub New()
             Font = New Font("Segoe UI", 9.0!)
         End Sub
+
+        ''' <summary>Windows take the active theme's colours.</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            BackColor = AppGlobals.ActiveColourTheme.BackGround
+            ForeColor = AppGlobals.ActiveColourTheme.ForeGround
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class Dialog
@@ -62,11 +69,11 @@ Namespace Renriren.Controls
             InitLicensing()
         End Sub
 
-        Public Sub InitStrings()
+        Public Overridable Sub InitStrings()
             AppGlobals.ActiveLanguage.Translate(Me)
         End Sub
 
-        Public Sub InitLicensing()
+        Public Overridable Sub InitLicensing()
             AppGlobals.LicenseManager.Apply(Me)
         End Sub
     End Class

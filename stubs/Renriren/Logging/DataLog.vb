@@ -1,6 +1,5 @@
 ' Stand-in for the framework's data-log chart panel (pnlDataLog), its filter panel (pnlDataFiltering),
-' its legend (pnlLogLegend), the event list colours (LogColours) and the chart gas colours.
-Imports System.Runtime.CompilerServices
+' its legend (pnlLogLegend) and the event list colours (LogColours).
 Imports LogSection = Renriren.Controls.pgLogging.LogSection
 
 Namespace Renriren.Controls
@@ -13,16 +12,6 @@ Namespace Renriren.Controls
         Public Shared ReadOnly Property Assert As Color = Color.Purple
         Public Shared ReadOnly Property Service As Color = Color.Teal
     End Class
-
-    Public Module ChartColours
-        Private ReadOnly Palette As Color() = {Color.Black, Color.Blue, Color.Red, Color.Green, Color.DarkOrange, Color.Purple, Color.Teal, Color.Brown, Color.Magenta}
-
-        ''' <summary>The colour of a gas trace by channel index (0..8).</summary>
-        <Extension>
-        Public Function ChartGasColour(s As Settings, index As Integer) As Color
-            Return Palette(Math.Abs(index) Mod Palette.Length)
-        End Function
-    End Module
 
     ''' <summary>The chart of downloaded gas readings: ppm on the left axis, other units on the right,
     ''' with event markers; appended sessions are drawn after an empty block.</summary>

@@ -1,25 +1,35 @@
-' Interim stand-in (logging helper) for the framework's list control ListViewEx and its items and groups,
-' until the shell branch provides them: a details list whose items carry sub-item texts, a colour, a
-' category and a time stamp.
+' Stand-in for the framework's list control ListViewEx with its items and groups: a details list (or a
+' check-box list) whose items carry sub-item texts, a colour, a category and a time stamp.
 Namespace Renriren.Controls
     Public Class ListViewExGroup
         Public Property Header As String
     End Class
 
     Public Class ListViewExItem
+        Private _Text As String
         Public Property Owner As ListViewEx
         Public Property Group As ListViewExGroup
-        Public Property Text As String
         Public ReadOnly Property SubItems As New List(Of String)
         Public Property Tag As Object
         Public Property Color As Color = SystemColors.WindowText
         Public Property Category As String
         Public Property TimeStamp As Date
+        Public Property Checked As Boolean
 
         Public Sub New(owner As ListViewEx, group As ListViewExGroup, image As Object)
             Me.Owner = owner
             Me.Group = group
         End Sub
+
+        ''' <summary>The first sub-item's text (unless set).</summary>
+        Public Property Text As String
+            Get
+                Return If(_Text, SubItems.FirstOrDefault())
+            End Get
+            Set(value As String)
+                _Text = value
+            End Set
+        End Property
 
         Public Sub AddSubItem(text As String)
             SubItems.Add(text)
@@ -31,6 +41,7 @@ Namespace Renriren.Controls
         Public Enum ListMode
             Detail
             Expandable_List
+            CheckBox
         End Enum
         Public Property AllowHeaderClick As Boolean
         Public Property AllowSelection As Boolean = True
@@ -52,6 +63,12 @@ Namespace Renriren.Controls
         Public Sub New()
             Controls.Add(lv)
         End Sub
+
+        Public ReadOnly Property CheckedItems As List(Of ListViewExItem)
+            Get
+                Return Items.Where(Function(i) i.Checked).ToList()
+            End Get
+        End Property
 
         Public Property SelectedItem As ListViewExItem
             Get
@@ -75,17 +92,19 @@ Namespace Renriren.Controls
             Items.Add(item)
         End Sub
 
-        ''' <summary>Shows the items (in their groups when UseGroups) under the columns.</summary>
+        ''' <summary>Shows the items (in their groups when UseGroups) under the columns, with check boxes in CheckBox mode.</summary>
         Public Sub Populate()
             lv.BeginUpdate()
             lv.Items.Clear()
             lv.Groups.Clear()
             lv.Columns.Clear()
-            lv.Columns.AddRange(Columns.ToArray())
+            lv.CheckBoxes = Mode = ListMode.CheckBox OrElse CheckBoxes
+            If Mode = ListMode.CheckBox AndAlso Columns.Count = 0 Then lv.Columns.Add("", Math.Max(60, Width - 24)) Else lv.Columns.AddRange(Columns.ToArray())
+            lv.HeaderStyle = If(UseColumns AndAlso Mode <> ListMode.CheckBox, ColumnHeaderStyle.Clickable, ColumnHeaderStyle.None)
             Dim shown As New Dictionary(Of ListViewExGroup, ListViewGroup)
             For Each i In Items
                 Dim subs = i.SubItems.Concat(Enumerable.Repeat("", Math.Max(1, Columns.Count) - Math.Min(i.SubItems.Count, Math.Max(1, Columns.Count)))).ToArray()
-                Dim v As New ListViewItem(subs) With {.Tag = i, .ForeColor = i.Color}
+                Dim v As New ListViewItem(subs) With {.Tag = i, .ForeColor = i.Color, .Checked = i.Checked}
                 If UseGroups AndAlso i.Group IsNot Nothing Then
                     If Not shown.ContainsKey(i.Group) Then
                         shown(i.Group) = New ListViewGroup(i.Group.Header)
@@ -96,6 +115,10 @@ Namespace Renriren.Controls
                 lv.Items.Add(v)
             Next
             lv.EndUpdate()
+        End Sub
+
+        Private Sub View_ItemChecked(sender As Object, e As ItemCheckedEventArgs) Handles lv.ItemChecked
+            CType(e.Item.Tag, ListViewExItem).Checked = e.Item.Checked
         End Sub
 
         Private Sub View_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lv.SelectedIndexChanged
