@@ -161,6 +161,7 @@ Namespace Renriren.Controls
         ''' <summary>Shows a page in the page area and makes it the active page.</summary>
         Public Sub SetActivePage(page As Page)
             If page Is Nothing Then Return
+            If AppGlobals.ActivePage IsNot Nothing AndAlso AppGlobals.ActivePage IsNot page Then AppGlobals.ActivePage.Deinit()
             pnlPage.Controls.Clear()
             page.Dock = DockStyle.Fill
             pnlPage.Controls.Add(page)
