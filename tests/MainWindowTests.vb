@@ -2,6 +2,50 @@ Imports Renriren.Controls
 Imports Renriren.Device
 
 Public Class MainWindowTests
+    ''' <summary>The main window with the summary pages and settings dialog, as the program's Main binds them.</summary>
+    Friend Class SummaryMain
+        Inherits frmMain
+        Protected Overrides Sub SetUpPages(dev As Renriren.Device.Device)
+            MyBase.SetUpPages(dev)
+            If Not SummaryPages.ContainsKey(dev) Then SummaryPages.Add(dev, New PortablesPro.pgSummary)
+            pnlSideBar.btnSummary.Page = SummaryPages(dev)
+            SummaryPages(dev).SetDevice(dev)
+        End Sub
+        Protected Overrides Sub SelectDevice(dev As Renriren.Device.Device)
+            MyBase.SelectDevice(dev)
+            If dev IsNot Nothing Then SetActivePage(SummaryPages(dev))
+        End Sub
+        Protected Overrides Function GetSettingsDialog() As Dialog
+            Return New PortablesPro.dlgSettings
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub PickingEachInstrumentShowsItsSummaryAndTheMenuOpensTheSettings()
+        AppGlobals.AppSettings.ScanOnStartup = True
+        Using f As New SummaryMain, box As New SettingsTests.BoxAnswerer(DialogResult.No)
+            f.Show()
+            WaitFor(Function() f.Devices.Count = 3)
+            Dim menu = f.Controls.OfType(Of MenuPanel).Single()
+            Assert.Equal(4, menu.cmbDevices.Items.Count)
+            For i = 1 To 3
+                menu.cmbDevices.SelectedIndex = i
+                Dim d = f.Devices(i - 1)
+                Assert.Same(d, AppGlobals.ActiveDevice)
+                Dim pg = Assert.IsType(Of PortablesPro.pgSummary)(AppGlobals.ActivePage)
+                Assert.Equal(d.Serial, pg.tlpDetails.Controls(0).Controls.Find("lblDeviceSerial", True).Single().Text)
+            Next
+            Dim opened As Form = Nothing
+            Using t As New Timer With {.Interval = 50, .Enabled = True}
+                AddHandler t.Tick, Sub()
+                                       opened = Application.OpenForms.OfType(Of PortablesPro.dlgSettings).FirstOrDefault()
+                                       If opened IsNot Nothing Then opened.Close()
+                                   End Sub
+                menu.btnSettings.PerformClick()
+            End Using
+            Assert.NotNull(opened)
+        End Using
+    End Sub
     Private Shared Function Opened() As frmMain
         AppGlobals.AppSettings.ScanOnStartup = False
         Dim f As New frmMain
