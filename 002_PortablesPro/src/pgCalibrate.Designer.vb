@@ -118,9 +118,9 @@ Partial Class pgCalibrate
         Me.tlpCharts.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.tlpCharts.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.tlpCharts.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.tlpCharts.Controls.Add(Me.chrtGas, 0, 0)
+        Me.tlpCharts.Controls.Add(Me.chrtGas, 1, 0)
         Me.tlpCharts.Controls.Add(Me.pnlTop, 0, 0)
-        Me.tlpCharts.Controls.Add(Me.chrtADC, 1, 0)
+        Me.tlpCharts.Controls.Add(Me.chrtADC, 2, 0)
         Me.tlpCharts.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tlpCharts.Location = New System.Drawing.Point(0, 0)
         Me.tlpCharts.Margin = New System.Windows.Forms.Padding(0)
