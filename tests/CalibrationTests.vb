@@ -242,4 +242,17 @@ Public Class CalibrationTests
         Assert.Equal("> 30", co.@BumpCriteria)
         f.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub WithNoLicenceTheToolTabsAreHiddenAndShowingThePageAgainKeepsOneSetOfPages()
+        Dim f As Form = Nothing
+        Dim pg = OpenPage(Instrument("T4"), f)
+        Dim tabs = CType(pg.GetType().GetField("tcTools", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.FlattenHierarchy).GetValue(pg), Renriren.Controls.TabControl)
+        Assert.Equal(0, tabs.TabPages.Count)
+        Assert.False(tabs.Visible)
+        pg.Init()
+        Dim zero = CType(pg.GetType().GetField("tpZero", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.FlattenHierarchy).GetValue(pg), Renriren.Controls.TabPage)
+        Assert.Equal(pg.ZeroContainer.Pages.Count, zero.Controls.OfType(Of ToolPage).Count())
+        f.Dispose()
+    End Sub
 End Class
