@@ -158,6 +158,34 @@ Public Class LoggingTests
         Assert.True(Find(Of pnlDataLog)(page).SectionSelected)
     End Sub
 
+    ''' <summary>The main window as the program sets it up (Main): the logging page behind the sidebar button.</summary>
+    Private Class MainLike
+        Inherits frmMain
+        Public ReadOnly Logging As New PortablesPro.pgLogging
+        Public Sub New()
+            LoggingPage = Logging
+            pnlSideBar.btnEventLogging.Page = Logging
+        End Sub
+        Public Sub ClickEventLogging()
+            pnlSideBar.btnEventLogging.PerformClick()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub TheSidebarOpensTheLoggingPageForTheChosenInstrument()
+        AppGlobals.AppSettings.ScanOnStartup = False
+        Using f As New MainLike
+            f.Show()
+            f.ChooseDevice(FromFile("GasPro"))
+            f.ClickEventLogging()
+            Assert.Same(f.Logging, AppGlobals.ActivePage)
+            Assert.NotNull(Find(Of PortablesPro.pgLogHarmony)(f.Logging))
+            f.ChooseDevice(Nothing)
+            f.ClickEventLogging()
+            Assert.NotNull(Find(Of pgLogUnsupported)(f.Logging))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ReadingTheT3EventLogGroupsItBySessionWithoutTheRawColumn()
         Dim page = OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-2", T3Log))

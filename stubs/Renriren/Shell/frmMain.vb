@@ -115,7 +115,7 @@ Namespace Renriren.Controls
         Protected ReadOnly pnlPage As New System.Windows.Forms.Panel With {.Dock = DockStyle.Fill, .Name = "pnlPage"}
         Protected WithEvents bgwTimeCheck As New BackgroundWorker
         Protected ReadOnly HomePage As New Page With {.Name = "HomePage"}
-        Protected LoggingPage As Page
+        Protected LoggingPage As pgLogging
         Protected ServicePage As Page
         Protected ReportsPage As Page
         Protected ReadOnly StatusPages As New Dictionary(Of Renriren.Device.Device, pgStatus)
@@ -205,6 +205,7 @@ Namespace Renriren.Controls
         Protected Overridable Sub SelectDevice(dev As Renriren.Device.Device)
             Device = dev
             AppGlobals.ActiveDevice = dev
+            LoggingPage?.SetDevice(dev)
             pnlSideBar.SetActiveDevice()
             pnlMenu.SetActiveDevice()
             SetActivePage(If(dev Is Nothing, HomePage, pnlSideBar.btnStatus.Page))
