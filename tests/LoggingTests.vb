@@ -65,7 +65,8 @@ Public Class LoggingTests
     Private Shared Function OpenPage(dev As Portable, Optional page As PortablesPro.pgLogging = Nothing) As PortablesPro.pgLogging
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         page = If(page, New PortablesPro.pgLogging)
-        Dim f As New Form With {.Width = 1000, .Height = 700}
+        AppGlobals.AppSettings.ScanOnStartup = False
+        Dim f As New frmMain With {.Width = 1000, .Height = 700}   ' the main window the pages' message boxes sit on
         page.Dock = DockStyle.Fill
         f.Controls.Add(page)
         f.Show()
@@ -93,17 +94,21 @@ Public Class LoggingTests
         Assert.True(cond(), "timed out")
     End Sub
 
-    ''' <summary>Answers the next message box with the button of this result.</summary>
-    Private Shared Sub Answer(result As DialogResult)
+    ''' <summary>Answers the next message box (within 20 s) with the button of this result; tells whether it has.</summary>
+    Private Shared Function Answer(result As DialogResult) As Func(Of Boolean)
+        Dim answered As Boolean = False, until = Now.AddSeconds(20)
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
+                               If Now > until Then t.Stop()
                                For Each f In Application.OpenForms.OfType(Of MessageBoxForm).ToList()
                                    t.Stop()
+                                   answered = True
                                    f.DialogResult = result
                                Next
                            End Sub
         t.Start()
-    End Sub
+        Return Function() answered
+    End Function
 
     Private Shared Sub Invoke(target As Object, handler As String)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, EventArgs.Empty})
@@ -222,8 +227,9 @@ Public Class LoggingTests
         Assert.False(harm.btnEvtClear.Enabled)
         ReadEvents(harm.btnEvtRead)
         Assert.False(harm.btnEvtClear.Enabled)    ' re-enabling after a read keeps the licence gate
-        Answer(DialogResult.Yes)
-        Invoke(harm, "btnEvtClear_Click")          ' from behind the licence check
+        Dim confirmed = Answer(DialogResult.Yes)
+        Invoke(harm, "btnEvtClear_Click")
+        Assert.True(confirmed())          ' from behind the licence check
         WaitFor(Function() harm.Enabled)
         Assert.Empty(dev.Instrument.Element("EventLog").Elements())
         Assert.NotEmpty(dev.Instrument.Element("DataLog").Elements())
@@ -254,13 +260,14 @@ Public Class LoggingTests
         Dim page = OpenPage(dev)
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
         Assert.False(tetra.btnGasClear.Enabled)
-        Answer(DialogResult.Yes)
+        Dim confirmed = Answer(DialogResult.Yes)
         Invoke(tetra, "btnGasClear_Click")
+        Assert.True(confirmed())
         WaitFor(Function() tetra.Enabled)
         Assert.Empty(dev.Instrument.Element("DataLog").Elements())
-        Answer(DialogResult.OK)                   ' "There are no logs on the device."
+        Dim told = Answer(DialogResult.OK)        ' "There are no logs on the device."
         tetra.btnGasRead.PerformClick()
-        WaitFor(Function() tetra.btnGasRead.Text = "Read" AndAlso Not Application.OpenForms.OfType(Of MessageBoxForm).Any())
+        WaitFor(Function() tetra.btnGasRead.Text = "Read" AndAlso told())
         Assert.Empty(tetra.lvwReports.Items)
         Assert.False(LogStore.List().Any(Function(f) XElement.Load(f).@serial = "T3-4"))
     End Sub
@@ -309,16 +316,18 @@ Public Class LoggingTests
         ReadEvents(tetra.btnEvtRead)
         Dim file = IO.Path.Combine(TestSupport.DataFolder, "events.csv")
         IO.Directory.CreateDirectory(TestSupport.DataFolder)
-        Answer(DialogResult.No)
+        Dim asked = Answer(DialogResult.No)
         page.Export(file)
+        Assert.True(asked())
         Dim lines = IO.File.ReadAllLines(file)
         Assert.Equal("Time,ID,Channel,Data", lines(0))
         Assert.Equal(8, lines.Length)
         Assert.Equal("02/Mar/2026 08:12:00,Alarm 1 off,Channel 1,12.25", lines(3))
         Download(tetra.btnGasRead, tetra.lvwReports, 2)
         tetra.lvwReports.SelectedItem = tetra.lvwReports.Items.First(Function(i) CType(i.Tag, pgLogging.LogSection).StartTime.Day = 2)
-        Answer(DialogResult.No)
+        asked = Answer(DialogResult.No)
         page.Export(file)
+        Assert.True(asked())
         lines = IO.File.ReadAllLines(file)
         Assert.Equal("Time,Gas,Unit,Value", lines(0))
         Assert.Contains("2026-03-02T08:02:00,CO,ppm,40", lines)
