@@ -1,5 +1,5 @@
-' Interim stand-ins (logging helper) for Page members the logging pages call, until the branch that owns
-' Page provides them: the UI lock during a long job, drawing suspension and Deinit.
+' Stand-in for the framework Page's members the pages call: the UI lock during a long job, drawing
+' suspension and Deinit (run when the page is left).
 Namespace Renriren.Controls
     Partial Public Class Page
         Public ReadOnly Property UILocked As Boolean
