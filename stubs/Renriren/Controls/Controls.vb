@@ -218,7 +218,36 @@ Namespace Renriren.Controls
                 If ColumnCount > 0 AndAlso col >= 0 AndAlso col + GetColumnSpan(c) > ColumnCount Then SetColumnSpan(c, Math.Max(1, ColumnCount - col))
             Next
             MyBase.OnLayout(levent)
+            GrowSpannedRows()
         End Sub
+
+        ''' <summary>Auto-size rows spanned by one control grow to hold it, as WinForms does (Mono's layout
+        ''' sizes them by their single-row controls only): the last spanned row takes what is missing.</summary>
+        Private Sub GrowSpannedRows()
+            If Growing Then Return
+            Dim heights = GetRowHeights()
+            For Each c As Control In Controls
+                Dim r As Integer = GetRow(c), n As Integer = GetRowSpan(c)
+                If n < 2 OrElse r < 0 OrElse r + n > heights.Length OrElse r + n > RowStyles.Count Then Continue For
+                If Enumerable.Range(r, n).Any(Function(i) RowStyles(i).SizeType <> SizeType.AutoSize AndAlso Not Grown.Contains(i)) Then Continue For
+                Dim need As Integer = c.GetPreferredSize(New Size(c.Width, 0)).Height + c.Margin.Vertical - Enumerable.Range(r, n).Sum(Function(i) heights(i))
+                If need <= 0 Then Continue For
+                Growing = True
+                RowStyles(r + n - 1) = New RowStyle(SizeType.Absolute, heights(r + n - 1) + need)
+                Grown.Add(r + n - 1)
+                Growing = False
+            Next
+        End Sub
+        Private Growing As Boolean
+        Private ReadOnly Grown As New HashSet(Of Integer)
+
+        ''' <summary>The height that holds every row's tallest control (Mono counts a percent row as empty).</summary>
+        Public Overrides Function GetPreferredSize(proposedSize As Size) As Size
+            Dim sz = MyBase.GetPreferredSize(proposedSize)
+            Dim rows = Controls.Cast(Of Control).Where(Function(c) c.Visible AndAlso GetRowSpan(c) = 1).GroupBy(Function(c) GetRow(c))
+            Dim h As Integer = rows.Sum(Function(g) g.Max(Function(c) c.GetPreferredSize(New Size(c.Width, 0)).Height + c.Margin.Vertical)) + Padding.Vertical
+            Return New Size(sz.Width, Math.Max(sz.Height, h))
+        End Function
     End Class
 
     Public Class FlowLayoutPanel
