@@ -119,6 +119,7 @@ Namespace Renriren.Controls
         Protected ServicePage As Page
         Protected ReportsPage As Page
         Protected ReadOnly StatusPages As New Dictionary(Of Renriren.Device.Device, pgStatus)
+        Protected ReadOnly CalibratePages As New Dictionary(Of Renriren.Device.Device, pgCalibrate)
         Protected ReadOnly SummaryPages As New Dictionary(Of Renriren.Device.Device, Page)
         ''' <summary>The instruments the last scans found.</summary>
         Public ReadOnly Property Devices As New List(Of Portable)
