@@ -1,0 +1,37 @@
+' Stand-in for the framework's vertical scroll bar that scrolls a bound (auto-scrolling) control.
+Namespace Renriren.Controls
+    Public Class VerticalScrollBar
+        Inherits VScrollBar
+        Private WithEvents _Control As ScrollableControl
+
+        ''' <summary>The control this bar scrolls.</summary>
+        Public Property Control As Control
+            Get
+                Return _Control
+            End Get
+            Set(value As Control)
+                _Control = TryCast(value, ScrollableControl)
+                RefreshBar()
+            End Set
+        End Property
+
+        ''' <summary>Matches the bar to the control's content height and position.</summary>
+        Public Sub RefreshBar()
+            If _Control Is Nothing Then Return
+            Dim content = _Control.DisplayRectangle.Height
+            Visible = content > _Control.ClientSize.Height
+            Maximum = Math.Max(0, content)
+            LargeChange = Math.Max(1, _Control.ClientSize.Height)
+            Value = Math.Min(Math.Max(0, -_Control.AutoScrollPosition.Y), Math.Max(0, Maximum - LargeChange + 1))
+        End Sub
+
+        Protected Overrides Sub OnScroll(se As ScrollEventArgs)
+            MyBase.OnScroll(se)
+            If _Control IsNot Nothing Then _Control.AutoScrollPosition = New Point(0, se.NewValue)
+        End Sub
+
+        Private Sub Control_Changed(sender As Object, e As EventArgs) Handles _Control.Resize, _Control.Layout
+            RefreshBar()
+        End Sub
+    End Class
+End Namespace
