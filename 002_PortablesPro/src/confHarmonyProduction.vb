@@ -1,5 +1,4 @@
 Imports Renriren.Device
-Imports Renriren.Device.Portable
 Public Class confHarmonyProduction
   Inherits Crowcon.Controls.ConfigSection
 

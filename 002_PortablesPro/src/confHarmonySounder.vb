@@ -27,7 +27,7 @@ Public Class confHarmonySounder
         Me.cmbPreview.Visible = Not (Harmony.IsVirtual)
         Me.lblPlayback.Visible = Not (Harmony.IsVirtual)
         Me.btnPlayback.Visible = Not (Harmony.IsVirtual)
-        Me.btnPlayback.Image = AppGlobalsModule.DarkImage(My.Resources.ic_play_circle_filled_black_18dp)
+        Me.btnPlayback.Image = Renriren.Controls.AppGlobalsModule.DarkImage(My.Resources.ic_play_circle_filled_black_18dp)
         cmbAlarm1.InitValue(Harmony.HarmonyConfiguration.Alarm1Tune - 1, 0)
         cmbAlarm2.InitValue(Harmony.HarmonyConfiguration.Alarm2Tune - 1, 0)
         cmbTWA.InitValue(Harmony.HarmonyConfiguration.TWATune - 1, 0)
@@ -84,9 +84,9 @@ Public Class confHarmonySounder
         tmrPreview.Enabled = Playing
         cmbPreview.Enabled = Not (Playing)
         If Playing Then
-            Me.btnPlayback.Image = AppGlobalsModule.DarkImage(My.Resources.ic_pause_circle_filled_black_18dp)
+            Me.btnPlayback.Image = Renriren.Controls.AppGlobalsModule.DarkImage(My.Resources.ic_pause_circle_filled_black_18dp)
         Else
-            Me.btnPlayback.Image = AppGlobalsModule.DarkImage(My.Resources.ic_play_circle_filled_black_18dp)
+            Me.btnPlayback.Image = Renriren.Controls.AppGlobalsModule.DarkImage(My.Resources.ic_play_circle_filled_black_18dp)
         End If
         btnPlayback.Refresh()
         If sendMessage Then

@@ -1,6 +1,7 @@
 Imports Renriren.Controls
 Imports Renriren.Device
-Imports Renriren.Device.Harmony
+Imports CONFIG_SECTION = Renriren.Device.Harmony.CONFIG_SECTION
+Imports CONFIG_RESULT = Renriren.Device.Harmony.CONFIG_RESULT
 Imports System.ComponentModel
 ''' <summary>
 ''' Page for one T3 unit. A write runs as a chain: bgwTime, then bgwLang, then bgwWrite. Each step

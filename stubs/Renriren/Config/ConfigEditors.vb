@@ -1,4 +1,5 @@
-' Stand-in for the members of the framework's DateTimePicker that configuration sections call.
+' Stand-in for the members of the framework's editors (TextBox, ComboBox, CheckBox, DateTimePicker) that
+' configuration sections call: starting values that are not changes, and combo items carrying a tag.
 Namespace Renriren.Controls
     Partial Public Class DateTimePicker
         ''' <summary>Sets the starting value without marking the picker changed.</summary>
@@ -6,5 +7,59 @@ Namespace Renriren.Controls
             Me.Value = If(value < MinDate OrElse value > MaxDate, def, value)
             IsChanged = False
         End Sub
+    End Class
+
+    Partial Public Class TextBox
+        ''' <summary>Sets the starting text (def when Nothing) without marking the box changed.</summary>
+        Public Sub InitValue(value As String, def As String)
+            Text = If(value, def)
+            IsChanged = False
+        End Sub
+    End Class
+
+    Partial Public Class CheckBox
+        Public Sub InitValue(value As Boolean)
+            InitValue(value, False)
+        End Sub
+    End Class
+
+    Partial Public Class ComboBox
+        Public Sub InitValue(index As Integer)
+            InitValue(index, 0)
+        End Sub
+
+        ''' <summary>An item showing text and carrying a tag.</summary>
+        Public Class TagItem
+            Public Property Text As String
+            Public Property Tag As Object
+            Public Overrides Function ToString() As String
+                Return Text
+            End Function
+        End Class
+
+        Public Sub AddItem(text As String, tag As Object)
+            Items.Add(New TagItem With {.Text = text, .Tag = tag})
+        End Sub
+
+        ''' <summary>The index of the item whose tag equals tag (numbers compared by value), or -1.</summary>
+        Public Function GetIndexByTag(tag As Object) As Integer
+            For i = 0 To Items.Count - 1
+                Dim t As Object = If(TypeOf Items(i) Is TagItem, CType(Items(i), TagItem).Tag, Items(i))
+                If Object.Equals(t, tag) Then Return i
+                If t IsNot Nothing AndAlso tag IsNot Nothing AndAlso IsNumeric(t) AndAlso IsNumeric(tag) AndAlso CDbl(t) = CDbl(tag) Then Return i
+            Next
+            Return -1
+        End Function
+
+        ''' <summary>Whether an item carries tag; with approximate, numbers within 0.0001 count as equal.</summary>
+        Public Function ContainsTag(tag As Object, approximate As Boolean) As Boolean
+            If GetIndexByTag(tag) >= 0 Then Return True
+            If Not approximate OrElse tag Is Nothing OrElse Not IsNumeric(tag) Then Return False
+            For Each i In Items
+                Dim t As Object = If(TypeOf i Is TagItem, CType(i, TagItem).Tag, i)
+                If t IsNot Nothing AndAlso IsNumeric(t) AndAlso Math.Abs(CDbl(t) - CDbl(tag)) < 0.0001 Then Return True
+            Next
+            Return False
+        End Function
     End Class
 End Namespace

@@ -6,7 +6,7 @@ Namespace Renriren.Controls
     Public Class ConfigPage
         Inherits UserControl
 
-        Private _Device As Renriren.Device.Device
+        Private _Device As Renriren.Device.Portable
         ''' <summary>The progress dialog of the running write.</summary>
         <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
         Public Property Progress As dlgProgress
@@ -14,14 +14,14 @@ Namespace Renriren.Controls
         <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
         Public Property Sections As List(Of Integer)
 
-        Public ReadOnly Property Device As Renriren.Device.Device
+        Public ReadOnly Property Device As Renriren.Device.Portable
             Get
                 Return _Device
             End Get
         End Property
 
         Public Sub SetDevice(dev As Renriren.Device.Device)
-            _Device = dev
+            _Device = CType(dev, Renriren.Device.Portable)
             For Each s In AllSections(Me)
                 s.Device = dev
             Next
