@@ -12,7 +12,7 @@ Public Class swpAlarmLevels
     ''' <summary>
     ''' Slot lookups map 1 to 5 to controls and return Nothing for any other index.
     ''' </summary>
-    Private Default ReadOnly Property lblAlarmChan(ByVal idx As Integer) As Renriren.Controls.Label
+    Private ReadOnly Property lblAlarmChan(ByVal idx As Integer) As Renriren.Controls.Label
         Get
             If idx = 1 Then
                 Return lblAlarmChan1

@@ -454,7 +454,7 @@ Public Class swpCalDueDates
             CreateCalReport()
             OnNextPage()
         Else
-            RenrirenMessageBox(LoadStr("WriteFailed"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(LoadStr("WriteFailed"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
             ' Retry reruns the whole channel loop, including channels that already succeeded.
             btnNext.Text = LoadStr("Retry")
             btnNext.Enabled = True

@@ -9,7 +9,7 @@ Public Class swpCalDueDatesTetra
     ''' Channel rows are numbered 1 to 5, one above the zero-based channel index. Any other index
     ''' returns Nothing, so callers must stay in that range.
     ''' </summary>
-    Default Private ReadOnly Property lblChan(ByVal idx As Integer) As Renriren.Controls.Label
+    Private ReadOnly Property lblChan(ByVal idx As Integer) As Renriren.Controls.Label
         Get
             Select Case idx
                 Case 1
@@ -428,7 +428,7 @@ Public Class swpCalDueDatesTetra
             CreateCalReport()
             OnNextPage()
         Else
-            RenrirenMessageBox(LoadStr("WriteFailed"), "DEFAULT", System.Windows.Forms.MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(LoadStr("WriteFailed"), "DEFAULT", System.Windows.Forms.MessageBoxButtons.OK, Nothing, False, "")
             btnNext.Text = LoadStr("Retry")
         End If
     End Sub

@@ -33,7 +33,7 @@ Public Class swpPerformZeroCalDials
     ''' <summary>
     ''' Maps channel numbers 1 to 4 to their items; any other index returns Nothing.
     ''' </summary>
-    Default Private ReadOnly Property CalChannel(ByVal idx As Integer) As CalProcessItem
+    Private ReadOnly Property CalChannel(ByVal idx As Integer) As CalProcessItem
         Get
             Select Case idx
                 Case 1

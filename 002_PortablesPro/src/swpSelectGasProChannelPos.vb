@@ -89,7 +89,7 @@ Public Class swpSelectGasProChannelPos
                 pnlScreen.BackColor = Color.DarkRed
             Case Else
                 ' An unknown PCB version only warns, and the screen keeps its designer colour.
-                RenrirenMessageBox("Unrecognised PCB type, please contact Renriren if you have any issues configuring the device.", "PCB Error", MessageBoxButtons.OK, Nothing, False, "")
+                CrowconMessageBox("Unrecognised PCB type, please contact Renriren if you have any issues configuring the device.", "PCB Error", MessageBoxButtons.OK, Nothing, False, "")
         End Select
 
         For I = 1 To 5
@@ -102,7 +102,7 @@ Public Class swpSelectGasProChannelPos
             ' with SensorID 0.
             Dim Empty = Chan.SensorID <> 0
             For Each sa In SelectedSensors
-                If Chan.HarmonyBay IsNot Nothing AndAlso DirectCast(Chan.HarmonyBay, Bay).Index = sa.Index Then Empty = False : Exit For
+                If Chan.HarmonyBay IsNot Nothing AndAlso DirectCast(Chan.HarmonyBay, HarmonyBay).Index = sa.Index Then Empty = False : Exit For
             Next sa
 
             ' Show the label and combo for the empty gas channels

@@ -113,7 +113,7 @@ Public Class swpSelectGasProSensors
         End If
 
         ' The cast throws InvalidCastException unless the active device is a Harmony.
-        Dim p = DirectCast(AppGlobalsModule.ActiveDevice, Harmony)
+        Dim p = DirectCast(AppGlobalsModule.ActiveDevice, Renriren.Device.Harmony)
 
         Dim addFound As Boolean = False 'ensure at least one sensor can be added
         ' Bay modes stop at 4 (four bays) and channel modes at 5 (five channel panels). The Select
@@ -460,7 +460,7 @@ Public Class swpSelectGasProSensors
 
     Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles btnNext.Click
 
-        Dim p = DirectCast(AppGlobalsModule.ActiveDevice, Harmony)
+        Dim p = DirectCast(AppGlobalsModule.ActiveDevice, Renriren.Device.Harmony)
 
         Select Case SelectionType
 
@@ -661,7 +661,7 @@ Public Class swpSelectGasProSensors
             MyBase.OnNextPage()
         Else
             ' Staying on the page leaves any entries already written to Wizard.Data in place.
-            AppGlobalsModule.RenrirenMessageBox(AppGlobalsModule.LoadStr("InvalidOxygenLevel").Replace("[RANGE]", extra.ToString("N1")), AppGlobalsModule.LoadStr("Status_Warning"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
+            AppGlobalsModule.CrowconMessageBox(AppGlobalsModule.LoadStr("InvalidOxygenLevel").Replace("[RANGE]", extra.ToString("N1")), AppGlobalsModule.LoadStr("Status_Warning"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
             Exit Sub
         End If
 

@@ -51,7 +51,19 @@ Namespace Renriren.Controls
 
     Public Class CheckButton
         Inherits Button
+        Private _Checked As Boolean
+        Public Event CheckedChanged As EventHandler
+        ''' <summary>Raises CheckedChanged when the value changes.</summary>
         Public Property Checked As Boolean
+            Get
+                Return _Checked
+            End Get
+            Set(value As Boolean)
+                If value = _Checked Then Return
+                _Checked = value
+                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
         Protected Overrides Sub OnClick(e As EventArgs)
             Checked = Not Checked
             MyBase.OnClick(e)
