@@ -181,7 +181,7 @@ Public Class swpPerformZeroCalDials
         ' Below 1150 px wide the small item size is used. Below 800 px high or 1350 px wide the
         ' compact layout is used.
         Dim lowRes As Boolean = (MainForm.Height < 800) Or (MainForm.Width < 1350)
-        Dim itemsize As Integer = If(MainForm.Width < 1150, CalProcessItem.ItemSize.Small, If(lowRes, CalProcessItem.ItemSize.Medium, CalProcessItem.ItemSize.Large))
+        Dim itemsize As Integer = If(MainForm.Width < 1150, CalProcessItem.ItemSize.Small, If(lowRes, CalProcessItem.ItemSize.Small, CalProcessItem.ItemSize.Normal))
 
         tlpZero.Size = If(lowRes, New Size(1057, 340), New Size(1057, 450))
         pnlDevice.Location = If(lowRes, New Point(77, 0), New Point(49, 13))
@@ -225,7 +225,7 @@ Public Class swpPerformZeroCalDials
             Case DeviceType.T4
                 ' Only T4 devices enable the Zero button after warm-up. Clearing Warmup stops this
                 ' from running again.
-                If Warmup And CType(ActiveDevice, Harmony).HarmonyOperational.AllChannelsWarmed Then
+                If Warmup And CType(ActiveDevice, Renriren.Device.Harmony).HarmonyOperational.AllChannelsWarmed Then
                     btnZero.Text = "Zero"
                     btnZero.Enabled = True
                     Warmup = False
