@@ -24,8 +24,7 @@ Namespace Renriren.Device
             For Each c In cols
                 t.Columns.Add(c)
             Next
-            Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GasDefaults.xml")
-            Dim rows = XDocument.Load(file).Root.Elements("Alarms").Where(Function(a) CInt(a.@SensorID) = sensorId).
+            Dim rows = GasFile().Elements("Gas").Where(Function(a) CInt(a.@ID) = sensorId).
                 OrderByDescending(Function(a) a.@PartCode = partCode).ToList()
             For Each a In rows.Take(1)
                 t.Rows.Add(cols.Select(Function(c) CObj(If(a.Attribute(c)?.Value, "0"))).ToArray())

@@ -98,7 +98,7 @@ Namespace Renriren.Device
             For Each n In names
                 Dim p = obj.GetType().GetProperty(n)
                 If toElement Then
-                    Put(e, n, If(p.PropertyType.IsEnum, CInt(p.GetValue(obj)), p.GetValue(obj)))
+                    Put(e, n, If(p.PropertyType.IsEnum, p.GetValue(obj).ToString(), p.GetValue(obj)))
                 ElseIf e.Attribute(n) IsNot Nothing Then
                     Dim v As String = e.Attribute(n).Value
                     If p.PropertyType.IsEnum Then
@@ -287,7 +287,7 @@ Namespace Renriren.Device
             Sim.Copy(Me, Node, True, Fields)
             Return True
         End Function
-        Public Function ReadFromDevice() As Boolean
+        Public Overridable Function ReadFromDevice() As Boolean
             If Node Is Nothing Then Return False
             Sim.Copy(Me, Node, False, Fields)
             Return True
@@ -295,12 +295,25 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class HarmonyChannel
+        Public Overrides Function ReadFromDevice() As Boolean
+            Return MyBase.ReadFromDevice() AndAlso Characterisation.ReadFromDevice()
+        End Function
         Public ReadOnly Property HarmonyBay As HarmonyBay
             Get
                 Return Bay
             End Get
         End Property
-        Public Property Characterisation As New Harmony.CharacterisationData
+        Private _Characterisation As New Harmony.CharacterisationData
+        ''' <summary>The sensor data of the channel, written to the channel's element.</summary>
+        Public Property Characterisation As Harmony.CharacterisationData
+            Get
+                _Characterisation.Node = Node
+                Return _Characterisation
+            End Get
+            Set(value As Harmony.CharacterisationData)
+                _Characterisation = value
+            End Set
+        End Property
         Public Property Alarm1Type As Integer
         Public Property Alarm1Latching As Integer
         Public Property Alarm2Type As Integer
@@ -517,10 +530,19 @@ Namespace Renriren.Device
                 Public Function ReadCalibrationData() As Boolean
                     Return True
                 End Function
+                Friend Node As XElement
+                Private Shared ReadOnly Fields As String() = {"SensorID", "BayIndex", "DisplayName", "IdealGain", "UserGain", "ZeroLevel", "CalOriginalGain", "Damping"}
                 Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
+                    If Node Is Nothing Then Return False
+                    Dim c As New XElement("Characterisation")
+                    Sim.Copy(Me, c, True, Fields)
+                    Node.SetElementValue("Characterisation", Nothing)
+                    Node.Add(c)
                     Return True
                 End Function
                 Public Function ReadFromDevice() As Boolean
+                    If Node Is Nothing Then Return False
+                    Sim.Copy(Me, Node.Element("Characterisation"), False, Fields)
                     Return True
                 End Function
             End Class
@@ -631,8 +653,16 @@ Namespace Renriren.Device
             Public Property Primary As GasItem
             Public Property Secondary As GasItem
         End Class
+        ''' <summary>The gas data file shipped beside the program.</summary>
+        Public Shared Function GasFile() As XElement
+            Return XElement.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GasDefaults.xml"))
+        End Function
+        ''' <summary>The gases that fit a bay sensor type (0: every gas).</summary>
         Public Function GetCharacterisationList(n As Integer) As List(Of GasItem)
-            Return New List(Of GasItem)
+            Dim all = GasFile().Elements("Gas")
+            Dim typeName As String = CType(n, Harmony.BAYTYPE).ToString()
+            If n <> 0 AndAlso all.Any(Function(g) g.@BayType = typeName) Then all = all.Where(Function(g) g.@BayType = typeName)
+            Return all.Select(Function(g) New GasItem With {.ID = CInt(g.@ID), .Name = g.@Name, .SensorName = g.@SensorName}).ToList()
         End Function
     End Class
 

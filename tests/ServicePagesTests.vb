@@ -1,0 +1,83 @@
+Imports System.Xml.Linq
+Imports Renriren.Device
+Imports Renriren.Controls
+Imports BAYTYPE = Renriren.Device.Device.Harmony.BAYTYPE
+
+Public Class ServicePagesTests
+    ''' <summary>A simulated T4: bays 1, 2 and 4 fitted (H2S, O2, CH4), bay 3 empty.</summary>
+    Friend Shared Function MakeT4() As T4
+        Dim x = <Instrument Family="T4" Serial="T4-000123" Firmware="1.30" PartNumber="T4-X-1-U" SoftwareVersion="1.3" PCBVersion="0">
+                    <Bay Index="1" SensorType="t4_tox" ChannelAID="1"/>
+                    <Bay Index="2" SensorType="Oxygen" ChannelAID="2"/>
+                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
+                    <Bay Index="4" SensorType="t4_flam" ChannelAID="4"/>
+                    <Channel Index="1" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" RequiredDP="1" BumpTestLevel="18" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="3" Name="" SensorID="0" Range="100"/>
+                    <Channel Index="4" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
+                </Instrument>
+        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
+        d.Load()
+        AppGlobals.ActiveDevice = d
+        Return d
+    End Function
+
+    ''' <summary>Shows a page in a window, as the wizard does.</summary>
+    Friend Shared Function Host(page As Control) As Form
+        Dim f As New Form With {.Width = 1400, .Height = 900}
+        page.Dock = DockStyle.Fill
+        f.Controls.Add(page)
+        f.Show()
+        Return f
+    End Function
+
+    Friend Shared Sub WaitFor(cond As Func(Of Boolean))
+        Dim t = Now.AddSeconds(20)
+        While Not cond() AndAlso Now < t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(cond(), "timed out")
+    End Sub
+
+    Private Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
+        Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
+    End Function
+
+    <Fact>
+    Public Sub AddSensorWritesTheNewBayAndChannelToTheInstrument()
+        Dim d = MakeT4()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorAdditions.Add(New ServiceWizard.AddSensorDetails With {.Index = 3, .Type = BAYTYPE.t4_tox, .IncludeDefaults = True,
+                                     .GasChannel1 = New GasDatabaseComms.GasItem With {.ID = 1002, .ChannelIndex = 3}})
+        Dim page As New PortablesPro.swpPerformAdd(wzd)
+        Using Host(page)
+            page.Init()
+            WaitFor(Function() page.btnNext.Visible)
+        End Using
+        Assert.True(page.PageResult)
+        Assert.Equal("t4_tox", Node(d, "Bay", 3).@SensorType)
+        Assert.Equal("3", Node(d, "Bay", 3).@ChannelAID)
+        Assert.Equal("1002", Node(d, "Channel", 3).@SensorID)
+        Assert.Equal("1002", Node(d, "Channel", 3).<Characterisation>.@SensorID)
+        Assert.Equal("1", d.Instrument.@TEST_GAS_ENABLE)
+        Assert.Contains("Write:True", wzd.Events)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveSensorClearsTheBayOnTheInstrument()
+        Dim d = MakeT4()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorRemoveIndices.Add(1)
+        Dim page As New PortablesPro.swpPerformRemove(wzd)
+        Using Host(page)
+            page.Init()
+            WaitFor(Function() page.btnNext.Visible)
+        End Using
+        Assert.True(page.PageResult)
+        Assert.Equal("Disabled", Node(d, "Bay", 1).@SensorType)
+        Assert.Equal("0", Node(d, "Bay", 1).@ChannelAID)
+        Assert.Equal("0", Node(d, "Channel", 1).<Characterisation>.@SensorID)
+        Assert.Equal("t4_flam", Node(d, "Bay", 4).@SensorType)
+    End Sub
+End Class
