@@ -80,4 +80,26 @@ Public Class ServicePagesTests
         Assert.Equal("0", Node(d, "Channel", 1).<Characterisation>.@SensorID)
         Assert.Equal("t4_flam", Node(d, "Bay", 4).@SensorType)
     End Sub
+
+    <Fact>
+    Public Sub AlarmLevelsStartFromTheSensorDefaultsAndAreWrittenToTheInstrument()
+        Dim d = MakeT4()
+        Dim page As New PortablesPro.swpAlarmLevels(New ServiceWizard)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.Equal(5D, page.nudOne1.Value)
+            Assert.Equal(10D, page.nudTwo1.Value)
+            Assert.Equal(1, page.cmbOneDir1.SelectedIndex)
+            Assert.False(page.nudOne3.Visible)
+            page.nudOne1.Value = 7
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.Equal("7", Node(d, "Channel", 1).@Alarm1Level)
+        Assert.Equal("1", Node(d, "Channel", 1).@Alarm1Type)
+        Assert.Equal("23.5", Node(d, "Channel", 2).@Alarm2Level)
+        Assert.Equal("1", d.Instrument.@Measure)
+    End Sub
 End Class

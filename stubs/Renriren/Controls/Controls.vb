@@ -177,9 +177,13 @@ Namespace Renriren.Controls
             Me.Value = Math.Min(Maximum, Math.Max(Minimum, value))
             IsChanged = False
         End Sub
+        Private Updating As Boolean
         Protected Overrides Sub UpdateEditText()
+            If Updating Then Return
+            Updating = True
             MyBase.UpdateEditText()
             If Not String.IsNullOrEmpty(UnitString) Then Text = Text & " " & UnitString
+            Updating = False
         End Sub
     End Class
 
