@@ -16,6 +16,7 @@ Public Class ServicePagesTests
                     <Channel Index="3" Name="" SensorID="0" Range="100"/>
                     <Channel Index="4" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
                 </Instrument>
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
         Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
         d.Load()
         AppGlobals.ActiveDevice = d
@@ -101,5 +102,57 @@ Public Class ServicePagesTests
         Assert.Equal("1", Node(d, "Channel", 1).@Alarm1Type)
         Assert.Equal("23.5", Node(d, "Channel", 2).@Alarm2Level)
         Assert.Equal("1", d.Instrument.@Measure)
+    End Sub
+
+    Private Shared Function Container(d As Portable, ch As Integer, level As Single, result As Integer) As CalDataContainer
+        Dim c = d.Channels(ch - 1)
+        Return New CalDataContainer With {.GasName = c.Name, .GasUnit = "ppm", .Range = c.Range, .AlarmOne = c.Alarm1Level, .AlarmTwo = c.Alarm2Level,
+            .CalLevel = level, .PreCal = If(result = -1, -9999, level * 0.8F), .PostCal = If(result = -1, -9999, level), .Result = result, .CalDue = CalcDate(c.CalDueDate)}
+    End Function
+
+    Private Shared Function RunCalDue(d As Portable, results As Integer(), pick As Action(Of PortablesPro.swpCalDueDates)) As ServiceWizard
+        Dim wzd As New ServiceWizard
+        For ch = 1 To 4
+            If results(ch - 1) <> -1 Then wzd.Data.SensorCals(ch - 1) = New ServiceWizard.CalSensorDetails With {.Index = ch, .Level = 20 + ch, .CalResult = results(ch - 1)}
+            If ch <> 3 Then wzd.Data.DataContainers(ch - 1) = Container(d, ch, 20 + ch, results(ch - 1))
+        Next
+        Dim page As New PortablesPro.swpCalDueDates(wzd)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            pick(page)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Return wzd
+    End Function
+
+    <Fact>
+    Public Sub CalDueDatesAreWrittenAndTheReportStoredAndRetrieved()
+        Dim d = MakeT4()
+        ' Channel 1 passed, channel 2 failed, channel 4 passed: custom date for the passed ones.
+        Dim first = RunCalDue(d, {0, 4, -1, 0}, Sub(p)
+                                                    p.radCustom.Checked = True
+                                                    p.dtpCustom.Value = #6/1/2027#
+                                                End Sub)
+        Assert.Equal(CalcSecs(#6/1/2027#).ToString(), Node(d, "Channel", 1).@CalDueDate)
+        Assert.Equal(CalcSecs(Today).ToString(), Node(d, "Channel", 2).@CalDueDate)
+        Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = first.Data.ReportInfo.Key)
+        Assert.Equal("T4-000123", report.@DeviceSerial)
+        Assert.False(String.IsNullOrEmpty(report.@Verify))
+        Dim rows = UserDatabaseComms.LoadTable(CalDataContainer.ChannelTable).<Row>.Where(Function(r) CInt(r.@ReportKey) = first.Data.ReportInfo.Key).ToList()
+        Assert.Equal({"0", "4", "0"}, rows.Select(Function(r) r.@Result).ToArray())
+
+        ' Next run: channel 4 untested, filled from its last stored calibration when asked.
+        Dim second = RunCalDue(d, {0, 0, -1, -1}, Sub(p)
+                                                     p.radMaintain.Checked = True
+                                                     p.chkRetrieve.Checked = True
+                                                 End Sub)
+        Assert.Equal(CalcSecs(#6/1/2027#).ToString(), Node(d, "Channel", 1).@CalDueDate)
+        Dim ch4 = UserDatabaseComms.LoadTable(CalDataContainer.ChannelTable).<Row>.Last(Function(r) CInt(r.@ReportKey) = second.Data.ReportInfo.Key)
+        Assert.Equal("CH4", ch4.@GasName)
+        Assert.Equal("0", ch4.@Result)
+        Assert.Equal("24", ch4.@CalLevel)
     End Sub
 End Class

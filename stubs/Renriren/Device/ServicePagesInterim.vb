@@ -195,7 +195,7 @@ Namespace Renriren.Device
                     Else
                         Dim gain As Double = counts / level
                         result = If(gain < Sim.Num(node, "Sensitivity", 10) * 0.5, 5, If(gain > Sim.Num(node, "Sensitivity", 10) * 2, 4, 0))
-                        If result = 0 Then Sim.Put(node, "Sensitivity", gain) : Sim.Put(node, "LastCal", Now.ToString("s"))
+                        If result = 0 Then Sim.Put(node, "Sensitivity", gain) : Sim.Put(node, "CalDueDate", AppGlobals.CalcSecs(Today.AddDays(Sim.Num(node, "CalInterval", 180))))
                     End If
                     ProcState(feature & ":" & ch) = result
                 Case Else
