@@ -23,6 +23,21 @@ Public Class ServicePagesTests
         Return d
     End Function
 
+    ''' <summary>A simulated T3 with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
+    Friend Shared Function MakeT3() As T3
+        Dim x = <Instrument Family="T3" Serial="T3-000777" Firmware="2.10" OneButtonCalibrationInterval="90">
+                    <Channel Index="1" Name="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
+                    <Channel Index="2" Name="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="3" Name="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="4" Name="" SensorID="0" SensorType="0"/>
+                </Instrument>
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        Dim d As New T3 With {.Type = DeviceType.T3, .Instrument = x}
+        d.Load()
+        AppGlobals.ActiveDevice = d
+        Return d
+    End Function
+
     ''' <summary>Shows a page in a window, as the wizard does.</summary>
     Friend Shared Function Host(page As Control) As Form
         Dim f As New Form With {.Width = 1400, .Height = 900}
@@ -154,5 +169,31 @@ Public Class ServicePagesTests
         Assert.Equal("CH4", ch4.@GasName)
         Assert.Equal("0", ch4.@Result)
         Assert.Equal("24", ch4.@CalLevel)
+    End Sub
+
+    <Fact>
+    Public Sub TetraCalDueDatesFollowTheInstrumentsIntervalAndFailuresAreDueNow()
+        Dim d = MakeT3()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 100, .CalResult = TetraCalibrationResult.Success}
+        wzd.Data.SensorCals(1) = New ServiceWizard.CalSensorDetails With {.Index = 2, .Level = 25, .CalResult = TetraCalibrationResult.Aborted}
+        For ch = 1 To 3
+            wzd.Data.DataContainers(ch - 1) = Container(d, ch, 50, If(ch = 1, 0, If(ch = 2, 2, -1)))
+        Next
+        Dim page As New PortablesPro.swpCalDueDatesTetra(wzd)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.True(page.radDefault.Checked)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.Equal(CalcSecs(Today.AddDays(90)).ToString(), Node(d, "Channel", 1).@CalDueDate)
+        Assert.Equal(CalcSecs(Today).ToString(), Node(d, "Channel", 2).@CalDueDate)
+        Assert.Equal("1700000000", Node(d, "Channel", 3).@CalDueDate)
+        Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = wzd.Data.ReportInfo.Key)
+        Assert.Equal("T3-000777", report.@DeviceSerial)
+        Assert.Equal("2", report.@ReportType)
     End Sub
 End Class

@@ -430,6 +430,7 @@ Public Class swpCalDueDatesTetra
         Else
             CrowconMessageBox(LoadStr("WriteFailed"), "DEFAULT", System.Windows.Forms.MessageBoxButtons.OK, Nothing, False, "")
             btnNext.Text = LoadStr("Retry")
+            btnNext.Enabled = True
         End If
     End Sub
 

@@ -606,7 +606,11 @@ Namespace Renriren.Device
                 Return Now
             End Get
         End Property
-        Public ReadOnly Property TetraConfiguration As New TetraConfigurationData
+        Public ReadOnly Property TetraConfiguration As TetraConfigurationData
+            Get
+                Return New TetraConfigurationData With {.OneButtonCalibrationInterval = CInt(Sim.Num(Instrument, "OneButtonCalibrationInterval", 180))}
+            End Get
+        End Property
         Public Class TetraConfigurationData
             Public Property OneButtonCalibrationInterval As Integer = 180
         End Class
