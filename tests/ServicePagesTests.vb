@@ -38,6 +38,26 @@ Public Class ServicePagesTests
         Return d
     End Function
 
+    ''' <summary>A simulated Gas-Pro: bay 1 flam (ch 1), bay 2 O2 (ch 2), bay 3 empty, bay 4 a dual CO/H2S (ch 3 and 4).</summary>
+    Friend Shared Function MakeGasPro() As GasPro
+        Dim x = <Instrument Family="GasPro" Serial="GP-004242" Firmware="1.40" PartNumber="GP-A-B-U" SoftwareVersion="1.4" PCBVersion="256">
+                    <Bay Index="1" SensorType="GasProEx" ChannelAID="1"/>
+                    <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
+                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
+                    <Bay Index="4" SensorType="GasProDUAL" ChannelAID="3" ChannelBID="4"/>
+                    <Channel Index="1" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" BumpTestLevel="18" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="3" Name="CO" SensorID="1002" Range="500" DisplayUnits="0" BumpTestLevel="100" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
+                    <Channel Index="4" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="5" Name="" SensorID="0" Range="100"/>
+                </Instrument>
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
+        d.Load()
+        AppGlobals.ActiveDevice = d
+        Return d
+    End Function
+
     ''' <summary>Shows a page in a window, as the wizard does.</summary>
     Friend Shared Function Host(page As Control) As Form
         Dim f As New Form With {.Width = 1400, .Height = 900}
@@ -195,5 +215,50 @@ Public Class ServicePagesTests
         Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = wzd.Data.ReportInfo.Key)
         Assert.Equal("T3-000777", report.@DeviceSerial)
         Assert.Equal("2", report.@ReportType)
+    End Sub
+    ''' <summary>Runs a selection page: Init, Select all, Next; gives the wizard's data.</summary>
+    Private Shared Function SelectAll(page As ServiceWizardPage, all As Button, nxt As Button) As ServiceWizard
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            all.PerformClick()
+            Assert.True(nxt.Enabled)
+            nxt.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Return page.Wizard
+    End Function
+
+    Private Shared Function Picked(w As ServiceWizard) As String
+        Return String.Join(",", w.Data.SensorCals.Select(Function(c) If(c Is Nothing, "-", c.Index & ":" & CInt(c.Type))))
+    End Function
+
+    <Fact>
+    Public Sub SensorSelectionForCalibrationPerFamily()
+        MakeT4()
+        Dim t4 As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.SelectForCal}
+        Assert.Equal("1:0,2:0,-,4:0,-", Picked(SelectAll(t4, t4.btnAll, t4.btnNext)))
+        Assert.True(t4.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.BumpTestOnly)
+
+        MakeGasPro()
+        Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.SelectForCal}
+        Assert.Equal("1:0,2:0,3:0,4:0,-", Picked(SelectAll(gp, gp.btnAll, gp.btnNext)))
+        Assert.True(gp.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.Check)
+
+        MakeT3()
+        Dim t3 As New PortablesPro.swpSelectTetraSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectTetraSensors.SelectType.SelectForCal}
+        Assert.Equal("1:0,2:0,3:0,-,-", Picked(SelectAll(t3, t3.btnAll, t3.btnNext)))
+        Assert.True(t3.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.FullCalibration)
+    End Sub
+
+    <Fact>
+    Public Sub SensorSelectionForRemovalListsTheFittedBays()
+        MakeT4()
+        Dim t4 As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.RemoveSensor}
+        Assert.Equal({1, 2, 4}, SelectAll(t4, t4.btnAll, t4.btnNext).Data.SensorRemoveIndices)
+        MakeGasPro()
+        Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.RemoveSensor}
+        Assert.Equal({1, 2, 4}, SelectAll(gp, gp.btnAll, gp.btnNext).Data.SensorRemoveIndices)
     End Sub
 End Class
