@@ -11,10 +11,10 @@ Public Class ServicePagesTests
                     <Bay Index="2" SensorType="Oxygen" ChannelAID="2"/>
                     <Bay Index="3" SensorType="None" ChannelAID="0"/>
                     <Bay Index="4" SensorType="t4_flam" ChannelAID="4"/>
-                    <Channel Index="1" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
-                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" RequiredDP="1" BumpTestLevel="18" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" RequiredDP="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
                     <Channel Index="3" Name="" SensorID="0" Range="100"/>
-                    <Channel Index="4" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
+                    <Channel Index="4" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
         Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
@@ -26,9 +26,9 @@ Public Class ServicePagesTests
     ''' <summary>A simulated T3 with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
     Friend Shared Function MakeT3() As T3
         Dim x = <Instrument Family="T3" Serial="T3-000777" Firmware="2.10" OneButtonCalibrationInterval="90">
-                    <Channel Index="1" Name="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
-                    <Channel Index="2" Name="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
-                    <Channel Index="3" Name="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
+                    <Channel Index="2" Name="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="3" Name="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
                     <Channel Index="4" Name="" SensorID="0" SensorType="0"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
@@ -45,10 +45,10 @@ Public Class ServicePagesTests
                     <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
                     <Bay Index="3" SensorType="None" ChannelAID="0"/>
                     <Bay Index="4" SensorType="GasProDUAL" ChannelAID="3" ChannelBID="4"/>
-                    <Channel Index="1" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
-                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" BumpTestLevel="18" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
-                    <Channel Index="3" Name="CO" SensorID="1002" Range="500" DisplayUnits="0" BumpTestLevel="100" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
-                    <Channel Index="4" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="3" Name="CO" SensorID="1002" Range="500" DisplayUnits="0" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
+                    <Channel Index="4" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
                     <Channel Index="5" Name="" SensorID="0" Range="100"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
@@ -260,5 +260,41 @@ Public Class ServicePagesTests
         MakeGasPro()
         Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.RemoveSensor}
         Assert.Equal({1, 2, 4}, SelectAll(gp, gp.btnAll, gp.btnNext).Data.SensorRemoveIndices)
+    End Sub
+    <Fact>
+    Public Sub ZeroThenCalibrateWithTheDialsPage()
+        Dim d = MakeT4()
+        ' Channel 4's sensor has lost most of its response: its calibration must fail on gain.
+        Node(d, "Channel", 4).SetAttributeValue("Sensitivity", 10)
+        Node(d, "Channel", 4).SetAttributeValue("Response", 3)
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 25}
+        wzd.Data.SensorCals(3) = New ServiceWizard.CalSensorDetails With {.Index = 4, .Level = 50}
+        Dim zero As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Zero}
+        Using Host(zero)
+            zero.Init()
+            WaitFor(Function() zero.btnZero.Enabled)
+            zero.btnZero.PerformClick()
+            If Not zero.btnZero.Enabled = False Then zero.btnZero.PerformClick()
+            WaitFor(Function() zero.btnZero.Text = "Continue")
+            zero.Deinit()
+        End Using
+        Assert.Contains("Zero:True", wzd.Events)
+        Assert.Equal(1000.0F, wzd.Data.SensorCals(0).ZeroADC)
+
+        Dim cal As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Cal}
+        Using Host(cal)
+            cal.Init()
+            ' The user applies the test gas.
+            Node(d, "Channel", 1).SetAttributeValue("Gas", 25)
+            Node(d, "Channel", 4).SetAttributeValue("Gas", 50)
+            WaitFor(Function() cal.btnZero.Visible)
+            cal.Deinit()
+        End Using
+        Assert.Equal(0, wzd.Data.DataContainers(0).Result)
+        Assert.Equal(CInt(Harmony.CAL_RESULT.CAL_RESULT_GAIN_LOW), wzd.Data.DataContainers(3).Result)
+        Assert.Contains("Calibrate:False", wzd.Events)
+        Assert.Equal(CalcSecs(Today.AddDays(180)).ToString(), Node(d, "Channel", 1).@CalDueDate)
+        Assert.Equal("1700000000", Node(d, "Channel", 4).@CalDueDate)
     End Sub
 End Class

@@ -178,34 +178,44 @@ Namespace Renriren.Device
         Public Function SetProcessState(feature As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
             If Instrument Is Nothing Then Return False
             Dim node = ChannelNode(ch)
+            Dim clean As Double = Sim.Num(node, "CleanAir")
             Select Case feature
-                Case FeatureType.SetIdealZero, FeatureType.SetAutoZero, FeatureType.SetCO2Zero, FeatureType.ZERO, FeatureType.ZeroReference
-                    Sim.Put(node, "Gas", 0)
+                Case FeatureType.SetIdealZero, FeatureType.SetAutoZero, FeatureType.SetCO2Zero, FeatureType.ZERO, FeatureType.GAS, FeatureType.ZeroReference
+                    ' Clean air: the zero is the raw reading; a zero far from the last one is a bad zero.
+                    Sim.Put(node, "Gas", clean)
                     Dim raw As Double = Operational.RawGas(ch)
-                    ProcState(feature & ":" & ch) = If(Math.Abs(raw - Sim.Num(node, "ZeroADC", raw)) <= 200, 0, 7)
+                    Dim span As Double = Sim.Num(node, "Range", 100) * Operational.Sensitivity(ch)
+                    ProcState(feature & ":" & ch) = If(Math.Abs(raw - Operational.ZeroADC(ch)) <= 0.2 * span, 0, Harmony.CAL_RESULT.CAL_RESULT_BAD_ZERO)
                     Sim.Put(node, "ZeroADC", raw)
-                Case FeatureType.SetUserCalibration, FeatureType.SetIdealCalibration, FeatureType.Calibrate, FeatureType.Bump
+                Case FeatureType.SetUserCalibration, FeatureType.SetIdealCalibration, FeatureType.Calibrate, FeatureType.Bump, FeatureType.ZERO_CAL, FeatureType.GAS_CAL
+                    ' Test gas at the level set before: the new sensitivity is the counts it gives per unit.
                     Dim level As Single = 0
                     ProcValue.TryGetValue(feature & ":" & ch, level)
-                    Dim applied As Double = Sim.Num(node, "Gas")
-                    Dim counts As Double = Operational.RawGas(ch) - Sim.Num(node, "ZeroADC")
-                    Dim result As Integer
-                    If level <= 0 OrElse applied <= 0 Then
-                        result = 10
-                    Else
-                        Dim gain As Double = counts / level
-                        result = If(gain < Sim.Num(node, "Sensitivity", 10) * 0.5, 5, If(gain > Sim.Num(node, "Sensitivity", 10) * 2, 4, 0))
-                        If result = 0 Then Sim.Put(node, "Sensitivity", gain) : Sim.Put(node, "CalDueDate", AppGlobals.CalcSecs(Today.AddDays(Sim.Num(node, "CalInterval", 180))))
+                    Sim.Put(node, "Gas", level)
+                    Dim result As Integer = Harmony.CAL_RESULT.CAL_RESULT_NO_GAS_PRESENT
+                    If level <> clean Then
+                        Dim sens As Double = (Operational.RawGas(ch) - Operational.ZeroADC(ch)) / (level - clean)
+                        Dim ratio As Double = sens / Operational.Sensitivity(ch)
+                        result = If(ratio < 0.5, Harmony.CAL_RESULT.CAL_RESULT_GAIN_LOW, If(ratio > 2, Harmony.CAL_RESULT.CAL_RESULT_GAIN_HIGH, 0))
+                        If result = 0 Then
+                            Sim.Put(node, "Sensitivity", sens)
+                            Sim.Put(node, "CalDueDate", AppGlobals.CalcSecs(Today.AddDays(Sim.Num(node, "CalInterval", 180))))
+                        End If
                     End If
                     ProcState(feature & ":" & ch) = result
                 Case Else
                     ProcState(feature & ":" & ch) = state
                     Sim.Put(Instrument, feature.ToString(), state)
+                    Return True
             End Select
+            Busy.Add(feature & ":" & ch)
             Return True
         End Function
 
+        Private ReadOnly Busy As New HashSet(Of String)
+        ''' <summary>A zero or calibration reports busy (1) once, then its result.</summary>
         Public Function GetProcessState(feature As FeatureType, Optional ch As Integer = 0) As Integer
+            If Busy.Remove(feature & ":" & ch) Then Return 1
             Dim s As Integer = 0
             ProcState.TryGetValue(feature & ":" & ch, s)
             Return s
@@ -231,9 +241,10 @@ Namespace Renriren.Device
         Public Sub New(d As Portable)
             Dev = d
         End Sub
+        ''' <summary>The reading from the raw counts, the stored zero and sensitivity (the gas applied, once calibrated).</summary>
         Public ReadOnly Property Value(ch As Integer) As Single
             Get
-                Return CSng(Sim.Num(Dev.ChannelNode(ch), "Gas"))
+                Return CSng(Sim.Num(Dev.ChannelNode(ch), "CleanAir") + (RawGas(ch) - ZeroADC(ch)) / Sensitivity(ch))
             End Get
         End Property
         Default Public ReadOnly Property Item(ch As Integer) As Single
@@ -241,12 +252,21 @@ Namespace Renriren.Device
                 Return Value(ch)
             End Get
         End Property
+        ''' <summary>The sensor's counts: Baseline + gas applied (clean air if none) x Response.</summary>
         Public ReadOnly Property RawGas(ch As Integer) As Short
             Get
                 Dim n = Dev.ChannelNode(ch)
-                Return CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, Sim.Num(n, "Baseline", 1000) + Sim.Num(n, "Gas") * Sim.Num(n, "Response", 10))))
+                Return CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, Sim.Num(n, "Baseline", 1000) + Sim.Num(n, "Gas", Sim.Num(n, "CleanAir")) * Sim.Num(n, "Response", 10))))
             End Get
         End Property
+        Friend Function ZeroADC(ch As Integer) As Double
+            Dim n = Dev.ChannelNode(ch)
+            Return Sim.Num(n, "ZeroADC", Sim.Num(n, "Baseline", 1000) + Sim.Num(n, "CleanAir") * Sim.Num(n, "Response", 10))
+        End Function
+        Friend Function Sensitivity(ch As Integer) As Double
+            Dim n = Dev.ChannelNode(ch)
+            Return Sim.Num(n, "Sensitivity", Sim.Num(n, "Response", 10))
+        End Function
         Public ReadOnly Property AllChannelsWarmed As Boolean
             Get
                 Return True
@@ -527,7 +547,14 @@ Namespace Renriren.Device
                     Dim g = dev.GasDBComms.GetCharacterisationList(0).FirstOrDefault(Function(x) x.ID = gasId)
                     If g IsNot Nothing Then DisplayName = g.Name
                 End Sub
+                ''' <summary>Zero counts and gain (units per count) of the channel.</summary>
                 Public Function ReadCalibrationData() As Boolean
+                    If Node Is Nothing Then Return False
+                    Dim dev As Portable = If(Owner, Renriren.Controls.AppGlobals.ActiveDevice)
+                    Dim ch As Integer = CInt(Sim.Num(Node, "Index"))
+                    ZeroLevel = CSng(dev.Operational.ZeroADC(ch))
+                    UserGain = CSng(1 / dev.Operational.Sensitivity(ch))
+                    IdealGain = UserGain
                     Return True
                 End Function
                 Friend Node As XElement
