@@ -79,7 +79,7 @@ Partial Public Class wzdAddSensor
             ' The refusal shows the message and does not start the shared wizard, so the user
             ' stays on the scan page. Both sides of the test are evaluated, because it uses
             ' And rather than AndAlso.
-            RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
         Else
             SensorActionWizard.WizardInit()
         End If
@@ -147,13 +147,13 @@ Partial Public Class wzdRemoveSensor
                     ' Only the TorteZaSpecial licence may change a clandestine GasPro. Every
                     ' other licence gets the refusal message and stays on the scan page.
                     If LicenseManager.Type <> LicenseManager.LicenseType.TorteZaSpecial Then
-                        RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+                        CrowconMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
                         Exit Sub
                     Else 'warn that the zero learn data will be lost.
                         ' Only an explicit OK goes on. Cancel or closing the box exits and
                         ' leaves the user on the scan page, with nothing written to the
                         ' device.
-                        If RenrirenMessageBox("Modifying a CO2 IR ppm sensor will invalidate the device's zero learn data. Do you want to continue?", "Confirm", MessageBoxButtons.OKCancel, Nothing, False, "") <> Windows.Forms.DialogResult.OK Then Exit Sub
+                        If CrowconMessageBox("Modifying a CO2 IR ppm sensor will invalidate the device's zero learn data. Do you want to continue?", "Confirm", MessageBoxButtons.OKCancel, Nothing, False, "") <> Windows.Forms.DialogResult.OK Then Exit Sub
                     End If
                 End If
                 GasProWhichSensorRemovedPage.SelectionType = swpSelectGasProSensors.SelectType.RemoveSensor
@@ -162,7 +162,7 @@ Partial Public Class wzdRemoveSensor
             ' The scan filter already limits devices to these two types. This branch reports
             ' any other type and leaves the user on the scan page.
             Case Else
-                RenrirenMessageBox(LoadStr("UnacceptableDeviceType"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+                CrowconMessageBox(LoadStr("UnacceptableDeviceType"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
         End Select
     End Sub
     ''' <summary>

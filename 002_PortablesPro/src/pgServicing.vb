@@ -1,5 +1,5 @@
 Imports Renriren.Controls
-Partial Class pgServicing
+Partial Public Class pgServicing
 
     ''' <summary>
     ''' Created with the instance, so every Init reuses the same home page and its event handlers.

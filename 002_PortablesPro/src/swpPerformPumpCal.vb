@@ -100,7 +100,7 @@ Public Class swpPerformPumpCal
     Private Function clandestinePumpCal()
         Dim dlgTemp As Object = New Renriren.Controls.Container()
 
-        RenrirenMessageBox(dlgTemp, "Beginning pump cal. Attach the flow plate and connect the probe.")
+        CrowconMessageBox(dlgTemp, "Beginning pump cal. Attach the flow plate and connect the probe.")
 
         bgwCalibrate.ReportProgress(0)
 
@@ -125,7 +125,7 @@ Public Class swpPerformPumpCal
         Threading.Thread.Sleep(1000)
 
         'user dialog "disconnect and block pump." "keep blocked"
-        RenrirenMessageBox(dlgTemp, "Disconnect the probe and block the pump. Keep it blocked, then press OK.")
+        CrowconMessageBox(dlgTemp, "Disconnect the probe and block the pump. Keep it blocked, then press OK.")
 
         Threading.Thread.Sleep(2000)
 

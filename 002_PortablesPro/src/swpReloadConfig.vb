@@ -229,7 +229,7 @@ Public Class swpReloadConfig
             Me.PageResult = True
 
             If BoardVersionIssue Then
-                RenrirenMessageBox("Board version has changed." & Environment.NewLine & "Please exit this process and navigate to the sensor replacement section then select the appropriate sensors.", "Board Version Mismatch", MessageBoxButtons.OK, Nothing, False, "")
+                CrowconMessageBox("Board version has changed." & Environment.NewLine & "Please exit this process and navigate to the sensor replacement section then select the appropriate sensors.", "Board Version Mismatch", MessageBoxButtons.OK, Nothing, False, "")
             End If
         Else
             prgReload.Text = LoadStr("FailedConfiguringDevice")

@@ -69,10 +69,10 @@ Public Partial Class wzdAddReplaceCommon
                     ' Licences below F5420 cannot modify a clandestine device. Returning False
                     ' stops before any page is set.
                     If LicenseManager.Type < LicenseManager.LicenseType.F5420 Then
-                        RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"))
+                        CrowconMessageBox(LoadStr("ClandestineInvalidScreen"))
                         Return False
                     End If
-                    If RenrirenMessageBox("Modifying a CO2 IR ppm sensor will invalidate the device's zero learn data. Do you want to continue?", _
+                    If CrowconMessageBox("Modifying a CO2 IR ppm sensor will invalidate the device's zero learn data. Do you want to continue?", _
                                             "Confirm", MessageBoxButtons.OKCancel) <> DialogResult.OK Then
 
                         ' If the user is not certain, cancel the transaction.
@@ -104,7 +104,7 @@ Public Partial Class wzdAddReplaceCommon
                 SetPage(GasProSensorPage)
                 ' Abort is only known once the page has been set, so it is checked after SetPage.
                 If GasProSensorPage.Abort Then
-                    RenrirenMessageBox(LoadStr("AlreadyAllSensors"))
+                    CrowconMessageBox(LoadStr("AlreadyAllSensors"))
                 End If
 
             Case Renriren.Device.DeviceType.T4
@@ -133,7 +133,7 @@ Public Partial Class wzdAddReplaceCommon
 
                 SetPage(T4SensorPage)
                 If T4SensorPage.Abort Then
-                    RenrirenMessageBox(LoadStr("AlreadyAllSensors"))
+                    CrowconMessageBox(LoadStr("AlreadyAllSensors"))
                 End If
         End Select
 
@@ -151,7 +151,7 @@ Public Partial Class wzdAddReplaceCommon
         ' The version is compared as a number, so 1V06 is 1.06. For example, 1.05 fails and 1.10
         ' passes.
         If hrm.HarmonyIdentification.SoftwareVersion < 1.06 Then
-            RenrirenMessageBox("Please update the firmware to 1V06 or greater before continuing.")
+            CrowconMessageBox("Please update the firmware to 1V06 or greater before continuing.")
             Return False
         End If
 
@@ -242,7 +242,7 @@ Public Partial Class wzdAddReplaceCommon
     Private Sub AlarmLevelsPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlarmLevelsPage.NextPage
         ' Clandestine devices get a zero-learn reminder and the servicing page is sent home.
         If ActiveDevice.IsClandestine Then
-            RenrirenMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.")
+            CrowconMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.")
             ServicePage.GoHome()
         End If
 

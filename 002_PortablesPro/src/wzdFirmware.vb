@@ -25,7 +25,7 @@ Public Class wzdFirmware
     Protected Overrides Sub ScanPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs)
         If ActiveDevice.Type = Renriren.Device.DeviceType.GasPro Then
             If ActiveDevice.IsClandestine And LicenseManager.Type <> LicenseManager.LicenseType.GASCalClients Then
-                RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"))
+                CrowconMessageBox(LoadStr("ClandestineInvalidScreen"))
                 Exit Sub
             End If
             ReplaceBoardWizard.WizardInit()

@@ -56,13 +56,13 @@ Partial Public Class wzdGasProBattery
         ' is refused unless the licence is the Clandestine type, and this check runs before the
         ' model check.
         If ActiveDevice.IsClandestine() And Not (AppGlobalsModule.LicenseManager.Type = Renriren.Controls.LicenseManager.LicenseType.Clandestine) Then
-            RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
             Return
         End If
         ' The scan filter limits the search to GasPro, but the active device is checked again here
         ' before any battery page is shown.
         If ActiveDevice.Type <> Renriren.Device.DeviceType.GasPro Then
-            RenrirenMessageBox(LoadStr("UnacceptableDeviceType"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(LoadStr("UnacceptableDeviceType"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
             Return
         End If
         SetPage(BatteryOptionsPage)

@@ -44,20 +44,20 @@ Public Partial Class wzdGasProPump
     Private Sub ScanPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScanPage.NextPage
         ' Enough license to continue ?
         If ActiveDevice.IsClandestine And LicenseManager.Type < LicenseType.F5420 Then
-            RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"))
+            CrowconMessageBox(LoadStr("ClandestineInvalidScreen"))
             Exit Sub
         End If
 
         ' Valid device type ?
         If ActiveDevice.Type <> DeviceType.GasPro Then
-            RenrirenMessageBox(LoadStr("UnacceptableDeviceType"))
+            CrowconMessageBox(LoadStr("UnacceptableDeviceType"))
             Exit Sub
         End If
 
         ' Valid device ?
         If CType(ActiveDevice, GasPro).HarmonyConfiguration.Pumped = 0 Then
             ' No pump fitted.
-            RenrirenMessageBox(LoadStr("NoPumpFitted"))
+            CrowconMessageBox(LoadStr("NoPumpFitted"))
             Exit Sub
         End If
 

@@ -92,7 +92,7 @@ Public Class wzdPerformCal
                 ' learn has passed.
                 If CType(ActiveDevice, Device)?.IsClandestine() Then
                     If CType(ActiveDevice, Device).GetProcessState(Renriren.Device.FeatureType.ClandestineProcesses) <> Renriren.Device.ProcessState.ZeroLearnPassed Then
-                        RenrirenMessageBox("This Clandestine device does not have a valid zero learn. Please complete the zero learn process before performing a calibration.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+                        CrowconMessageBox("This Clandestine device does not have a valid zero learn. Please complete the zero learn process before performing a calibration.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
                         Return
                     End If
                 End If

@@ -93,10 +93,10 @@ Public Class wzdReplaceHarmonyMainBoard : Inherits Renriren.Controls.ServiceWiza
         ' invalidates zero learn data. Returning keeps the technician on the scan page.
         If ActiveDevice.IsClandestine Then
             If LicenseManager.Type < Globs.AppType.RenrirenHush Then
-                RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+                CrowconMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
                 Return
             Else
-                If RenrirenMessageBox("This will invalidate the device's zero learn data. Do you want to continue?", "Confirm", MessageBoxButtons.OKCancel, Nothing, False, "") <> DialogResult.OK Then
+                If CrowconMessageBox("This will invalidate the device's zero learn data. Do you want to continue?", "Confirm", MessageBoxButtons.OKCancel, Nothing, False, "") <> DialogResult.OK Then
                     Return
                 End If
             End If
@@ -142,7 +142,7 @@ Public Class wzdReplaceHarmonyMainBoard : Inherits Renriren.Controls.ServiceWiza
             ' False. So the check is skipped instead of throwing.
             If ActiveDevice?.IsClandestine Then
                 If LicenseManager.Type < Globs.AppType.RenrirenHush Then
-                    RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+                    CrowconMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
                     Return
                 End If
             End If
@@ -151,7 +151,7 @@ Public Class wzdReplaceHarmonyMainBoard : Inherits Renriren.Controls.ServiceWiza
             ' Rebuilding from defaults is refused for clandestine devices under every license
             ' type. The extract path allows it at RenrirenHush and above.
             If ActiveDevice?.IsClandestine Then
-                RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+                CrowconMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
                 Return
             End If
             ' Only GasPro and T4 get a default config. Any other type leaves Data.Config as it
@@ -302,7 +302,7 @@ Public Class wzdReplaceHarmonyMainBoard : Inherits Renriren.Controls.ServiceWiza
         If DoLoadPage.PageResult Then
             ' Clandestine devices must run zero learn before any calibration.
             If ActiveDevice.IsClandestine Then
-                RenrirenMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+                CrowconMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
                 ServicePage.GoHome()
             End If
             ReplaceSensorWizard.WizardInit()
@@ -348,7 +348,7 @@ Public Class wzdReplaceHarmonyMainBoard : Inherits Renriren.Controls.ServiceWiza
 
     Private Sub AlarmLevelsPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlarmLevelsPage.NextPage
         If ActiveDevice.IsClandestine Then
-            RenrirenMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
             ServicePage.GoHome()
         End If
         T4CalibrateSensorsPage.SelectionType = swpSelectT4Sensors.SelectType.AllFieldCal

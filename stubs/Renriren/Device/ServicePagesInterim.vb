@@ -31,6 +31,17 @@ Namespace Renriren.Device
         ZeroReference
         Calibrate
         Bump
+        ClandestineProcesses
+        PostiveSafety
+        SyncAO
+        BatteryAgeScaler
+        PauseSampling
+        D2045
+        BatterySoH
+        TxPortableBattery
+        PumpCommand
+        Pump
+        PumpCalibration
     End Enum
 
     Public Enum SensorType
@@ -119,13 +130,7 @@ Namespace Renriren.Device
                 Return Channels.Count
             End Get
         End Property
-        Public Property GasDBComms As GasDatabaseComms = New HarmonyDatabaseComms(DeviceType.None, Nothing, Nothing)
         Public ReadOnly Property Operational As New OperationalData(Me)
-        Public ReadOnly Property IsClandestine As Boolean
-            Get
-                Return Sim.Num(Instrument, "Clandestine") <> 0
-            End Get
-        End Property
         Public ReadOnly Property Range(ch As Integer) As Single
             Get
                 Return Channels(ch - 1).Range
@@ -169,6 +174,7 @@ Namespace Renriren.Device
         Private ReadOnly ProcValue As New Dictionary(Of String, Single)
 
         Public Function SetProcessValue(feature As FeatureType, value As Single, Optional ch As Integer = 0) As Boolean
+            If feature >= FeatureType.ClandestineProcesses Then Return SetInstrumentValue(feature, {value})
             ProcValue(feature & ":" & ch) = value
             Return True
         End Function
@@ -198,6 +204,9 @@ Namespace Renriren.Device
                         If result = 0 Then Sim.Put(node, "Sensitivity", gain) : Sim.Put(node, "LastCal", Now.ToString("s"))
                     End If
                     ProcState(feature & ":" & ch) = result
+                Case FeatureType.Pump
+                    ProcState(FeatureType.PumpCommand & ":0") = RunPump(state)
+                    Sim.Put(Instrument, feature.ToString(), state)
                 Case Else
                     ProcState(feature & ":" & ch) = state
                     Sim.Put(Instrument, feature.ToString(), state)
@@ -325,7 +334,7 @@ Namespace Renriren.Device
         Public Property DisplayUnits As Integer
         Protected Overrides ReadOnly Property Fields As String()
             Get
-                Return MyBase.Fields.Concat({"Alarm1Type", "Alarm1Latching", "Alarm2Type", "STWA", "LTWA", "LogThreshold", "PIDCorrectionFactor", "DisplayName", "DisplayUnits"}).ToArray()
+                Return MyBase.Fields.Concat({"Alarm1Type", "Alarm1Latching", "Alarm2Type", "STWA", "LTWA", "LogThreshold", "PIDCorrectionFactor", "DisplayName", "DisplayUnits", "BumpDueDate", "AmbientGasLevel"}).ToArray()
             End Get
         End Property
         Public Function WriteCrossCal() As Boolean
@@ -578,7 +587,6 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class T4
-        Public Property MBComms As New ModbusComms
         Public Function Write(address As Integer, value As Integer, kind As ModbusComms.IntegerType) As Boolean
             Return Instrument IsNot Nothing
         End Function
@@ -588,7 +596,7 @@ Namespace Renriren.Device
         End Function
     End Class
 
-    Public Class ModbusComms
+    Partial Public Class ModbusComms
         Public Enum IntegerType
             Holding
         End Enum

@@ -282,10 +282,13 @@ Namespace Renriren.Controls
             End Get
         End Property
 
-        Public ReadOnly Property ActiveDevice As Renriren.Device.Portable
+        Public Property ActiveDevice As Renriren.Device.Portable
             Get
                 Return AppGlobals.ActiveDevice
             End Get
+            Set(value As Renriren.Device.Portable)
+                AppGlobals.ActiveDevice = value
+            End Set
         End Property
 
         ''' <summary>Runs each time the page is shown.</summary>

@@ -1,0 +1,391 @@
+' Stand-in for the framework's device-model members that the service wizards use: the connection (COM port,
+' Modbus address, Modbus comms, which carry the simulated instrument), identity and configuration blocks,
+' language, battery and pump process values, the defaults loader, and the battery records store.
+Imports System.Xml.Linq
+
+Namespace Renriren.Device
+    ''' <summary>Base of the instrument data blocks.</summary>
+    Public Class DeviceDataObject
+        Friend Owner As Portable
+    End Class
+
+    Public Enum ProcessState
+        Normal = 0
+        Completed = 1
+        ZeroLearnPassed = 2
+    End Enum
+
+    Public Class LanguageInfo
+        Public Property Name As String
+        Public Property ID As Short
+    End Class
+
+    Partial Public Class CommsObject
+        Public Property GasDBComms As GasDatabaseComms = New HarmonyDatabaseComms(DeviceType.None, Nothing, Nothing)
+    End Class
+
+    Partial Public Class Device
+        Public ReadOnly Property IsClandestine As Boolean
+            Get
+                Return Sim.Num(Instrument, "Clandestine") <> 0
+            End Get
+        End Property
+
+        Public Function GetProcessState(feature As FeatureType, Optional ch As Integer = 0) As Integer
+            Return DirectCast(Me, Portable).GetProcessState(feature, ch)
+        End Function
+
+        Public Function SetProcessState(feature As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
+            Return DirectCast(Me, Portable).SetProcessState(feature, state, ch)
+        End Function
+    End Class
+
+    ''' <summary>The Modbus link to a connected instrument; here it carries the simulated instrument, whose
+    ''' registers are its Register elements (Address, 16-bit Value).</summary>
+    Public Class ModbusComms
+        Public Property Instrument As XElement
+
+        Public Function ReadRegisters(start As Integer, count As Integer) As Boolean
+            If Instrument Is Nothing Then Return False
+            ResultBytes = New Byte(count * 2 - 1) {}
+            For i = 0 To count - 1
+                Dim v = CUShort(Sim.Num(Instrument.Elements("Register").FirstOrDefault(Function(r) Sim.Num(r, "Address") = start + i), "Value"))
+                ResultBytes(2 * i) = CByte(v >> 8) : ResultBytes(2 * i + 1) = CByte(v And &HFF)
+            Next
+            Return True
+        End Function
+
+        Public Function WriteRegisters(start As Integer, data As Byte()) As Boolean
+            If Instrument Is Nothing Then Return False
+            For i = 0 To data.Length \ 2 - 1
+                Dim a = start + i
+                Dim r = Instrument.Elements("Register").FirstOrDefault(Function(x) Sim.Num(x, "Address") = a)
+                If r Is Nothing Then r = New XElement("Register", New XAttribute("Address", a)) : Instrument.Add(r)
+                Sim.Put(r, "Value", CInt(data(2 * i)) << 8 Or data(2 * i + 1))
+            Next
+            Return True
+        End Function
+    End Class
+
+    Public Module DeviceConversions
+        ''' <summary>The IEEE single at offset in register bytes (big-endian).</summary>
+        Public Function FloatFromBytes(bytes As Byte(), offset As Integer) As Single
+            Return AppGlobals.FloatFromBytes(bytes, offset)
+        End Function
+
+        ''' <summary>Puts v at offset in register order (big-endian), or little-endian when swap is False.</summary>
+        Public Sub AddFloatToArray(bytes As Byte(), offset As Integer, v As Single, swap As Boolean)
+            Dim b = BitConverter.GetBytes(v)
+            If swap Then Array.Reverse(b)
+            Array.Copy(b, 0, bytes, offset, 4)
+        End Sub
+    End Module
+
+    Partial Public Class Portable
+        Public Property COMPort As String = ""
+        Public Property ModbusAddress As Integer = 1
+        Private _MBComms As ModbusComms
+
+        ''' <summary>The link to the connected instrument. Giving an object another object's link points it (and
+        ''' its bays and channels) at that instrument, so its writes go there.</summary>
+        Public Property MBComms As ModbusComms
+            Get
+                If _MBComms Is Nothing Then _MBComms = New ModbusComms With {.Instrument = Instrument}
+                Return _MBComms
+            End Get
+            Set(value As ModbusComms)
+                _MBComms = value
+                Instrument = value?.Instrument
+                If Instrument Is Nothing Then Return
+                For Each b In Bays
+                    b.Owner = Me
+                    b.Node = NodeOf("Bay", b.Index)
+                Next
+                For Each c In Channels
+                    c.Owner = Me
+                    c.Node = NodeOf("Channel", c.Index)
+                Next
+            End Set
+        End Property
+
+        Private Function NodeOf(kind As String, index As Integer) As XElement
+            Dim n = Instrument.Elements(kind).FirstOrDefault(Function(x) Sim.Num(x, "Index") = index)
+            If n Is Nothing Then n = New XElement(kind, New XAttribute("Index", index)) : Instrument.Add(n)
+            Return n
+        End Function
+
+        Public Function SetBumpDueDate(ch As Integer, due As Date) As Boolean
+            Dim node = ChannelNode(ch)
+            If node Is Nothing Then Return False
+            If due <> #1/1/1970# Then Sim.Put(node, "BumpDueDate", AppGlobals.CalcSecs(due.Date))
+            Channels(ch - 1).ReadFromDevice()
+            Return True
+        End Function
+
+        ''' <summary>Battery and pump values the instrument keeps (PumpCommand: {length, rate}).</summary>
+        Public Function GetProcessValue(feature As FeatureType, Optional ch As Integer = 0) As Object
+            Select Case feature
+                Case FeatureType.PumpCommand : Return New Single() {CSng(Sim.Num(Instrument, "PumpLength")), CSng(Sim.Num(Instrument, "PumpRate"))}
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler : Return CSng(Sim.Num(Instrument, "BatteryScaler", 100))
+                Case FeatureType.BatterySoH : Return CSng(Sim.Num(Instrument, "BatterySoH", 100))
+            End Select
+            Dim v As Single = 0
+            Return v
+        End Function
+
+        Public Function SetProcessValue(feature As FeatureType, value As Single(), Optional ch As Integer = 0) As Boolean
+            Return SetInstrumentValue(feature, value)
+        End Function
+
+        Private Function SetInstrumentValue(feature As FeatureType, value As Single()) As Boolean
+            If Instrument Is Nothing Then Return False
+            Select Case feature
+                Case FeatureType.PumpCommand
+                    Sim.Put(Instrument, "PumpLength", value(0))
+                    Sim.Put(Instrument, "PumpRate", value(1))
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler
+                    Sim.Put(Instrument, "BatteryScaler", value(0))
+                Case Else
+                    Sim.Put(Instrument, feature.ToString(), value(0))
+            End Select
+            Return True
+        End Function
+
+        ''' <summary>Pump states: 2 runs the pump, 3 regulates it to the commanded rate, 0 stops it. The result
+        ''' (read as the PumpCommand state): 0 the pump holds the rate, 1 no pump, 2 the rate is beyond the pump's
+        ''' PumpMaxRate, 3 the flow is blocked.</summary>
+        Private Function RunPump(state As Integer) As Integer
+            Dim last As Integer = GetProcessState(FeatureType.PumpCommand)
+            If state <> 3 Then Return last
+            Dim rate As Double = Sim.Num(Instrument, "PumpRate")
+            If Sim.Num(Instrument, "Pumped") = 0 Then Return 1
+            If Sim.Num(Instrument, "PumpBlocked") <> 0 Then Return 3
+            If rate > Sim.Num(Instrument, "PumpMaxRate", 150) Then Return 2
+            Sim.Put(Instrument, "PumpFlow", rate)
+            Return 0
+        End Function
+    End Class
+
+    Partial Public Class Device
+        Partial Public Class Harmony
+            Partial Public Class IdentificationData
+                ''' <summary>Writes the identity (serial and part number) to the connected instrument.</summary>
+                Public Function WriteToDevice(a As Object, b As Object) As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Put(Owner.Instrument, "Serial", Owner.Serial)
+                    Sim.Put(Owner.Instrument, "PartNumber", PartNumber)
+                    Return True
+                End Function
+            End Class
+
+            Partial Public Class CharacterisationData
+                Public Sub New(dev As Portable, gasId As Integer)
+                    Me.New(dev, gasId, 0)
+                End Sub
+                Public Function WriteCalibrationData() As Boolean
+                    Return WriteToDevice()
+                End Function
+            End Class
+
+            ''' <summary>The instrument-wide settings: pump fitted, language selection, splash texts, and the
+            ''' Configuration element the configuration pages keep.</summary>
+            Public Class ConfigurationData
+                Inherits DeviceDataObject
+                Public Property Pumped As Integer
+                Public Property SelectedLanguage As Integer
+                Public Property Splash1Image As String = ""
+                Public Property Splash2Image As String = ""
+                Private Settings As XElement
+
+                Public Function ReadFromDevice() As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Copy(Me, Owner.Instrument, False, "Pumped", "SelectedLanguage")
+                    Settings = If(Owner.Instrument.Element("Configuration") Is Nothing, Nothing, New XElement(Owner.Instrument.Element("Configuration")))
+                    Return True
+                End Function
+
+                Public Function WriteToDevice(a As Object, b As Object) As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Copy(Me, Owner.Instrument, True, "Pumped", "SelectedLanguage")
+                    If Settings IsNot Nothing Then Owner.Instrument.SetElementValue("Configuration", Nothing) : Owner.Instrument.Add(New XElement(Settings))
+                    Return True
+                End Function
+
+                Public Function ReadSplashImages() As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Copy(Me, Owner.Instrument, False, "Splash1Image", "Splash2Image")
+                    Return True
+                End Function
+
+                Public Function SetSplash(n As Integer, img As String) As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Put(Owner.Instrument, "Splash" & n & "Image", If(img, ""))
+                    Return True
+                End Function
+            End Class
+
+            ''' <summary>A clandestine instrument's learnt IR temperature data.</summary>
+            Public Class IRTempLearnData
+                Inherits DeviceDataObject
+                Public Property Learn As String = ""
+                Public Function ReadFromDevice() As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Learn = Sim.Str(Owner.Instrument, "IRTempLearn")
+                    Return True
+                End Function
+                Public Function WriteToDevice(a As Object, b As Object) As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Put(Owner.Instrument, "IRTempLearn", Learn)
+                    Return True
+                End Function
+            End Class
+
+            Public Class LanguageData
+                Inherits DeviceDataObject
+                Public Property ID As Short
+                Public Property Name As String
+                Public Function WriteToDevice(a As Object, b As Object) As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Put(Owner.Instrument, "Language", Name)
+                    Return True
+                End Function
+            End Class
+
+            Private _Config As ConfigurationData
+            Private _Learn As IRTempLearnData
+            Private _Language As LanguageData
+
+            Public ReadOnly Property HarmonyConfiguration As ConfigurationData
+                Get
+                    If _Config Is Nothing Then _Config = New ConfigurationData With {.Owner = Me} : _Config.ReadFromDevice()
+                    Return _Config
+                End Get
+            End Property
+
+            Public ReadOnly Property Configuration As ConfigurationData
+                Get
+                    Return HarmonyConfiguration
+                End Get
+            End Property
+
+            Public ReadOnly Property IRTempLearn As IRTempLearnData
+                Get
+                    If _Learn Is Nothing Then _Learn = New IRTempLearnData With {.Owner = Me}
+                    Return _Learn
+                End Get
+            End Property
+
+            Public Property Language As LanguageData
+                Get
+                    Return _Language
+                End Get
+                Set(value As LanguageData)
+                    _Language = value
+                    If value IsNot Nothing Then value.Owner = Me
+                End Set
+            End Property
+
+            ''' <summary>Re-reads the identity after a reload.</summary>
+            Public Function GetIDData() As Boolean
+                If Instrument Is Nothing Then Return False
+                Serial = Sim.Str(Instrument, "Serial")
+                Return HarmonyIdentification.ReadFromDevice()
+            End Function
+        End Class
+    End Class
+
+    Partial Public Class HarmonyChannel
+        Public Property BumpDueDate As Long
+        Public Property AmbientGasLevel As Single
+
+        Public Function ReadCrossCalIndex() As Boolean
+            Return Node IsNot Nothing
+        End Function
+    End Class
+
+    Partial Public Class GasDatabaseComms
+        Private Shared ReadOnly LanguageNames As String() = {"English", "French", "Dutch", "German", "Polish", "Italian", "Spanish", "BrazilianPortuguese", "LatinUSSpanish"}
+
+        Public Function GetLanguages() As List(Of LanguageInfo)
+            Return LanguageNames.Select(Function(n, i) New LanguageInfo With {.Name = n, .ID = CShort(i + 1)}).ToList()
+        End Function
+
+        Public Function GetLanguage(id As Short) As Harmony.LanguageData
+            Return New Harmony.LanguageData With {.ID = id, .Name = LanguageNames(Math.Max(0, Math.Min(LanguageNames.Length - 1, id - 1)))}
+        End Function
+    End Class
+
+    Partial Public Class UserDatabaseComms
+        Public Class BatteryInfo
+            Public AgeScaler As Single
+            Public Type As DeviceType
+            Public Serial As String
+        End Class
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(factory As Object, x As Object)
+        End Sub
+
+        ''' <summary>Stores a battery's data (table BatteryDetails).</summary>
+        Public Function AddBatteryDetails(b As BatteryInfo) As Boolean
+            Dim key As Integer
+            Return WriteValuesToTable("BatteryDetails", New List(Of ReadWriteObject) From {
+                New ReadWriteObject("Serial", b.Serial, ReadWriteObject.FieldType.Text),
+                New ReadWriteObject("DeviceType", b.Type.ToString(), ReadWriteObject.FieldType.Text),
+                New ReadWriteObject("AgeScaler", b.AgeScaler, ReadWriteObject.FieldType.Number),
+                New ReadWriteObject("Created", Now.ToString("s"), ReadWriteObject.FieldType.Text)}, key, True, "ID")
+        End Function
+
+        ''' <summary>The battery data stored for an instrument, newest first.</summary>
+        Public Function GetBatteryDetails(serial As String) As List(Of BatteryInfo)
+            Return LoadTable("BatteryDetails").Elements("Row").Where(Function(r) r.@Serial = serial).Reverse().
+                Select(Function(r) New BatteryInfo With {.Serial = r.@Serial, .AgeScaler = CSng(Sim.Num(r, "AgeScaler")), .Type = CType([Enum].Parse(GetType(DeviceType), r.@DeviceType), DeviceType)}).ToList()
+        End Function
+    End Class
+End Namespace
+
+Namespace Renriren.Device.AppGlobals
+    Public Module Factories
+        ''' <summary>The database provider the data layer is built on (the data store here is plain XML files).</summary>
+        Public ReadOnly Property DefaultDBFactory As Object = Nothing
+    End Module
+End Namespace
+
+Namespace Renriren.Controls
+    Public Class Globs
+        Public Enum AppType
+            RenrirenHush = LicenseManager.LicenseType.F5420
+        End Enum
+    End Class
+
+    ''' <summary>Factory defaults of an offline configuration.</summary>
+    Public Class DefaultConfig
+        Public Shared Sub Load(config As Renriren.Device.Portable, type As Renriren.Device.DeviceType, company As LicenseManager.CompanyType)
+            config.Type = type
+            config.LoadDefaults()
+        End Sub
+    End Class
+
+    Partial Public Class AppGlobals
+        ''' <summary>A picture of an instrument family: its name on a blank tile.</summary>
+        Public Shared Function GetDeviceImage(t As Renriren.Device.DeviceType, size As AppGlobalsModule.ImageSize, grey As Boolean) As Image
+            Dim px As Integer = If(size = AppGlobalsModule.ImageSize.Huge, 128, 48)
+            Dim bmp As New Bitmap(px, px)
+            Using g = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                TextRenderer.DrawText(g, AppGlobalsModule.GetFriendlyName(t), New Font("Segoe UI", px \ 8), New Rectangle(0, 0, px, px), If(grey, Color.Gray, Color.Black))
+            End Using
+            Return bmp
+        End Function
+    End Class
+
+    Partial Public Module AppGlobalsModule
+        Public Enum ImageSize
+            Small
+            Large
+            Huge
+        End Enum
+    End Module
+End Namespace
