@@ -58,10 +58,15 @@ End Namespace
 
 Namespace Renriren.Device
     Partial Public Class Portable
-        ''' <summary>The instruments connected now: every simulated instrument (the active one first).</summary>
+        ''' <summary>The instruments connected now: a new object on each simulated instrument connected (interim: the active one's).</summary>
         Public Shared Function ScanInstruments() As List(Of Portable)
             Dim l As New List(Of Portable)
-            If Renriren.Controls.AppGlobals.ActiveDevice IsNot Nothing AndAlso Not Renriren.Controls.AppGlobals.ActiveDevice.IsVirtual Then l.Add(Renriren.Controls.AppGlobals.ActiveDevice)
+            Dim a = Renriren.Controls.AppGlobals.ActiveDevice
+            If a Is Nothing OrElse a.IsVirtual Then Return l
+            Dim d = CType(Activator.CreateInstance(a.GetType()), Portable)
+            d.Type = a.Type
+            d.Instrument = a.Instrument
+            l.Add(d)
             Return l
         End Function
     End Class

@@ -1,0 +1,163 @@
+Imports System.Xml.Linq
+Imports Renriren.Device
+Imports Renriren.Controls
+
+Public Class ServiceWizardsTests
+    ''' <summary>A simulated Gas-Pro with a pump: bay 1 CO (channel 1), bay 2 O2 (channel 2).</summary>
+    Friend Shared Function MakeGasPro(Optional pumped As Integer = 1) As GasPro
+        Dim x = <Instrument Family="GasPro" Serial="GP-000777" Firmware="1.20" PartNumber="GP-A-B-C" SoftwareVersion="1.2" BoardVersion="2" Pumped=<%= pumped %> PumpMaxRate="150" BatteryScaler="82.5" BatterySoH="82.5">
+                    <Bay Index="1" SensorType="GasProEx" ChannelAID="1"/>
+                    <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
+                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
+                    <Bay Index="4" SensorType="None" ChannelAID="0"/>
+                    <Channel Index="1" Name="CH4" SensorID="2001" Range="100" Alarm1Level="10" Alarm2Level="20" CalDueDate="1700000000" BumpDueDate="1690000000"><Characterisation SensorID="2001" UserGain="1.5"/></Channel>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000" BumpDueDate="1690000000"><Characterisation SensorID="1003" UserGain="0.9"/></Channel>
+                    <Channel Index="3" Name="" SensorID="0" Range="100"/>
+                    <Channel Index="4" Name="" SensorID="0" Range="100"/>
+                    <Channel Index="5" Name="" SensorID="0" Range="100"/>
+                </Instrument>
+        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
+        d.Load()
+        AppGlobals.ActiveDevice = d
+        Return d
+    End Function
+
+    ''' <summary>The Service page in a shown window, at its home tiles.</summary>
+    Friend Shared Function OpenService(ByRef pg As PortablesPro.pgServicing) As Form
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Height = 900}
+        pg = New PortablesPro.pgServicing
+        Dim f = ServicePagesTests.Host(pg)
+        pg.Init()
+        Return f
+    End Function
+
+    Friend Shared Function Page(pg As pgServicing) As ServiceWizardPage
+        Return pg.CurrentWizard.CurrentPage
+    End Function
+
+    ''' <summary>Picks the simulated instrument on the scan page shown now.</summary>
+    Friend Shared Sub Scan(pg As pgServicing)
+        Dim s = CType(Page(pg), swpCommonScan)
+        s.Populate()
+        s.btnNext.PerformClick()
+    End Sub
+
+    ''' <summary>Answers the next message boxes with r, and collects their texts.</summary>
+    Friend Shared Function AnswerBoxes(r As DialogResult) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of MessageBoxForm)().ToList()
+                                   texts.Add(f.lblText.Text)
+                                   f.DialogResult = r
+                               Next
+                           End Sub
+        t.Start()
+        Return texts
+    End Function
+
+    <Fact>
+    Public Sub HomeShowsTheUnlicensedTilesAndATileOpensItsWizard()
+        ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            Dim home = CType(pg.HomePage, PortablesPro.pgServiceHome)
+            Assert.Same(home, pg.CurrentWizard)
+            Dim shown = home.flpTools.Controls.OfType(Of srvItem)().Where(Function(t) t.Visible).Select(Function(t) t.Name).ToList()
+            Assert.Equal({"srvHistory", "CalibrateTool", "GasProPumpCal"}, shown)
+            home.CalibrateTool.PerformClick()
+            Assert.IsType(Of PortablesPro.wzdPerformCal)(pg.CurrentWizard)
+            Assert.IsType(Of swpCommonScan)(Page(pg))
+            home.GasProPumpCal.PerformClick()
+            pg.GoHome()
+            Assert.Same(home, pg.CurrentWizard)
+            home.GasProPumpCal.PerformClick()
+            Assert.IsType(Of PortablesPro.wzdGasProPump)(pg.CurrentWizard)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SetSerialWritesTheInstrumentAndHistoryListsIt()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New wzdSerial(pg))
+            Scan(pg)
+            Dim sp = CType(Page(pg), swpSerialNumber)
+            Assert.Equal("T4-000123", sp.txtSerial.Text)
+            sp.txtSerial.Text = "T4-999001"
+            sp.btnNext.PerformClick()
+            Assert.Equal("T4-999001", d.Instrument.@Serial)
+            Assert.Same(pg.HomePage, pg.CurrentWizard)
+            Assert.Equal("T4-999001", AppGlobals.ActiveDevice.Serial)
+            Dim history As New wzdHistory(pg)
+            pg.SetPage(history)
+            Assert.Contains(history.lvHistory.Items.Cast(Of ListViewItem)(), Function(i) i.SubItems(4).Text = "Serial T4-999001" AndAlso i.SubItems(1).Text = "T4-999001")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FirmwareProgramsTheFileAndRefusesAnotherFamily()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim fw = IO.Path.Combine(TestSupport.DataFolder, "T4_140.fw")
+        IO.Directory.CreateDirectory(TestSupport.DataFolder)
+        IO.File.WriteAllText(fw, "<Firmware Family=""T4"" Version=""1.40""/>")
+        Dim other = IO.Path.Combine(TestSupport.DataFolder, "GP_130.fw")
+        IO.File.WriteAllText(other, "<Firmware Family=""GasPro"" Version=""1.30""/>")
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdFirmware(pg))
+            Scan(pg)
+            Dim p = CType(Page(pg), swpFirmwareUpdate)
+            Assert.False(p.Program(other))
+            Assert.Equal("1.30", d.Instrument.@Firmware)
+            Assert.True(p.Program(fw))
+            Assert.Equal("1.40", d.Instrument.@Firmware)
+            Assert.Equal("1.40", AppGlobals.ActiveDevice.Version)
+            p.btnNext.PerformClick()
+            Assert.Same(pg.HomePage, pg.CurrentWizard)
+        End Using
+        Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Action = "Firmware 1.40" AndAlso r.@Success = "true")
+    End Sub
+
+    <Fact>
+    Public Sub GasProPumpCalibratesToTheCommandedRate()
+        Dim d = MakeGasPro()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdGasProPump(pg))
+            Scan(pg)
+            Dim p = CType(Page(pg), PortablesPro.swpPerformPumpCal)
+            Assert.True(pg.HomeButtonLocked)
+            WaitLong(Function() p.btnNext.Visible)
+            Assert.False(pg.HomeButtonLocked)
+            Assert.Equal("120", d.Instrument.@PumpFlow)
+            Assert.Equal("120", d.Instrument.@PumpRate)
+            p.btnNext.PerformClick()
+            Assert.Same(pg.HomePage, pg.CurrentWizard)
+        End Using
+        Assert.Contains(ServiceRecords.GetRecords("GP-000777"), Function(r) r.@Action = "Calibrate" AndAlso r.@Wizard = "ServiceWizard_GasProPump" AndAlso r.@Success = "true")
+    End Sub
+
+    <Fact>
+    Public Sub GasProPumpRefusesAnInstrumentWithoutPump()
+        MakeGasPro(pumped:=0)
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdGasProPump(pg))
+            Dim boxes = AnswerBoxes(DialogResult.OK)
+            Scan(pg)
+            Assert.IsType(Of swpCommonScan)(Page(pg))
+            Assert.Equal({AppGlobals.ActiveLanguage.LoadString("NoPumpFitted")}, boxes)
+        End Using
+    End Sub
+
+    Friend Shared Sub WaitLong(cond As Func(Of Boolean))
+        Dim t = Now.AddSeconds(40)
+        While Not cond() AndAlso Now < t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(cond(), "timed out")
+    End Sub
+End Class
