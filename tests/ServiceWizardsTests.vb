@@ -152,6 +152,11 @@ Public Class ServiceWizardsTests
         End Using
     End Sub
 
+    ''' <summary>Clicks a button the licence keeps hidden.</summary>
+    Friend Shared Sub Click(b As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
     Friend Shared Sub WaitLong(cond As Func(Of Boolean))
         Dim t = Now.AddSeconds(40)
         While Not cond() AndAlso Now < t
@@ -159,5 +164,45 @@ Public Class ServiceWizardsTests
             Threading.Thread.Sleep(10)
         End While
         Assert.True(cond(), "timed out")
+    End Sub
+
+    <Fact>
+    Public Sub GasProBatteryExtractStoresTheDataAndRestoreWritesItBack()
+        Dim d = MakeGasPro()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdGasProBattery(pg))
+            Scan(pg)
+            CType(Page(pg), PortablesPro.swpBatteryOption).srvExtract.PerformClick()
+            Dim act = CType(Page(pg), PortablesPro.swpBatteryAction)
+            ServicePagesTests.WaitFor(Function() act.btnNext.Visible)
+            Assert.Equal({82.5F}, New UserDatabaseComms().GetBatteryDetails("GP-000777").Select(Function(b) b.AgeScaler))
+            act.btnNext.PerformClick()
+            ' The new battery: initialise it, then load the extracted data.
+            d.Instrument.SetAttributeValue("BatteryScaler", 100)
+            Dim sel = CType(Page(pg), PortablesPro.swpBatterySelectScaler)
+            Assert.Equal(82.5F, sel.cmbScaler.SelectedItem)
+            ' Its Next button needs the BatteryPack licence: pressed from behind the check.
+            Assert.False(sel.btnNext.Visible)
+            Click(sel.btnNext)
+            ServicePagesTests.WaitFor(Function() act.btnNext.Visible AndAlso act.PageResult)
+            Assert.Equal("82.5", d.Instrument.@BatteryScaler)
+            act.btnNext.PerformClick()
+            Assert.Same(pg.HomePage, pg.CurrentWizard)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GasProBatteryInitialiseSetsTheScalerToFull()
+        Dim d = MakeGasPro()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdGasProBattery(pg))
+            Scan(pg)
+            CType(Page(pg), PortablesPro.swpBatteryOption).srvInit.PerformClick()
+            Dim act = CType(Page(pg), PortablesPro.swpBatteryAction)
+            ServicePagesTests.WaitFor(Function() act.btnNext.Visible)
+            Assert.Equal("100", d.Instrument.@BatteryScaler)
+        End Using
     End Sub
 End Class

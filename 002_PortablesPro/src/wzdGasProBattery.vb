@@ -16,6 +16,7 @@ Partial Public Class wzdGasProBattery
     Private WithEvents ScanPage As New Renriren.Controls.swpCommonScan(Me)
     Private WithEvents BatteryOptionsPage As New swpBatteryOption(Me)
     Private WithEvents BatteryActionPage As New swpBatteryAction(Me)
+    Private WithEvents SelectScalerPage As New swpBatterySelectScaler(Me)
 
 #End Region
 
@@ -71,6 +72,13 @@ Partial Public Class wzdGasProBattery
     Private Sub BatteryOptionsPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles BatteryOptionsPage.NextPage
         ' The chosen action is copied before the page is shown, so the action page opens with it.
         BatteryActionPage.PageAction = BatteryOptionsPage.PageResult
+        ' Restore first chooses which stored battery data to load.
+        If BatteryOptionsPage.PageResult = BatteryAction.Restore Then SetPage(SelectScalerPage) Else SetPage(BatteryActionPage)
+    End Sub
+
+    Private Sub SelectScalerPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectScalerPage.NextPage
+        BatteryActionPage.PageAction = BatteryAction.Restore
+        BatteryActionPage.BatteryLevel = SelectScalerPage.Scaler
         SetPage(BatteryActionPage)
     End Sub
 
@@ -79,6 +87,9 @@ Partial Public Class wzdGasProBattery
         ' servicing home page.
         If BatteryActionPage.PageAction <> BatteryAction.Extract Then
             MyBase.ServicePage.GoHome()
+        Else
+            ' After Extract (the battery is then changed) the extracted data can be restored.
+            SetPage(SelectScalerPage)
         End If
     End Sub
 
