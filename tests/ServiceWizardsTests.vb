@@ -205,4 +205,45 @@ Public Class ServiceWizardsTests
             Assert.Equal("100", d.Instrument.@BatteryScaler)
         End Using
     End Sub
+
+    ''' <summary>The instrument's board is swapped for a blank one of the same family.</summary>
+    Friend Shared Sub FitBlankBoard(d As Portable)
+        Dim fam = d.Instrument.@Family
+        d.Instrument.RemoveAll()
+        d.Instrument.Add(New XAttribute("Family", fam), New XAttribute("Serial", ""), New XAttribute("Firmware", "1.30"), New XAttribute("PartNumber", ""))
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceMainBoardExtractsTheOldBoardAndReloadsItIntoTheNewOne()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            Dim w As New PortablesPro.wzdReplaceHarmonyMainBoard(pg)
+            pg.SetPage(w)
+            CType(Page(pg), PortablesPro.swpOldBoardResponsive).srvExtract.PerformClick()
+            Scan(pg)
+            Dim ex = CType(Page(pg), PortablesPro.swpExtractConfig)
+            ServicePagesTests.WaitFor(Function() ex.btnNext.Visible)
+            Assert.True(ex.PageResult)
+            ex.btnNext.PerformClick()
+            FitBlankBoard(d)
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim rl = CType(Page(pg), PortablesPro.swpReloadConfig)
+            ServicePagesTests.WaitFor(Function() rl.btnNext.Visible)
+            Assert.True(rl.PageResult)
+            Dim x = d.Instrument
+            Assert.Equal("T4-000123", x.@Serial)
+            Assert.Equal("T4-X-1-U", x.@PartNumber)
+            Dim bay1 = x.Elements("Bay").First(Function(b) b.@Index = "1")
+            Assert.Equal("t4_tox", bay1.@SensorType)
+            Dim ch4 = x.Elements("Channel").First(Function(c) c.@Index = "4")
+            Assert.Equal("1004", ch4.@SensorID)
+            Assert.Equal("20", ch4.@Alarm1Level)
+            Assert.Same(w.Data.Config, AppGlobals.ActiveDevice)
+            Assert.Equal("T4-000123", AppGlobals.ActiveDevice.Serial)
+            rl.btnNext.PerformClick()
+            Assert.IsType(Of PortablesPro.swpSelectT4Sensors)(Page(pg))
+        End Using
+    End Sub
 End Class
