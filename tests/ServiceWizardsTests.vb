@@ -246,4 +246,30 @@ Public Class ServiceWizardsTests
             Assert.IsType(Of PortablesPro.swpSelectT4Sensors)(Page(pg))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub FirmwareOnAGasProGoesThroughBoardReplacement()
+        Dim d = MakeGasPro()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdFirmware(pg))
+            Scan(pg)
+            Dim ex = CType(Page(pg), PortablesPro.swpExtractConfig)
+            ServicePagesTests.WaitFor(Function() ex.btnNext.Visible)
+            Assert.Equal(82.5F, ex.BatteryAgeScaler)
+            ex.btnNext.PerformClick()
+            Dim info = CType(Page(pg), PortablesPro.swpInfoPage)
+            Assert.StartsWith(AppGlobals.ActiveLanguage.LoadString("UpgradeFirmwareInGasPro"), info.InfoText)
+            FitBlankBoard(d)
+            info.srvContinue.PerformClick()
+            Scan(pg)
+            Dim rl = CType(Page(pg), PortablesPro.swpReloadConfig)
+            ServicePagesTests.WaitFor(Function() rl.btnNext.Visible)
+            Assert.True(rl.PageResult)
+            Assert.Equal("GP-000777", d.Instrument.@Serial)
+            Assert.Equal("82.5", d.Instrument.@BatteryScaler)
+            Assert.Equal("1", d.Instrument.@Pumped)
+            Assert.Equal("1.5", d.Instrument.Elements("Channel").First().<Characterisation>.@UserGain)
+        End Using
+    End Sub
 End Class
