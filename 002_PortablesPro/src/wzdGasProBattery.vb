@@ -16,6 +16,7 @@ Partial Public Class wzdGasProBattery
     Private WithEvents ScanPage As New Renriren.Controls.swpCommonScan(Me)
     Private WithEvents BatteryOptionsPage As New swpBatteryOption(Me)
     Private WithEvents BatteryActionPage As New swpBatteryAction(Me)
+    Private WithEvents SelectScalerPage As New swpBatterySelectScaler(Me)
 
 #End Region
 
@@ -56,13 +57,13 @@ Partial Public Class wzdGasProBattery
         ' is refused unless the licence is the Clandestine type, and this check runs before the
         ' model check.
         If ActiveDevice.IsClandestine() And Not (AppGlobalsModule.LicenseManager.Type = Renriren.Controls.LicenseManager.LicenseType.Clandestine) Then
-            RenrirenMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(LoadStr("ClandestineInvalidScreen"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
             Return
         End If
         ' The scan filter limits the search to GasPro, but the active device is checked again here
         ' before any battery page is shown.
         If ActiveDevice.Type <> Renriren.Device.DeviceType.GasPro Then
-            RenrirenMessageBox(LoadStr("UnacceptableDeviceType"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(LoadStr("UnacceptableDeviceType"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
             Return
         End If
         SetPage(BatteryOptionsPage)
@@ -71,6 +72,13 @@ Partial Public Class wzdGasProBattery
     Private Sub BatteryOptionsPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles BatteryOptionsPage.NextPage
         ' The chosen action is copied before the page is shown, so the action page opens with it.
         BatteryActionPage.PageAction = BatteryOptionsPage.PageResult
+        ' Restore first chooses which stored battery data to load.
+        If BatteryOptionsPage.PageResult = BatteryAction.Restore Then SetPage(SelectScalerPage) Else SetPage(BatteryActionPage)
+    End Sub
+
+    Private Sub SelectScalerPage_NextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectScalerPage.NextPage
+        BatteryActionPage.PageAction = BatteryAction.Restore
+        BatteryActionPage.BatteryLevel = SelectScalerPage.Scaler
         SetPage(BatteryActionPage)
     End Sub
 
@@ -79,6 +87,9 @@ Partial Public Class wzdGasProBattery
         ' servicing home page.
         If BatteryActionPage.PageAction <> BatteryAction.Extract Then
             MyBase.ServicePage.GoHome()
+        Else
+            ' After Extract (the battery is then changed) the extracted data can be restored.
+            SetPage(SelectScalerPage)
         End If
     End Sub
 
