@@ -10,8 +10,8 @@ Public Class ServiceWizardsTests
                     <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
                     <Bay Index="3" SensorType="None" ChannelAID="0"/>
                     <Bay Index="4" SensorType="None" ChannelAID="0"/>
-                    <Channel Index="1" Name="CH4" SensorID="2001" Range="100" Alarm1Level="10" Alarm2Level="20" CalDueDate="1700000000" BumpDueDate="1690000000"><Characterisation SensorID="2001" UserGain="1.5"/></Channel>
-                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000" BumpDueDate="1690000000"><Characterisation SensorID="1003" UserGain="0.9"/></Channel>
+                    <Channel Index="1" Name="CH4" SensorID="2001" Range="100" Sensitivity="12.5" ZeroADC="1010" Alarm1Level="10" Alarm2Level="20" CalDueDate="1700000000" BumpDueDate="1690000000"><Characterisation SensorID="2001"/></Channel>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000" BumpDueDate="1690000000"><Characterisation SensorID="1003"/></Channel>
                     <Channel Index="3" Name="" SensorID="0" Range="100"/>
                     <Channel Index="4" Name="" SensorID="0" Range="100"/>
                     <Channel Index="5" Name="" SensorID="0" Range="100"/>
@@ -42,10 +42,14 @@ Public Class ServiceWizardsTests
         s.btnNext.PerformClick()
     End Sub
 
+    Private Shared BoxTimer As Timer
+
     ''' <summary>Answers the next message boxes with r, and collects their texts.</summary>
     Friend Shared Function AnswerBoxes(r As DialogResult) As List(Of String)
         Dim texts As New List(Of String)
+        If BoxTimer IsNot Nothing Then BoxTimer.Stop()
         Dim t As New Timer With {.Interval = 50}
+        BoxTimer = t
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of MessageBoxForm)().ToList()
                                    texts.Add(f.lblText.Text)
@@ -176,7 +180,7 @@ Public Class ServiceWizardsTests
             CType(Page(pg), PortablesPro.swpBatteryOption).srvExtract.PerformClick()
             Dim act = CType(Page(pg), PortablesPro.swpBatteryAction)
             ServicePagesTests.WaitFor(Function() act.btnNext.Visible)
-            Assert.Equal({82.5F}, New UserDatabaseComms().GetBatteryDetails("GP-000777").Select(Function(b) b.AgeScaler))
+            Assert.Equal(82.5F, New UserDatabaseComms().GetBatteryDetails("GP-000777").First().AgeScaler)
             act.btnNext.PerformClick()
             ' The new battery: initialise it, then load the extracted data.
             d.Instrument.SetAttributeValue("BatteryScaler", 100)
@@ -269,7 +273,82 @@ Public Class ServiceWizardsTests
             Assert.Equal("GP-000777", d.Instrument.@Serial)
             Assert.Equal("82.5", d.Instrument.@BatteryScaler)
             Assert.Equal("1", d.Instrument.@Pumped)
-            Assert.Equal("1.5", d.Instrument.Elements("Channel").First().<Characterisation>.@UserGain)
+            Dim ch1 = d.Instrument.Elements("Channel").First()
+            Assert.Equal(12.5, CDbl(ch1.@Sensitivity), 3)
+            Assert.Equal("1010", ch1.@ZeroADC)
+        End Using
+    End Sub
+
+    Friend Shared Function FindAll(Of T As Control)(c As Control) As List(Of T)
+        Dim l As New List(Of T)
+        For Each x As Control In c.Controls
+            If TypeOf x Is T Then l.Add(CType(x, T))
+            l.AddRange(FindAll(Of T)(x))
+        Next
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub AddSensorToAnEmptyBayWritesItThenAlarmLevelsThenOffersCalibration()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdAddSensor(pg))
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            Dim item = FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 3)
+            item.Checked = True
+            item.cmbGas.SelectedIndex = 0
+            Dim gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
+            sel.btnNext.PerformClick()
+            Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
+            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            Assert.True(wr.PageResult)
+            wr.btnNext.PerformClick()
+            Dim bay3 = d.Instrument.Elements("Bay").First(Function(b) b.@Index = "3")
+            Assert.Equal(item.SensorType, CInt([Enum].Parse(GetType(Renriren.Device.Device.Harmony.BAYTYPE), bay3.@SensorType)))
+            Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First(Function(c) c.@Index = "3").@SensorID)
+            Dim al = CType(Page(pg), PortablesPro.swpAlarmLevels)
+            al.btnNext.PerformClick()
+            ServicePagesTests.WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpSelectT4Sensors)
+            Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.AlsoSelectForCal, CType(Page(pg), PortablesPro.swpSelectT4Sensors).SelectionType)
+        End Using
+        Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Wizard = "ServiceWizard_AddSensor" AndAlso r.@Action = "Write" AndAlso r.@Success = "true")
+    End Sub
+
+    <Fact>
+    Public Sub RemoveSensorClearsTheBayThenOffersCalibration()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdRemoveSensor(pg))
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            FindAll(Of PortablesPro.SelectSensorItem)(sel).Single(Function(i) i.Index = 1).Checked = True
+            sel.btnNext.PerformClick()
+            Dim wr = CType(Page(pg), PortablesPro.swpPerformRemove)
+            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            Assert.True(wr.PageResult)
+            Assert.Equal("0", d.Instrument.Elements("Bay").First(Function(b) b.@Index = "1").@ChannelAID)
+            wr.btnNext.PerformClick()
+            Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.AlsoSelectForCal, CType(Page(pg), PortablesPro.swpSelectT4Sensors).SelectionType)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddSensorRefusesAClandestineInstrumentWithoutItsLicence()
+        Dim d = MakeGasPro()
+        d.Instrument.SetAttributeValue("Clandestine", 1)
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdAddSensor(pg))
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Dim boxes = AnswerBoxes(DialogResult.OK)
+            Scan(pg)
+            Assert.IsType(Of swpCommonScan)(Page(pg))
+            Assert.Equal({AppGlobals.ActiveLanguage.LoadString("ClandestineInvalidScreen")}, boxes)
         End Using
     End Sub
 End Class

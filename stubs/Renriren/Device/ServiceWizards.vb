@@ -182,7 +182,11 @@ Namespace Renriren.Device
                 Public Sub New(dev As Portable, gasId As Integer)
                     Me.New(dev, gasId, 0)
                 End Sub
+                ''' <summary>Writes the zero counts and gain back to the channel (the reverse of ReadCalibrationData).</summary>
                 Public Function WriteCalibrationData() As Boolean
+                    If Node Is Nothing OrElse UserGain = 0 Then Return False
+                    Sim.Put(Node, "ZeroADC", ZeroLevel)
+                    Sim.Put(Node, "Sensitivity", 1 / UserGain)
                     Return WriteToDevice()
                 End Function
             End Class

@@ -255,9 +255,9 @@ Namespace Renriren.Controls
             If ServicePage IsNot Nothing Then ServicePage.GoHome()
         End Sub
 
-        ''' <summary>Stores a service record for the active instrument in the data store.</summary>
+        ''' <summary>Stores a service record for the active instrument in the data store, under the tool the user started.</summary>
         Public Sub AddWizardEvent(success As Boolean, action As String)
-            ServiceRecords.Add(AppGlobals.ActiveDevice, WizardNameID, action, success)
+            ServiceRecords.Add(AppGlobals.ActiveDevice, RootWizard.WizardNameID, action, success)
             RootWizard.Events.Add(action & ":" & success)
         End Sub
     End Class
