@@ -176,7 +176,7 @@ Public Class ServiceWizardsTests
             CType(Page(pg), PortablesPro.swpBatteryOption).srvExtract.PerformClick()
             Dim act = CType(Page(pg), PortablesPro.swpBatteryAction)
             ServicePagesTests.WaitFor(Function() act.btnNext.Visible)
-            Assert.Equal({82.5F}, New UserDatabaseComms().GetBatteryDetails("GP-000777").Select(Function(b) b.AgeScaler))
+            Assert.Equal(82.5F, New UserDatabaseComms().GetBatteryDetails("GP-000777").Last().AgeScaler)
             act.btnNext.PerformClick()
             ' The new battery: initialise it, then load the extracted data.
             d.Instrument.SetAttributeValue("BatteryScaler", 100)

@@ -558,7 +558,8 @@ Namespace Renriren.Device
                 End Sub
                 ''' <summary>Zero counts and gain (units per count) of the channel.</summary>
                 Public Function ReadCalibrationData() As Boolean
-                    If Node Is Nothing Then Return False
+                    If Not ReadFromDevice() Then Return False
+                    If Node.Element("Characterisation")?.Attribute("UserGain") IsNot Nothing Then Return True
                     Dim dev As Portable = If(Owner, Renriren.Controls.AppGlobals.ActiveDevice)
                     Dim ch As Integer = CInt(Sim.Num(Node, "Index"))
                     ZeroLevel = CSng(dev.Operational.ZeroADC(ch))
