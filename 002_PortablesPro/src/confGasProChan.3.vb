@@ -223,7 +223,7 @@ Partial Public Class confGasProChan
                     sText &= Environment.NewLine
                 End If
             Next
-            RenrirenMessageBox(sText, "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox(sText, "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
         End If
 
 

@@ -21,7 +21,7 @@ Partial Public Class confGasProChan
     ''' As the Default property, Me(n) on this section returns the gas label for channel n. For
     ''' example, Me(3) gives lblGasChan3.
     ''' </summary>
-    Default Private ReadOnly Property lblGasChan(ByVal idx As Integer) As Crowcon.Controls.Label
+    Default Public ReadOnly Property lblGasChan(ByVal idx As Integer) As Crowcon.Controls.Label
         Get
             ' Channels are one-based. Index 0, 6 or a negative value returns Nothing rather than
             ' throwing, so callers must check for Nothing before use.

@@ -14,7 +14,7 @@ Partial Class confT3Chan
     Friend WithEvents lblGasChan2 As Renriren.Controls.Label
     Friend WithEvents lblGasChan3 As Renriren.Controls.Label
     Friend WithEvents lblGasChan4 As Renriren.Controls.Label
-    Private ReadOnly Property lblGasChan(ByVal idx As Integer) As Renriren.Controls.Label
+    Default Public ReadOnly Property lblGasChan(ByVal idx As Integer) As Renriren.Controls.Label
         Get
             If idx = 1 Then
                 Return lblGasChan1

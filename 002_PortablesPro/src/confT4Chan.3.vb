@@ -17,7 +17,7 @@ Partial Public Class confT4Chan
     ''' 4, including 0, give Nothing, so loops should run 1 To 4 and callers should check for
     ''' Nothing before use.
     ''' </summary>
-    Private ReadOnly Property lblGasChan(ByVal idx As Integer) As Renriren.Controls.Label
+    Default Public ReadOnly Property lblGasChan(ByVal idx As Integer) As Renriren.Controls.Label
         Get
             Dim ctl As Renriren.Controls.Label
             If idx = 1 Then

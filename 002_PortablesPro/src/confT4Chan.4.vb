@@ -1,6 +1,6 @@
 Imports Renriren.Device
 Imports Renriren.Controls
-Imports BAYTYPE = Renriren.Device.Harmony.BAYTYPE
+Imports BAYTYPE = Renriren.Device.Device.Harmony.BAYTYPE
 
 
 Partial Public Class confT4Chan
@@ -91,7 +91,7 @@ Partial Public Class confT4Chan
         'ensure gas database is present
         If Harmony.GasDBComms.Exists = False Then
             ' This only warns the user, and Init carries on without the database.
-            RenrirenMessageBox("T4 Database missing", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            CrowconMessageBox("T4 Database missing", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
         End If
 
         cmbFactor.Items.Clear()

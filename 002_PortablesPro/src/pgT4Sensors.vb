@@ -289,7 +289,7 @@ Public Class pgT4Sensors
         Dim dev As T4 = Device
         e.Result = False
         ' Exits with Result False before anything is written.
-        If LicenseManager.Type < LicenceType.Admin AndAlso Device.IsVirtual = False _
+        If LicenseManager.Type < Crowcon.Controls.LicenceType.Admin AndAlso Device.IsVirtual = False _
              AndAlso Device.CheckID(Device.Serial) = False Then
             'Not unlocked, not virtual and multiple serial number
             Exit Sub

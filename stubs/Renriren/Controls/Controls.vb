@@ -153,7 +153,7 @@ Namespace Renriren.Controls
         End Property
         ''' <summary>Selects the item at index without marking the box changed.</summary>
         Public Sub InitValue(index As Integer, def As Integer)
-            SelectedIndex = If(index >= 0 AndAlso index < Items.Count, index, If(def < Items.Count, def, -1))
+            SelectedIndex = If(index >= -1 AndAlso index < Items.Count, index, If(def < Items.Count, def, -1))
             IsChanged = False
         End Sub
     End Class

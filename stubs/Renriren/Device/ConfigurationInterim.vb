@@ -1,5 +1,5 @@
-' Stand-in for the framework's process-state calls, feature ids and the clandestine / firmware-version
-' flags, as the configuration pages call them. Interim, until the shell and calibration areas' versions are
+' Stand-in for the framework's feature ids, process states and firmware-version number, as the
+' configuration pages call them. Interim, until the shell and calibration areas' versions are
 ' merged: then this file goes.
 Imports System.Xml.Linq
 
@@ -89,21 +89,7 @@ Namespace Renriren.Device
     End Enum
 
     Partial Public Class Portable
-        ''' <summary>Sets a process state on the instrument (kept as a ProcessState element per feature).</summary>
-        Public Function SetProcessState(feature As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
-            If Instrument Is Nothing Then Return IsVirtual
-            Dim el = Instrument.Elements("ProcessState").FirstOrDefault(Function(x) CStr(x.Attribute("Feature")) = feature.ToString() AndAlso CInt(x.Attribute("Channel")) = ch)
-            If el Is Nothing Then el = New XElement("ProcessState", New XAttribute("Feature", feature.ToString()), New XAttribute("Channel", ch)) : Instrument.Add(el)
-            el.SetAttributeValue("State", state)
-            Return True
-        End Function
 
-        ''' <summary>A unit in clandestine mode (the instrument's Clandestine element).</summary>
-        Public ReadOnly Property IsClandestine As Boolean
-            Get
-                Return CInt(If(Store?.Element("Clandestine")?.Value, "0")) <> 0
-            End Get
-        End Property
 
         ''' <summary>The firmware version as a number (Version "1.25" gives 125).</summary>
         Public ReadOnly Property VersionValue As Integer

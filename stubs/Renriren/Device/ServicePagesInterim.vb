@@ -4,45 +4,6 @@
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
-    Public Enum FeatureType
-        Measure
-        UserCal
-        CLANDESTINE_MODE
-        CLEAR_FAULTS
-        TEST_GAS_ENABLE
-        Device
-        Service
-        Alarm
-        LoopControl
-        ZERO
-        GAS
-        ZERO_CAL
-        GAS_CAL
-        SetPellistorSaverMode
-        SetIdealZero
-        SetAutoZero
-        SetCO2Zero
-        SetUserCalibration
-        SetIdealCalibration
-        MaybeSetCardLevel
-        SetHighRangeCal
-        DoHighRangeCal
-        AutoPumpDisable
-        ZeroReference
-        Calibrate
-        Bump
-        ClandestineProcesses
-        PostiveSafety
-        SyncAO
-        BatteryAgeScaler
-        PauseSampling
-        D2045
-        BatterySoH
-        TxPortableBattery
-        PumpCommand
-        Pump
-        PumpCalibration
-    End Enum
 
     Public Enum SensorType
         None = 0
@@ -146,20 +107,20 @@ Namespace Renriren.Device
 
         ''' <summary>The channel's element in the instrument (Nothing for a virtual device).</summary>
         Friend Function ChannelNode(ch As Integer) As XElement
-            Return Instrument?.Elements("Channel").FirstOrDefault(Function(x) Sim.Num(x, "Index") = ch)
+            Return Store?.Elements("Channel").FirstOrDefault(Function(x) Sim.Num(x, "Index") = ch)
         End Function
 
         ''' <summary>Builds the channel and bay objects from the instrument element.</summary>
         Public Sub Load()
             Channels.Clear() : Bays.Clear()
-            If Instrument Is Nothing Then Return
-            Serial = Sim.Str(Instrument, "Serial") : Version = Sim.Str(Instrument, "Firmware")
-            For Each b In Instrument.Elements("Bay")
+            If Store Is Nothing Then Return
+            Serial = Sim.Str(Store, "Serial") : Version = Sim.Str(Store, "Firmware", Version)
+            For Each b In Store.Elements("Bay")
                 Dim bay As New HarmonyBay With {.Owner = Me, .Node = b}
                 bay.ReadFromDevice()
                 Bays.Add(bay)
             Next
-            For Each c In Instrument.Elements("Channel")
+            For Each c In Store.Elements("Channel")
                 Dim ch As Channel = If(TypeOf Me Is TetraBase, New TetraChannel, CType(New HarmonyChannel, Channel))
                 ch.Owner = Me : ch.Node = c
                 ch.ReadFromDevice()
@@ -182,7 +143,7 @@ Namespace Renriren.Device
         ''' <summary>Starts or sets a process. Zero features apply clean air and take the zero; calibration
         ''' features apply the level set by SetProcessValue and compute the gain from the reading.</summary>
         Public Function SetProcessState(feature As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
-            If Instrument Is Nothing Then Return False
+            If Instrument Is Nothing Then Return IsVirtual
             Dim node = ChannelNode(ch)
             Dim clean As Double = Sim.Num(node, "CleanAir")
             Select Case feature
@@ -308,7 +269,7 @@ Namespace Renriren.Device
         Public Property RequiredDP As Integer
         Protected Overridable ReadOnly Property Fields As String()
             Get
-                Return {"Index", "Name", "Range", "Alarm1Level", "Alarm2Level", "BumpTestLevel", "CalDueDate", "CalInterval", "SensorID", "BumpStabTime", "RequiredDP"}
+                Return {"Index", "Name", "Range", "Alarm1Level", "Alarm2Level", "BumpTestLevel", "CalDueDate", "CalInterval", "SensorID", "BumpStabTime", "RequiredDP", "Alarm1Type", "Alarm1Latching", "Alarm2Type", "Alarm2Latching", "STWA", "LTWA"}
             End Get
         End Property
         Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
@@ -343,18 +304,13 @@ Namespace Renriren.Device
                 _Characterisation = value
             End Set
         End Property
-        Public Property Alarm1Type As Integer
-        Public Property Alarm1Latching As Integer
-        Public Property Alarm2Type As Integer
-        Public Property STWA As Single
-        Public Property LTWA As Single
         Public Property LogThreshold As Single
         Public Property PIDCorrectionFactor As Single
         Public Property DisplayName As String = ""
         Public Property DisplayUnits As Integer
         Protected Overrides ReadOnly Property Fields As String()
             Get
-                Return MyBase.Fields.Concat({"Alarm1Type", "Alarm1Latching", "Alarm2Type", "STWA", "LTWA", "LogThreshold", "PIDCorrectionFactor", "DisplayName", "DisplayUnits", "BumpDueDate", "AmbientGasLevel"}).ToArray()
+                Return MyBase.Fields.Concat({"BumpTestEnable", "BumpTestGroup", "FollowOnCalEnable", "LogThreshold", "PIDCorrectionFactor", "DisplayName", "DisplayUnits", "BumpDueDate", "AmbientGasLevel"}).ToArray()
             End Get
         End Property
         Public Function WriteCrossCal() As Boolean
@@ -370,7 +326,7 @@ Namespace Renriren.Device
         Public Property Units As String = "PPM"
         Protected Overrides ReadOnly Property Fields As String()
             Get
-                Return MyBase.Fields.Concat({"SensorType", "Units"}).ToArray()
+                Return MyBase.Fields.Concat({"SensorType", "Units", "LoggingThreshold", "BumpLevelHigh", "BumpLevelLow", "BumpEnable"}).ToArray()
             End Get
         End Property
     End Class
@@ -520,18 +476,6 @@ Namespace Renriren.Device
                 RisingEdge = 1
             End Enum
 
-            Public Class IdentificationData
-                Friend Owner As Portable
-                Public Property PartNumber As String = ""
-                Public Property SoftwareVersion As Double
-                Public Property PCBVersion As Integer
-                Public Property BoardVersion As Integer
-                Public Function ReadFromDevice() As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Copy(Me, Owner.Instrument, False, "PartNumber", "SoftwareVersion", "PCBVersion", "BoardVersion")
-                    Return True
-                End Function
-            End Class
 
             Public Class CharacterisationData
                 Friend Owner As Portable
@@ -584,18 +528,6 @@ Namespace Renriren.Device
                 End Function
             End Class
 
-            Private _Ident As IdentificationData
-            Public ReadOnly Property HarmonyIdentification As IdentificationData
-                Get
-                    If _Ident Is Nothing Then _Ident = New IdentificationData With {.Owner = Me} : _Ident.ReadFromDevice()
-                    Return _Ident
-                End Get
-            End Property
-            Public ReadOnly Property Identification As IdentificationData
-                Get
-                    Return HarmonyIdentification
-                End Get
-            End Property
             Public ReadOnly Property HarmonyOperational As OperationalData
                 Get
                     Return Operational
@@ -642,14 +574,6 @@ Namespace Renriren.Device
                 Return Now
             End Get
         End Property
-        Public ReadOnly Property TetraConfiguration As TetraConfigurationData
-            Get
-                Return New TetraConfigurationData With {.OneButtonCalibrationInterval = CInt(Sim.Num(Instrument, "OneButtonCalibrationInterval", 180))}
-            End Get
-        End Property
-        Public Class TetraConfigurationData
-            Public Property OneButtonCalibrationInterval As Integer = 180
-        End Class
     End Class
 
     Public Class DatabaseComms
@@ -694,14 +618,16 @@ Namespace Renriren.Device
             Public Property Secondary As GasItem
         End Class
         ''' <summary>The gas data file shipped beside the program.</summary>
+        Public Shared ReadOnly Property GasFilePath As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GasDefaults.xml")
         Public Shared Function GasFile() As XElement
-            Return XElement.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GasDefaults.xml"))
+            Return XElement.Load(GasFilePath)
         End Function
-        ''' <summary>The gases that fit a bay sensor type (0: every gas).</summary>
+        ''' <summary>The gases that fit a bay sensor type (0: every gas). A gas's BayType lists the bay types
+        ''' it fits, separated by spaces.</summary>
         Public Function GetCharacterisationList(n As Integer) As List(Of GasItem)
             Dim all = GasFile().Elements("Gas")
-            Dim typeName As String = CType(n, Harmony.BAYTYPE).ToString()
-            If n <> 0 AndAlso all.Any(Function(g) g.@BayType = typeName) Then all = all.Where(Function(g) g.@BayType = typeName)
+            Dim fits = Function(g As XElement) g.@BayType.Split(" "c).Any(Function(b) [Enum].IsDefined(GetType(Harmony.BAYTYPE), b) AndAlso CInt([Enum].Parse(GetType(Harmony.BAYTYPE), b)) = n)
+            If n <> 0 AndAlso all.Any(fits) Then all = all.Where(fits)
             Return all.Select(Function(g) New GasItem With {.ID = CInt(g.@ID), .Name = g.@Name, .SensorName = g.@SensorName}).ToList()
         End Function
     End Class

@@ -1,0 +1,273 @@
+Imports System.Xml.Linq
+Imports Renriren.Device
+Imports Renriren.Controls
+Imports BAYTYPE = Renriren.Device.Device.Harmony.BAYTYPE
+
+Public Class SensorsTests
+    Private Shared Function MakeT4() As T4
+        Dim x = <Instrument Family="T4" Serial="T4-000555" Firmware="1.30">
+                    <Bay Index="1" SensorType="FacePlate" ChannelAID="1"/>
+                    <Bay Index="2" SensorType="EC34" ChannelAID="2"/>
+                    <Bay Index="3" SensorType="Empty" ChannelAID="3"/>
+                    <Bay Index="4" SensorType="LDL" ChannelAID="4"/>
+                    <Channel Index="1" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" STWA="10" LTWA="5" CalInterval="180"/>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" RequiredDP="1" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalInterval="180"/>
+                    <Channel Index="3" Name="" SensorID="0" Range="100"/>
+                    <Channel Index="4" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalInterval="180" PIDCorrectionFactor="1"/>
+                </Instrument>
+        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
+        d.Load()
+        Return d
+    End Function
+
+    Private Shared Function MakeGasPro() As GasPro
+        Dim x = <Instrument Family="GasPro" Serial="GP-000556" Firmware="1.40" PCBVersion="0">
+                    <Bay Index="1" SensorType="SO2" ChannelAID="1" ChannelBID="0"/>
+                    <Bay Index="2" SensorType="None" ChannelAID="0"/>
+                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
+                    <Bay Index="4" SensorType="ETO" ChannelAID="5"/>
+                    <Channel Index="1" Name="SO2" DisplayName="SO2" SensorID="1005" Range="20" DisplayUnits="0" Alarm1Type="1" Alarm2Type="1" Alarm1Level="1" Alarm2Level="5" CalInterval="180"/>
+                    <Channel Index="2" Name="" SensorID="0" Range="100"/>
+                    <Channel Index="3" Name="" SensorID="0" Range="100"/>
+                    <Channel Index="4" Name="" SensorID="0" Range="100"/>
+                    <Channel Index="5" Name="ETO" DisplayName="ETO" SensorID="1009" Range="10" DisplayUnits="0" Alarm1Type="1" Alarm2Type="1" Alarm1Level="1" Alarm2Level="5" CalInterval="180"/>
+                </Instrument>
+        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
+        d.Load()
+        Return d
+    End Function
+
+    Private Shared Function MakeT3() As T3
+        Dim x = <Instrument Family="T3" Serial="T3-000557" Firmware="2.10">
+                    <Channel Index="1" Name="CO" SensorID="1002" SensorType="1" Units="PPM" Range="500" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200"/>
+                    <Channel Index="2" Name="H2S" SensorID="1001" SensorType="2" Units="PPM" Range="100" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" STWA="10" LTWA="5"/>
+                    <Channel Index="3" Name="" SensorID="0" SensorType="0"/>
+                    <Channel Index="4" Name="" SensorID="0" SensorType="0"/>
+                </Instrument>
+        Dim d As New T3 With {.Type = DeviceType.T3, .Instrument = x}
+        d.Load()
+        Return d
+    End Function
+
+    ''' <summary>Hosts the family page in a window and runs its read.</summary>
+    Private Shared Function Open(Of P As {ConfigPage, New})(d As Portable) As P
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        AppGlobals.ActiveDevice = d
+        Dim pg As New P
+        pg.SetDevice(d)
+        Dim f As New Form With {.Width = 1400, .Height = 900}
+        pg.Dock = DockStyle.Fill
+        f.Controls.Add(pg)
+        f.Show()
+        pg.Init()
+        ServicePagesTests.WaitFor(Function() pg.Enabled)
+        Return pg
+    End Function
+
+    Private Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
+        Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
+    End Function
+
+    ''' <summary>Closes the progress dialog once it shows a result, and keeps that result.</summary>
+    Private Shared Function CloseProgressWhenDone() As Func(Of dlgProgress)
+        Dim seen As dlgProgress = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each p In Application.OpenForms.OfType(Of dlgProgress)().ToList()
+                                   If p.Success.HasValue Then seen = p : t.Stop() : p.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Return Function() seen
+    End Function
+
+    <Fact>
+    Public Sub T4_OpenReadsBaysAndChannels()
+        Dim pg = Open(Of pgT4Sensors)(MakeT4())
+        Assert.Equal("H2S", pg.ChanSection.cmbGas1.Text)
+        Assert.Equal(5D, pg.ChanSection.nudOne1.Value)
+        Assert.Equal(2, pg.BaySection.cmbBay1.SelectedIndex) ' FacePlate
+        Assert.False(pg.ChanSection.cmbGas3.Visible)
+        Assert.False(pg.ChanSection.IsChanged)
+    End Sub
+
+    <Fact>
+    Public Sub T4_BayChangeShowsChannelAndGasFillsDefaults()
+        Dim d = MakeT4()
+        Dim pg = Open(Of pgT4Sensors)(d)
+        pg.BaySection.cmbBay3.SelectedIndex = 2 ' IR
+        Assert.True(pg.ChanSection.cmbGas3.Visible)
+        Assert.Equal(BAYTYPE.IR, d.HarmonyBay(2).SensorType)
+        ' Bay 3 lists the IR gases whose name starts with CO.
+        Assert.Equal({"CO2"}, pg.ChanSection.cmbGas3.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        pg.ChanSection.cmbGas3.SelectedIndex = 0
+        Assert.Contains("5.00", pg.ChanSection.txtRange3.Text)
+        Assert.Equal(365D, pg.ChanSection.nudCalInterval3.Value)
+        Assert.True(pg.ChanSection.IsCharacterisationChanged(3))
+        Assert.Equal(2002, pg.ChanSection.GetCharacterisationID(3))
+    End Sub
+
+    <Fact>
+    Public Sub T4_GasCalIntervalInSecondsBecomesDays()
+        Dim pg = Open(Of pgT4Sensors)(MakeT4())
+        pg.BaySection.cmbBay3.SelectedIndex = 1 ' Combustible: CO (interval stored in seconds)
+        Dim co = pg.ChanSection.cmbGas3.Items.Cast(Of Object).First(Function(i) i.ToString() = "CO")
+        pg.ChanSection.cmbGas3.SelectedItem = co
+        Assert.Equal(180D, pg.ChanSection.nudCalInterval3.Value)
+    End Sub
+
+    <Fact>
+    Public Sub T4_CorrectionFactorPickerFollowsValueBothWays()
+        Dim pg = Open(Of pgT4Sensors)(MakeT4())
+        Dim c = pg.ChanSection
+        Assert.Equal(T4.CorrectionFactors4P75.Count + 1, c.cmbFactor.Items.Count)
+        c.nudFactor4.Value = 1.6D
+        Assert.Equal("Propane", c.cmbFactor.Text)
+        c.nudFactor4.Value = 1.3D
+        Assert.Equal(c.cmbFactor.Items.Count - 1, c.cmbFactor.SelectedIndex) ' Custom
+        c.cmbFactor.SelectedIndex = T4.CorrectionFactors4P75.Keys.ToList().IndexOf(1.7F)
+        Assert.Equal(1.7D, c.nudFactor4.Value)
+    End Sub
+
+    <Fact>
+    Public Sub T4_WriteBehindLicenceGateThenReRead()
+        Dim d = MakeT4()
+        Dim pg = Open(Of pgT4Sensors)(d)
+        pg.BaySection.cmbBay3.SelectedIndex = 2
+        pg.ChanSection.cmbGas3.SelectedIndex = 0
+        pg.ChanSection.nudOne1.Value = 7D
+        ' What bgwWrite does past its licence check: bays, characterisations, channels, end of session.
+        pg.BaySection.TryToDataStructure()
+        pg.ChanSection.TryToDataStructure()
+        For Each b As HarmonyBay In d.Bays
+            Assert.True(b.WriteToDevice(Nothing, Nothing))
+        Next
+        For i = 1 To 4
+            If pg.ChanSection.IsCharacterisationChanged(i) Then Assert.True(d.SetGasCharacterisation(i, pg.ChanSection.GetCharacterisationID(i), Nothing))
+        Next
+        For Each ch As HarmonyChannel In d.Channels
+            Assert.True(ch.WriteToDevice(Nothing, Nothing))
+        Next
+        Assert.True(d.SetProcessState(FeatureType.WriteEndSession, 1))
+        Assert.Equal("IR", Node(d, "Bay", 3).@SensorType)
+        Assert.Equal("2002", Node(d, "Channel", 3).@SensorID)
+        Assert.Equal("5", Node(d, "Channel", 3).@Range)
+        Assert.Equal("7", Node(d, "Channel", 1).@Alarm1Level)
+        Dim again = Open(Of pgT4Sensors)(MakeT4From(d))
+        Assert.Equal("CO2", again.ChanSection.cmbGas3.Text)
+        Assert.Equal(7D, again.ChanSection.nudOne1.Value)
+    End Sub
+
+    Private Shared Function MakeT4From(d As T4) As T4
+        Dim n As New T4 With {.Type = DeviceType.T4, .Instrument = d.Instrument}
+        n.Load()
+        Return n
+    End Function
+
+    <Fact>
+    Public Sub T4_WriteWithoutLicenceIsRefused()
+        Dim d = MakeT4()
+        Dim pg = Open(Of pgT4Sensors)(d)
+        pg.ChanSection.nudOne1.Value = 8D
+        Dim result = CloseProgressWhenDone()
+        pg.WriteToActive()
+        Assert.False(result().Success)
+        Assert.Equal("5", Node(d, "Channel", 1).@Alarm1Level)
+    End Sub
+
+    <Fact>
+    Public Sub T4_SaveNamedCopyThenLoadIntoAnotherPage()
+        Dim d = MakeT4()
+        Dim pg = Open(Of pgT4Sensors)(d)
+        pg.ChanSection.nudOne1.Value = 9D
+        Assert.True(pg.WriteCopyToDatabase("T4 copy"))
+        Dim copy = DeviceFactory.Open("T4 copy")
+        Assert.Equal(9.0F, copy.Channels(0).Alarm1Level)
+        ' Opening the copy, and loading its channels into the live unit's page.
+        Dim virt = Open(Of pgT4Sensors)(copy)
+        Assert.Equal(9D, virt.ChanSection.nudOne1.Value)
+        Dim other = Open(Of pgT4Sensors)(MakeT4())
+        other.LoadConfig(copy)
+        Assert.Equal(9D, other.ChanSection.nudOne1.Value)
+        Assert.True(other.ChanSection.IsChanged)
+    End Sub
+
+    <Fact>
+    Public Sub T4_VirtualCopyWritesToTheDataStore()
+        Dim pg0 = Open(Of pgT4Sensors)(MakeT4())
+        Assert.True(pg0.WriteCopyToDatabase("T4 store"))
+        Dim copy = DeviceFactory.Open("T4 store")
+        Dim pg = Open(Of pgT4Sensors)(copy)
+        pg.ChanSection.nudTwo1.Value = 12D
+        Dim result = CloseProgressWhenDone()
+        pg.WriteToActive()
+        Assert.True(result().Success)
+        Assert.Equal(12.0F, DeviceFactory.Open("T4 store").Channels(0).Alarm2Level)
+    End Sub
+
+    <Fact>
+    Public Sub GasPro_OpenReadsAndVirtualBayChangeFillsChannels()
+        Dim d = MakeGasPro()
+        Dim pg = Open(Of pgGasProSensors)(d)
+        Assert.Equal(1D, pg.ChanSection.nudOne1.Value)
+        Assert.False(pg.BaySection.cmbBay(1).Enabled) ' a real unit keeps its bays
+        Assert.True(pg.WriteCopyToDatabase("GP copy"))
+        Dim copy = DeviceFactory.Open("GP copy")
+        Dim v = Open(Of pgGasProSensors)(copy)
+        Assert.True(v.BaySection.cmbBay(2).Enabled)
+        v.BaySection.cmbBay(2).SelectedIndex = 1 ' NO2
+        Dim ch = CType(copy.Bays(1), HarmonyBay).ChannelAID
+        Assert.Equal(3, ch)
+        Assert.True(v.ChanSection.cmbGas3.Visible)
+        v.ChanSection.cmbGas3.SelectedIndex = 0
+        Assert.Equal("NO2", v.ChanSection.txtName3.Text)
+        Assert.Equal(90D, v.ChanSection.nudCalInterval3.Value)
+        Assert.Equal(10D, v.ChanSection.nudBumpLevel3.Value)
+        Dim result = CloseProgressWhenDone()
+        v.WriteToActive()
+        Assert.True(result().Success)
+        Dim stored = DeviceFactory.Open("GP copy")
+        Assert.Equal(BAYTYPE.NO2, CType(stored.Bays(1), HarmonyBay).SensorType)
+        Assert.Equal("NO2", CType(stored.Channels(ch - 1), HarmonyChannel).DisplayName)
+    End Sub
+
+    <Fact>
+    Public Sub GasPro_WriteBehindLicenceGateSendsCharacterisation()
+        Dim d = MakeGasPro()
+        Dim pg = Open(Of pgGasProSensors)(d)
+        pg.ChanSection.nudOne1.Value = 2D
+        pg.ChanSection.TryToDataStructure()
+        Assert.True(d.SetGasCharacterisation(5, 1006, Nothing))
+        For Each ch As HarmonyChannel In d.Channels
+            Assert.True(ch.WriteToDevice())
+        Next
+        Assert.True(d.SetProcessState(FeatureType.Purge, 1))
+        Assert.Equal("2", Node(d, "Channel", 1).@Alarm1Level)
+        Assert.Equal("1006", Node(d, "Channel", 5).@SensorID)
+        Assert.Equal("1006", Node(d, "Channel", 5).Element("Characterisation").@SensorID)
+    End Sub
+
+    <Fact>
+    Public Sub T3_OpenEditWriteBehindGateAndReRead()
+        Dim d = MakeT3()
+        Dim pg = Open(Of pgT3Sensors)(d)
+        Assert.Equal("CO", pg.ChanSection.txtGas1.Text)
+        Assert.Equal(30D, pg.ChanSection.nudOne1.Value)
+        pg.ChanSection.nudOne1.Value = 35D
+        pg.ChanSection.txtGas2.Text = "SO2"
+        Assert.True(pg.ChanSection.IsCharacterisationChanged(2))
+        pg.ChanSection.TryToDataStructure()
+        Assert.True(d.SetGasCharacterisation(2, 0, Nothing))
+        For Each ch As TetraChannel In d.Channels
+            Assert.True(ch.WriteToDevice())
+        Next
+        Assert.Equal("35", Node(d, "Channel", 1).@Alarm1Level)
+        Assert.Equal("1005", Node(d, "Channel", 2).@SensorID)
+        Assert.Equal("20", Node(d, "Channel", 2).@Range)
+        Dim n As New T3 With {.Type = DeviceType.T3, .Instrument = d.Instrument}
+        n.Load()
+        Dim again = Open(Of pgT3Sensors)(n)
+        Assert.Equal(35D, again.ChanSection.nudOne1.Value)
+        Assert.Equal("SO2", again.ChanSection.txtGas2.Text)
+    End Sub
+End Class
