@@ -28,23 +28,10 @@ Namespace Renriren.Controls
             InitValue(index, 0)
         End Sub
 
-        ''' <summary>An item showing text and carrying a tag.</summary>
-        Public Class TagItem
-            Public Property Text As String
-            Public Property Tag As Object
-            Public Overrides Function ToString() As String
-                Return Text
-            End Function
-        End Class
-
-        Public Sub AddItem(text As String, tag As Object)
-            Items.Add(New TagItem With {.Text = text, .Tag = tag})
-        End Sub
-
         ''' <summary>The index of the item whose tag equals tag (numbers compared by value), or -1.</summary>
         Public Function GetIndexByTag(tag As Object) As Integer
             For i = 0 To Items.Count - 1
-                Dim t As Object = If(TypeOf Items(i) Is TagItem, CType(Items(i), TagItem).Tag, Items(i))
+                Dim t As Object = If(TypeOf Items(i) Is TaggedItem, CType(Items(i), TaggedItem).Tag, Items(i))
                 If Object.Equals(t, tag) Then Return i
                 If t IsNot Nothing AndAlso tag IsNot Nothing AndAlso IsNumeric(t) AndAlso IsNumeric(tag) AndAlso CDbl(t) = CDbl(tag) Then Return i
             Next
@@ -56,7 +43,7 @@ Namespace Renriren.Controls
             If GetIndexByTag(tag) >= 0 Then Return True
             If Not approximate OrElse tag Is Nothing OrElse Not IsNumeric(tag) Then Return False
             For Each i In Items
-                Dim t As Object = If(TypeOf i Is TagItem, CType(i, TagItem).Tag, i)
+                Dim t As Object = If(TypeOf i Is TaggedItem, CType(i, TaggedItem).Tag, i)
                 If t IsNot Nothing AndAlso IsNumeric(t) AndAlso Math.Abs(CDbl(t) - CDbl(tag)) < 0.0001 Then Return True
             Next
             Return False

@@ -10,7 +10,9 @@ Imports Renriren.Controls
 
 Namespace Renriren.Device
     ''' <summary>One block of instrument data. Each public field or property of a derived block is kept as a
-    ''' child element of the block's element (nested objects as nested elements, images as PNG base64).</summary>
+    ''' child element of the block's element (nested objects as nested elements, images as PNG base64); a block
+    ''' with no element name keeps its values as attributes of the &lt;Instrument&gt; element itself, and any
+    ''' block takes a value given as such an attribute when its element has none.</summary>
     Public Class DataBlock
         Protected Friend ReadOnly Owner As Portable
         Protected Friend ReadOnly ElementName As String
@@ -49,12 +51,15 @@ Namespace Renriren.Device
             Return Owner.SaveRecord()
         End Function
 
-        Friend Sub Load(store As XElement)
+        Friend Overridable Sub Load(store As XElement)
+            LoadObject(Me, store, True)
+            If ElementName Is Nothing Then Return
             Dim el = store.Element(ElementName)
             If el IsNot Nothing Then LoadObject(Me, el)
         End Sub
 
-        Friend Sub Save(store As XElement)
+        Friend Overridable Sub Save(store As XElement)
+            If ElementName Is Nothing Then SaveObject(Me, store, True) : Return
             Dim el = store.Element(ElementName)
             If el Is Nothing Then el = New XElement(ElementName) : store.Add(el)
             SaveObject(Me, el)
@@ -84,13 +89,14 @@ Namespace Renriren.Device
             Return t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse t Is GetType(Date) OrElse t Is GetType(Decimal)
         End Function
 
-        Friend Shared Sub LoadObject(obj As Object, el As XElement)
+        Friend Shared Sub LoadObject(obj As Object, el As XElement, Optional attributes As Boolean = False)
             For Each m In Members(obj)
-                Dim c = el.Element(m.Name)
-                If c Is Nothing Then Continue For
                 Dim t = MemberType(m)
+                Dim c As XElement = el.Element(m.Name)
+                If attributes AndAlso IsSimple(t) Then c = If(el.Attribute(m.Name) Is Nothing, Nothing, New XElement(m.Name, el.Attribute(m.Name).Value))
+                If c Is Nothing Then Continue For
                 If t.IsEnum Then
-                    SetMember(m, obj, [Enum].Parse(t, c.Value))
+                    SetMember(m, obj, [Enum].Parse(t, c.Value, True))
                 ElseIf t Is GetType(Date) Then
                     SetMember(m, obj, Date.Parse(c.Value, CultureInfo.InvariantCulture))
                 ElseIf IsSimple(t) Then
@@ -105,14 +111,13 @@ Namespace Renriren.Device
             Next
         End Sub
 
-        Friend Shared Sub SaveObject(obj As Object, el As XElement)
+        Friend Shared Sub SaveObject(obj As Object, el As XElement, Optional attributes As Boolean = False)
             For Each m In Members(obj)
                 Dim t = MemberType(m)
                 Dim v = GetMember(m, obj)
-                If t Is GetType(Date) Then
-                    el.SetElementValue(m.Name, CDate(v).ToString("s", CultureInfo.InvariantCulture))
-                ElseIf IsSimple(t) Then
-                    el.SetElementValue(m.Name, If(v Is Nothing, "", Convert.ToString(v, CultureInfo.InvariantCulture)))
+                If IsSimple(t) Then
+                    Dim text = If(v Is Nothing, "", If(t Is GetType(Date), CDate(v).ToString("s", CultureInfo.InvariantCulture), Convert.ToString(v, CultureInfo.InvariantCulture)))
+                    If attributes Then el.SetAttributeValue(m.Name, text) Else el.SetElementValue(m.Name, text)
                 ElseIf GetType(Image).IsAssignableFrom(t) Then
                     Dim s = ""
                     If v IsNot Nothing Then
@@ -136,11 +141,16 @@ Namespace Renriren.Device
         Inherits DataBlock
         ''' <summary>The language the instrument shows.</summary>
         Public Property Name As String = "English"
+        Public Property ID As Short
         ''' <summary>The languages the instrument can show, separated by ';'.</summary>
         Public Property Available As String = ""
 
         Public Sub New(owner As Portable)
             MyBase.New(owner, "Language")
+        End Sub
+
+        Public Sub New()
+            Me.New(Nothing)
         End Sub
 
         Public Overrides Function ToString() As String
@@ -158,7 +168,7 @@ Namespace Renriren.Device
             Inherits DataBlock
             Public Property DateOfManufacture As Date = #1/1/2013#
             Public Sub New(owner As Portable)
-                MyBase.New(owner, "Identification")
+                MyBase.New(owner, Nothing)
             End Sub
             ''' <summary>Writes the production data (serial included) to the instrument.</summary>
             Public Overrides Function WriteToDevice(sections As List(Of Integer), worker As BackgroundWorker) As Boolean
@@ -171,7 +181,7 @@ Namespace Renriren.Device
         ''' <summary>The unit's configuration block (a ConfigurationData of the family).</summary>
         Public ReadOnly Property Configuration As DataBlock
             Get
-                If _Configuration Is Nothing Then _Configuration = NewConfiguration()
+                If _Configuration Is Nothing Then _Configuration = NewConfiguration() : If Store IsNot Nothing Then _Configuration.Load(Store)
                 Return _Configuration
             End Get
         End Property
@@ -182,18 +192,18 @@ Namespace Renriren.Device
 
         Public ReadOnly Property Identification As IdentificationData
             Get
-                If _Identification Is Nothing Then _Identification = New IdentificationData(Me)
+                If _Identification Is Nothing Then _Identification = New IdentificationData(Me) : If Store IsNot Nothing Then _Identification.Load(Store)
                 Return _Identification
             End Get
         End Property
 
         Public Property Language As LanguageData
             Get
-                If _Language Is Nothing Then _Language = New LanguageData(Me)
+                If _Language Is Nothing Then _Language = New LanguageData(Me) : If Store IsNot Nothing Then _Language.Load(Store)
                 Return _Language
             End Get
             Set(value As LanguageData)
-                _Language = New LanguageData(Me) With {.Name = value.Name, .Available = value.Available}
+                _Language = New LanguageData(Me) With {.Name = value.Name, .ID = value.ID, .Available = If(value.Available = "", Language.Available, value.Available)}
             End Set
         End Property
 

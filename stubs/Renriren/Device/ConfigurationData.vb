@@ -36,6 +36,9 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class Harmony
+        ''' <summary>The channel id of a bay's unused channel.</summary>
+        Public Const NO_CHANNEL As Integer = 0
+
         Public Enum CONFIG_SECTION
             PRODUCTION = 0
             GENERAL = 1
@@ -156,6 +159,19 @@ Namespace Renriren.Device
 
             Public Sub New(owner As Portable)
                 MyBase.New(owner, "Configuration")
+            End Sub
+
+            ''' <summary>The pump and language choice are also kept on the &lt;Instrument&gt; element itself.</summary>
+            Friend Overrides Sub Load(store As XElement)
+                MyBase.Load(store)
+                If store.Attribute("Pumped") IsNot Nothing Then Pumped = CShort(store.@Pumped)
+                If store.Attribute("SelectedLanguage") IsNot Nothing Then SelectedLanguage = CShort(store.@SelectedLanguage)
+            End Sub
+
+            Friend Overrides Sub Save(store As XElement)
+                MyBase.Save(store)
+                store.SetAttributeValue("Pumped", Pumped)
+                store.SetAttributeValue("SelectedLanguage", SelectedLanguage)
             End Sub
 
             ''' <summary>Reads splash image n (1 or 2) from the instrument.</summary>

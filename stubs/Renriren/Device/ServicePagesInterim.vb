@@ -4,45 +4,6 @@
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
-    Public Enum FeatureType
-        Measure
-        UserCal
-        CLANDESTINE_MODE
-        CLEAR_FAULTS
-        TEST_GAS_ENABLE
-        Device
-        Service
-        Alarm
-        LoopControl
-        ZERO
-        GAS
-        ZERO_CAL
-        GAS_CAL
-        SetPellistorSaverMode
-        SetIdealZero
-        SetAutoZero
-        SetCO2Zero
-        SetUserCalibration
-        SetIdealCalibration
-        MaybeSetCardLevel
-        SetHighRangeCal
-        DoHighRangeCal
-        AutoPumpDisable
-        ZeroReference
-        Calibrate
-        Bump
-        ClandestineProcesses
-        PostiveSafety
-        SyncAO
-        BatteryAgeScaler
-        PauseSampling
-        D2045
-        BatterySoH
-        TxPortableBattery
-        PumpCommand
-        Pump
-        PumpCalibration
-    End Enum
 
     Public Enum SensorType
         None = 0
@@ -182,7 +143,7 @@ Namespace Renriren.Device
         ''' <summary>Starts or sets a process. Zero features apply clean air and take the zero; calibration
         ''' features apply the level set by SetProcessValue and compute the gain from the reading.</summary>
         Public Function SetProcessState(feature As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
-            If Instrument Is Nothing Then Return False
+            If Instrument Is Nothing Then Return IsVirtual
             Dim node = ChannelNode(ch)
             Dim clean As Double = Sim.Num(node, "CleanAir")
             Select Case feature
@@ -520,18 +481,6 @@ Namespace Renriren.Device
                 RisingEdge = 1
             End Enum
 
-            Public Class IdentificationData
-                Friend Owner As Portable
-                Public Property PartNumber As String = ""
-                Public Property SoftwareVersion As Double
-                Public Property PCBVersion As Integer
-                Public Property BoardVersion As Integer
-                Public Function ReadFromDevice() As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Copy(Me, Owner.Instrument, False, "PartNumber", "SoftwareVersion", "PCBVersion", "BoardVersion")
-                    Return True
-                End Function
-            End Class
 
             Public Class CharacterisationData
                 Friend Owner As Portable
@@ -584,18 +533,6 @@ Namespace Renriren.Device
                 End Function
             End Class
 
-            Private _Ident As IdentificationData
-            Public ReadOnly Property HarmonyIdentification As IdentificationData
-                Get
-                    If _Ident Is Nothing Then _Ident = New IdentificationData With {.Owner = Me} : _Ident.ReadFromDevice()
-                    Return _Ident
-                End Get
-            End Property
-            Public ReadOnly Property Identification As IdentificationData
-                Get
-                    Return HarmonyIdentification
-                End Get
-            End Property
             Public ReadOnly Property HarmonyOperational As OperationalData
                 Get
                     Return Operational
@@ -642,14 +579,6 @@ Namespace Renriren.Device
                 Return Now
             End Get
         End Property
-        Public ReadOnly Property TetraConfiguration As TetraConfigurationData
-            Get
-                Return New TetraConfigurationData With {.OneButtonCalibrationInterval = CInt(Sim.Num(Instrument, "OneButtonCalibrationInterval", 180))}
-            End Get
-        End Property
-        Public Class TetraConfigurationData
-            Public Property OneButtonCalibrationInterval As Integer = 180
-        End Class
     End Class
 
     Public Class DatabaseComms

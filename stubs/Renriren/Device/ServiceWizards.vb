@@ -168,15 +168,6 @@ Namespace Renriren.Device
 
     Partial Public Class Device
         Partial Public Class Harmony
-            Partial Public Class IdentificationData
-                ''' <summary>Writes the identity (serial and part number) to the connected instrument.</summary>
-                Public Function WriteToDevice(a As Object, b As Object) As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Put(Owner.Instrument, "Serial", Owner.Serial)
-                    Sim.Put(Owner.Instrument, "PartNumber", PartNumber)
-                    Return True
-                End Function
-            End Class
 
             Partial Public Class CharacterisationData
                 Public Sub New(dev As Portable, gasId As Integer)
@@ -191,42 +182,6 @@ Namespace Renriren.Device
                 End Function
             End Class
 
-            ''' <summary>The instrument-wide settings: pump fitted, language selection, splash texts, and the
-            ''' Configuration element the configuration pages keep.</summary>
-            Public Class ConfigurationData
-                Inherits DeviceDataObject
-                Public Property Pumped As Integer
-                Public Property SelectedLanguage As Integer
-                Public Property Splash1Image As String = ""
-                Public Property Splash2Image As String = ""
-                Private Settings As XElement
-
-                Public Function ReadFromDevice() As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Copy(Me, Owner.Instrument, False, "Pumped", "SelectedLanguage")
-                    Settings = If(Owner.Instrument.Element("Configuration") Is Nothing, Nothing, New XElement(Owner.Instrument.Element("Configuration")))
-                    Return True
-                End Function
-
-                Public Function WriteToDevice(a As Object, b As Object) As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Copy(Me, Owner.Instrument, True, "Pumped", "SelectedLanguage")
-                    If Settings IsNot Nothing Then Owner.Instrument.SetElementValue("Configuration", Nothing) : Owner.Instrument.Add(New XElement(Settings))
-                    Return True
-                End Function
-
-                Public Function ReadSplashImages() As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Copy(Me, Owner.Instrument, False, "Splash1Image", "Splash2Image")
-                    Return True
-                End Function
-
-                Public Function SetSplash(n As Integer, img As String) As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Put(Owner.Instrument, "Splash" & n & "Image", If(img, ""))
-                    Return True
-                End Function
-            End Class
 
             ''' <summary>A clandestine instrument's learnt IR temperature data.</summary>
             Public Class IRTempLearnData
@@ -244,33 +199,10 @@ Namespace Renriren.Device
                 End Function
             End Class
 
-            Public Class LanguageData
-                Inherits DeviceDataObject
-                Public Property ID As Short
-                Public Property Name As String
-                Public Function WriteToDevice(a As Object, b As Object) As Boolean
-                    If Owner?.Instrument Is Nothing Then Return False
-                    Sim.Put(Owner.Instrument, "Language", Name)
-                    Return True
-                End Function
-            End Class
 
-            Private _Config As ConfigurationData
             Private _Learn As IRTempLearnData
-            Private _Language As LanguageData
 
-            Public ReadOnly Property HarmonyConfiguration As ConfigurationData
-                Get
-                    If _Config Is Nothing Then _Config = New ConfigurationData With {.Owner = Me} : _Config.ReadFromDevice()
-                    Return _Config
-                End Get
-            End Property
 
-            Public ReadOnly Property Configuration As ConfigurationData
-                Get
-                    Return HarmonyConfiguration
-                End Get
-            End Property
 
             Public ReadOnly Property IRTempLearn As IRTempLearnData
                 Get
@@ -279,21 +211,12 @@ Namespace Renriren.Device
                 End Get
             End Property
 
-            Public Property Language As LanguageData
-                Get
-                    Return _Language
-                End Get
-                Set(value As LanguageData)
-                    _Language = value
-                    If value IsNot Nothing Then value.Owner = Me
-                End Set
-            End Property
 
             ''' <summary>Re-reads the identity after a reload.</summary>
             Public Function GetIDData() As Boolean
                 If Instrument Is Nothing Then Return False
                 Serial = Sim.Str(Instrument, "Serial")
-                Return HarmonyIdentification.ReadFromDevice()
+                Return Identification.ReadFromDevice()
             End Function
         End Class
     End Class
@@ -314,8 +237,8 @@ Namespace Renriren.Device
             Return LanguageNames.Select(Function(n, i) New LanguageInfo With {.Name = n, .ID = CShort(i + 1)}).ToList()
         End Function
 
-        Public Function GetLanguage(id As Short) As Harmony.LanguageData
-            Return New Harmony.LanguageData With {.ID = id, .Name = LanguageNames(Math.Max(0, Math.Min(LanguageNames.Length - 1, id - 1)))}
+        Public Function GetLanguage(id As Short) As LanguageData
+            Return New LanguageData With {.ID = id, .Name = LanguageNames(Math.Max(0, Math.Min(LanguageNames.Length - 1, id - 1)))}
         End Function
     End Class
 
