@@ -1,0 +1,275 @@
+' Tests of the Configuration page (issue 4): open and read per family, change tracking, write (behind
+' the licence gate), save a named copy and open it, load another device's settings, clock and language.
+Imports System.Xml.Linq
+Imports Renriren.Controls
+Imports Renriren.Device
+Imports Xunit
+
+<Collection("UI")>
+Public Class ConfigurationTests
+    Friend Shared Function MakeDevice(type As DeviceType, serial As String, Optional logging As Integer = 30, Optional home As String = "ACME GAS") As Portable
+        Dim x = <Instrument Family=<%= type.ToString() %> Serial=<%= serial %> Firmware="1.30" PartNumber="X-1" SoftwareVersion="1.3">
+                    <Configuration>
+                        <DataLoggingInterval><%= logging %></DataLoggingInterval>
+                        <OneButtonCalibrationInterval>90</OneButtonCalibrationInterval>
+                        <LoggingInterval><%= logging %></LoggingInterval>
+                        <HomeScreenText><%= home %></HomeScreenText>
+                        <ConfidenceInterval>20</ConfidenceInterval>
+                        <BumpTestIntermittentInterval>14</BumpTestIntermittentInterval>
+                        <Splash2Enable>1</Splash2Enable>
+                        <Splash2Line1>SITE 4</Splash2Line1>
+                        <Splash2Line2>Call the control room</Splash2Line2>
+                        <User1>Ann</User1>
+                        <User2>Bob</User2>
+                        <SelectedUser>1</SelectedUser>
+                        <PositiveSafety><CalDue>AmberSlow</CalDue><PSDefault>1</PSDefault></PositiveSafety>
+                    </Configuration>
+                    <Language><Name>English</Name><Available>English;Francais;Deutsch</Available></Language>
+                </Instrument>
+        Dim d As Portable
+        Select Case type
+            Case DeviceType.T3 : d = New T3
+            Case DeviceType.T4 : d = New T4
+            Case Else : d = New GasPro
+        End Select
+        d.Type = type
+        d.Serial = serial
+        d.Instrument = x
+        Return d
+    End Function
+
+    ''' <summary>Opens the Configuration page of the device in a shown window and waits for the read.</summary>
+    Friend Shared Function Open(d As Portable, ByRef form As Form) As pgConfiguration
+        Dim pg As New PortablesPro.pgConfiguration
+        pg.SetDevice(d)
+        form = New Form With {.Width = 1200, .Height = 900}
+        pg.Dock = DockStyle.Fill
+        form.Controls.Add(pg)
+        form.Show()
+        pg.Init()
+        WaitFor(Function() pg.ActiveConfigPage.Enabled)
+        Return pg
+    End Function
+
+    Friend Shared Sub WaitFor(cond As Func(Of Boolean))
+        Dim t = Now.AddSeconds(20)
+        While Not cond() AndAlso Now < t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(cond(), "timed out")
+    End Sub
+
+    ''' <summary>Closes the progress dialog once it shows a result; gives that result.</summary>
+    Friend Shared Function WhenProgressDone() As Func(Of Boolean?)
+        Dim result As Boolean? = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of dlgProgress)().ToList()
+                                   If f.Success.HasValue Then result = f.Success : t.Stop() : f.btnOK.PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Return Function() result
+    End Function
+
+    ''' <summary>The code behind the licence gate of a write: the changed, visible sections go into the device
+    ''' object and are written to the instrument, as bgwWrite does once the gate lets it through.</summary>
+    Friend Shared Function WriteBehindGate(page As ConfigPage) As List(Of Integer)
+        Dim d = page.Device
+        Dim sections As New List(Of Integer)
+        For Each s In page.Controls.OfType(Of ConfigSection)()
+            If s.IsChanged AndAlso s.Visible Then s.TryToDataStructure() : sections.Add(s.SectionID)
+        Next
+        If sections.Contains(0) Then Assert.True(d.Identification.WriteToDevice(sections, Nothing))
+        Assert.True(d.Configuration.WriteToDevice(sections, Nothing))
+        Return sections
+    End Function
+
+    ''' <summary>A second device object on the same simulated instrument: what a fresh connection reads.</summary>
+    Friend Shared Function Reconnect(d As Portable) As Portable
+        Dim r = MakeDevice(d.Type, d.Serial)
+        r.Instrument = d.Instrument
+        Assert.True(r.Configuration.ReadFromDevice())
+        Return r
+    End Function
+
+    <Fact>
+    Public Sub OpenReadsT3()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T3, "T3-1", logging:=40), f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT3Configuration)
+            Assert.Equal(40D, page.General.nudDataLoggingInterval.Value)
+            Assert.Equal(90D, page.General.nudCalInterval.Value)
+            Assert.Equal("English", page.Lang.cmbLanguage.Text)
+            Assert.False(page.General.IsChanged)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpenReadsT4()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T4, "T4-1"), f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            Assert.Equal("ACME GAS", page.General.txtHome.Text)
+            Assert.Equal(30D, page.General.nudLogging.Value)
+            Assert.Equal("SITE 4", page.Splash.txtHeader.Text)
+            Assert.Equal("Ann", page.Users.txtUser1.Text)
+            Assert.True(page.Users.radUser2.Checked)
+            Assert.Equal("T4-1", page.Production.txtSerial.Text)
+            Assert.False(page.Sounder.Visible)
+            Assert.False(page.General.IsChanged)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpenReadsGasPro()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.GasPro, "GP-1"), f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgGasProConfiguration)
+            Assert.Equal(20D, page.General.nudConfidence.Value)
+            Assert.Equal(14D, page.CalBump.nudBumpInterval.Value)
+            Assert.Equal(1, page.PosSafety.cmbCalDue.SelectedIndex)
+            Assert.Equal("Call the control room", page.Splash.txtInfo.Text)
+            Assert.Equal("Bob", page.Users.txtUser2.Text)
+            Assert.True(page.Sounder.Visible)
+            Assert.False(page.PosSafety.IsChanged)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditingMarksOnlyThatSectionChanged()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T4, "T4-2"), f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            page.General.txtHome.Text = "NEW HOME"
+            Assert.True(page.General.IsChanged)
+            Assert.True(page.General.txtHome.IsChanged)
+            Assert.False(page.Splash.IsChanged)
+            Assert.False(page.Users.IsChanged)
+            page.Users.radUser4.Checked = True
+            Assert.True(page.Users.IsChanged)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub T4WriteBehindTheGateReachesTheInstrument()
+        Dim d = MakeDevice(DeviceType.T4, "T4-3")
+        Dim f As Form = Nothing
+        Dim pg = Open(d, f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            page.General.txtHome.Text = "SHIFT B"
+            page.Splash.txtHeader.Text = "GATE 9"
+            page.Users.txtUser3.Text = "Cy"
+            page.Production.txtSerial.Text = "T4-3A"
+            Dim sections = WriteBehindGate(page)
+            Assert.Equal({0, 1, 4, 7}, sections.OrderBy(Function(x) x).ToArray())
+        End Using
+        Assert.Equal("T4-3A", d.Instrument.@Serial)
+        Dim r = CType(Reconnect(d), T4)
+        Assert.Equal("SHIFT B", r.HarmonyConfiguration.HomeScreenText)
+        Assert.Equal("GATE 9", r.HarmonyConfiguration.Splash2Line1)
+        Assert.Equal("Cy", r.HarmonyConfiguration.User3)
+        Assert.Equal("Ann", r.HarmonyConfiguration.User1)
+    End Sub
+
+    <Fact>
+    Public Sub T3WriteBehindTheGateReachesTheInstrument()
+        Dim d = MakeDevice(DeviceType.T3, "T3-3")
+        Dim f As Form = Nothing
+        Dim pg = Open(d, f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT3Configuration)
+            page.General.nudDataLoggingInterval.Value = 100
+            Assert.Equal({1}, WriteBehindGate(page).ToArray())
+        End Using
+        Assert.Equal(100S, CType(Reconnect(d), T3).TetraConfiguration.DataLoggingInterval)
+    End Sub
+
+    <Fact>
+    Public Sub GasProWriteBehindTheGateReachesTheInstrument()
+        Dim d = MakeDevice(DeviceType.GasPro, "GP-3")
+        Dim f As Form = Nothing
+        Dim pg = Open(d, f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgGasProConfiguration)
+            page.CalBump.nudBumpInterval.Value = 60
+            page.PosSafety.cmbAlarm1.SelectedIndex = 3
+            page.Sounder.cmbAlarm1.SelectedIndex = 4
+            Assert.Equal({2, 3, 6}, WriteBehindGate(page).OrderBy(Function(x) x).ToArray())
+        End Using
+        Dim r = CType(Reconnect(d), GasPro).HarmonyConfiguration
+        Assert.Equal(60S, r.BumpTestIntermittentInterval)
+        Assert.Equal(Harmony.PositiveSafety.PositiveSafetyState.Off, r.PositiveSafety.Alarm1)
+        Assert.Equal(5S, r.Alarm1Tune)
+    End Sub
+
+    <Fact>
+    Public Sub WriteWithoutLicenceFailsOnTheInstrumentAfterClockAndLanguage()
+        Dim d = MakeDevice(DeviceType.T4, "T4-4")
+        Dim f As Form = Nothing
+        Dim pg = Open(d, f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            page.General.txtHome.Text = "REFUSED"
+            page.DateTime.dtpDateTime.Value = Now.AddHours(2)
+            page.Lang.cmbLanguage.SelectedItem = "Deutsch"
+            Dim done = WhenProgressDone()
+            Assert.True(pg.Write())
+            Assert.False(done())
+            WaitFor(Function() page.Enabled)
+            Assert.Equal("ACME GAS", page.General.txtHome.Text)
+        End Using
+        Assert.Equal("ACME GAS", CType(Reconnect(d), T4).HarmonyConfiguration.HomeScreenText)
+        Assert.InRange((d.DeviceClock - Now).TotalMinutes, 119, 121)
+        Assert.Equal("Deutsch", Reconnect(d).Language.Name)
+    End Sub
+
+    <Fact>
+    Public Sub SavedCopyOpensAsAVirtualDeviceWithTheSameValuesAndTakesWrites()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T4, "T4-5"), f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            page.General.txtHome.Text = "COPY HOME"
+            Assert.True(pg.SaveCopy("Site template"))
+        End Using
+        Dim v = DeviceFactory.Open("Site template")
+        Assert.True(v.IsVirtual)
+        Assert.Contains(DeviceFactory.GetVirtualDevices(), Function(x) x.RecordName = "Site template")
+        Dim f2 As Form = Nothing
+        Dim pg2 = Open(v, f2)
+        Using f2
+            Dim page = CType(pg2.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            Assert.Equal("COPY HOME", page.General.txtHome.Text)
+            Assert.Equal("SITE 4", page.Splash.txtHeader.Text)
+            Assert.False(page.Production.Visible)
+            ' A virtual device passes the gate: the write goes to the data store.
+            page.Splash.txtHeader.Text = "STORED"
+            Dim done = WhenProgressDone()
+            pg2.Write()
+            Assert.True(done())
+        End Using
+        Assert.Equal("STORED", CType(DeviceFactory.Open("Site template"), T4).HarmonyConfiguration.Splash2Line1)
+    End Sub
+
+    <Fact>
+    Public Sub LoadTakesAnotherDevicesSettings()
+        Dim other = MakeDevice(DeviceType.T4, "T4-7", logging:=90, home:="OTHER SITE")
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T4, "T4-6"), f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            pg.LoadFrom(other)
+            Assert.Equal("OTHER SITE", page.General.txtHome.Text)
+            Assert.Equal(90D, page.General.nudLogging.Value)
+            Assert.True(page.General.IsChanged)
+            Assert.Equal("T4-6", page.Production.txtSerial.Text)
+        End Using
+    End Sub
+End Class
