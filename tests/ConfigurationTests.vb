@@ -272,4 +272,20 @@ Public Class ConfigurationTests
             Assert.Equal("T4-6", page.Production.txtSerial.Text)
         End Using
     End Sub
+    <Fact>
+    Public Sub SounderPlaysTheChosenToneOnTheInstrumentAndStopsIt()
+        Dim d = MakeDevice(DeviceType.GasPro, "GP-8")
+        Dim f As Form = Nothing
+        Dim pg = Open(d, f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgGasProConfiguration)
+            page.Sounder.cmbPreview.SelectedIndex = 2
+            page.Sounder.btnPlayback.PerformClick()
+            WaitFor(Function() d.Instrument.@Tones = "3")
+            Assert.False(page.Sounder.cmbPreview.Enabled)
+            WaitFor(Function() Not page.Sounder.bgwPreview.IsBusy)
+            page.Sounder.btnPlayback.PerformClick()
+            WaitFor(Function() d.Instrument.@Tones = "0")
+        End Using
+    End Sub
 End Class
