@@ -288,4 +288,63 @@ Public Class ConfigurationTests
             WaitFor(Function() d.Instrument.@Tones = "0")
         End Using
     End Sub
+    ''' <summary>Answers the next file dialog with path, as a user typing it and pressing Open.</summary>
+    Friend Shared Sub AnswerFileDialog(path As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   Dim all = AllControls(f)
+                                   Dim name = all.OfType(Of System.Windows.Forms.ComboBox)().FirstOrDefault(Function(c) c.Name = "fileNameComboBox" OrElse c.DropDownStyle = ComboBoxStyle.DropDown)
+                                   Dim open = all.OfType(Of System.Windows.Forms.Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
+                                   If name IsNot Nothing AndAlso open IsNot Nothing Then
+                                       t.Stop()
+                                       name.Text = path
+                                       open.PerformClick()
+                                       Return
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As List(Of Control)
+        Dim l As New List(Of Control)
+        For Each x As Control In c.Controls
+            l.Add(x)
+            l.AddRange(AllControls(x))
+        Next
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub GasProSplashPictureIsMadeFromTheChosenFileAndWritten()
+        Dim file = IO.Path.Combine(DataFolder, "logo.png")
+        IO.Directory.CreateDirectory(DataFolder)
+        Using b As New Bitmap(128, 128)
+            Using g = Graphics.FromImage(b)
+                g.Clear(Color.White)
+                g.FillRectangle(Brushes.Black, 0, 0, 64, 128)
+            End Using
+            b.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        Dim d = MakeDevice(DeviceType.GasPro, "GP-9")
+        Dim f As Form = Nothing
+        Dim pg = Open(d, f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgGasProConfiguration)
+            WaitFor(Function() pg.pnlCommands.Enabled)
+            page.Splash.chkImage.Checked = True
+            AnswerFileDialog(file)
+            page.Splash.btnSelect.PerformClick()
+            Dim img = CType(page.Splash.imgSplash.Image, Bitmap)
+            Assert.Equal(New Size(64, 64), img.Size)
+            ' Dark, opaque pixels become the background, light ones the foreground.
+            Assert.Equal(Color.Black.ToArgb(), img.GetPixel(10, 30).ToArgb())
+            Assert.Equal(0, img.GetPixel(50, 30).A)
+            Assert.Contains(4, WriteBehindGate(page))
+        End Using
+        Dim stored = CType(Reconnect(d), GasPro).HarmonyConfiguration.Splash2Image
+        Assert.Equal(New Size(64, 64), stored.Size)
+        Assert.Equal(Color.Black.ToArgb(), stored.GetPixel(10, 30).ToArgb())
+    End Sub
 End Class

@@ -92,11 +92,11 @@ Namespace Renriren.Device
     Partial Public Class Portable
 
 
-        ''' <summary>The firmware version as a number (Version "1.25" gives 125).</summary>
+        ''' <summary>The firmware version as a number: its digits ("1.30" gives 130, "1.9.2" gives 192).</summary>
         Public ReadOnly Property VersionValue As Integer
             Get
-                Dim v As Double
-                Return If(Double.TryParse(Version, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, v), CInt(v * 100), 0)
+                Dim digits = New String(If(Version, "").Where(Function(c) Char.IsDigit(c)).ToArray())
+                Return If(digits = "", 0, CInt(digits))
             End Get
         End Property
     End Class
