@@ -347,4 +347,38 @@ Public Class ConfigurationTests
         Assert.Equal(New Size(64, 64), stored.Size)
         Assert.Equal(Color.Black.ToArgb(), stored.GetPixel(10, 30).ToArgb())
     End Sub
+    <Fact>
+    Public Sub LoadButtonOffersTheSavedCopiesOfTheFamily()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T4, "T4-10", home:="TEMPLATE HOME"), f)
+        Using f
+            Assert.True(pg.SaveCopy("Load template"))
+        End Using
+        Dim pgGp = Open(MakeDevice(DeviceType.GasPro, "GP-10"), f)
+        Using f
+            Assert.True(pgGp.SaveCopy("GP template"))
+        End Using
+        Dim pg2 = Open(MakeDevice(DeviceType.T4, "T4-11"), f)
+        Using f
+            Dim offered As New List(Of String)
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   Dim dlg = Application.OpenForms.OfType(Of dlgChoose)().FirstOrDefault()
+                                   If dlg Is Nothing Then Return
+                                   t.Stop()
+                                   For i = 0 To dlg.cmbChoice.Items.Count - 1
+                                       offered.Add(dlg.cmbChoice.GetItemText(dlg.cmbChoice.Items(i)))
+                                   Next
+                                   dlg.cmbChoice.SelectedIndex = offered.IndexOf("Load template")
+                                   dlg.btnOK.PerformClick()
+                               End Sub
+            t.Start()
+            pg2.btnLoad.PerformClick()
+            Assert.Contains("Load template", offered)
+            Assert.DoesNotContain("GP template", offered)
+            Dim page = CType(pg2.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            Assert.Equal("TEMPLATE HOME", page.General.txtHome.Text)
+            Assert.True(page.General.IsChanged)
+        End Using
+    End Sub
 End Class

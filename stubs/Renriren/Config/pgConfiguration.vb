@@ -84,6 +84,11 @@ Namespace Renriren.Controls
             btnOK.Text = AppGlobals.ActiveLanguage.LoadString("OK")
             If items IsNot Nothing Then
                 cmbChoice.DropDownStyle = ComboBoxStyle.DropDownList
+                cmbChoice.FormattingEnabled = True
+                AddHandler cmbChoice.Format, Sub(s, e)
+                                                 Dim d = TryCast(e.ListItem, Renriren.Device.Portable)
+                                                 If d IsNot Nothing Then e.Value = If(d.RecordName, d.Type.ToString() & " " & d.Serial)
+                                             End Sub
                 cmbChoice.Items.AddRange(items.ToArray())
             End If
             pnlDialog.Controls.AddRange({cmbChoice, btnOK})
