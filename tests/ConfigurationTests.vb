@@ -226,7 +226,7 @@ Public Class ConfigurationTests
             Assert.Equal("ACME GAS", page.General.txtHome.Text)
         End Using
         Assert.Equal("ACME GAS", CType(Reconnect(d), T4).HarmonyConfiguration.HomeScreenText)
-        Assert.InRange((d.DeviceClock - Now).TotalMinutes, 119, 121)
+        Assert.InRange((d.GetDateTime() - Now).TotalMinutes, 119, 121)
         Assert.Equal("Deutsch", Reconnect(d).Language.Name)
     End Sub
 

@@ -249,21 +249,6 @@ Namespace Renriren.Device
             Return True
         End Function
 
-        ''' <summary>Sets the instrument's clock (kept as its offset from the PC clock, in seconds).</summary>
-        Public Function SetDateTime(d As Date) As Boolean
-            If Instrument Is Nothing Then Return False
-            Instrument.SetElementValue("ClockOffset", CLng((d - Now).TotalSeconds))
-            Return True
-        End Function
-
-        ''' <summary>The instrument's clock.</summary>
-        Public ReadOnly Property DeviceClock As Date
-            Get
-                Dim o = Store?.Element("ClockOffset")
-                Return Now.AddSeconds(If(o Is Nothing, 0, CLng(o.Value)))
-            End Get
-        End Property
-
         ''' <summary>Whether the unit is registered in the licence, so that it may be written without one. No
         ''' licence can be had here, so no unit is registered.</summary>
         Public Function CheckID(serial As String) As Boolean

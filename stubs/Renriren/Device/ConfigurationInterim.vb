@@ -1,5 +1,5 @@
-' Stand-in for the framework's feature ids, process states and firmware-version number, as the
-' configuration pages call them. Interim, until the shell and calibration areas' versions are
+' Stand-in for the framework's feature ids, process states, instrument clock and firmware-version number,
+' as the configuration pages call them. Interim, until the shell and calibration areas' versions are
 ' merged: then this file goes.
 Imports System.Xml.Linq
 
@@ -91,6 +91,19 @@ Namespace Renriren.Device
 
     Partial Public Class Portable
 
+
+        ''' <summary>Sets the instrument's clock: kept as its ClockOffset attribute, the seconds it runs ahead of the PC.</summary>
+        Public Function SetDateTime(d As Date) As Boolean
+            If Instrument Is Nothing Then Return False
+            Instrument.SetAttributeValue("ClockOffset", Math.Round((d - Now).TotalSeconds).ToString(Globalization.CultureInfo.InvariantCulture))
+            Return True
+        End Function
+
+        ''' <summary>The instrument's clock.</summary>
+        Public Function GetDateTime() As Date
+            Dim o = Instrument?.@ClockOffset
+            Return Now.AddSeconds(If(String.IsNullOrEmpty(o), 0, Double.Parse(o, Globalization.CultureInfo.InvariantCulture)))
+        End Function
 
         ''' <summary>The firmware version as a number: its digits ("1.30" gives 130, "1.9.2" gives 192).</summary>
         Public ReadOnly Property VersionValue As Integer
