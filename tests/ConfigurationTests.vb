@@ -381,4 +381,38 @@ Public Class ConfigurationTests
             Assert.True(page.General.IsChanged)
         End Using
     End Sub
+    <Fact>
+    Public Sub ReopeningKeepsTheFamilyPageBuiltOnce()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T3, "T3-12"), f)
+        Using f
+            Dim first = pg.ActiveConfigPage
+            CType(first, PortablesPro.pgT3Configuration).General.nudDataLoggingInterval.Value = 50
+            pg.Init()
+            Assert.Same(first, pg.ActiveConfigPage)
+            Assert.Equal(1, pg.pnlSections.Controls.Count)
+            ' Not clandestine: the page is not read again, so the edit stays.
+            Assert.Equal(50D, CType(first, PortablesPro.pgT3Configuration).General.nudDataLoggingInterval.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub T3SavedCopyIsWrittenThroughThePageToTheDataStore()
+        Dim f As Form = Nothing
+        Dim pg = Open(MakeDevice(DeviceType.T3, "T3-13", logging:=20), f)
+        Using f
+            Assert.True(pg.SaveCopy("T3 template"))
+        End Using
+        Dim pg2 = Open(DeviceFactory.Open("T3 template"), f)
+        Using f
+            Dim page = CType(pg2.ActiveConfigPage, PortablesPro.pgT3Configuration)
+            Assert.Equal(20D, page.General.nudDataLoggingInterval.Value)
+            Assert.False(page.DateTime.Visible)
+            page.General.nudDataLoggingInterval.Value = 110
+            Dim done = WhenProgressDone()
+            pg2.Write()
+            Assert.True(done())
+        End Using
+        Assert.Equal(110S, CType(DeviceFactory.Open("T3 template"), T3).TetraConfiguration.DataLoggingInterval)
+    End Sub
 End Class
