@@ -165,6 +165,7 @@ Public Class ConfigurationTests
             Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
             page.General.txtHome.Text = "SHIFT B"
             page.Splash.txtHeader.Text = "GATE 9"
+            Assert.Equal("GATE 9", page.Splash.pnlScreen.Line1)
             page.Users.txtUser3.Text = "Cy"
             page.Production.txtSerial.Text = "T4-3A"
             Dim sections = WriteBehindGate(page)
