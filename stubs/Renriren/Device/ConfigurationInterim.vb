@@ -1,15 +1,48 @@
-' Stand-in for the framework's feature ids, process states and firmware-version number, as the
-' configuration pages call them. Interim, until the shell and calibration areas' versions are
+' Stand-in for the framework's feature ids, process states, instrument clock and firmware-version number,
+' as the configuration pages call them. Interim, until the shell and calibration areas' versions are
 ' merged: then this file goes.
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
+    ''' <summary>The order of the first members matters: service pages compare with ClandestineProcesses.</summary>
     Public Enum FeatureType
+        Measure
+        UserCal
+        CLANDESTINE_MODE
+        CLEAR_FAULTS
+        TEST_GAS_ENABLE
+        Device
+        Service
         Alarm
+        LoopControl
+        ZERO
+        GAS
+        ZERO_CAL
+        GAS_CAL
+        SetPellistorSaverMode
+        SetIdealZero
+        SetAutoZero
+        SetCO2Zero
+        SetUserCalibration
+        SetIdealCalibration
+        MaybeSetCardLevel
+        SetHighRangeCal
+        DoHighRangeCal
         AutoPumpDisable
-        BatteryAgeScaler
-        BatterySoH
+        ZeroReference
+        Calibrate
         Bump
+        ClandestineProcesses
+        PostiveSafety
+        SyncAO
+        BatteryAgeScaler
+        PauseSampling
+        D2045
+        BatterySoH
+        TxPortableBattery
+        PumpCommand
+        Pump
+        PumpCalibration
         BumpN
         BumpT90
         BumpTCD
@@ -18,35 +51,18 @@ Namespace Renriren.Device
         BumpTestAdvanced
         BumpTestSmart
         BumpTestSpeedy
-        CLANDESTINE_MODE
-        CLEAR_FAULTS
         CalFieldAuto
         CalProductionAuto
         CalProductionManual
-        Calibrate
         Calibration
         Calibration2
         CalibrationConfigure
-        ClandestineProcesses
         Configure
-        D2045
-        Device
-        DoHighRangeCal
         External
-        GAS
         GASPRO_CONFIGURATION
-        GAS_CAL
         LogDownload
-        LoopControl
-        MaybeSetCardLevel
-        Measure
-        PauseSampling
-        PostiveSafety
         PrecisionBumpTest
         ProtectionTest
-        Pump
-        PumpCalibration
-        PumpCommand
         Purge
         Recal
         Recovery
@@ -55,31 +71,16 @@ Namespace Renriren.Device
         SensorInit
         SensorReInit
         SerialBumpTest
-        Service
-        SetAutoZero
-        SetCO2Zero
-        SetHighRangeCal
-        SetIdealCalibration
-        SetIdealZero
-        SetPellistorSaverMode
-        SetUserCalibration
         Span
         StopCalibrate
         SultanTest
-        SyncAO
-        TEST_GAS_ENABLE
         Tones
-        TxPortableBattery
-        UserCal
         WriteEndSession
         WriteEndSession2
         WriteSensorConfig
-        ZERO
-        ZERO_CAL
         ZeroFieldAuto
         ZeroProductionAuto
         ZeroProductionManual
-        ZeroReference
     End Enum
 
     Public Enum EverywhereProcessStateType
@@ -91,11 +92,24 @@ Namespace Renriren.Device
     Partial Public Class Portable
 
 
-        ''' <summary>The firmware version as a number (Version "1.25" gives 125).</summary>
+        ''' <summary>Sets the instrument's clock: kept as its ClockOffset attribute, the seconds it runs ahead of the PC.</summary>
+        Public Function SetDateTime(d As Date) As Boolean
+            If Instrument Is Nothing Then Return False
+            Instrument.SetAttributeValue("ClockOffset", Math.Round((d - Now).TotalSeconds).ToString(Globalization.CultureInfo.InvariantCulture))
+            Return True
+        End Function
+
+        ''' <summary>The instrument's clock.</summary>
+        Public Function GetDateTime() As Date
+            Dim o = Instrument?.@ClockOffset
+            Return Now.AddSeconds(If(String.IsNullOrEmpty(o), 0, Double.Parse(o, Globalization.CultureInfo.InvariantCulture)))
+        End Function
+
+        ''' <summary>The firmware version as a number: its digits ("1.30" gives 130, "1.9.2" gives 192).</summary>
         Public ReadOnly Property VersionValue As Integer
             Get
-                Dim v As Double
-                Return If(Double.TryParse(Version, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, v), CInt(v * 100), 0)
+                Dim digits = New String(If(Version, "").Where(Function(c) Char.IsDigit(c)).ToArray())
+                Return If(digits = "", 0, CInt(digits))
             End Get
         End Property
     End Class
