@@ -270,4 +270,43 @@ Public Class SensorsTests
         Assert.Equal(35D, again.ChanSection.nudOne1.Value)
         Assert.Equal("SO2", again.ChanSection.txtGas2.Text)
     End Sub
+    ''' <summary>Opens the side bar's Sensors page for the device and waits for the family page's read.</summary>
+    Private Shared Function OpenHost(d As Portable) As pgSensors
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        AppGlobals.ActiveDevice = d
+        Dim pg As New pgSensors
+        pg.SetDevice(d)
+        Dim f As New Form With {.Width = 1400, .Height = 900}
+        pg.Dock = DockStyle.Fill
+        f.Controls.Add(pg)
+        f.Show()
+        pg.Init()
+        ServicePagesTests.WaitFor(Function() pg.ActiveConfigPage.Enabled)
+        Return pg
+    End Function
+
+    <Fact>
+    Public Sub SensorsPageHostsTheFamilyPage()
+        Assert.IsType(Of pgT3Sensors)(OpenHost(MakeT3()).ActiveConfigPage)
+        Assert.IsType(Of pgT4Sensors)(OpenHost(MakeT4()).ActiveConfigPage)
+        Dim gp = OpenHost(MakeGasPro())
+        Assert.IsType(Of pgGasProSensors)(gp.ActiveConfigPage)
+        Assert.Equal("Sensors", gp.HeaderID)
+        gp.Init() ' a second Init keeps the page
+        Assert.Equal(1, gp.pnlSections.Controls.Count)
+    End Sub
+
+    <Fact>
+    Public Sub T3_SaveCopyAndLoadThroughTheSensorsPage()
+        Dim host = OpenHost(MakeT3())
+        Dim pg As pgT3Sensors = host.ActiveConfigPage
+        pg.ChanSection.nudTwo1.Value = 150D
+        Assert.True(host.SaveCopy("T3 copy"))
+        Dim copy = DeviceFactory.Open("T3 copy")
+        Assert.Equal(150.0F, copy.Channels(0).Alarm2Level)
+        Dim other = OpenHost(MakeT3())
+        other.LoadFrom(copy)
+        Assert.Equal(150D, CType(other.ActiveConfigPage, pgT3Sensors).ChanSection.nudTwo1.Value)
+        Assert.True(CType(other.ActiveConfigPage, pgT3Sensors).ChanSection.IsChanged)
+    End Sub
 End Class
