@@ -28,6 +28,18 @@ Namespace Renriren.Controls
             InitValue(index, 0)
         End Sub
 
+        ''' <summary>Owner-drawn lists show each item's text.</summary>
+        Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+            e.DrawBackground()
+            If e.Index >= 0 AndAlso e.Index < Items.Count Then
+                Dim selected = (e.State And DrawItemState.Selected) <> 0
+                TextRenderer.DrawText(e.Graphics, GetItemText(Items(e.Index)), e.Font, e.Bounds,
+                                      If(selected, SystemColors.HighlightText, ForeColor), TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+            End If
+            e.DrawFocusRectangle()
+            MyBase.OnDrawItem(e)
+        End Sub
+
         ''' <summary>The index of the item whose tag equals tag (numbers compared by value), or -1.</summary>
         Public Function GetIndexByTag(tag As Object) As Integer
             For i = 0 To Items.Count - 1

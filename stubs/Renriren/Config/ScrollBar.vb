@@ -19,7 +19,8 @@ Namespace Renriren.Controls
         Public Sub RefreshBar()
             If _Control Is Nothing Then Return
             Dim content = _Control.DisplayRectangle.Height
-            Visible = content > _Control.ClientSize.Height
+            ' A control that scrolls itself (AutoScroll) shows its own bar.
+            Visible = content > _Control.ClientSize.Height AndAlso Not _Control.AutoScroll
             Maximum = Math.Max(0, content)
             LargeChange = Math.Max(1, _Control.ClientSize.Height)
             Value = Math.Min(Math.Max(0, -_Control.AutoScrollPosition.Y), Math.Max(0, Maximum - LargeChange + 1))

@@ -6,7 +6,8 @@ Namespace Renriren.Controls
         Public ReadOnly cmbLanguage As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 200, .Name = "cmbLanguage"}
 
         Public Sub New()
-            Dim flow As New System.Windows.Forms.FlowLayoutPanel With {.Dock = DockStyle.Fill, .Padding = New Padding(HeaderWidth, 4, 4, 4)}
+            Dim flow As New System.Windows.Forms.FlowLayoutPanel With {.Dock = DockStyle.Fill, .Padding = New Padding(4)}
+            Padding = New Padding(HeaderWidth, 0, 0, 0)
             flow.Controls.Add(cmbLanguage)
             Controls.Add(flow)
         End Sub

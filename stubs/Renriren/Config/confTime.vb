@@ -7,7 +7,8 @@ Namespace Renriren.Controls
         Public ReadOnly dtpDateTime As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "dd/MM/yyyy HH:mm:ss", .Width = 200, .Name = "dtpDateTime"}
 
         Public Sub New()
-            Dim flow As New System.Windows.Forms.FlowLayoutPanel With {.Dock = DockStyle.Fill, .Padding = New Padding(HeaderWidth, 4, 4, 4)}
+            Dim flow As New System.Windows.Forms.FlowLayoutPanel With {.Dock = DockStyle.Fill, .Padding = New Padding(4)}
+            Padding = New Padding(HeaderWidth, 0, 0, 0)
             flow.Controls.AddRange({chkPCTime, dtpDateTime})
             Controls.Add(flow)
             AddHandler chkPCTime.CheckedChanged, Sub() dtpDateTime.Enabled = Not chkPCTime.Checked
