@@ -309,4 +309,17 @@ Public Class SensorsTests
         Assert.Equal(150D, CType(other.ActiveConfigPage, pgT3Sensors).ChanSection.nudTwo1.Value)
         Assert.True(CType(other.ActiveConfigPage, pgT3Sensors).ChanSection.IsChanged)
     End Sub
+    <Fact>
+    Public Sub GasPro_TankProOffersPIDWithItsCorrectionFactor()
+        Dim d = MakeGasPro()
+        d.Instrument.SetAttributeValue("TankPro", 1)
+        Dim pg = Open(Of pgGasProSensors)(d)
+        Assert.True(pg.WriteCopyToDatabase("GP tank"))
+        Dim v = Open(Of pgGasProSensors)(DeviceFactory.Open("GP tank"))
+        v.BaySection.cmbBay(3).SelectedIndex = 0 ' PID (no IR, no empty bay on a TankPro)
+        Assert.True(v.ChanSection.nudPIDCorrection4.Visible)
+        Assert.Equal({"VOC"}, v.ChanSection.cmbGas4.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        v.ChanSection.cmbGas4.SelectedIndex = 0
+        Assert.Contains("ppm", v.ChanSection.txtRange4.Text)
+    End Sub
 End Class

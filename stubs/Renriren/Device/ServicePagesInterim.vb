@@ -421,7 +421,6 @@ Namespace Renriren.Device
                 BAYTYPE_TOX
                 BAY_TYPE_KEY_IR
                 BAY_TYPE_KEY_IR_COST
-                BAY_TYPE_KEY_PID
                 BAY_TYPE_KEY_ZIROX
                 CL2
                 COMBFLAM
@@ -456,6 +455,7 @@ Namespace Renriren.Device
                 O2 = Oxygen
                 dPID = DualPID
                 IR_CO2 = CO2_IR
+                BAY_TYPE_KEY_PID = VOCPID
             End Enum
             Public Enum BAY_SENSOR_TYPE
                 None = 0
