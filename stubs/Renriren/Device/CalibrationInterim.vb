@@ -6,50 +6,32 @@ Namespace Renriren.Device
         Descending = 0
         FallingEdge = 0
         Ascending = 1
+        RisingEdge = 1
     End Enum
 
     Partial Public Class CommsObject
         Public Property DBComms As UserDatabaseComms = New UserDatabaseComms
     End Class
 
-    Partial Public Class HarmonyChannel
-        Public Property Characterisation As New Harmony.CharacterisationData
-    End Class
-
     Partial Public Class Device
         Partial Public Class Harmony
-            Public Class CharacterisationData
-                Public Property IRLinearisation As New IRLinearisationData
-                Public Class IRLinearisationData
-                    Public Property LELCrossoverThreshold As Single
-                End Class
-            End Class
+            ''' <summary>The same directions, as the Harmony pages write them (Harmony.AlarmType).</summary>
+            Public Enum AlarmType
+                Descending = 0
+                FallingEdge = 0
+                Ascending = 1
+                RisingEdge = 1
+            End Enum
         End Class
     End Class
 
     Public Class HarmonyOperationalData
         Public Property DualRangeUnits As String = ""
-    End Class
-
-    Partial Public Class GasPro
-        Public ReadOnly Property HarmonyOperational As New HarmonyOperationalData
+        Public ReadOnly Property AllChannelsWarmed As Boolean = True
     End Class
 
     Partial Public Class Harmony
-        Public ReadOnly Property HarmonyConfiguration As New ConfigurationData(Me)
-
-        Public Class ConfigurationData
-            Private ReadOnly Dev As Harmony
-            Public Sub New(dev As Harmony)
-                Me.Dev = dev
-            End Sub
-            ''' <summary>The bump-test interval (days) the instrument holds: BumpInterval of its first channel.</summary>
-            Public ReadOnly Property BumpTestIntermittentInterval As Integer
-                Get
-                    Return CInt(Simulator.Num(Dev.Instrument?.Element("Channel"), "BumpInterval", 1))
-                End Get
-            End Property
-        End Class
+        Public ReadOnly Property HarmonyOperational As New HarmonyOperationalData
 
         ''' <summary>The channel at physical position idx (0-based), Nothing past the last.</summary>
         Public Function HarmonyChannelPhysical(idx As Integer) As HarmonyChannel

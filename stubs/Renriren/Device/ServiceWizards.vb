@@ -1,0 +1,294 @@
+' Stand-in for the framework's device-model members that the service wizards use: the connection (COM port,
+' Modbus address, Modbus comms, which carry the simulated instrument), identity and configuration blocks,
+' language, battery and pump process values, the defaults loader, and the battery records store.
+Imports System.Xml.Linq
+
+Namespace Renriren.Device
+    ''' <summary>Base of the instrument data blocks.</summary>
+    Public Class DeviceDataObject
+        Friend Owner As Portable
+    End Class
+
+    Public Class LanguageInfo
+        Public Property Name As String
+        Public Property ID As Short
+    End Class
+
+    Partial Public Class CommsObject
+        Public Property GasDBComms As GasDatabaseComms = New HarmonyDatabaseComms(DeviceType.None, Nothing, Nothing)
+    End Class
+
+    ''' <summary>The Modbus link to a connected instrument; here it carries the simulated instrument, whose
+    ''' registers are its Register elements (Address, 16-bit Value).</summary>
+    Public Class ModbusComms
+        Public Property Instrument As XElement
+
+        Public Function ReadRegisters(start As Integer, count As Integer) As Boolean
+            If Instrument Is Nothing Then Return False
+            ResultBytes = New Byte(count * 2 - 1) {}
+            For i = 0 To count - 1
+                Dim v = CUShort(Sim.Num(Instrument.Elements("Register").FirstOrDefault(Function(r) Sim.Num(r, "Address") = start + i), "Value"))
+                ResultBytes(2 * i) = CByte(v >> 8) : ResultBytes(2 * i + 1) = CByte(v And &HFF)
+            Next
+            Return True
+        End Function
+
+        Public Function WriteRegisters(start As Integer, data As Byte()) As Boolean
+            If Instrument Is Nothing Then Return False
+            For i = 0 To data.Length \ 2 - 1
+                Dim a = start + i
+                Dim r = Instrument.Elements("Register").FirstOrDefault(Function(x) Sim.Num(x, "Address") = a)
+                If r Is Nothing Then r = New XElement("Register", New XAttribute("Address", a)) : Instrument.Add(r)
+                Sim.Put(r, "Value", CInt(data(2 * i)) << 8 Or data(2 * i + 1))
+            Next
+            Return True
+        End Function
+    End Class
+
+    Public Module DeviceConversions
+        ''' <summary>The IEEE single at offset in register bytes (big-endian).</summary>
+        Public Function FloatFromBytes(bytes As Byte(), offset As Integer) As Single
+            Return AppGlobals.FloatFromBytes(bytes, offset)
+        End Function
+
+        ''' <summary>Puts v at offset in register order (big-endian), or little-endian when swap is False.</summary>
+        Public Sub AddFloatToArray(bytes As Byte(), offset As Integer, v As Single, swap As Boolean)
+            Dim b = BitConverter.GetBytes(v)
+            If swap Then Array.Reverse(b)
+            Array.Copy(b, 0, bytes, offset, 4)
+        End Sub
+    End Module
+
+    Partial Public Class Portable
+        Public Property COMPort As String = ""
+        Public Property ModbusAddress As Integer = 1
+        Private _MBComms As ModbusComms
+
+        ''' <summary>The link to the connected instrument. Giving an object another object's link points it (and
+        ''' its bays and channels) at that instrument, so its writes go there.</summary>
+        Public Property MBComms As ModbusComms
+            Get
+                If _MBComms Is Nothing Then _MBComms = New ModbusComms With {.Instrument = Instrument}
+                Return _MBComms
+            End Get
+            Set(value As ModbusComms)
+                _MBComms = value
+                Instrument = value?.Instrument
+                If Instrument Is Nothing Then Return
+                For Each b In Bays
+                    b.Owner = Me
+                    b.Node = Instrument.Elements("Bay").FirstOrDefault(Function(x) Sim.Num(x, "Index") = b.Index)
+                Next
+                For Each c In Channels
+                    c.Parent = Me
+                    c.Node = ChannelXml(c.Index)
+                    If c.Node Is Nothing Then c.Node = New XElement("Channel", New XAttribute("Index", c.Index)) : Instrument.Add(c.Node)
+                Next
+            End Set
+        End Property
+
+        Public Function SetBumpDueDate(ch As Integer, due As Date) As Boolean
+            Dim node = ChannelXml(ch)
+            If node Is Nothing Then Return False
+            If due <> #1/1/1970# Then Sim.Put(node, "BumpDue", due.ToString("yyyy-MM-dd"))
+            Channels(ch - 1).ReadFromDevice()
+            Return True
+        End Function
+
+        ''' <summary>Battery and pump values the instrument keeps (PumpCommand: {length, rate}).</summary>
+        Public Function GetProcessValue(feature As FeatureType, Optional ch As Integer = 0) As Object
+            Select Case feature
+                Case FeatureType.PumpCommand : Return New Single() {CSng(Sim.Num(Instrument, "PumpLength")), CSng(Sim.Num(Instrument, "PumpRate"))}
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler : Return CSng(Sim.Num(Instrument, "BatteryScaler", 100))
+                Case FeatureType.BatterySoH : Return CSng(Sim.Num(Instrument, "BatterySoH", 100))
+            End Select
+            Dim v As Single = 0
+            Return v
+        End Function
+
+        Friend Function SetInstrumentValue(feature As FeatureType, value As Single()) As Boolean
+            If Instrument Is Nothing Then Return False
+            Select Case feature
+                Case FeatureType.PumpCommand
+                    Sim.Put(Instrument, "PumpLength", value(0))
+                    Sim.Put(Instrument, "PumpRate", value(1))
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler
+                    Sim.Put(Instrument, "BatteryScaler", value(0))
+                Case Else
+                    Sim.Put(Instrument, feature.ToString(), value(0))
+            End Select
+            Return True
+        End Function
+
+        ''' <summary>A process of the whole instrument (not a channel's zero, calibration or bump test): its state is
+        ''' kept as an attribute named after the feature; the pump's result as the PumpCommand state.</summary>
+        Friend Function SetInstrumentState(f As FeatureType, state As Integer) As Boolean
+            If Instrument Is Nothing Then Return IsVirtual
+            If f = FeatureType.Pump Then Sim.Put(Instrument, FeatureType.PumpCommand.ToString(), RunPump(state))
+            Sim.Put(Instrument, f.ToString(), state)
+            Return True
+        End Function
+
+        Friend Function GetInstrumentState(f As FeatureType) As Integer
+            Return CInt(Sim.Num(Instrument, f.ToString()))
+        End Function
+
+        ''' <summary>Pump states: 2 runs the pump, 3 regulates it to the commanded rate, 0 stops it. The result
+        ''' (read as the PumpCommand state): 0 the pump holds the rate, 1 no pump, 2 the rate is beyond the pump's
+        ''' PumpMaxRate, 3 the flow is blocked.</summary>
+        Private Function RunPump(state As Integer) As Integer
+            Dim last As Integer = GetProcessState(FeatureType.PumpCommand)
+            If state <> 3 Then Return last
+            Dim rate As Double = Sim.Num(Instrument, "PumpRate")
+            If Sim.Num(Instrument, "Pumped") = 0 Then Return 1
+            If Sim.Num(Instrument, "PumpBlocked") <> 0 Then Return 3
+            If rate > Sim.Num(Instrument, "PumpMaxRate", 150) Then Return 2
+            Sim.Put(Instrument, "PumpFlow", rate)
+            Return 0
+        End Function
+    End Class
+
+    Partial Public Class Device
+        Partial Public Class Harmony
+
+            Partial Public Class CharacterisationData
+                Public Sub New(dev As Portable, gasId As Integer)
+                    Me.New(dev, gasId, 0)
+                End Sub
+                ''' <summary>Writes the zero counts and gain back to the channel (the reverse of ReadCalibrationData).</summary>
+                Public Function WriteCalibrationData() As Boolean
+                    If Node Is Nothing OrElse UserGain = 0 Then Return False
+                    Sim.Put(Node, "ZeroADC", ZeroLevel)
+                    Sim.Put(Node, "Sensitivity", 1 / UserGain)
+                    Return WriteToDevice()
+                End Function
+            End Class
+
+
+            ''' <summary>A clandestine instrument's learnt IR temperature data.</summary>
+            Public Class IRTempLearnData
+                Inherits DeviceDataObject
+                Public Property Learn As String = ""
+                Public Function ReadFromDevice() As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Learn = Sim.Str(Owner.Instrument, "IRTempLearn")
+                    Return True
+                End Function
+                Public Function WriteToDevice(a As Object, b As Object) As Boolean
+                    If Owner?.Instrument Is Nothing Then Return False
+                    Sim.Put(Owner.Instrument, "IRTempLearn", Learn)
+                    Return True
+                End Function
+            End Class
+
+
+            Private _Learn As IRTempLearnData
+
+
+
+            Public ReadOnly Property IRTempLearn As IRTempLearnData
+                Get
+                    If _Learn Is Nothing Then _Learn = New IRTempLearnData With {.Owner = Me}
+                    Return _Learn
+                End Get
+            End Property
+
+
+        End Class
+    End Class
+
+    Partial Public Class HarmonyChannel
+        Public Property BumpDueDate As Long
+        Public Property AmbientGasLevel As Single
+
+        Public Function ReadCrossCalIndex() As Boolean
+            Return Node IsNot Nothing
+        End Function
+    End Class
+
+    Partial Public Class GasDatabaseComms
+        Private Shared ReadOnly LanguageNames As String() = {"English", "French", "Dutch", "German", "Polish", "Italian", "Spanish", "BrazilianPortuguese", "LatinUSSpanish"}
+
+        Public Function GetLanguages() As List(Of LanguageInfo)
+            Return LanguageNames.Select(Function(n, i) New LanguageInfo With {.Name = n, .ID = CShort(i + 1)}).ToList()
+        End Function
+
+        Public Function GetLanguage(id As Short) As LanguageData
+            Return New LanguageData With {.ID = id, .Name = LanguageNames(Math.Max(0, Math.Min(LanguageNames.Length - 1, id - 1)))}
+        End Function
+    End Class
+
+    Partial Public Class UserDatabaseComms
+        Public Class BatteryInfo
+            Public AgeScaler As Single
+            Public Type As DeviceType
+            Public Serial As String
+        End Class
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(factory As Object, x As Object)
+        End Sub
+
+        ''' <summary>Stores a battery's data (table BatteryDetails).</summary>
+        Public Function AddBatteryDetails(b As BatteryInfo) As Boolean
+            Dim key As Integer
+            Return WriteValuesToTable("BatteryDetails", New List(Of ReadWriteObject) From {
+                New ReadWriteObject("Serial", b.Serial, ReadWriteObject.FieldType.Text),
+                New ReadWriteObject("DeviceType", b.Type.ToString(), ReadWriteObject.FieldType.Text),
+                New ReadWriteObject("AgeScaler", b.AgeScaler, ReadWriteObject.FieldType.Number),
+                New ReadWriteObject("Created", Now.ToString("s"), ReadWriteObject.FieldType.Text)}, key, True, "ID")
+        End Function
+
+        ''' <summary>The battery data stored for an instrument, newest first.</summary>
+        Public Function GetBatteryDetails(serial As String) As List(Of BatteryInfo)
+            Return LoadTable("BatteryDetails").Elements("Row").Where(Function(r) r.@Serial = serial).Reverse().
+                Select(Function(r) New BatteryInfo With {.Serial = r.@Serial, .AgeScaler = CSng(Sim.Num(r, "AgeScaler")), .Type = CType([Enum].Parse(GetType(DeviceType), r.@DeviceType), DeviceType)}).ToList()
+        End Function
+    End Class
+End Namespace
+
+Namespace Renriren.Device.AppGlobals
+    Public Module Factories
+        ''' <summary>The database provider the data layer is built on (the data store here is plain XML files).</summary>
+        Public ReadOnly Property DefaultDBFactory As Object = Nothing
+    End Module
+End Namespace
+
+Namespace Renriren.Controls
+    Public Class Globs
+        Public Enum AppType
+            RenrirenHush = LicenseManager.LicenseType.F5420
+        End Enum
+    End Class
+
+    ''' <summary>Factory defaults of an offline configuration.</summary>
+    Public Class DefaultConfig
+        Public Shared Sub Load(config As Renriren.Device.Portable, type As Renriren.Device.DeviceType, company As LicenseManager.CompanyType)
+            config.Type = type
+            config.LoadDefaults()
+        End Sub
+    End Class
+
+    Partial Public Class AppGlobals
+        ''' <summary>A picture of an instrument family: its name on a blank tile.</summary>
+        Public Shared Function GetDeviceImage(t As Renriren.Device.DeviceType, size As AppGlobalsModule.ImageSize, grey As Boolean) As Image
+            Dim px As Integer = If(size = AppGlobalsModule.ImageSize.Huge, 128, 48)
+            Dim bmp As New Bitmap(px, px)
+            Using g = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                TextRenderer.DrawText(g, AppGlobalsModule.GetFriendlyName(t), New Font("Segoe UI", px \ 8), New Rectangle(0, 0, px, px), If(grey, Color.Gray, Color.Black))
+            End Using
+            Return bmp
+        End Function
+    End Class
+
+    Partial Public Module AppGlobalsModule
+        Public Enum ImageSize
+            Small
+            Large
+            Huge
+        End Enum
+    End Module
+End Namespace

@@ -1,0 +1,300 @@
+Imports System.Xml.Linq
+Imports Renriren.Device
+Imports Renriren.Controls
+Imports BAYTYPE = Renriren.Device.Device.Harmony.BAYTYPE
+
+Public Class ServicePagesTests
+    ''' <summary>A simulated T4: bays 1, 2 and 4 fitted (H2S, O2, CH4), bay 3 empty.</summary>
+    Friend Shared Function MakeT4() As T4
+        Dim x = <Instrument Family="T4" Serial="T4-000123" Firmware="1.30" PartNumber="T4-X-1-U" SoftwareVersion="1.3" PCBVersion="0">
+                    <Bay Index="1" SensorType="t4_tox" ChannelAID="1"/>
+                    <Bay Index="2" SensorType="Oxygen" ChannelAID="2"/>
+                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
+                    <Bay Index="4" SensorType="t4_flam" ChannelAID="4"/>
+                    <Channel Index="1" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
+                    <Channel Index="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" Decimals="1" BumpTestLevel="18" Applied="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
+                    <Channel Index="3" Gas="" SensorID="0" Range="100"/>
+                    <Channel Index="4" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14"/>
+                </Instrument>
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
+        d.GetIDData()
+        AppGlobals.ActiveDevice = d
+        Return d
+    End Function
+
+    ''' <summary>A simulated T3 with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
+    Friend Shared Function MakeT3() As T3
+        Dim x = <Instrument Family="T3" Serial="T3-000777" Firmware="2.10" OneButtonCalibrationInterval="90">
+                    <Channel Index="1" Gas="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14"/>
+                    <Channel Index="2" Gas="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
+                    <Channel Index="3" Gas="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" Applied="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
+                    <Channel Index="4" Gas="" SensorID="0" SensorType="0"/>
+                </Instrument>
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        Dim d As New T3 With {.Type = DeviceType.T3, .Instrument = x}
+        d.GetIDData()
+        AppGlobals.ActiveDevice = d
+        Return d
+    End Function
+
+    ''' <summary>A simulated Gas-Pro: bay 1 flam (ch 1), bay 2 O2 (ch 2), bay 3 empty, bay 4 a dual CO/H2S (ch 3 and 4).</summary>
+    Friend Shared Function MakeGasPro() As GasPro
+        Dim x = <Instrument Family="GasPro" Serial="GP-004242" Firmware="1.40" PartNumber="GP-A-B-U" SoftwareVersion="1.4" PCBVersion="256">
+                    <Bay Index="1" SensorType="GasProEx" ChannelAID="1"/>
+                    <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
+                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
+                    <Bay Index="4" SensorType="GasProDUAL" ChannelAID="3" ChannelBID="4"/>
+                    <Channel Index="1" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14"/>
+                    <Channel Index="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" BumpTestLevel="18" Applied="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
+                    <Channel Index="3" Gas="CO" SensorID="1002" Range="500" Units="ppm" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14"/>
+                    <Channel Index="4" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
+                    <Channel Index="5" Gas="" SensorID="0" Range="100"/>
+                </Instrument>
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
+        d.GetIDData()
+        AppGlobals.ActiveDevice = d
+        Return d
+    End Function
+
+    ''' <summary>Shows a page in a window, as the wizard does.</summary>
+    Friend Shared Function Host(page As Control) As Form
+        Dim f As New Form With {.Width = 1400, .Height = 900}
+        page.Dock = DockStyle.Fill
+        f.Controls.Add(page)
+        f.Show()
+        Return f
+    End Function
+
+    Friend Shared Sub WaitFor(cond As Func(Of Boolean))
+        Dim t = Now.AddSeconds(20)
+        While Not cond() AndAlso Now < t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(cond(), "timed out")
+    End Sub
+
+    Private Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
+        Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
+    End Function
+
+    <Fact>
+    Public Sub AddSensorWritesTheNewBayAndChannelToTheInstrument()
+        Dim d = MakeT4()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorAdditions.Add(New ServiceWizard.AddSensorDetails With {.Index = 3, .Type = BAYTYPE.t4_tox, .IncludeDefaults = True,
+                                     .GasChannel1 = New GasDatabaseComms.GasItem With {.ID = 1002, .ChannelIndex = 3}})
+        Dim page As New PortablesPro.swpPerformAdd(wzd)
+        Using Host(page)
+            page.Init()
+            WaitFor(Function() page.btnNext.Visible)
+        End Using
+        Assert.True(page.PageResult)
+        Assert.Equal("t4_tox", Node(d, "Bay", 3).@SensorType)
+        Assert.Equal("3", Node(d, "Bay", 3).@ChannelAID)
+        Assert.Equal("1002", Node(d, "Channel", 3).@SensorID)
+        Assert.Equal("1002", Node(d, "Channel", 3).<Characterisation>.@SensorID)
+        Assert.Equal("1", d.Instrument.@TEST_GAS_ENABLE)
+        Assert.Contains("Write:True", wzd.Events)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveSensorClearsTheBayOnTheInstrument()
+        Dim d = MakeT4()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorRemoveIndices.Add(1)
+        Dim page As New PortablesPro.swpPerformRemove(wzd)
+        Using Host(page)
+            page.Init()
+            WaitFor(Function() page.btnNext.Visible)
+        End Using
+        Assert.True(page.PageResult)
+        Assert.Equal(Harmony.BAYTYPE.Disabled, [Enum].Parse(GetType(Harmony.BAYTYPE), Node(d, "Bay", 1).@SensorType))
+        Assert.Equal("0", Node(d, "Bay", 1).@ChannelAID)
+        Assert.Equal("0", Node(d, "Channel", 1).<Characterisation>.@SensorID)
+        Assert.Equal("t4_flam", Node(d, "Bay", 4).@SensorType)
+    End Sub
+
+    <Fact>
+    Public Sub AlarmLevelsStartFromTheSensorDefaultsAndAreWrittenToTheInstrument()
+        Dim d = MakeT4()
+        Dim page As New PortablesPro.swpAlarmLevels(New ServiceWizard)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.Equal(5D, page.nudOne1.Value)
+            Assert.Equal(10D, page.nudTwo1.Value)
+            Assert.Equal(1, page.cmbOneDir1.SelectedIndex)
+            Assert.False(page.nudOne3.Visible)
+            page.nudOne1.Value = 7
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.Equal("7", Node(d, "Channel", 1).@Alarm1)
+        Assert.Equal("1", Node(d, "Channel", 1).@Alarm1Type)
+        Assert.Equal("23.5", Node(d, "Channel", 2).@Alarm2)
+        Assert.Equal("1", d.Instrument.@Measure)
+    End Sub
+
+    Private Shared Function Container(d As Portable, ch As Integer, level As Single, result As Integer) As CalDataContainer
+        Dim c = d.Channels(ch - 1)
+        Return New CalDataContainer With {.GasName = c.Name, .GasUnit = "ppm", .Range = c.Range, .AlarmOne = c.Alarm1Level, .AlarmTwo = c.Alarm2Level,
+            .CalLevel = level, .PreCal = If(result = -1, -9999, level * 0.8F), .PostCal = If(result = -1, -9999, level), .Result = result, .CalDue = CalcDate(c.CalDueDate)}
+    End Function
+
+    Private Shared Function RunCalDue(d As Portable, results As Integer(), pick As Action(Of PortablesPro.swpCalDueDates)) As ServiceWizard
+        Dim wzd As New ServiceWizard
+        For ch = 1 To 4
+            If results(ch - 1) <> -1 Then wzd.Data.SensorCals(ch - 1) = New ServiceWizard.CalSensorDetails With {.Index = ch, .Level = 20 + ch, .CalResult = results(ch - 1)}
+            If ch <> 3 Then wzd.Data.DataContainers(ch - 1) = Container(d, ch, 20 + ch, results(ch - 1))
+        Next
+        Dim page As New PortablesPro.swpCalDueDates(wzd)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            pick(page)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Return wzd
+    End Function
+
+    <Fact>
+    Public Sub CalDueDatesAreWrittenAndTheReportStoredAndRetrieved()
+        Dim d = MakeT4()
+        ' Channel 1 passed, channel 2 failed, channel 4 passed: custom date for the passed ones.
+        Dim first = RunCalDue(d, {0, 4, -1, 0}, Sub(p)
+                                                    p.radCustom.Checked = True
+                                                    p.dtpCustom.Value = #6/1/2027#
+                                                End Sub)
+        Assert.Equal("2027-06-01", Node(d, "Channel", 1).@CalDue)
+        Assert.Equal(Today.ToString("yyyy-MM-dd"), Node(d, "Channel", 2).@CalDue)
+        Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = first.Data.ReportInfo.Key)
+        Assert.Equal("T4-000123", report.@DeviceSerial)
+        Assert.False(String.IsNullOrEmpty(report.@Verify))
+        Dim rows = UserDatabaseComms.LoadTable(CalDataContainer.ChannelTable).<Row>.Where(Function(r) CInt(r.@ReportKey) = first.Data.ReportInfo.Key).ToList()
+        Assert.Equal({"0", "4", "0"}, rows.Select(Function(r) r.@Result).ToArray())
+
+        ' Next run: channel 4 untested, filled from its last stored calibration when asked.
+        Dim second = RunCalDue(d, {0, 0, -1, -1}, Sub(p)
+                                                     p.radMaintain.Checked = True
+                                                     p.chkRetrieve.Checked = True
+                                                 End Sub)
+        Assert.Equal("2027-06-01", Node(d, "Channel", 1).@CalDue)
+        Dim ch4 = UserDatabaseComms.LoadTable(CalDataContainer.ChannelTable).<Row>.Last(Function(r) CInt(r.@ReportKey) = second.Data.ReportInfo.Key)
+        Assert.Equal("CH4", ch4.@GasName)
+        Assert.Equal("0", ch4.@Result)
+        Assert.Equal("24", ch4.@CalLevel)
+    End Sub
+
+    <Fact>
+    Public Sub TetraCalDueDatesFollowTheInstrumentsIntervalAndFailuresAreDueNow()
+        Dim d = MakeT3()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 100, .CalResult = TetraCalibrationResult.Success}
+        wzd.Data.SensorCals(1) = New ServiceWizard.CalSensorDetails With {.Index = 2, .Level = 25, .CalResult = TetraCalibrationResult.Aborted}
+        For ch = 1 To 3
+            wzd.Data.DataContainers(ch - 1) = Container(d, ch, 50, If(ch = 1, 0, If(ch = 2, 2, -1)))
+        Next
+        Dim page As New PortablesPro.swpCalDueDatesTetra(wzd)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.True(page.radDefault.Checked)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.Equal(Today.AddDays(90).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
+        Assert.Equal(Today.ToString("yyyy-MM-dd"), Node(d, "Channel", 2).@CalDue)
+        Assert.Equal("2023-11-14", Node(d, "Channel", 3).@CalDue)
+        Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = wzd.Data.ReportInfo.Key)
+        Assert.Equal("T3-000777", report.@DeviceSerial)
+        Assert.Equal("2", report.@ReportType)
+    End Sub
+    ''' <summary>Runs a selection page: Init, Select all, Next; gives the wizard's data.</summary>
+    Private Shared Function SelectAll(page As ServiceWizardPage, all As Button, nxt As Button) As ServiceWizard
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            all.PerformClick()
+            Assert.True(nxt.Enabled)
+            nxt.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Return page.Wizard
+    End Function
+
+    Private Shared Function Picked(w As ServiceWizard) As String
+        Return String.Join(",", w.Data.SensorCals.Select(Function(c) If(c Is Nothing, "-", c.Index & ":" & CInt(c.Type))))
+    End Function
+
+    <Fact>
+    Public Sub SensorSelectionForCalibrationPerFamily()
+        MakeT4()
+        Dim t4 As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.SelectForCal}
+        Assert.Equal("1:0,2:0,-,4:0,-", Picked(SelectAll(t4, t4.btnAll, t4.btnNext)))
+        Assert.True(t4.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.BumpTestOnly)
+
+        MakeGasPro()
+        Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.SelectForCal}
+        Assert.Equal("1:0,2:0,3:0,4:0,-", Picked(SelectAll(gp, gp.btnAll, gp.btnNext)))
+        Assert.True(gp.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.Check)
+
+        MakeT3()
+        Dim t3 As New PortablesPro.swpSelectTetraSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectTetraSensors.SelectType.SelectForCal}
+        Assert.Equal("1:0,2:0,3:0,-,-", Picked(SelectAll(t3, t3.btnAll, t3.btnNext)))
+        Assert.True(t3.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.FullCalibration)
+    End Sub
+
+    <Fact>
+    Public Sub SensorSelectionForRemovalListsTheFittedBays()
+        MakeT4()
+        Dim t4 As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.RemoveSensor}
+        Assert.Equal({1, 2, 4}, SelectAll(t4, t4.btnAll, t4.btnNext).Data.SensorRemoveIndices)
+        MakeGasPro()
+        Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.RemoveSensor}
+        Assert.Equal({1, 2, 4}, SelectAll(gp, gp.btnAll, gp.btnNext).Data.SensorRemoveIndices)
+    End Sub
+    <Fact>
+    Public Sub ZeroThenCalibrateWithTheDialsPage()
+        Dim d = MakeT4()
+        ' Channel 4's sensor has lost most of its response: its calibration must fail on gain.
+        Node(d, "Channel", 4).SetAttributeValue("Sensitivity", 10)
+        Node(d, "Channel", 4).SetAttributeValue("Response", 3)
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 25}
+        wzd.Data.SensorCals(3) = New ServiceWizard.CalSensorDetails With {.Index = 4, .Level = 50}
+        Dim zero As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Zero}
+        Using Host(zero)
+            zero.Init()
+            WaitFor(Function() zero.btnZero.Enabled)
+            zero.btnZero.PerformClick()
+            If Not zero.btnZero.Enabled = False Then zero.btnZero.PerformClick()
+            WaitFor(Function() zero.btnZero.Text = "Continue")
+            zero.Deinit()
+        End Using
+        Assert.Contains("Zero:True", wzd.Events)
+        Assert.InRange(wzd.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
+
+        Dim cal As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Cal}
+        Using Host(cal)
+            cal.Init()
+            ' The user applies the test gas.
+            Node(d, "Channel", 1).SetAttributeValue("Applied", 25)
+            Node(d, "Channel", 4).SetAttributeValue("Applied", 50)
+            WaitFor(Function() cal.btnZero.Visible)
+            cal.Deinit()
+        End Using
+        Assert.Equal(0, wzd.Data.DataContainers(0).Result)
+        Assert.Equal(CInt(Harmony.CAL_RESULT.CAL_RESULT_GAIN_LOW), wzd.Data.DataContainers(3).Result)
+        Assert.Contains("Calibrate:False", wzd.Events)
+        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
+        Assert.Equal("2023-11-14", Node(d, "Channel", 4).@CalDue)
+    End Sub
+End Class
