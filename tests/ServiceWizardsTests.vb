@@ -27,6 +27,7 @@ Public Class ServiceWizardsTests
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Height = 900}
         pg = New PortablesPro.pgServicing
         Dim f = ServicePagesTests.Host(pg)
+        AddHandler f.Disposed, Sub() BoxTimer?.Stop() ' no answerer outlives its test
         pg.Init()
         Return f
     End Function
