@@ -108,6 +108,17 @@ Public Class ConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub AScannedInstrumentShowsTheSettingsItHolds()
+        Dim f As Form = Nothing
+        Dim pg = Open(Simulator.Scan().OfType(Of T4).First(), f)
+        Using f
+            Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
+            Assert.Equal("NORTH SITE", page.General.txtHome.Text)
+            Assert.Equal("A. Patel", page.Users.txtUser1.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OpenReadsT4()
         Dim f As Form = Nothing
         Dim pg = Open(MakeDevice(DeviceType.T4, "T4-1"), f)

@@ -206,6 +206,13 @@ Public Class SensorsTests
     End Sub
 
     <Fact>
+    Public Sub GasPro_AScannedInstrumentShowsItsBaysAndChannels()
+        Dim pg = Open(Of pgGasProSensors)(Simulator.Scan().OfType(Of GasPro).First())
+        Assert.Equal(30D, pg.ChanSection.nudOne1.Value)
+        Assert.Equal("H2S", pg.ChanSection.txtName2.Text)
+    End Sub
+
+    <Fact>
     Public Sub GasPro_OpenReadsAndVirtualBayChangeFillsChannels()
         Dim d = MakeGasPro()
         Dim pg = Open(Of pgGasProSensors)(d)
