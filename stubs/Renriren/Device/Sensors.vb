@@ -69,7 +69,7 @@ Namespace Renriren.Device
         ''' <summary>The TankPro variant (PID allowed in bay 3, IR not).</summary>
         Public ReadOnly Property IsTankPro As Boolean
             Get
-                Return Sim.Num(Store, "TankPro") <> 0
+                Return Simulator.Num(Store, "TankPro") <> 0
             End Get
         End Property
     End Class

@@ -76,10 +76,10 @@ Namespace Renriren.Device
         Public Function GetLatestSensorCalibration(serial As String, gasName As String, calDueSecs As Long) As List(Of Single)
             Dim reports = LoadTable("Reports").Elements("Row").Where(Function(r) r.@DeviceSerial = serial).ToDictionary(Function(r) CInt(r.@ID), Function(r) CLng(r.@Created))
             Dim best = LoadTable(Renriren.Controls.CalDataContainer.ChannelTable).Elements("Row").
-                Where(Function(r) r.@GasName = gasName AndAlso r.@Result = "0" AndAlso reports.ContainsKey(CInt(r.@ReportKey)) AndAlso Sim.Num(r, "CalDue") <= calDueSecs).
+                Where(Function(r) r.@GasName = gasName AndAlso r.@Result = "0" AndAlso reports.ContainsKey(CInt(r.@ReportKey)) AndAlso Simulator.Num(r, "CalDue") <= calDueSecs).
                 OrderByDescending(Function(r) reports(CInt(r.@ReportKey))).FirstOrDefault()
             If best Is Nothing Then Return New List(Of Single)
-            Return {"CalLevel", "PreCal", "PostCal", "CrossCalLevel"}.Select(Function(n) CSng(Sim.Num(best, n))).ToList()
+            Return {"CalLevel", "PreCal", "PostCal", "CrossCalLevel"}.Select(Function(n) CSng(Simulator.Num(best, n))).ToList()
         End Function
     End Class
 End Namespace

@@ -40,10 +40,6 @@ Namespace Renriren.Device
 
     ''' <summary>Reads from / writes to an element's attributes by name.</summary>
     Friend Module Sim
-        Function Num(e As XElement, name As String, Optional def As Double = 0) As Double
-            Dim a = e?.Attribute(name)
-            Return If(a Is Nothing OrElse a.Value = "", def, Double.Parse(a.Value, Globalization.CultureInfo.InvariantCulture))
-        End Function
         Function Str(e As XElement, name As String, Optional def As String = "") As String
             Dim a = e?.Attribute(name)
             Return If(a Is Nothing, def, a.Value)

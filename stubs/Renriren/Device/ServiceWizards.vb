@@ -27,7 +27,7 @@ Namespace Renriren.Device
             If Instrument Is Nothing Then Return False
             ResultBytes = New Byte(count * 2 - 1) {}
             For i = 0 To count - 1
-                Dim v = CUShort(Sim.Num(Instrument.Elements("Register").FirstOrDefault(Function(r) Sim.Num(r, "Address") = start + i), "Value"))
+                Dim v = CUShort(Simulator.Num(Instrument.Elements("Register").FirstOrDefault(Function(r) Simulator.Num(r, "Address") = start + i), "Value"))
                 ResultBytes(2 * i) = CByte(v >> 8) : ResultBytes(2 * i + 1) = CByte(v And &HFF)
             Next
             Return True
@@ -37,7 +37,7 @@ Namespace Renriren.Device
             If Instrument Is Nothing Then Return False
             For i = 0 To data.Length \ 2 - 1
                 Dim a = start + i
-                Dim r = Instrument.Elements("Register").FirstOrDefault(Function(x) Sim.Num(x, "Address") = a)
+                Dim r = Instrument.Elements("Register").FirstOrDefault(Function(x) Simulator.Num(x, "Address") = a)
                 If r Is Nothing Then r = New XElement("Register", New XAttribute("Address", a)) : Instrument.Add(r)
                 Sim.Put(r, "Value", CInt(data(2 * i)) << 8 Or data(2 * i + 1))
             Next
@@ -77,7 +77,7 @@ Namespace Renriren.Device
                 If Instrument Is Nothing Then Return
                 For Each b In Bays
                     b.Owner = Me
-                    b.Node = Instrument.Elements("Bay").FirstOrDefault(Function(x) Sim.Num(x, "Index") = b.Index)
+                    b.Node = Instrument.Elements("Bay").FirstOrDefault(Function(x) Simulator.Num(x, "Index") = b.Index)
                 Next
                 For Each c In Channels
                     c.Parent = Me
@@ -98,9 +98,9 @@ Namespace Renriren.Device
         ''' <summary>Battery and pump values the instrument keeps (PumpCommand: {length, rate}).</summary>
         Public Function GetProcessValue(feature As FeatureType, Optional ch As Integer = 0) As Object
             Select Case feature
-                Case FeatureType.PumpCommand : Return New Single() {CSng(Sim.Num(Instrument, "PumpLength")), CSng(Sim.Num(Instrument, "PumpRate"))}
-                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler : Return CSng(Sim.Num(Instrument, "BatteryScaler", 100))
-                Case FeatureType.BatterySoH : Return CSng(Sim.Num(Instrument, "BatterySoH", 100))
+                Case FeatureType.PumpCommand : Return New Single() {CSng(Simulator.Num(Instrument, "PumpLength")), CSng(Simulator.Num(Instrument, "PumpRate"))}
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler : Return CSng(Simulator.Num(Instrument, "BatteryScaler", 100))
+                Case FeatureType.BatterySoH : Return CSng(Simulator.Num(Instrument, "BatterySoH", 100))
             End Select
             Dim v As Single = 0
             Return v
@@ -130,7 +130,7 @@ Namespace Renriren.Device
         End Function
 
         Friend Function GetInstrumentState(f As FeatureType) As Integer
-            Return CInt(Sim.Num(Instrument, f.ToString()))
+            Return CInt(Simulator.Num(Instrument, f.ToString()))
         End Function
 
         ''' <summary>Pump states: 2 runs the pump, 3 regulates it to the commanded rate, 0 stops it. The result
@@ -139,10 +139,10 @@ Namespace Renriren.Device
         Private Function RunPump(state As Integer) As Integer
             Dim last As Integer = GetProcessState(FeatureType.PumpCommand)
             If state <> 3 Then Return last
-            Dim rate As Double = Sim.Num(Instrument, "PumpRate")
-            If Sim.Num(Instrument, "Pumped") = 0 Then Return 1
-            If Sim.Num(Instrument, "PumpBlocked") <> 0 Then Return 3
-            If rate > Sim.Num(Instrument, "PumpMaxRate", 150) Then Return 2
+            Dim rate As Double = Simulator.Num(Instrument, "PumpRate")
+            If Simulator.Num(Instrument, "Pumped") = 0 Then Return 1
+            If Simulator.Num(Instrument, "PumpBlocked") <> 0 Then Return 3
+            If rate > Simulator.Num(Instrument, "PumpMaxRate", 150) Then Return 2
             Sim.Put(Instrument, "PumpFlow", rate)
             Return 0
         End Function
@@ -244,7 +244,7 @@ Namespace Renriren.Device
         ''' <summary>The battery data stored for an instrument, newest first.</summary>
         Public Function GetBatteryDetails(serial As String) As List(Of BatteryInfo)
             Return LoadTable("BatteryDetails").Elements("Row").Where(Function(r) r.@Serial = serial).Reverse().
-                Select(Function(r) New BatteryInfo With {.Serial = r.@Serial, .AgeScaler = CSng(Sim.Num(r, "AgeScaler")), .Type = CType([Enum].Parse(GetType(DeviceType), r.@DeviceType), DeviceType)}).ToList()
+                Select(Function(r) New BatteryInfo With {.Serial = r.@Serial, .AgeScaler = CSng(Simulator.Num(r, "AgeScaler")), .Type = CType([Enum].Parse(GetType(DeviceType), r.@DeviceType), DeviceType)}).ToList()
         End Function
     End Class
 End Namespace
