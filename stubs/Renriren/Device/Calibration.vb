@@ -132,12 +132,15 @@ Namespace Renriren.Device
                 InProgress = 1
                 CAL_RESULT_NO_GAS_PRESENT = 2
                 GAIN_HIGH = 3
+                CAL_RESULT_GAIN_HIGH = 3
                 GAIN_LOW = 4
+                CAL_RESULT_GAIN_LOW = 4
                 StabilityTimeout = 5
                 INVALID_CHANNEL = 6
                 BumpResultSuccess = 9
                 NoZeroRequired = 15
                 CalResultBadZeroHighDrift = 16
+                CAL_RESULT_BAD_ZERO = 16
                 CalResultBadZeroLowDrift = 17
             End Enum
         End Class
@@ -189,6 +192,7 @@ Namespace Renriren.Device
 
         ''' <summary>The value a process uses next (a gas level, or for a bump test {level, limit %, interval days, stabilisation s}).</summary>
         Public Function SetProcessValue(f As FeatureType, value As Object, Optional ch As Integer = 0) As Boolean
+            If ProcessKind(f) Is Nothing Then Return CType(Me, Portable).SetInstrumentValue(f, If(TypeOf value Is Single(), value, {CSng(value)}))
             Dim x As XElement = ChannelXml(ch)
             If x Is Nothing Then Return Instrument IsNot Nothing
             Dim level As Object = If(TypeOf value Is IList, CType(value, IList)(0), value)
@@ -200,6 +204,7 @@ Namespace Renriren.Device
         ''' <summary>Starts (1) or stops (0) a process on a channel: the gas it expects goes on the sensor, and the
         ''' process ends ProcessSeconds (instrument attribute, default 2) later with a result from the readings.</summary>
         Public Function SetProcessState(f As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
+            If ProcessKind(f) Is Nothing AndAlso f <> FeatureType.StopCalibrate Then Return CType(Me, Portable).SetInstrumentState(f, state)
             If Instrument Is Nothing Then Return False
             Dim chans As IEnumerable(Of XElement) = If(ch = 0, Instrument.Elements("Channel"), {ChannelXml(ch)}).ToList()
             For Each x In chans
@@ -221,6 +226,7 @@ Namespace Renriren.Device
 
         ''' <summary>1 while the channel's process runs, then its result (a CAL_RESULT).</summary>
         Public Function GetProcessState(f As FeatureType, Optional ch As Integer = 0) As Integer
+            If ProcessKind(f) Is Nothing Then Return CType(Me, Portable).GetInstrumentState(f)
             Dim x As XElement = ChannelXml(If(ch = 0, 1, ch))
             If x Is Nothing Then Return CInt(Harmony.CAL_RESULT.INVALID_CHANNEL)
             If x.@Process IsNot Nothing Then
@@ -241,9 +247,9 @@ Namespace Renriren.Device
 
         Private Shared Function ProcessKind(f As FeatureType) As String
             Select Case f
-                Case FeatureType.Zero, FeatureType.ZeroProductionAuto, FeatureType.ZeroProductionManual, FeatureType.SetAutoZero, FeatureType.ZeroReference
+                Case FeatureType.Zero, FeatureType.ZeroProductionAuto, FeatureType.ZeroProductionManual, FeatureType.SetAutoZero, FeatureType.ZeroReference, FeatureType.SetIdealZero, FeatureType.SetCO2Zero, FeatureType.GAS
                     Return "Zero"
-                Case FeatureType.Span, FeatureType.Recal, FeatureType.CalProductionManual, FeatureType.Calibrate
+                Case FeatureType.Span, FeatureType.Recal, FeatureType.CalProductionManual, FeatureType.Calibrate, FeatureType.SetUserCalibration, FeatureType.SetIdealCalibration, FeatureType.ZERO_CAL, FeatureType.GAS_CAL, FeatureType.Bump
                     Return "Span"
                 Case FeatureType.BumpTest, FeatureType.BumpTestSmart, FeatureType.BumpTestAdvanced
                     Return "Bump" & CInt(f)
@@ -266,7 +272,7 @@ Namespace Renriren.Device
         End Function
 
         ''' <summary>The sensor's counts with no gas: Baseline, else what Counts and Applied in the file imply.</summary>
-        Private Shared Function Baseline(x As XElement) As Double
+        Friend Shared Function Baseline(x As XElement) As Double
             If x.Attribute("Baseline") Is Nothing Then x.SetAttributeValue("Baseline", Num(x, "Counts", 1000) - Num(x, If(x.@Air Is Nothing, "Applied", "Air"), 0) * Num(x, "Response", 10))
             Return Num(x, "Baseline", 1000)
         End Function
@@ -329,10 +335,13 @@ Namespace Renriren.Device
     ''' in percent, BumpInterval in days, BumpStabTime in seconds).</summary>
     Partial Public Class Channel
         Private _SerialBumpInterval As Short
-        Public ReadOnly Property BumpTestLevel As Single
+        Public Property BumpTestLevel As Single
             Get
                 Return CSng(Device.Num(Node, "BumpTestLevel", Range / 2))
             End Get
+            Set(value As Single)
+                Node?.SetAttributeValue("BumpTestLevel", value)
+            End Set
         End Property
         Public ReadOnly Property SerialBumpLimit As Single
             Get

@@ -159,7 +159,7 @@ Namespace Renriren.Device
                         DataLogs.Sections.Add(sect)
                         worker.ReportProgress(100 * (i + 1) \ sessions.Count, sect)
                     Next
-                    Store(Dev, Function(e) CInt([Enum].Parse(GetType(TetraEventType), e.@Id)))
+                    InstrumentLogs.Store(Dev, Function(e) CInt([Enum].Parse(GetType(TetraEventType), e.@Id)))
                     Return DataLogs
                 End If
                 Dim items As New List(Of TetraEventLogItem)
@@ -397,7 +397,7 @@ Namespace Renriren.Device
                         count += sect.ItemCount
                         worker.ReportProgress(count, sect)
                     Next
-                    Store(Dev, Function(e) CInt([Enum].Parse(GetType(EVENT_TYPE), e.@Id)))
+                    InstrumentLogs.Store(Dev, Function(e) CInt([Enum].Parse(GetType(EVENT_TYPE), e.@Id)))
                     Return DataLogs
                 End If
                 Dim events = EventsOf(Dev.Instrument)

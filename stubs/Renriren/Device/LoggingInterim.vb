@@ -15,8 +15,4 @@ Namespace Renriren.Device
             FeedbackLock = state
         End Sub
     End Class
-
-    Partial Public Class Portable
-        Public Property MBComms As New ModbusComms
-    End Class
 End Namespace

@@ -68,6 +68,14 @@ Namespace Renriren.Device
         PNUM1021_v3 = 1024
     End Enum
 
+    Partial Public Class Device
+        Public ReadOnly Property IsClandestine As Boolean
+            Get
+                Return Instrument?.@Clandestine = "True"
+            End Get
+        End Property
+    End Class
+
     Partial Public Class T3
         Public Sub New()
             Type = DeviceType.T3
@@ -90,12 +98,11 @@ Namespace Renriren.Device
         Public ReadOnly Property Channels As New List(Of Channel)
         Public Property Bays As New List(Of HarmonyBay)
 
-        ''' <summary>Re-reads identity, bays and channels from the instrument (a virtual device keeps its own).</summary>
-        Public Overridable Sub GetIDData()
-            If Instrument Is Nothing Then Return
-            Serial = Instrument.@Serial
-            Version = Instrument.@Firmware
-            Dim els = Instrument.Elements("Channel").ToList()
+        ''' <summary>Re-reads identity, bays and channels from the instrument (a virtual device: its stored record).</summary>
+        Public Overridable Function GetIDData() As Boolean
+            If Store Is Nothing Then Return False
+            If Instrument IsNot Nothing Then Serial = Instrument.@Serial : Version = Instrument.@Firmware
+            Dim els = Store.Elements("Channel").ToList()
             Dim slots As Integer = Math.Max(els.Count, If(Type = DeviceType.GasPro, 5, 4))
             Do While Bays.Count < 4
                 Bays.Add(New HarmonyBay With {.Index = Bays.Count + 1})
@@ -118,13 +125,18 @@ Namespace Renriren.Device
                     If ch.Node.@SensorType IsNot Nothing AndAlso TypeOf Me Is Harmony Then ch.Bay.SensorType = [Enum].Parse(GetType(Harmony.BAYTYPE), ch.Node.@SensorType, True)
                 End If
             Next
-        End Sub
+            For Each b In Bays
+                b.Owner = Me
+                b.Node = Store.Elements("Bay").FirstOrDefault(Function(x) x.@Index = CStr(b.Index))
+                If Not b.ReadFromDevice() Then
+                    Dim mine = Channels.Where(Function(c) c.Bay Is b AndAlso c.SensorID > 0).ToList()
+                    b.ChannelAID = If(mine.Count > 0, mine(0).Index, 0) : b.ChannelBID = If(mine.Count > 1, mine(1).Index, 0)
+                End If
+                b.LinkChannels()
+            Next
+            Return True
+        End Function
 
-        Public ReadOnly Property IsClandestine As Boolean
-            Get
-                Return Instrument?.@Clandestine = "True"
-            End Get
-        End Property
 
         ''' <summary>The language id of channel ch's unit (1-based channel number); a unit without an id is given as written.</summary>
         Public ReadOnly Property Unit(ch As Integer) As String
@@ -164,16 +176,16 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class Harmony
-        Public ReadOnly Property HarmonyIdentification As New IdentificationData
+        Public ReadOnly Property HarmonyIdentification As IdentificationData
+            Get
+                Return Identification
+            End Get
+        End Property
 
-        Public Overrides Sub GetIDData()
-            MyBase.GetIDData()
-            If Instrument IsNot Nothing Then HarmonyIdentification.PCBVersion = CInt(Simulator.Num(Instrument, "PCBVersion"))
-        End Sub
-
-        Partial Public Class IdentificationData
-            Public Property PCBVersion As ControlBoardVersion
-        End Class
+        Public Overrides Function GetIDData() As Boolean
+            If Instrument IsNot Nothing Then HarmonyIdentification.PCBVersion = [Enum].Parse(GetType(ControlBoardVersion), If(Instrument.@PCBVersion, "0"))
+            Return MyBase.GetIDData()
+        End Function
     End Class
 
     ''' <summary>One channel of an instrument, read from its &lt;Channel&gt; element (Node).</summary>
@@ -213,9 +225,9 @@ Namespace Renriren.Device
 
         ''' <summary>Copies the channel's settings from the instrument (an empty slot reads as SensorID 0).</summary>
         Public Overridable Function ReadFromDevice() As Boolean
-            If Parent?.Instrument Is Nothing Then Return False
+            If Parent?.Store Is Nothing Then Return False
             Dim b As Integer = CInt(Simulator.Num(Node, "Bay"))
-            Bay = If(b >= 1 AndAlso b <= Parent.Bays.Count, Parent.Bays(b - 1), Nothing)
+            If Node?.@Bay IsNot Nothing OrElse Node Is Nothing Then Bay = If(b >= 1 AndAlso b <= Parent.Bays.Count, Parent.Bays(b - 1), Nothing)
             SensorID = CInt(Simulator.Num(Node, "SensorID"))
             SerialNumber = If(Node?.@SensorSerial, "")
             Name = If(Node?.@Gas, "")
@@ -231,6 +243,7 @@ Namespace Renriren.Device
             CalDueDate = Simulator.Secs(Node, "CalDue")
             BumpDueDate = Simulator.Secs(Node, "BumpDue")
             FirstCalDate = Simulator.Secs(Node, "FirstCal")
+            Sim.Copy(Me, Node, False, Fields)
             Return True
         End Function
     End Class
@@ -338,7 +351,6 @@ Namespace Renriren.Device
                 BAYTYPE_TOX
                 BAY_TYPE_KEY_IR
                 BAY_TYPE_KEY_IR_COST
-                BAY_TYPE_KEY_PID
                 BAY_TYPE_KEY_ZIROX
                 CL2
                 COMBFLAM
@@ -373,6 +385,7 @@ Namespace Renriren.Device
                 O2 = Oxygen
                 dPID = DualPID
                 IR_CO2 = CO2_IR
+                BAY_TYPE_KEY_PID = VOCPID
             End Enum
         End Class
     End Class
