@@ -120,6 +120,7 @@ Namespace Renriren.Controls
         Protected ReportsPage As Page
         Protected ReadOnly StatusPages As New Dictionary(Of Renriren.Device.Device, pgStatus)
         Protected ReadOnly CalibratePages As New Dictionary(Of Renriren.Device.Device, pgCalibrate)
+        Protected ReadOnly ConfigurationPages As New Dictionary(Of Renriren.Device.Device, pgConfiguration)
         Protected ReadOnly SummaryPages As New Dictionary(Of Renriren.Device.Device, Page)
         ''' <summary>The instruments the last scans found.</summary>
         Public ReadOnly Property Devices As New List(Of Portable)
