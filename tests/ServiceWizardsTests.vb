@@ -24,6 +24,7 @@ Public Class ServiceWizardsTests
 
     ''' <summary>The Service page in a shown window, at its home tiles.</summary>
     Friend Shared Function OpenService(ByRef pg As PortablesPro.pgServicing) As Form
+        IO.Directory.CreateDirectory(TestSupport.DataFolder)
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Height = 900}
         pg = New PortablesPro.pgServicing
         Dim f = ServicePagesTests.Host(pg)
@@ -161,13 +162,13 @@ Public Class ServiceWizardsTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
-    Friend Shared Sub WaitLong(cond As Func(Of Boolean))
-        Dim t = Now.AddSeconds(40)
+    Friend Shared Sub WaitLong(cond As Func(Of Boolean), Optional state As Func(Of String) = Nothing, Optional secs As Integer = 40)
+        Dim t = Now.AddSeconds(secs)
         While Not cond() AndAlso Now < t
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End While
-        Assert.True(cond(), "timed out")
+        Assert.True(cond(), "timed out " & state?.Invoke())
     End Sub
 
     <Fact>
@@ -279,6 +280,10 @@ Public Class ServiceWizardsTests
         End Using
     End Sub
 
+    Friend Shared Function wzdEvents(pg As pgServicing) As List(Of String)
+        Return pg.CurrentWizard.Events
+    End Function
+
     Friend Shared Function FindAll(Of T As Control)(c As Control) As List(Of T)
         Dim l As New List(Of T)
         For Each x As Control In c.Controls
@@ -350,5 +355,47 @@ Public Class ServiceWizardsTests
             Assert.IsType(Of swpCommonScan)(Page(pg))
             Assert.Equal({AppGlobals.ActiveLanguage.LoadString("ClandestineInvalidScreen")}, boxes)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOnAT4ZeroesCalibratesWritesDueDatesAndReports()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg))
+            Dim w As New PortablesPro.wzdPerformCal(pg)
+            pg.SetPage(w)
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.nudLevel.Value = 25
+            sel.btnNext.PerformClick()
+            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            zero.btnZero.PerformClick()
+            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            zero.btnZero.PerformClick()
+            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            ' The user applies the test gas.
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Gas", 25)
+            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), Function() st() & "|" & String.Join(",", FindAll(Of System.Windows.Forms.Label)(cal).Where(Function(l) l.Visible AndAlso l.Text <> "").Select(Function(l) l.Name & "=" & l.Text)), 150)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Gas", Nothing)
+            cal.btnZero.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, st)
+            Dim due = CType(Page(pg), PortablesPro.swpCalDueDates)
+            due.btnNext.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            Dim rep = CType(Page(pg), swpReportPage)
+            Assert.Equal("H2S", rep.lvReport.Items(0).Text)
+            rep.btnNext.PerformClick()
+            Assert.Same(pg.HomePage, pg.CurrentWizard)
+        End Using
+        Assert.Equal("1", d.Instrument.@PostiveSafety)
+        Dim ch1 = d.Instrument.Elements("Channel").First()
+        Assert.Equal("10", ch1.@Sensitivity)
+        Assert.Equal(Renriren.Device.AppGlobals.CalcSecs(Today.AddDays(180)).ToString(), ch1.@CalDueDate)
+        Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
     End Sub
 End Class

@@ -1,5 +1,6 @@
 ' Stand-in for the framework's instrument kinds. pgSummary compares with 7 (GasPro), 13 (T4) and 15 (T3);
-' the other spellings of one family share its value.
+' the other spellings of one family share its value (wzdPerformCal names the T3 family Tetra500/Tetra2000,
+' swpPerformZeroCalHarmony names the T4 RaeHarmony2).
 Namespace Renriren.Device
     Public Enum DeviceType
         None = 0
@@ -7,8 +8,6 @@ Namespace Renriren.Device
         Tetra = 2
         Tetra4 = 3
         TetraDuo = 4
-        Tetra500 = 5
-        Tetra2000 = 6
         GasPro = 7
         Gas_Pro = 7
         T4GasPro = 7
@@ -23,11 +22,13 @@ Namespace Renriren.Device
         Palm = 12
         T4 = 13
         HAR_LIFE_V2 = 13
+        RaeHarmony2 = 13
         T3v2 = 14
         T3 = 15
+        Tetra500 = 15
+        Tetra2000 = 15
         GasProTK = 16
         GasProC = 17
-        RaeHarmony2 = 18
         PSV30 = 19
         Haven = 20
         ECT = 21

@@ -21,7 +21,7 @@ Namespace Renriren.Controls
             doc.Root.Add(New XElement("Record",
                 New XAttribute("Time", Now.ToString("s")),
                 New XAttribute("Serial", If(dev?.Serial, "")),
-                New XAttribute("Type", If(dev Is Nothing, "", dev.Type.ToString())),
+                New XAttribute("Type", If(dev Is Nothing, "", AppGlobalsModule.GetFriendlyName(dev.Type))),
                 New XAttribute("Wizard", If(wizard, "")),
                 New XAttribute("Action", If(action, "")),
                 New XAttribute("Success", success)))

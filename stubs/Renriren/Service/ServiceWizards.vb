@@ -88,7 +88,8 @@ Namespace Renriren.Controls
                 lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("Failed") & ": " & ex.Message
                 Return False
             End Try
-            If dev Is Nothing OrElse dev.IsVirtual OrElse Not String.Equals(fw.@Family, dev.Type.ToString(), StringComparison.OrdinalIgnoreCase) Then
+            Dim family As Renriren.Device.DeviceType
+            If dev Is Nothing OrElse dev.IsVirtual OrElse Not [Enum].TryParse(fw.@Family, True, family) OrElse family <> dev.Type Then
                 lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("UnacceptableDeviceType")
                 Return False
             End If
