@@ -45,9 +45,9 @@ Public Class ServicePagesTests
                     <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
                     <Bay Index="3" SensorType="None" ChannelAID="0"/>
                     <Bay Index="4" SensorType="GasProDUAL" ChannelAID="3" ChannelBID="4"/>
-                    <Channel Index="1" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
                     <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
-                    <Channel Index="3" Name="CO" SensorID="1002" Range="500" DisplayUnits="0" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
+                    <Channel Index="3" Name="CO" SensorID="1002" Range="500" DisplayUnits="0" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
                     <Channel Index="4" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
                     <Channel Index="5" Name="" SensorID="0" Range="100"/>
                 </Instrument>
@@ -296,5 +296,40 @@ Public Class ServicePagesTests
         Assert.Contains("Calibrate:False", wzd.Events)
         Assert.Equal(CalcSecs(Today.AddDays(180)).ToString(), Node(d, "Channel", 1).@CalDueDate)
         Assert.Equal("1700000000", Node(d, "Channel", 4).@CalDueDate)
+    End Sub
+    <Fact>
+    Public Sub ZeroThenCalibrateAGasProWithTheHarmonyPage()
+        Dim d = MakeGasPro()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .Type = ServiceWizard.CalType.UserCal}
+        wzd.Data.SensorCals(2) = New ServiceWizard.CalSensorDetails With {.Index = 3, .Level = 100, .Type = ServiceWizard.CalType.UserCal}
+        ' The CO channel has drifted: its zero reads 30 counts high until zeroed.
+        Node(d, "Channel", 3).SetAttributeValue("ZeroADC", 1000)
+        Node(d, "Channel", 3).SetAttributeValue("Baseline", 1030)
+        Assert.Equal(3.0F, d.Operational.Value(3))
+        Dim zero As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Zero}
+        Using Host(zero)
+            zero.Init()
+            WaitFor(Function() zero.btnZero.Enabled)
+            zero.btnZero.PerformClick()
+            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = AppGlobals.ActiveLanguage.LoadString("Next"))
+            zero.Deinit()
+        End Using
+        Assert.Contains("Zero:True", wzd.Events)
+        Assert.Equal(1030.0F, wzd.Data.SensorCals(2).ZeroADC)
+        Assert.Equal(0.0F, d.Operational.Value(3))
+
+        Dim cal As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Cal}
+        Using Host(cal)
+            cal.Init()
+            Node(d, "Channel", 1).SetAttributeValue("Gas", 50)
+            Node(d, "Channel", 3).SetAttributeValue("Gas", 100)
+            WaitFor(Function() cal.btnZero.Visible)
+            cal.Deinit()
+        End Using
+        Assert.Contains("Calibrate:True", wzd.Events)
+        Assert.Equal({0, 0}, {wzd.Data.DataContainers(0).Result, wzd.Data.DataContainers(2).Result})
+        Assert.Equal(100.0F, wzd.Data.DataContainers(2).PostCal, 1)
+        Assert.Equal(CalcSecs(Today.AddDays(180)).ToString(), Node(d, "Channel", 3).@CalDueDate)
     End Sub
 End Class

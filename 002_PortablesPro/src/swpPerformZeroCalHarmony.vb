@@ -691,7 +691,7 @@ Public Class swpPerformZeroCalHarmony
         First = False
 
         Select Case ActiveDevice.Type
-            Case DeviceType.GasPro, DeviceType.RaeHarmony2
+            Case DeviceType.GasPro, DeviceType.RaeHarmony2, DeviceType.T4
                 ' Zero is enabled only when the device reports every channel warmed and at least 5
                 ' update cycles have completed. WarmCount stops counting at 5.
                 If Warmup And CType(ActiveDevice, Harmony).HarmonyOperational.AllChannelsWarmed And WarmCount >= 5 Then
