@@ -26,8 +26,8 @@ Public Class ServicePagesTests
     ''' <summary>A simulated T3 with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
     Friend Shared Function MakeT3() As T3
         Dim x = <Instrument Family="T3" Serial="T3-000777" Firmware="2.10" OneButtonCalibrationInterval="90">
-                    <Channel Index="1" Name="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
-                    <Channel Index="2" Name="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
+                    <Channel Index="2" Name="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
                     <Channel Index="3" Name="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
                     <Channel Index="4" Name="" SensorID="0" SensorType="0"/>
                 </Instrument>
@@ -331,5 +331,38 @@ Public Class ServicePagesTests
         Assert.Equal({0, 0}, {wzd.Data.DataContainers(0).Result, wzd.Data.DataContainers(2).Result})
         Assert.Equal(100.0F, wzd.Data.DataContainers(2).PostCal, 1)
         Assert.Equal(CalcSecs(Today.AddDays(180)).ToString(), Node(d, "Channel", 3).@CalDueDate)
+    End Sub
+    <Fact>
+    Public Sub ZeroThenCalibrateAT3WithTheTetraPage()
+        Dim d = MakeT3()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 100, .Type = ServiceWizard.CalType.FullCalibration}
+        wzd.Data.SensorCals(1) = New ServiceWizard.CalSensorDetails With {.Index = 2, .Level = 25, .Type = ServiceWizard.CalType.FullCalibration}
+        ' The H2S sensor answers the gas at twice its stored sensitivity: beyond what a calibration may correct.
+        Node(d, "Channel", 2).SetAttributeValue("Sensitivity", 10)
+        Node(d, "Channel", 2).SetAttributeValue("Response", 25)
+        Dim zero As New PortablesPro.swpPerformZeroCalTetra(wzd) With {.Mode = PortablesPro.swpPerformZeroCalTetra.ZeroCalMode.Zero}
+        Using Host(zero)
+            zero.Init()
+            ' Every control carries the Tetra licence; the page's own update re-enables Zero.
+            WaitFor(Function() zero.btnZero.Enabled)
+            zero.btnZero.PerformClick()
+            WaitFor(Function() wzd.Events.Contains("Zero:True"))
+            zero.Deinit()
+        End Using
+        Assert.Equal(1000.0F, wzd.Data.SensorCals(0).ZeroADC)
+
+        Dim cal As New PortablesPro.swpPerformZeroCalTetra(wzd) With {.Mode = PortablesPro.swpPerformZeroCalTetra.ZeroCalMode.Cal}
+        Using Host(cal)
+            cal.Init()
+            Node(d, "Channel", 1).SetAttributeValue("Gas", 100)
+            Node(d, "Channel", 2).SetAttributeValue("Gas", 25)
+            WaitFor(Function() cal.btnZero.Visible)
+            cal.Deinit()
+        End Using
+        Assert.Equal(0, wzd.Data.DataContainers(0).Result)
+        Assert.Equal(100.0F, wzd.Data.DataContainers(0).PostCal, 1)
+        Assert.Equal(CInt(Harmony.CAL_RESULT.CAL_RESULT_GAIN_HIGH), wzd.Data.DataContainers(1).Result)
+        Assert.Contains("Calibrate:False", wzd.Events)
     End Sub
 End Class

@@ -589,15 +589,15 @@ Public Class swpPerformZeroCalTetra
 
     Private Sub CalibrateChannel(ByVal idx As Integer)
 
-        Dim lbl As Crowcon.Controls.Label = lblChanState(idx + 2)
-        Dim CH As CalHelper = CalDetails(idx + 1)
-        Dim CD As Crowcon.Controls.ServiceWizard.CalSensorDetails = Wizard.Data.SensorCals(idx + 1)
+        Dim lbl As Crowcon.Controls.Label = lblChanState(idx + 1)
+        Dim CH As CalHelper = CalDetails(idx)
+        Dim CD As Crowcon.Controls.ServiceWizard.CalSensorDetails = Wizard.Data.SensorCals(idx)
         If CH IsNot Nothing AndAlso CD IsNot Nothing Then
             If CD.CalNow = True Then
                 Select Case CH.CalState
                     Case CalHelper.State.WaitingForGas
                         lbl.Text = LoadStr("Pending")
-                        If IsGasPresent(idx + 1, CD) = True Then
+                        If IsGasPresent(idx, CD) = True Then
                             CH.CalState = CalHelper.State.WaitingForStable
                             ' Re-enters at once so the channel moves into WaitingForStable
                             ' handling in the same update rather than one tick later.
@@ -655,7 +655,7 @@ Public Class swpPerformZeroCalTetra
                             Dim calbgw As New System.ComponentModel.BackgroundWorker
                             AddHandler calbgw.DoWork, AddressOf Me.bgwCal_DoWork
                             AddHandler calbgw.RunWorkerCompleted, AddressOf Me.bgwCal_RunWorkerCompleted
-                            calbgw.RunWorkerAsync(idx + 1)
+                            calbgw.RunWorkerAsync(idx)
                             ' While this flag is set, bgwUpdate_RunWorkerCompleted stops plotting
                             ' live values for the channel. It extends the dashed series instead.
                             ' bgwCal_RunWorkerCompleted clears the flag.
