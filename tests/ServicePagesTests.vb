@@ -365,4 +365,76 @@ Public Class ServicePagesTests
         Assert.Equal(CInt(Harmony.CAL_RESULT.CAL_RESULT_GAIN_HIGH), wzd.Data.DataContainers(1).Result)
         Assert.Contains("Calibrate:False", wzd.Events)
     End Sub
+    ''' <summary>Ticks the sensor-type item of a bay panel.</summary>
+    Private Shared Function TypeItem(pnl As Control) As PortablesPro.SelectSensorTypeItem
+        Dim it = CType(pnl.Controls(0), PortablesPro.SelectSensorTypeItem)
+        it.Checked = True
+        Return it
+    End Function
+
+    <Fact>
+    Public Sub AddSensorChoiceOnAT4RecordsTheBayTypeAndGas()
+        MakeT4()
+        Dim page As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.AddSensor}
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.False(page.btnNext.Enabled)
+            Dim it = TypeItem(page.pnl3)
+            Assert.Equal("CO 0-500ppm", it.cmbGas.Text)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Dim sa = page.Wizard.Data.SensorAdditions.Single()
+        Assert.Equal(3, sa.Index)
+        Assert.Equal(BAYTYPE.DUAL_HCH4, sa.Type)
+        Assert.Equal(1002, sa.GasChannel1.ID)
+        Assert.Equal(3, sa.GasChannel1.ChannelIndex)
+        Assert.True(sa.IncludeDefaults)
+        Assert.True(page.Wizard.Data.SensorCals(2).Type = ServiceWizard.CalType.CompleteResponseCurve)
+    End Sub
+
+    <Fact>
+    Public Sub AddingAGasProSensorPlacesItsGasOnAFreeChannelAndWritesIt()
+        Dim d = MakeGasPro()
+        Dim wzd As New ServiceWizard
+        Dim sel As New PortablesPro.swpSelectGasProSensors(wzd) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.AddSensor}
+        Dim pos As New PortablesPro.swpSelectGasProChannelPos(wzd)
+        Dim moved As Integer = 0
+        AddHandler sel.NextPage, Sub() moved += 1
+        AddHandler pos.NextPage, Sub() moved += 1
+        Using Host(sel)
+            sel.Init()
+            Assert.Equal(0, sel.pnl1.Controls.Count)
+            TypeItem(sel.pnl4)
+            sel.btnNext.PerformClick()
+            WaitFor(Function() moved = 1)
+        End Using
+        Dim gas = wzd.Data.SensorAdditions.Single().GasChannel1
+        Using Host(pos)
+            pos.Init()
+            Assert.True(pos.cmbChannel5.Visible)
+            Assert.False(pos.cmbChannel1.Visible)
+            Assert.False(pos.btnNext.Enabled)
+            ' The user opens channel 5's list and picks the new gas.
+            GetType(System.Windows.Forms.ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pos.cmbChannel5, {EventArgs.Empty})
+            pos.cmbChannel5.SelectedIndex = 0
+            pos.btnNext.PerformClick()
+            WaitFor(Function() moved = 2)
+        End Using
+        Assert.Equal(5, gas.ChannelIndex)
+
+        Dim add As New PortablesPro.swpPerformAdd(wzd)
+        Using Host(add)
+            add.Init()
+            WaitFor(Function() add.btnNext.Visible)
+        End Using
+        Assert.True(add.PageResult)
+        Assert.Equal("5", Node(d, "Bay", 3).@ChannelAID)
+        Assert.Equal(gas.ID.ToString(), Node(d, "Channel", 5).@SensorID)
+        ' The calibration chosen for bay 3 now sits in channel 5's slot.
+        Assert.Equal(5, wzd.Data.SensorCals(4).Index)
+        Assert.Null(wzd.Data.SensorCals(2))
+    End Sub
 End Class
