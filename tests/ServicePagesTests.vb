@@ -437,4 +437,42 @@ Public Class ServicePagesTests
         Assert.Equal(5, wzd.Data.SensorCals(4).Index)
         Assert.Null(wzd.Data.SensorCals(2))
     End Sub
+    ''' <summary>Answers the next message box with OK, as the user would.</summary>
+    Friend Shared Function AnswerMessageBox() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If TypeOf f Is MessageBoxForm Then f.DialogResult = DialogResult.OK : t.Stop() : Return
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TetraCalDueWriteFailureOffersRetry()
+        Dim d = MakeT3()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 100, .CalResult = 0}
+        wzd.Data.DataContainers(0) = Container(d, 1, 100, 0)
+        Dim page As New PortablesPro.swpCalDueDatesTetra(wzd)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            ' The instrument stops answering before the write.
+            Dim x = d.Instrument
+            d.Instrument = Nothing
+            Using AnswerMessageBox()
+                page.btnNext.PerformClick()
+                WaitFor(Function() page.btnNext.Enabled)
+            End Using
+            Assert.Equal(AppGlobals.ActiveLanguage.LoadString("Retry"), page.btnNext.Text)
+            Assert.False(moved)
+            d.Instrument = x
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.Equal(CalcSecs(Today.AddDays(90)).ToString(), Node(d, "Channel", 1).@CalDueDate)
+    End Sub
 End Class

@@ -189,6 +189,8 @@ Public Class swpPerformZeroCalTetra
                     Return prcSensor2
                 Case 3
                     Return prcSensor3
+                Case 4
+                    Return prcSensor4
                 Case Else
                     Return Nothing
             End Select

@@ -75,6 +75,7 @@ Public Class swpSelectGasProChannelPos
         lblInfo.Text = LoadStr("GasProChannelLocation")
 
         Dim SelectedSensors = Wizard.Data.SensorAdditions
+        Sensors.Clear()
 
         Dim gp = DirectCast(ActiveDevice, GasPro)
 
