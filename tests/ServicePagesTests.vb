@@ -475,4 +475,24 @@ Public Class ServicePagesTests
         End Using
         Assert.Equal(CalcSecs(Today.AddDays(90)).ToString(), Node(d, "Channel", 1).@CalDueDate)
     End Sub
+    <Fact>
+    Public Sub GasProIRHighRangeCalibrationMarksTheChannelCrossCalibrated()
+        Dim d = MakeGasPro()
+        ' Channel 1 is a dual-range IR methane sensor (%LEL switching to %vol).
+        Node(d, "Channel", 1).SetAttributeValue("LELCrossoverThreshold", 5)
+        d.Load()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .CalResult = 0}
+        wzd.Data.DataContainers(0) = Container(d, 1, 50, 0)
+        Dim page As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.HighRangeCal}
+        Using Host(page)
+            page.Init()
+            WaitFor(Function() page.btnZero.Enabled AndAlso d.Instrument.@DoHighRangeCal = "1")
+            page.btnZero.PerformClick()
+            WaitFor(Function() page.btnZero.Enabled AndAlso page.btnZero.Text = AppGlobals.ActiveLanguage.LoadString("Next"))
+            page.Deinit()
+        End Using
+        Assert.True(wzd.Data.DataContainers(0).IsCrossCal)
+        Assert.Equal("2", d.Instrument.@DoHighRangeCal)
+    End Sub
 End Class

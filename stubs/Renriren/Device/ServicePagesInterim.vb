@@ -209,6 +209,23 @@ Namespace Renriren.Device
                         End If
                     End If
                     ProcState(feature & ":" & ch) = result
+                Case FeatureType.DoHighRangeCal
+                    ' 1 arms the IR high-range calibration; 2 runs it on the dual-range (crossover) IR channel
+                    ' with its high-range gas: 0 pass, 3 gain high, 4 gain low, 5 no such channel.
+                    Sim.Put(Instrument, feature.ToString(), state)
+                    ProcState(feature & ":" & ch) = state
+                    If state <> 2 Then Return True
+                    Dim ir = Instrument.Elements("Channel").FirstOrDefault(Function(x) Sim.Num(x, "LELCrossoverThreshold") <> 0)
+                    Dim result As Integer = 5
+                    If ir IsNot Nothing Then
+                        Dim c As Integer = CInt(Sim.Num(ir, "Index"))
+                        Dim high As Double = Sim.Num(ir, "HighRangeGas", 2 * Sim.Num(ir, "Range", 100))
+                        Sim.Put(ir, "Gas", high)
+                        Dim ratio As Double = (Operational.RawGas(c) - Operational.ZeroADC(c)) / (high - Sim.Num(ir, "CleanAir")) / Operational.Sensitivity(c)
+                        result = If(ratio > 1.2, 3, If(ratio < 0.8, 4, 0))
+                        Sim.Put(ir, "Gas", Sim.Num(ir, "CleanAir"))
+                    End If
+                    ProcState(feature & ":" & ch) = result
                 Case FeatureType.Pump
                     ProcState(FeatureType.PumpCommand & ":0") = RunPump(state)
                     Sim.Put(Instrument, feature.ToString(), state)
@@ -224,7 +241,7 @@ Namespace Renriren.Device
         Private ReadOnly Busy As New HashSet(Of String)
         ''' <summary>A zero or calibration reports busy (1) once, then its result.</summary>
         Public Function GetProcessState(feature As FeatureType, Optional ch As Integer = 0) As Integer
-            If Busy.Remove(feature & ":" & ch) Then Return 1
+            If Busy.Remove(feature & ":" & ch) Then Return If(feature = FeatureType.DoHighRangeCal, 2, 1)
             Dim s As Integer = 0
             ProcState.TryGetValue(feature & ":" & ch, s)
             Return s
@@ -579,6 +596,7 @@ Namespace Renriren.Device
                 End Function
                 Public Function ReadFromDevice() As Boolean
                     If Node Is Nothing Then Return False
+                    IRLinearisation.LELCrossoverThreshold = CSng(Sim.Num(Node, "LELCrossoverThreshold"))
                     Sim.Copy(Me, Node.Element("Characterisation"), False, Fields)
                     Return True
                 End Function
