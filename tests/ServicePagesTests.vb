@@ -495,4 +495,37 @@ Public Class ServicePagesTests
         Assert.True(wzd.Data.DataContainers(0).IsCrossCal)
         Assert.Equal("2", d.Instrument.@DoHighRangeCal)
     End Sub
+    <Fact>
+    Public Sub GasProCO2ChannelGetsItsOwnTrueZeroAfterTheOthers()
+        Dim d = MakeGasPro()
+        ' An IR CO2 sensor in bay 3 on channel 5; clean air holds 0.04 %vol CO2.
+        Node(d, "Bay", 3).SetAttributeValue("SensorType", "CO2_IR")
+        Node(d, "Bay", 3).SetAttributeValue("ChannelAID", 5)
+        For Each a In {"Name=CO2", "SensorID=2002", "Range=5", "DisplayUnits=1", "CleanAir=0.04", "Response=2000", "Alarm1Type=1", "Alarm1Level=0.5", "Alarm2Level=1.5"}
+            Node(d, "Channel", 5).SetAttributeValue(a.Split("="c)(0), a.Split("="c)(1))
+        Next
+        d.Load()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .Type = ServiceWizard.CalType.UserCal}
+        wzd.Data.SensorCals(4) = New ServiceWizard.CalSensorDetails With {.Index = 5, .Level = 2.5, .Type = ServiceWizard.CalType.SetHigh}
+        Dim page As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Zero}
+        Using Host(page)
+            page.Init()
+            Assert.True(page.btnZeroCO2.Visible)
+            WaitFor(Function() page.btnZero.Enabled)
+            page.btnZero.PerformClick()
+            WaitFor(Function() page.btnZeroCO2.Enabled)
+            Assert.Null(Node(d, "Channel", 5).@ZeroGas)
+            Assert.Equal("0", Node(d, "Channel", 1).@ZeroGas)
+            page.btnZeroCO2.PerformClick()
+            WaitFor(Function() page.btnNext.Enabled)
+            page.Deinit()
+        End Using
+        Assert.Contains("Zero:True", wzd.Events)
+        Assert.Contains("Zero CO2:True", wzd.Events)
+        Assert.Equal("0", Node(d, "Channel", 5).@ZeroGas)
+        ' Back in clean air the channel reads the ambient CO2.
+        Node(d, "Channel", 5).SetAttributeValue("Gas", 0.04)
+        Assert.Equal(0.04F, d.Operational.Value(5), 3)
+    End Sub
 End Class

@@ -187,8 +187,11 @@ Namespace Renriren.Device
             Dim clean As Double = Sim.Num(node, "CleanAir")
             Select Case feature
                 Case FeatureType.SetIdealZero, FeatureType.SetAutoZero, FeatureType.SetCO2Zero, FeatureType.ZERO, FeatureType.GAS, FeatureType.ZeroReference
-                    ' Clean air: the zero is the raw reading; a zero far from the last one is a bad zero.
-                    Sim.Put(node, "Gas", clean)
+                    ' Clean air (nitrogen for the CO2 true zero): the zero is the raw reading there; a zero far
+                    ' from the last one is a bad zero.
+                    Dim zeroGas As Double = If(feature = FeatureType.SetCO2Zero, 0, clean)
+                    Sim.Put(node, "Gas", zeroGas)
+                    Sim.Put(node, "ZeroGas", zeroGas)
                     Dim raw As Double = Operational.RawGas(ch)
                     Dim span As Double = Sim.Num(node, "Range", 100) * Operational.Sensitivity(ch)
                     ProcState(feature & ":" & ch) = If(Math.Abs(raw - Operational.ZeroADC(ch)) <= 0.2 * span, 0, Harmony.CAL_RESULT.CAL_RESULT_BAD_ZERO)
@@ -199,8 +202,9 @@ Namespace Renriren.Device
                     ProcValue.TryGetValue(feature & ":" & ch, level)
                     Sim.Put(node, "Gas", level)
                     Dim result As Integer = Harmony.CAL_RESULT.CAL_RESULT_NO_GAS_PRESENT
-                    If level <> clean Then
-                        Dim sens As Double = (Operational.RawGas(ch) - Operational.ZeroADC(ch)) / (level - clean)
+                    Dim zg As Double = Sim.Num(node, "ZeroGas", clean)
+                    If level <> zg Then
+                        Dim sens As Double = (Operational.RawGas(ch) - Operational.ZeroADC(ch)) / (level - zg)
                         Dim ratio As Double = sens / Operational.Sensitivity(ch)
                         result = If(ratio < 0.5, Harmony.CAL_RESULT.CAL_RESULT_GAIN_LOW, If(ratio > 2, Harmony.CAL_RESULT.CAL_RESULT_GAIN_HIGH, 0))
                         If result = 0 Then
@@ -221,7 +225,7 @@ Namespace Renriren.Device
                         Dim c As Integer = CInt(Sim.Num(ir, "Index"))
                         Dim high As Double = Sim.Num(ir, "HighRangeGas", 2 * Sim.Num(ir, "Range", 100))
                         Sim.Put(ir, "Gas", high)
-                        Dim ratio As Double = (Operational.RawGas(c) - Operational.ZeroADC(c)) / (high - Sim.Num(ir, "CleanAir")) / Operational.Sensitivity(c)
+                        Dim ratio As Double = (Operational.RawGas(c) - Operational.ZeroADC(c)) / (high - Sim.Num(ir, "ZeroGas", Sim.Num(ir, "CleanAir"))) / Operational.Sensitivity(c)
                         result = If(ratio > 1.2, 3, If(ratio < 0.8, 4, 0))
                         Sim.Put(ir, "Gas", Sim.Num(ir, "CleanAir"))
                     End If
@@ -270,7 +274,8 @@ Namespace Renriren.Device
         ''' <summary>The reading from the raw counts, the stored zero and sensitivity (the gas applied, once calibrated).</summary>
         Public ReadOnly Property Value(ch As Integer) As Single
             Get
-                Return CSng(Sim.Num(Dev.ChannelNode(ch), "CleanAir") + (RawGas(ch) - ZeroADC(ch)) / Sensitivity(ch))
+                Dim n = Dev.ChannelNode(ch)
+                Return CSng(Sim.Num(n, "ZeroGas", Sim.Num(n, "CleanAir")) + (RawGas(ch) - ZeroADC(ch)) / Sensitivity(ch))
             End Get
         End Property
         Default Public ReadOnly Property Item(ch As Integer) As Single
@@ -287,7 +292,7 @@ Namespace Renriren.Device
         End Property
         Friend Function ZeroADC(ch As Integer) As Double
             Dim n = Dev.ChannelNode(ch)
-            Return Sim.Num(n, "ZeroADC", Sim.Num(n, "Baseline", 1000) + Sim.Num(n, "CleanAir") * Sim.Num(n, "Response", 10))
+            Return Sim.Num(n, "ZeroADC", Sim.Num(n, "Baseline", 1000) + Sim.Num(n, "ZeroGas", Sim.Num(n, "CleanAir")) * Sim.Num(n, "Response", 10))
         End Function
         Friend Function Sensitivity(ch As Integer) As Double
             Dim n = Dev.ChannelNode(ch)
