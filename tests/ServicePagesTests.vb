@@ -240,16 +240,20 @@ Public Class ServicePagesTests
         Dim t4 As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.SelectForCal}
         Assert.Equal("1:0,2:0,-,4:0,-", Picked(SelectAll(t4, t4.btnAll, t4.btnNext)))
         Assert.True(t4.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.BumpTestOnly)
+        ' Each level starts at the channel's bump test level.
+        Assert.Equal({25.0F, 18.0F, 50.0F}, {t4.Wizard.Data.SensorCals(0).Level, t4.Wizard.Data.SensorCals(1).Level, t4.Wizard.Data.SensorCals(3).Level})
 
         MakeGasPro()
         Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.SelectForCal}
         Assert.Equal("1:0,2:0,3:0,4:0,-", Picked(SelectAll(gp, gp.btnAll, gp.btnNext)))
         Assert.True(gp.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.Check)
+        Assert.Equal(100.0F, gp.Wizard.Data.SensorCals(2).Level)
 
         MakeT3()
         Dim t3 As New PortablesPro.swpSelectTetraSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectTetraSensors.SelectType.SelectForCal}
         Assert.Equal("1:0,2:0,3:0,-,-", Picked(SelectAll(t3, t3.btnAll, t3.btnNext)))
         Assert.True(t3.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.FullCalibration)
+        Assert.Equal(25.0F, t3.Wizard.Data.SensorCals(1).Level)
     End Sub
 
     <Fact>
@@ -527,5 +531,26 @@ Public Class ServicePagesTests
         ' Back in clean air the channel reads the ambient CO2.
         Node(d, "Channel", 5).SetAttributeValue("Gas", 0.04)
         Assert.Equal(0.04F, d.Operational.Value(5), 3)
+    End Sub
+    <Fact>
+    Public Sub GasProGasChoiceAfterTheZeroLimitsTheCalibrationToTheTickedChannels()
+        MakeGasPro()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 45, .Type = ServiceWizard.CalType.Check}
+        wzd.Data.SensorCals(2) = New ServiceWizard.CalSensorDetails With {.Index = 3, .Level = 90, .Type = ServiceWizard.CalType.Check}
+        Dim page As New PortablesPro.swpSelectGasProSensors(wzd) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.SelectGas}
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.Equal(0, page.pnl2.Controls.Count)
+            CType(page.pnl1.Controls(0), PortablesPro.CalSensorItem).Checked = True
+            Assert.Equal(1, page.pnl3.Controls.Count)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.True(wzd.Data.SensorCals(0).CalNow)
+        Assert.Equal(45.0F, wzd.Data.SensorCals(0).Level)
+        Assert.False(wzd.Data.SensorCals(2).CalNow)
     End Sub
 End Class

@@ -44,7 +44,7 @@ Public Class CalSensorItem
 
         ' Other device types keep the designer placeholder texts.
         Select Case ActiveDevice.Type
-            Case DeviceType.NGD, DeviceType.HGD
+            Case DeviceType.NGD, DeviceType.HGD, DeviceType.T4, DeviceType.GasPro
                 ' Index is 1-based; channel 1 reads element 0.
                 Dim c As HarmonyChannel = CType(ActiveDevice, Device.Harmony).Channels(Index - 1)
                 Dim Name As String
@@ -65,7 +65,7 @@ Public Class CalSensorItem
                 nudLevel.DecimalPlaces = 2
                 nudLevel.Value = _level
                 lblUnit.Text = LoadStr("Unit" & c.DisplayUnits.ToString)
-            Case DeviceType.S5000, DeviceType.S5000Wireless, DeviceType.MX4, DeviceType.MX4Wireless
+            Case DeviceType.S5000, DeviceType.S5000Wireless, DeviceType.MX4, DeviceType.MX4Wireless, DeviceType.T3
                 Dim c As TetraChannel = CType(ActiveDevice, TetraBase).TetraChannel(Index - 1)
                 Dim Name As String = c.Name
 
