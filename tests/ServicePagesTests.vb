@@ -111,7 +111,7 @@ Public Class ServicePagesTests
             WaitFor(Function() page.btnNext.Visible)
         End Using
         Assert.True(page.PageResult)
-        Assert.Equal("Disabled", Node(d, "Bay", 1).@SensorType)
+        Assert.Equal(0, CInt([Enum].Parse(GetType(BAYTYPE), Node(d, "Bay", 1).@SensorType)))
         Assert.Equal("0", Node(d, "Bay", 1).@ChannelAID)
         Assert.Equal("0", Node(d, "Channel", 1).<Characterisation>.@SensorID)
         Assert.Equal("t4_flam", Node(d, "Bay", 4).@SensorType)

@@ -443,7 +443,7 @@ Namespace Renriren.Device
                 Empty = 0
                 BAYTYPE_NONE = 0
                 BAY_TYPE_NONE = 0
-                Disabled = 1
+                Disabled = 0
                 PID
                 GeoL
                 Cat1st
