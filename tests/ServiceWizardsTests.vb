@@ -398,4 +398,49 @@ Public Class ServiceWizardsTests
         Assert.Equal(Renriren.Device.AppGlobals.CalcSecs(Today.AddDays(180)).ToString(), ch1.@CalDueDate)
         Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
     End Sub
+
+    <Fact>
+    Public Sub ReplaceT4SensorBoardReadoptsTheSensorsOnTheNewBoard()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdReplaceT4SensorBoard(pg))
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.ReplaceSensor, sel.SelectionType)
+            Dim item = FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            sel.btnNext.PerformClick()
+            Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
+            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            Assert.True(wr.PageResult)
+            Dim gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
+            Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First().<Characterisation>.@SensorID)
+            wr.btnNext.PerformClick()
+            Assert.IsType(Of PortablesPro.swpAlarmLevels)(Page(pg))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceSensorOnAGasProGoesFromTheChosenSensorToItsChannelPositions()
+        MakeGasPro()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            Dim w As New PortablesPro.wzdReplaceSensor(pg)
+            pg.SetPage(w)
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            Assert.Equal(PortablesPro.swpSelectGasProSensors.SelectType.ReplaceSensor, sel.SelectionType)
+            Dim item = FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.cmbSensor.SelectedIndex = 1
+            item.cmbGas.SelectedIndex = 0
+            sel.btnNext.PerformClick()
+            Assert.IsType(Of PortablesPro.swpSelectGasProChannelPos)(Page(pg))
+            Assert.Equal({1}, w.Data.SensorAdditions.Select(Function(a) a.Index))
+            Assert.False(w.Data.SensorAdditions(0).IncludeDefaults)
+        End Using
+    End Sub
 End Class

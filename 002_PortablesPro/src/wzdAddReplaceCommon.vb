@@ -112,7 +112,7 @@ Public Partial Class wzdAddReplaceCommon
                     Case pgServicing.ProcessType.AddSensor
                         T4SensorPage.SelectionType = swpSelectT4Sensors.SelectType.AddSensor
                         T4SensorPage.InfoText = LoadEStr("SelectFittedSensors")
-                    Case pgServicing.ProcessType.ReplaceSensor, pgServicing.ProcessType.ReplaceBoard
+                    Case pgServicing.ProcessType.ReplaceSensor, pgServicing.ProcessType.ReplaceBoard, pgServicing.ProcessType.ReplaceSensorBoard
                         T4SensorPage.SelectionType = swpSelectT4Sensors.SelectType.ReplaceSensor
                         T4SensorPage.InfoText = LoadStr("SelectReplacedSensors")
                     Case pgServicing.ProcessType.Home, pgServicing.ProcessType.FullBump

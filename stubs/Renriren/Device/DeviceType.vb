@@ -1,6 +1,6 @@
 ' Stand-in for the framework's instrument kinds. pgSummary compares with 7 (GasPro), 13 (T4) and 15 (T3);
 ' the other spellings of one family share its value (wzdPerformCal names the T3 family Tetra500/Tetra2000,
-' swpPerformZeroCalHarmony names the T4 RaeHarmony2).
+' swpPerformZeroCalHarmony names the T4 RaeHarmony2, the T4 sensor-board wizard scans for it as FlexorA4BoardType).
 Namespace Renriren.Device
     Public Enum DeviceType
         None = 0
@@ -42,6 +42,6 @@ Namespace Renriren.Device
         NC_8070CF = 29
         HXG3 = 30
         HWEL = 31
-        FlexorA4BoardType = 32
+        FlexorA4BoardType = 13
     End Enum
 End Namespace
