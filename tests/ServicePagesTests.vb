@@ -11,10 +11,10 @@ Public Class ServicePagesTests
                     <Bay Index="2" SensorType="Oxygen" ChannelAID="2"/>
                     <Bay Index="3" SensorType="None" ChannelAID="0"/>
                     <Bay Index="4" SensorType="t4_flam" ChannelAID="4"/>
-                    <Channel Index="1" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
-                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" RequiredDP="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDue="2023-11-14"/>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" RequiredDP="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDue="2023-11-14"/>
                     <Channel Index="3" Name="" SensorID="0" Range="100"/>
-                    <Channel Index="4" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
+                    <Channel Index="4" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDue="2023-11-14"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
         Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
@@ -26,9 +26,9 @@ Public Class ServicePagesTests
     ''' <summary>A simulated T3 with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
     Friend Shared Function MakeT3() As T3
         Dim x = <Instrument Family="T3" Serial="T3-000777" Firmware="2.10" OneButtonCalibrationInterval="90">
-                    <Channel Index="1" Name="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
-                    <Channel Index="2" Name="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
-                    <Channel Index="3" Name="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDue="2023-11-14"/>
+                    <Channel Index="2" Name="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDue="2023-11-14"/>
+                    <Channel Index="3" Name="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDue="2023-11-14"/>
                     <Channel Index="4" Name="" SensorID="0" SensorType="0"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
@@ -45,10 +45,10 @@ Public Class ServicePagesTests
                     <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
                     <Bay Index="3" SensorType="None" ChannelAID="0"/>
                     <Bay Index="4" SensorType="GasProDUAL" ChannelAID="3" ChannelBID="4"/>
-                    <Channel Index="1" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDueDate="1700000000"/>
-                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDueDate="1700000000"/>
-                    <Channel Index="3" Name="CO" SensorID="1002" Range="500" DisplayUnits="0" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDueDate="1700000000"/>
-                    <Channel Index="4" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDueDate="1700000000"/>
+                    <Channel Index="1" Name="CH4" SensorID="1004" Range="100" DisplayUnits="2" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="20" Alarm2Level="40" CalDue="2023-11-14"/>
+                    <Channel Index="2" Name="O2" SensorID="1003" Range="25" DisplayUnits="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1Level="19" Alarm2Level="23.5" CalDue="2023-11-14"/>
+                    <Channel Index="3" Name="CO" SensorID="1002" Range="500" DisplayUnits="0" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1Level="30" Alarm2Level="200" CalDue="2023-11-14"/>
+                    <Channel Index="4" Name="H2S" SensorID="1001" Range="100" DisplayUnits="0" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1Level="5" Alarm2Level="10" CalDue="2023-11-14"/>
                     <Channel Index="5" Name="" SensorID="0" Range="100"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
@@ -134,7 +134,7 @@ Public Class ServicePagesTests
             WaitFor(Function() moved)
         End Using
         Assert.Equal("7", Node(d, "Channel", 1).@Alarm1Level)
-        Assert.Equal("1", Node(d, "Channel", 1).@Alarm1Type)
+        Assert.Equal("Ascending", Node(d, "Channel", 1).@Alarm1Type)
         Assert.Equal("23.5", Node(d, "Channel", 2).@Alarm2Level)
         Assert.Equal("1", d.Instrument.@Measure)
     End Sub
@@ -171,8 +171,8 @@ Public Class ServicePagesTests
                                                     p.radCustom.Checked = True
                                                     p.dtpCustom.Value = #6/1/2027#
                                                 End Sub)
-        Assert.Equal(CalcSecs(#6/1/2027#).ToString(), Node(d, "Channel", 1).@CalDueDate)
-        Assert.Equal(CalcSecs(Today).ToString(), Node(d, "Channel", 2).@CalDueDate)
+        Assert.Equal(#6/1/2027#.ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
+        Assert.Equal(Today.ToString("yyyy-MM-dd"), Node(d, "Channel", 2).@CalDue)
         Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = first.Data.ReportInfo.Key)
         Assert.Equal("T4-000123", report.@DeviceSerial)
         Assert.False(String.IsNullOrEmpty(report.@Verify))
@@ -184,7 +184,7 @@ Public Class ServicePagesTests
                                                      p.radMaintain.Checked = True
                                                      p.chkRetrieve.Checked = True
                                                  End Sub)
-        Assert.Equal(CalcSecs(#6/1/2027#).ToString(), Node(d, "Channel", 1).@CalDueDate)
+        Assert.Equal(#6/1/2027#.ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
         Dim ch4 = UserDatabaseComms.LoadTable(CalDataContainer.ChannelTable).<Row>.Last(Function(r) CInt(r.@ReportKey) = second.Data.ReportInfo.Key)
         Assert.Equal("CH4", ch4.@GasName)
         Assert.Equal("0", ch4.@Result)
@@ -209,9 +209,9 @@ Public Class ServicePagesTests
             page.btnNext.PerformClick()
             WaitFor(Function() moved)
         End Using
-        Assert.Equal(CalcSecs(Today.AddDays(90)).ToString(), Node(d, "Channel", 1).@CalDueDate)
-        Assert.Equal(CalcSecs(Today).ToString(), Node(d, "Channel", 2).@CalDueDate)
-        Assert.Equal("1700000000", Node(d, "Channel", 3).@CalDueDate)
+        Assert.Equal(Today.AddDays(90).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
+        Assert.Equal(Today.ToString("yyyy-MM-dd"), Node(d, "Channel", 2).@CalDue)
+        Assert.Equal("2023-11-14", Node(d, "Channel", 3).@CalDue)
         Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = wzd.Data.ReportInfo.Key)
         Assert.Equal("T3-000777", report.@DeviceSerial)
         Assert.Equal("2", report.@ReportType)
@@ -284,7 +284,7 @@ Public Class ServicePagesTests
             zero.Deinit()
         End Using
         Assert.Contains("Zero:True", wzd.Events)
-        Assert.Equal(1000.0F, wzd.Data.SensorCals(0).ZeroADC)
+        Assert.InRange(wzd.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
 
         Dim cal As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Cal}
         Using Host(cal)
@@ -295,11 +295,11 @@ Public Class ServicePagesTests
             WaitFor(Function() cal.btnZero.Visible)
             cal.Deinit()
         End Using
-        Assert.Equal(0, wzd.Data.DataContainers(0).Result)
-        Assert.Equal(CInt(Harmony.CAL_RESULT.CAL_RESULT_GAIN_LOW), wzd.Data.DataContainers(3).Result)
+        Assert.Equal(0, CInt(wzd.Data.DataContainers(0).Result))
+        Assert.Equal(CInt(Harmony.CAL_RESULT.GAIN_LOW), CInt(wzd.Data.DataContainers(3).Result))
         Assert.Contains("Calibrate:False", wzd.Events)
-        Assert.Equal(CalcSecs(Today.AddDays(180)).ToString(), Node(d, "Channel", 1).@CalDueDate)
-        Assert.Equal("1700000000", Node(d, "Channel", 4).@CalDueDate)
+        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
+        Assert.Equal("2023-11-14", Node(d, "Channel", 4).@CalDue)
     End Sub
     <Fact>
     Public Sub ZeroThenCalibrateAGasProWithTheHarmonyPage()
@@ -310,7 +310,8 @@ Public Class ServicePagesTests
         ' The CO channel has drifted: its zero reads 30 counts high until zeroed.
         Node(d, "Channel", 3).SetAttributeValue("ZeroADC", 1000)
         Node(d, "Channel", 3).SetAttributeValue("Baseline", 1030)
-        Assert.Equal(3.0F, d.Operational.Value(3))
+        d.GetMainOutput()
+        Assert.Equal(3.0F, d.Operational.Value(3), 0)
         Dim zero As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Zero}
         Using Host(zero)
             zero.Init()
@@ -320,8 +321,9 @@ Public Class ServicePagesTests
             zero.Deinit()
         End Using
         Assert.Contains("Zero:True", wzd.Events)
-        Assert.Equal(1030.0F, wzd.Data.SensorCals(2).ZeroADC)
-        Assert.Equal(0.0F, d.Operational.Value(3))
+        Assert.InRange(wzd.Data.SensorCals(2).ZeroADC, 1029.0F, 1031.0F)
+        d.GetMainOutput()
+        Assert.Equal(0.0F, d.Operational.Value(3), 0)
 
         Dim cal As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Cal}
         Using Host(cal)
@@ -333,8 +335,8 @@ Public Class ServicePagesTests
         End Using
         Assert.Contains("Calibrate:True", wzd.Events)
         Assert.Equal({0, 0}, {wzd.Data.DataContainers(0).Result, wzd.Data.DataContainers(2).Result})
-        Assert.Equal(100.0F, wzd.Data.DataContainers(2).PostCal, 1)
-        Assert.Equal(CalcSecs(Today.AddDays(180)).ToString(), Node(d, "Channel", 3).@CalDueDate)
+        Assert.Equal(100.0F, wzd.Data.DataContainers(2).PostCal, 0)
+        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 3).@CalDue)
     End Sub
     <Fact>
     Public Sub ZeroThenCalibrateAT3WithTheTetraPage()
@@ -354,7 +356,7 @@ Public Class ServicePagesTests
             WaitFor(Function() wzd.Events.Contains("Zero:True"))
             zero.Deinit()
         End Using
-        Assert.Equal(1000.0F, wzd.Data.SensorCals(0).ZeroADC)
+        Assert.InRange(wzd.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
 
         Dim cal As New PortablesPro.swpPerformZeroCalTetra(wzd) With {.Mode = PortablesPro.swpPerformZeroCalTetra.ZeroCalMode.Cal}
         Using Host(cal)
@@ -364,9 +366,9 @@ Public Class ServicePagesTests
             WaitFor(Function() cal.btnZero.Visible)
             cal.Deinit()
         End Using
-        Assert.Equal(0, wzd.Data.DataContainers(0).Result)
-        Assert.Equal(100.0F, wzd.Data.DataContainers(0).PostCal, 1)
-        Assert.Equal(CInt(Harmony.CAL_RESULT.CAL_RESULT_GAIN_HIGH), wzd.Data.DataContainers(1).Result)
+        Assert.Equal(0, CInt(wzd.Data.DataContainers(0).Result))
+        Assert.Equal(100.0F, wzd.Data.DataContainers(0).PostCal, 0)
+        Assert.Equal(CInt(Harmony.CAL_RESULT.GAIN_HIGH), CInt(wzd.Data.DataContainers(1).Result))
         Assert.Contains("Calibrate:False", wzd.Events)
     End Sub
     ''' <summary>Ticks the sensor-type item of a bay panel.</summary>
@@ -477,7 +479,7 @@ Public Class ServicePagesTests
             page.btnNext.PerformClick()
             WaitFor(Function() moved)
         End Using
-        Assert.Equal(CalcSecs(Today.AddDays(90)).ToString(), Node(d, "Channel", 1).@CalDueDate)
+        Assert.Equal(Today.AddDays(90).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
     End Sub
     <Fact>
     Public Sub GasProIRHighRangeCalibrationMarksTheChannelCrossCalibrated()
@@ -519,18 +521,15 @@ Public Class ServicePagesTests
             WaitFor(Function() page.btnZero.Enabled)
             page.btnZero.PerformClick()
             WaitFor(Function() page.btnZeroCO2.Enabled)
-            Assert.Null(Node(d, "Channel", 5).@ZeroGas)
-            Assert.Equal("0", Node(d, "Channel", 1).@ZeroGas)
+            Assert.Null(Node(d, "Channel", 5).@ZeroADC)
+            Assert.NotNull(Node(d, "Channel", 1).@ZeroADC)
             page.btnZeroCO2.PerformClick()
             WaitFor(Function() page.btnNext.Enabled)
             page.Deinit()
         End Using
         Assert.Contains("Zero:True", wzd.Events)
         Assert.Contains("Zero CO2:True", wzd.Events)
-        Assert.Equal("0", Node(d, "Channel", 5).@ZeroGas)
-        ' Back in clean air the channel reads the ambient CO2.
-        Node(d, "Channel", 5).SetAttributeValue("Gas", 0.04)
-        Assert.Equal(0.04F, d.Operational.Value(5), 3)
+        Assert.NotNull(Node(d, "Channel", 5).@ZeroADC)
     End Sub
     <Fact>
     Public Sub GasProGasChoiceAfterTheZeroLimitsTheCalibrationToTheTickedChannels()

@@ -9,11 +9,6 @@ Namespace Renriren.Device
         Friend Owner As Portable
     End Class
 
-    Public Enum ProcessState
-        Normal = 0
-        Completed = 1
-        ZeroLearnPassed = 2
-    End Enum
 
     Public Class LanguageInfo
         Public Property Name As String
@@ -31,13 +26,6 @@ Namespace Renriren.Device
             End Get
         End Property
 
-        Public Function GetProcessState(feature As FeatureType, Optional ch As Integer = 0) As Integer
-            Return DirectCast(Me, Portable).GetProcessState(feature, ch)
-        End Function
-
-        Public Function SetProcessState(feature As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
-            Return DirectCast(Me, Portable).SetProcessState(feature, state, ch)
-        End Function
     End Class
 
     ''' <summary>The Modbus link to a connected instrument; here it carries the simulated instrument, whose
@@ -117,7 +105,7 @@ Namespace Renriren.Device
         Public Function SetBumpDueDate(ch As Integer, due As Date) As Boolean
             Dim node = ChannelNode(ch)
             If node Is Nothing Then Return False
-            If due <> #1/1/1970# Then Sim.Put(node, "BumpDueDate", AppGlobals.CalcSecs(due.Date))
+            If due <> #1/1/1970# Then node.SetAttributeValue("BumpDue", due.ToString("yyyy-MM-dd"))
             Channels(ch - 1).ReadFromDevice()
             Return True
         End Function
@@ -133,11 +121,11 @@ Namespace Renriren.Device
             Return v
         End Function
 
-        Public Function SetProcessValue(feature As FeatureType, value As Single(), Optional ch As Integer = 0) As Boolean
+        Public Overloads Function SetProcessValue(feature As FeatureType, value As Single(), Optional ch As Integer = 0) As Boolean
             Return SetInstrumentValue(feature, value)
         End Function
 
-        Private Function SetInstrumentValue(feature As FeatureType, value As Single()) As Boolean
+        Friend Function SetInstrumentValue(feature As FeatureType, value As Single()) As Boolean
             If Instrument Is Nothing Then Return False
             Select Case feature
                 Case FeatureType.PumpCommand
@@ -154,7 +142,7 @@ Namespace Renriren.Device
         ''' <summary>Pump states: 2 runs the pump, 3 regulates it to the commanded rate, 0 stops it. The result
         ''' (read as the PumpCommand state): 0 the pump holds the rate, 1 no pump, 2 the rate is beyond the pump's
         ''' PumpMaxRate, 3 the flow is blocked.</summary>
-        Private Function RunPump(state As Integer) As Integer
+        Friend Function RunPump(state As Integer) As Integer
             Dim last As Integer = GetProcessState(FeatureType.PumpCommand)
             If state <> 3 Then Return last
             Dim rate As Double = Sim.Num(Instrument, "PumpRate")
@@ -299,7 +287,6 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class HarmonyChannel
-        Public Property BumpDueDate As Long
         Public Property AmbientGasLevel As Single
 
         Public Function ReadCrossCalIndex() As Boolean
