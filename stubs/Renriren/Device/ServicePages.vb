@@ -8,7 +8,7 @@ Namespace Renriren.Device
         Public Function SetCalDueDate(ch As Integer, due As Date) As Boolean
             Dim node = ChannelNode(ch)
             If node Is Nothing Then Return False
-            If due <> #1/1/1970# Then Sim.Put(node, "CalDueDate", AppGlobals.CalcSecs(due.Date))
+            If due <> #1/1/1970# Then node.SetAttributeValue("CalDue", due.ToString("yyyy-MM-dd"))
             Channels(ch - 1).ReadFromDevice()
             Return True
         End Function

@@ -4,45 +4,6 @@
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
-    Public Enum FeatureType
-        Measure
-        UserCal
-        CLANDESTINE_MODE
-        CLEAR_FAULTS
-        TEST_GAS_ENABLE
-        Device
-        Service
-        Alarm
-        LoopControl
-        ZERO
-        GAS
-        ZERO_CAL
-        GAS_CAL
-        SetPellistorSaverMode
-        SetIdealZero
-        SetAutoZero
-        SetCO2Zero
-        SetUserCalibration
-        SetIdealCalibration
-        MaybeSetCardLevel
-        SetHighRangeCal
-        DoHighRangeCal
-        AutoPumpDisable
-        ZeroReference
-        Calibrate
-        Bump
-        ClandestineProcesses
-        PostiveSafety
-        SyncAO
-        BatteryAgeScaler
-        PauseSampling
-        D2045
-        BatterySoH
-        TxPortableBattery
-        PumpCommand
-        Pump
-        PumpCalibration
-    End Enum
 
     Public Enum SensorType
         None = 0
@@ -62,11 +23,11 @@ Namespace Renriren.Device
         Success = 0
         Working = 1
         Aborted = 2
-        CrossCalOK = 3
+        CrossCalOK = 8
         Failed = 4
     End Enum
     Public Enum CalibrationState
-        INITIALISE
+        INITIALISE = 1
     End Enum
     Public Enum DeviceFeatureState
         PIDDisabled
@@ -76,14 +37,6 @@ Namespace Renriren.Device
         AlarmClearToStandard
     End Enum
 
-    Public Module DeviceTimes
-        Public Function CalcDate(secs As Long) As Date
-            Return #1/1/1970#.AddSeconds(secs)
-        End Function
-        Public Function CalcSecs(d As Date) As Long
-            Return AppGlobals.CalcSecs(d)
-        End Function
-    End Module
 
     Partial Public Class CommsObject
         Public Property DBComms As UserDatabaseComms = New UserDatabaseComms
@@ -130,20 +83,6 @@ Namespace Renriren.Device
                 Return Channels.Count
             End Get
         End Property
-        Public ReadOnly Property Operational As New OperationalData(Me)
-        Public ReadOnly Property Range(ch As Integer) As Single
-            Get
-                Return Channels(ch - 1).Range
-            End Get
-        End Property
-        Public ReadOnly Property Unit(ch As Integer) As String
-            Get
-                Dim c = Channels(ch - 1)
-                If TypeOf c Is TetraChannel Then Return CType(c, TetraChannel).Units
-                Return "Unit" & CType(c, HarmonyChannel).DisplayUnits
-            End Get
-        End Property
-
         ''' <summary>The channel's element in the instrument (Nothing for a virtual device).</summary>
         Friend Function ChannelNode(ch As Integer) As XElement
             Return Instrument?.Elements("Channel").FirstOrDefault(Function(x) Sim.Num(x, "Index") = ch)
@@ -170,89 +109,9 @@ Namespace Renriren.Device
             Next
         End Sub
 
-        Private ReadOnly ProcState As New Dictionary(Of String, Integer)
-        Private ReadOnly ProcValue As New Dictionary(Of String, Single)
-
-        Public Function SetProcessValue(feature As FeatureType, value As Single, Optional ch As Integer = 0) As Boolean
-            If feature >= FeatureType.ClandestineProcesses Then Return SetInstrumentValue(feature, {value})
-            ProcValue(feature & ":" & ch) = value
-            Return True
-        End Function
-
-        ''' <summary>Starts or sets a process. Zero features apply clean air and take the zero; calibration
-        ''' features apply the level set by SetProcessValue and compute the gain from the reading.</summary>
-        Public Function SetProcessState(feature As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
-            If Instrument Is Nothing Then Return False
-            Dim node = ChannelNode(ch)
-            Dim clean As Double = Sim.Num(node, "CleanAir")
-            Select Case feature
-                Case FeatureType.SetIdealZero, FeatureType.SetAutoZero, FeatureType.SetCO2Zero, FeatureType.ZERO, FeatureType.GAS, FeatureType.ZeroReference
-                    ' Clean air (nitrogen for the CO2 true zero): the zero is the raw reading there; a zero far
-                    ' from the last one is a bad zero.
-                    Dim zeroGas As Double = If(feature = FeatureType.SetCO2Zero, 0, clean)
-                    Sim.Put(node, "Gas", zeroGas)
-                    Sim.Put(node, "ZeroGas", zeroGas)
-                    Dim raw As Double = Operational.RawGas(ch)
-                    Dim span As Double = Sim.Num(node, "Range", 100) * Operational.Sensitivity(ch)
-                    ProcState(feature & ":" & ch) = If(Math.Abs(raw - Operational.ZeroADC(ch)) <= 0.2 * span, 0, Harmony.CAL_RESULT.CAL_RESULT_BAD_ZERO)
-                    Sim.Put(node, "ZeroADC", raw)
-                Case FeatureType.SetUserCalibration, FeatureType.SetIdealCalibration, FeatureType.Calibrate, FeatureType.Bump, FeatureType.ZERO_CAL, FeatureType.GAS_CAL
-                    ' Test gas at the level set before: the new sensitivity is the counts it gives per unit.
-                    Dim level As Single = 0
-                    ProcValue.TryGetValue(feature & ":" & ch, level)
-                    Sim.Put(node, "Gas", level)
-                    Dim result As Integer = Harmony.CAL_RESULT.CAL_RESULT_NO_GAS_PRESENT
-                    Dim zg As Double = Sim.Num(node, "ZeroGas", clean)
-                    If level <> zg Then
-                        Dim sens As Double = (Operational.RawGas(ch) - Operational.ZeroADC(ch)) / (level - zg)
-                        Dim ratio As Double = sens / Operational.Sensitivity(ch)
-                        result = If(ratio < 0.5, Harmony.CAL_RESULT.CAL_RESULT_GAIN_LOW, If(ratio > 2, Harmony.CAL_RESULT.CAL_RESULT_GAIN_HIGH, 0))
-                        If result = 0 Then
-                            Sim.Put(node, "Sensitivity", sens)
-                            Sim.Put(node, "CalDueDate", AppGlobals.CalcSecs(Today.AddDays(Sim.Num(node, "CalInterval", 180))))
-                        End If
-                    End If
-                    ProcState(feature & ":" & ch) = result
-                Case FeatureType.DoHighRangeCal
-                    ' 1 arms the IR high-range calibration; 2 runs it on the dual-range (crossover) IR channel
-                    ' with its high-range gas: 0 pass, 3 gain high, 4 gain low, 5 no such channel.
-                    Sim.Put(Instrument, feature.ToString(), state)
-                    ProcState(feature & ":" & ch) = state
-                    If state <> 2 Then Return True
-                    Dim ir = Instrument.Elements("Channel").FirstOrDefault(Function(x) Sim.Num(x, "LELCrossoverThreshold") <> 0)
-                    Dim result As Integer = 5
-                    If ir IsNot Nothing Then
-                        Dim c As Integer = CInt(Sim.Num(ir, "Index"))
-                        Dim high As Double = Sim.Num(ir, "HighRangeGas", 2 * Sim.Num(ir, "Range", 100))
-                        Sim.Put(ir, "Gas", high)
-                        Dim ratio As Double = (Operational.RawGas(c) - Operational.ZeroADC(c)) / (high - Sim.Num(ir, "ZeroGas", Sim.Num(ir, "CleanAir"))) / Operational.Sensitivity(c)
-                        result = If(ratio > 1.2, 3, If(ratio < 0.8, 4, 0))
-                        Sim.Put(ir, "Gas", Sim.Num(ir, "CleanAir"))
-                    End If
-                    ProcState(feature & ":" & ch) = result
-                Case FeatureType.Pump
-                    ProcState(FeatureType.PumpCommand & ":0") = RunPump(state)
-                    Sim.Put(Instrument, feature.ToString(), state)
-                Case Else
-                    ProcState(feature & ":" & ch) = state
-                    Sim.Put(Instrument, feature.ToString(), state)
-                    Return True
-            End Select
-            Busy.Add(feature & ":" & ch)
-            Return True
-        End Function
-
-        Private ReadOnly Busy As New HashSet(Of String)
-        ''' <summary>A zero or calibration reports busy (1) once, then its result.</summary>
-        Public Function GetProcessState(feature As FeatureType, Optional ch As Integer = 0) As Integer
-            If Busy.Remove(feature & ":" & ch) Then Return If(feature = FeatureType.DoHighRangeCal, 2, 1)
-            Dim s As Integer = 0
-            ProcState.TryGetValue(feature & ":" & ch, s)
-            Return s
-        End Function
-
+        ''' <summary>Refreshes the live readings.</summary>
         Public Function GetMainOutput() As Boolean
-            Return Instrument IsNot Nothing
+            Return Operational.ReadFromDevice()
         End Function
 
         Public Sub LoadDefaults()
@@ -265,82 +124,64 @@ Namespace Renriren.Device
         End Sub
     End Class
 
-    ''' <summary>Live readings: the gas applied to each channel, and the raw counts it gives.</summary>
-    Public Class OperationalData
-        Private ReadOnly Dev As Portable
-        Public Sub New(d As Portable)
-            Dev = d
-        End Sub
-        ''' <summary>The reading from the raw counts, the stored zero and sensitivity (the gas applied, once calibrated).</summary>
-        Public ReadOnly Property Value(ch As Integer) As Single
-            Get
-                Dim n = Dev.ChannelNode(ch)
-                Return CSng(Sim.Num(n, "ZeroGas", Sim.Num(n, "CleanAir")) + (RawGas(ch) - ZeroADC(ch)) / Sensitivity(ch))
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(ch As Integer) As Single
-            Get
-                Return Value(ch)
-            End Get
-        End Property
-        ''' <summary>The sensor's counts: Baseline + gas applied (clean air if none) x Response.</summary>
-        Public ReadOnly Property RawGas(ch As Integer) As Short
-            Get
-                Dim n = Dev.ChannelNode(ch)
-                Return CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, Sim.Num(n, "Baseline", 1000) + Sim.Num(n, "Gas", Sim.Num(n, "CleanAir")) * Sim.Num(n, "Response", 10))))
-            End Get
-        End Property
-        Friend Function ZeroADC(ch As Integer) As Double
-            Dim n = Dev.ChannelNode(ch)
-            Return Sim.Num(n, "ZeroADC", Sim.Num(n, "Baseline", 1000) + Sim.Num(n, "ZeroGas", Sim.Num(n, "CleanAir")) * Sim.Num(n, "Response", 10))
-        End Function
-        Friend Function Sensitivity(ch As Integer) As Double
-            Dim n = Dev.ChannelNode(ch)
-            Return Sim.Num(n, "Sensitivity", Sim.Num(n, "Response", 10))
-        End Function
+    Partial Public Class Operational
         Public ReadOnly Property AllChannelsWarmed As Boolean
             Get
                 Return True
             End Get
         End Property
+        ''' <summary>The unit key of a dual-range channel's upper range.</summary>
         Public ReadOnly Property DualRangeUnits As String
             Get
-                Return "%LEL"
+                Return "%VOL"
             End Get
         End Property
-        Public Function ReadFromDevice() As Boolean
-            Return Dev.Instrument IsNot Nothing
-        End Function
     End Class
 
     Partial Public Class Channel
         Friend Owner As Portable
         Friend Node As XElement
+        ''' <summary>The channel's element of the simulated instrument.</summary>
+        Public Property Xml As XElement
+            Get
+                Return Node
+            End Get
+            Set(value As XElement)
+                Node = value
+            End Set
+        End Property
         Public Property Index As Integer
         Public Property Name As String = ""
+        Public Property DisplayName As String = ""
         Public Property Range As Single
         Public Property Alarm1Level As Single
+        Public Property Alarm1Type As AlarmType
         Public Property Alarm2Level As Single
         Public Property BumpTestLevel As Single
         Public Property Bay As HarmonyBay
-        Public Property CalDueDate As Long
+        Public Property CalDueDate As UInteger
         Public Property CalInterval As Integer
-        Public Property SensorID As Integer
+        Public Property SensorID As Integer = 1
         Public Property BumpStabTime As Integer = 5
         Public Property RequiredDP As Integer
+        Public Property DisplayUnits As Integer
         Protected Overridable ReadOnly Property Fields As String()
             Get
-                Return {"Index", "Name", "Range", "Alarm1Level", "Alarm2Level", "BumpTestLevel", "CalDueDate", "CalInterval", "SensorID", "BumpStabTime", "RequiredDP"}
+                Return {"Index", "Name", "DisplayName", "Range", "Alarm1Level", "Alarm1Type", "Alarm2Level", "BumpTestLevel", "CalInterval", "SensorID", "BumpStabTime", "RequiredDP", "DisplayUnits"}
             End Get
         End Property
+        ''' <summary>Writes the channel's settings; the due date as CalDue (yyyy-MM-dd).</summary>
         Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
             If Node Is Nothing Then Return False
             Sim.Copy(Me, Node, True, Fields)
+            If CalDueDate <> 0 Then Node.SetAttributeValue("CalDue", CalcDate(CalDueDate).ToString("yyyy-MM-dd"))
             Return True
         End Function
         Public Overridable Function ReadFromDevice() As Boolean
             If Node Is Nothing Then Return False
             Sim.Copy(Me, Node, False, Fields)
+            If Node.@CalDue IsNot Nothing Then CalDueDate = CalcSecs(Date.Parse(Node.@CalDue, Globalization.CultureInfo.InvariantCulture))
+            If Node.@BumpDue IsNot Nothing Then BumpDueDate = CalcSecs(Date.Parse(Node.@BumpDue, Globalization.CultureInfo.InvariantCulture)) : BumpDueDateTime = BumpDueDate
             Return True
         End Function
     End Class
@@ -365,18 +206,15 @@ Namespace Renriren.Device
                 _Characterisation = value
             End Set
         End Property
-        Public Property Alarm1Type As Integer
         Public Property Alarm1Latching As Integer
         Public Property Alarm2Type As Integer
         Public Property STWA As Single
         Public Property LTWA As Single
         Public Property LogThreshold As Single
         Public Property PIDCorrectionFactor As Single
-        Public Property DisplayName As String = ""
-        Public Property DisplayUnits As Integer
         Protected Overrides ReadOnly Property Fields As String()
             Get
-                Return MyBase.Fields.Concat({"Alarm1Type", "Alarm1Latching", "Alarm2Type", "STWA", "LTWA", "LogThreshold", "PIDCorrectionFactor", "DisplayName", "DisplayUnits", "BumpDueDate", "AmbientGasLevel"}).ToArray()
+                Return MyBase.Fields.Concat({"Alarm1Latching", "Alarm2Type", "STWA", "LTWA", "LogThreshold", "PIDCorrectionFactor", "BumpDueDate", "AmbientGasLevel"}).ToArray()
             End Get
         End Property
         Public Function WriteCrossCal() As Boolean
@@ -526,17 +364,6 @@ Namespace Renriren.Device
             Public Enum BAY_SENSOR_TYPE
                 None = 0
             End Enum
-            Public Enum CAL_RESULT
-                Success = 0
-                CalPassed = 0
-                InProgress = 1
-                CAL_RESULT_GAIN_HIGH = 4
-                CAL_RESULT_GAIN_LOW = 5
-                StabilityTimeout = 6
-                CAL_RESULT_BAD_ZERO = 7
-                NoZeroRequired = 9
-                CAL_RESULT_NO_GAS_PRESENT = 10
-            End Enum
             Public Enum AlarmType
                 FallingEdge = 0
                 RisingEdge = 1
@@ -582,10 +409,8 @@ Namespace Renriren.Device
                 Public Function ReadCalibrationData() As Boolean
                     If Not ReadFromDevice() Then Return False
                     If Node.Element("Characterisation")?.Attribute("UserGain") IsNot Nothing Then Return True
-                    Dim dev As Portable = If(Owner, Renriren.Controls.AppGlobals.ActiveDevice)
-                    Dim ch As Integer = CInt(Sim.Num(Node, "Index"))
-                    ZeroLevel = CSng(dev.Operational.ZeroADC(ch))
-                    UserGain = CSng(1 / dev.Operational.Sensitivity(ch))
+                    ZeroLevel = CSng(Sim.Num(Node, "ZeroADC", 1000))
+                    UserGain = CSng(1 / Sim.Num(Node, "Sensitivity", 10))
                     IdealGain = UserGain
                     Return True
                 End Function
@@ -619,7 +444,7 @@ Namespace Renriren.Device
                     Return HarmonyIdentification
                 End Get
             End Property
-            Public ReadOnly Property HarmonyOperational As OperationalData
+            Public ReadOnly Property HarmonyOperational As Operational
                 Get
                     Return Operational
                 End Get
@@ -675,7 +500,7 @@ Namespace Renriren.Device
         End Class
     End Class
 
-    Public Class DatabaseComms
+    Partial Public Class DatabaseComms
         Public Class ReadWriteObject
             Public Enum FieldType
                 Int

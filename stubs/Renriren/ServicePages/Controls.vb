@@ -20,30 +20,6 @@ Namespace Renriren.Controls
         End Class
     End Class
 
-    Partial Public Class Processing
-        Public Const CURPRI As Integer = 1
-        Public Const CURSEC As Integer = 2
-        ''' <summary>Hides one ring: 1 the primary, 2 the dual one.</summary>
-        Public Property DontDraw(ring As Integer) As Boolean
-            Get
-                Return If(ring = 2, DontDrawDual, DontDraw)
-            End Get
-            Set(value As Boolean)
-                If ring = 2 Then DontDrawDual = value Else DontDraw = value
-                Invalidate()
-            End Set
-        End Property
-        Public Property DontDrawDual As Boolean
-    End Class
-
-    Partial Public Class Settings
-        ''' <summary>The chart colour of a channel (0-based).</summary>
-        Public ReadOnly Property ChartGasColour(i As Integer) As Color
-            Get
-                Return {Color.DodgerBlue, Color.Orange, Color.ForestGreen, Color.Crimson, Color.MediumPurple, Color.Teal, Color.Goldenrod, Color.SlateGray}(i Mod 8)
-            End Get
-        End Property
-    End Class
     Partial Public Module AppGlobalsModule
         Public Function InvertImage(img As Image) As Image
             Return AppGlobals.InvertImage(img)

@@ -6,6 +6,8 @@ Namespace Renriren.Controls
         Inherits UserControl
         Public ReadOnly Property Device As Renriren.Device.Portable
         Public ReadOnly Property Muted As Boolean
+        Public Sub New()
+        End Sub
         Public Sub New(dev As Renriren.Device.Portable)
             Device = dev
         End Sub
@@ -15,13 +17,7 @@ Namespace Renriren.Controls
         End Sub
     End Class
 
-    Public Class SidebarPanel
-        Inherits Panel
-        Public Property ActiveControl As DeviceControl
-    End Class
-
     Partial Public Class AppGlobals
-        Public Shared ReadOnly Property Sidebar As New SidebarPanel
         Public Shared Function GetCRC(bytes As Byte()) As UShort
             Return Renriren.Device.AppGlobals.GetCRC(bytes)
         End Function
