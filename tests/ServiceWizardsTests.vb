@@ -364,6 +364,8 @@ Public Class ServiceWizardsTests
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg))
+            ' Any message (e.g. gas still applied) is acknowledged.
+            AnswerBoxes(DialogResult.OK)
             Dim w As New PortablesPro.wzdPerformCal(pg)
             pg.SetPage(w)
             Scan(pg)
@@ -392,10 +394,10 @@ Public Class ServiceWizardsTests
             rep.btnNext.PerformClick()
             Assert.Same(pg.HomePage, pg.CurrentWizard)
         End Using
-        Assert.Equal("1", d.Instrument.@PostiveSafety)
+        Assert.Equal(CInt(ProcessState.Completed).ToString(), d.Instrument.@PostiveSafety)
         Dim ch1 = d.Instrument.Elements("Channel").First()
         Assert.Equal("10", ch1.@Sensitivity)
-        Assert.Equal(Renriren.Device.AppGlobals.CalcSecs(Today.AddDays(180)).ToString(), ch1.@CalDueDate)
+        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), ch1.@CalDue)
         Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
     End Sub
 
