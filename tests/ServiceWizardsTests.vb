@@ -214,8 +214,15 @@ Public Class ServiceWizardsTests
     ''' <summary>The instrument's board is swapped for a blank one of the same family.</summary>
     Friend Shared Sub FitBlankBoard(d As Portable)
         Dim fam = d.Instrument.@Family
+        Dim bays = d.Instrument.Elements("Bay").Count, chans = d.Instrument.Elements("Channel").Count
         d.Instrument.RemoveAll()
         d.Instrument.Add(New XAttribute("Family", fam), New XAttribute("Serial", ""), New XAttribute("Firmware", "1.30"), New XAttribute("PartNumber", ""))
+        For i = 1 To bays
+            d.Instrument.Add(<Bay Index=<%= i %> SensorType="None" ChannelAID="0"/>)
+        Next
+        For i = 1 To chans
+            d.Instrument.Add(<Channel Index=<%= i %> SensorID="0" Range="100"/>)
+        Next
     End Sub
 
     <Fact>
@@ -444,5 +451,36 @@ Public Class ServiceWizardsTests
             Assert.Equal({1}, w.Data.SensorAdditions.Select(Function(a) a.Index))
             Assert.False(w.Data.SensorAdditions(0).IncludeDefaults)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceMainBoardFromDefaultsTakesTheEnteredSerialAndTheFittedSensors()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Dim gasId As Integer
+        Using OpenService(pg)
+            Dim w As New PortablesPro.wzdReplaceHarmonyMainBoard(pg)
+            pg.SetPage(w)
+            CType(Page(pg), PortablesPro.swpOldBoardResponsive).srvDefault.PerformClick()
+            FitBlankBoard(d)
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sp = CType(Page(pg), swpSerialNumber)
+            Assert.True(w.Data.Config.IsVirtual)
+            sp.txtSerial.Text = "T4-555000"
+            sp.btnNext.PerformClick()
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            Dim item = FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 2)
+            item.Checked = True
+            item.cmbGas.SelectedIndex = 0
+            gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
+            sel.btnNext.PerformClick()
+            Dim rl = CType(Page(pg), PortablesPro.swpReloadConfig)
+            ServicePagesTests.WaitFor(Function() rl.btnNext.Visible)
+            Assert.True(rl.PageResult)
+        End Using
+        Assert.Equal("T4-555000", d.Instrument.@Serial)
+        Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First(Function(c) c.@Index = "2").@SensorID)
+        Assert.Equal("0", d.Instrument.Elements("Channel").First(Function(c) c.@Index = "1").@SensorID)
     End Sub
 End Class
