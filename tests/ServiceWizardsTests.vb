@@ -483,4 +483,34 @@ Public Class ServiceWizardsTests
         Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First(Function(c) c.@Index = "2").@SensorID)
         Assert.Equal("0", d.Instrument.Elements("Channel").First(Function(c) c.@Index = "1").@SensorID)
     End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOffersEachFamilyItsOwnSensorPage()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            ServicePagesTests.MakeT3()
+            pg.SetPage(New PortablesPro.wzdPerformCal(pg))
+            Scan(pg)
+            Assert.IsType(Of PortablesPro.swpSelectTetraSensors)(Page(pg))
+            Assert.Equal(PortablesPro.swpSelectTetraSensors.SelectType.SelectForCal, CType(Page(pg), PortablesPro.swpSelectTetraSensors).SelectionType)
+            MakeGasPro()
+            pg.SetPage(New PortablesPro.wzdPerformCal(pg))
+            Scan(pg)
+            Assert.IsType(Of PortablesPro.swpSelectGasProSensors)(Page(pg))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScanListsOnlyTheFamiliesTheWizardAccepts()
+        ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdGasProBattery(pg))
+            Dim s = CType(Page(pg), swpCommonScan)
+            s.Populate()
+            Assert.Equal(0, s.lstDevices.Items.Count)
+            s.btnNext.PerformClick()
+            Assert.Same(s, Page(pg))
+        End Using
+    End Sub
 End Class
