@@ -513,4 +513,44 @@ Public Class ServiceWizardsTests
             Assert.Same(s, Page(pg))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOnAGasProChoosesTheGasAfterTheZero()
+        Dim d = MakeGasPro()
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            AnswerBoxes(DialogResult.OK)
+            Dim w As New PortablesPro.wzdPerformCal(pg)
+            pg.SetPage(w)
+            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg))
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.nudLevel.Value = 50
+            sel.btnNext.PerformClick()
+            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            zero.btnZero.PerformClick()
+            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            zero.btnZero.PerformClick()
+            Dim gas = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            Assert.Equal(PortablesPro.swpSelectGasProSensors.SelectType.SelectGas, gas.SelectionType)
+            Dim g = FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 1)
+            g.Checked = True
+            gas.btnNext.PerformClick()
+            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            ' The user applies the test gas.
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Gas", 50)
+            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), st)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Gas", Nothing)
+            cal.btnZero.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, st)
+            CType(Page(pg), PortablesPro.swpCalDueDates).btnNext.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            Assert.Equal(0, w.Data.SensorCals(0).CalResult)
+        End Using
+        Assert.Contains(ServiceRecords.GetRecords("GP-000777"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
+    End Sub
 End Class
