@@ -553,4 +553,40 @@ Public Class ServiceWizardsTests
         End Using
         Assert.Contains(ServiceRecords.GetRecords("GP-000777"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
     End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOnAT3ZeroesAndCalibratesThroughTheTetraPages()
+        Dim d = ServicePagesTests.MakeT3()
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            AnswerBoxes(DialogResult.OK)
+            Dim w As New PortablesPro.wzdPerformCal(pg)
+            pg.SetPage(w)
+            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg)) & "|" & String.Join(",", FindAll(Of System.Windows.Forms.Label)(Page(pg)).Where(Function(l) l.Visible AndAlso l.Text <> "").Select(Function(l) l.Name & "=" & l.Text))
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectTetraSensors)
+            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.nudLevel.Value = 100
+            sel.btnNext.PerformClick()
+            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalTetra)
+            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            zero.btnZero.PerformClick()
+            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            zero.btnZero.PerformClick()
+            Dim gas = CType(Page(pg), PortablesPro.swpSelectTetraSensors)
+            FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 1).Checked = True
+            gas.btnNext.PerformClick()
+            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalTetra)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Gas", 100)
+            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), st)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Gas", Nothing)
+            cal.btnZero.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDatesTetra, st)
+            CType(Page(pg), PortablesPro.swpCalDueDatesTetra).btnNext.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            Assert.Equal(0, w.Data.SensorCals(0).CalResult)
+        End Using
+    End Sub
 End Class
