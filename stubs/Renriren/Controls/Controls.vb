@@ -53,6 +53,7 @@ Namespace Renriren.Controls
         Inherits Button
         Private _Checked As Boolean
         Public Event CheckedChanged As EventHandler
+        ''' <summary>Raises CheckedChanged when the value changes.</summary>
         Public Property Checked As Boolean
             Get
                 Return _Checked

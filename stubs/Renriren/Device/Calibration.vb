@@ -179,16 +179,9 @@ Namespace Renriren.Device
             Return list.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Any(Function(n) [Enum].TryParse(Of FeatureType)(n, True, Nothing) AndAlso [Enum].Parse(GetType(FeatureType), n, True).Equals(f))
         End Function
 
-        ''' <summary>Writes a channel's calibration-due date; 1 January 1970 keeps the date the instrument holds.</summary>
-        Public Function SetCalDueDate(ch As Integer, due As Date) As Boolean
-            Dim x As XElement = ChannelXml(ch)
-            If x Is Nothing Then Return False
-            If due <> #1/1/1970# Then x.SetAttributeValue("CalDue", due.ToString("yyyy-MM-dd"))
-            Return True
-        End Function
-
         ''' <summary>The value a process uses next (a gas level, or for a bump test {level, limit %, interval days, stabilisation s}).</summary>
         Public Function SetProcessValue(f As FeatureType, value As Object, Optional ch As Integer = 0) As Boolean
+            If ch = 0 AndAlso ProcessKind(f) Is Nothing Then Return DirectCast(Me, Portable).SetInstrumentValue(f, If(TypeOf value Is Single(), value, {CSng(value)}))
             Dim x As XElement = ChannelXml(ch)
             If x Is Nothing Then Return Instrument IsNot Nothing
             Dim level As Object = If(TypeOf value Is IList, CType(value, IList)(0), value)
@@ -201,6 +194,7 @@ Namespace Renriren.Device
         ''' process ends ProcessSeconds (instrument attribute, default 2) later with a result from the readings.</summary>
         Public Function SetProcessState(f As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
             If Instrument Is Nothing Then Return False
+            If ProcessKind(f) Is Nothing AndAlso f <> FeatureType.StopCalibrate Then Return SetInstrumentState(f, state)
             Dim chans As IEnumerable(Of XElement) = If(ch = 0, Instrument.Elements("Channel"), {ChannelXml(ch)}).ToList()
             For Each x In chans
                 If x Is Nothing Then Return False
@@ -221,6 +215,7 @@ Namespace Renriren.Device
 
         ''' <summary>1 while the channel's process runs, then its result (a CAL_RESULT).</summary>
         Public Function GetProcessState(f As FeatureType, Optional ch As Integer = 0) As Integer
+            If ProcessKind(f) Is Nothing Then Return GetInstrumentState(f)
             Dim x As XElement = ChannelXml(If(ch = 0, 1, ch))
             If x Is Nothing Then Return CInt(Harmony.CAL_RESULT.INVALID_CHANNEL)
             If x.@Process IsNot Nothing Then
@@ -239,13 +234,54 @@ Namespace Renriren.Device
             x.SetAttributeValue("Process", Nothing) : x.SetAttributeValue("Air", Nothing)
         End Sub
 
+        Private ReadOnly InstrumentStates As New Dictionary(Of FeatureType, Integer)
+        Private ReadOnly BusyOnce As New HashSet(Of FeatureType)
+
+        ''' <summary>A state of the whole instrument (faults, test gas, alarms, pump, IR high-range calibration, ...):
+        ''' kept, and shown on the instrument element under the feature's name.</summary>
+        Private Function SetInstrumentState(f As FeatureType, state As Integer) As Boolean
+            Instrument.SetAttributeValue(f.ToString(), state)
+            Select Case f
+                Case FeatureType.Pump
+                    InstrumentStates(FeatureType.PumpCommand) = DirectCast(Me, Portable).RunPump(state)
+                Case FeatureType.DoHighRangeCal
+                    InstrumentStates(f) = If(state = 2, HighRangeCal(), state)
+                    If state = 2 Then BusyOnce.Add(f)
+                Case Else
+                    InstrumentStates(f) = state
+            End Select
+            Return True
+        End Function
+
+        Private Function GetInstrumentState(f As FeatureType) As Integer
+            If BusyOnce.Remove(f) Then Return 2
+            Dim v As Integer
+            If InstrumentStates.TryGetValue(f, v) Then Return v
+            Return CInt(Num(Instrument, f.ToString(), 0))
+        End Function
+
+        ''' <summary>The IR high-range calibration of the dual-range (LELCrossoverThreshold) channel with its
+        ''' high-range gas (HighRangeGas, default twice the range): 0 pass, 3 gain high, 4 gain low, 5 no such channel.</summary>
+        Private Function HighRangeCal() As Integer
+            Dim x As XElement = Instrument.Elements("Channel").FirstOrDefault(Function(c) Num(c, "LELCrossoverThreshold", 0) <> 0)
+            If x Is Nothing Then Return 5
+            Dim high As Double = Num(x, "HighRangeGas", 2 * Num(x, "Range", 100))
+            Dim applied As String = x.@Applied
+            x.SetAttributeValue("Applied", high)
+            Dim ratio As Double = (Raw(x) - Num(x, "ZeroADC", Baseline(x))) / high / Num(x, "Sensitivity", 10)
+            x.SetAttributeValue("Applied", applied)
+            Return If(ratio > 1.2, 3, If(ratio < 0.8, 4, 0))
+        End Function
+
         Private Shared Function ProcessKind(f As FeatureType) As String
             Select Case f
-                Case FeatureType.Zero, FeatureType.ZeroProductionAuto, FeatureType.ZeroProductionManual, FeatureType.SetAutoZero, FeatureType.ZeroReference
+                Case FeatureType.Zero, FeatureType.ZeroProductionAuto, FeatureType.ZeroProductionManual, FeatureType.SetAutoZero, FeatureType.ZeroReference,
+                     FeatureType.SetIdealZero, FeatureType.SetCO2Zero, FeatureType.GAS
                     Return "Zero"
-                Case FeatureType.Span, FeatureType.Recal, FeatureType.CalProductionManual, FeatureType.Calibrate
+                Case FeatureType.Span, FeatureType.Recal, FeatureType.CalProductionManual, FeatureType.Calibrate,
+                     FeatureType.SetUserCalibration, FeatureType.SetIdealCalibration, FeatureType.ZERO_CAL, FeatureType.GAS_CAL
                     Return "Span"
-                Case FeatureType.BumpTest, FeatureType.BumpTestSmart, FeatureType.BumpTestAdvanced
+                Case FeatureType.BumpTest, FeatureType.BumpTestSmart, FeatureType.BumpTestAdvanced, FeatureType.Bump
                     Return "Bump" & CInt(f)
             End Select
             Return Nothing
@@ -329,10 +365,13 @@ Namespace Renriren.Device
     ''' in percent, BumpInterval in days, BumpStabTime in seconds).</summary>
     Partial Public Class Channel
         Private _SerialBumpInterval As Short
-        Public ReadOnly Property BumpTestLevel As Single
+        Public Property BumpTestLevel As Single
             Get
                 Return CSng(Device.Num(Node, "BumpTestLevel", Range / 2))
             End Get
+            Set(value As Single)
+                Sim.Put(Node, "BumpTestLevel", value)
+            End Set
         End Property
         Public ReadOnly Property SerialBumpLimit As Single
             Get
@@ -344,10 +383,13 @@ Namespace Renriren.Device
                 Return CSng(Device.Num(Node, "BumpLimit", 20))
             End Get
         End Property
-        Public ReadOnly Property BumpStabTime As Integer
+        Public Property BumpStabTime As Integer
             Get
                 Return CInt(Device.Num(Node, "BumpStabTime", 5))
             End Get
+            Set(value As Integer)
+                Sim.Put(Node, "BumpStabTime", value)
+            End Set
         End Property
         ''' <summary>The interval chosen for the next bump test (kept in memory; the test sends it).</summary>
         Public Property SerialBumpInterval As Short
@@ -361,7 +403,7 @@ Namespace Renriren.Device
     End Class
 
     ''' <summary>The live readings of every channel, as sampled by ReadFromDevice (1-based).</summary>
-    Public Class Operational
+    Partial Public Class Operational
         Private ReadOnly Dev As Device
         Private Values(8) As Single, Raws(8) As Integer
         Private Shared ReadOnly Noise As New Random

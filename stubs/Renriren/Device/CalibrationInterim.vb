@@ -12,45 +12,7 @@ Namespace Renriren.Device
         Public Property DBComms As UserDatabaseComms = New UserDatabaseComms
     End Class
 
-    Partial Public Class HarmonyChannel
-        Public Property Characterisation As New Harmony.CharacterisationData
-    End Class
-
-    Partial Public Class Device
-        Partial Public Class Harmony
-            Public Class CharacterisationData
-                Public Property IRLinearisation As New IRLinearisationData
-                Public Class IRLinearisationData
-                    Public Property LELCrossoverThreshold As Single
-                End Class
-            End Class
-        End Class
-    End Class
-
-    Public Class HarmonyOperationalData
-        Public Property DualRangeUnits As String = ""
-    End Class
-
-    Partial Public Class GasPro
-        Public ReadOnly Property HarmonyOperational As New HarmonyOperationalData
-    End Class
-
     Partial Public Class Harmony
-        Public ReadOnly Property HarmonyConfiguration As New ConfigurationData(Me)
-
-        Public Class ConfigurationData
-            Private ReadOnly Dev As Harmony
-            Public Sub New(dev As Harmony)
-                Me.Dev = dev
-            End Sub
-            ''' <summary>The bump-test interval (days) the instrument holds: BumpInterval of its first channel.</summary>
-            Public ReadOnly Property BumpTestIntermittentInterval As Integer
-                Get
-                    Return CInt(Simulator.Num(Dev.Instrument?.Element("Channel"), "BumpInterval", 1))
-                End Get
-            End Property
-        End Class
-
         ''' <summary>The channel at physical position idx (0-based), Nothing past the last.</summary>
         Public Function HarmonyChannelPhysical(idx As Integer) As HarmonyChannel
             Return If(idx < Channels.Count, TryCast(Channels(idx), HarmonyChannel), Nothing)

@@ -91,14 +91,14 @@ Namespace Renriren.Device
         Public Property Bays As New List(Of HarmonyBay)
 
         ''' <summary>Re-reads identity, bays and channels from the instrument (a virtual device keeps its own).</summary>
-        Public Overridable Sub GetIDData()
-            If Instrument Is Nothing Then Return
+        Public Overridable Function GetIDData() As Boolean
+            If Instrument Is Nothing Then Return False
             Serial = Instrument.@Serial
             Version = Instrument.@Firmware
             Dim els = Instrument.Elements("Channel").ToList()
             Dim slots As Integer = Math.Max(els.Count, If(Type = DeviceType.GasPro, 5, 4))
             Do While Bays.Count < 4
-                Bays.Add(New HarmonyBay With {.Index = Bays.Count + 1})
+                Bays.Add(New HarmonyBay With {.Index = Bays.Count + 1, .Owner = Me})
             Loop
             For Each b In Bays
                 b.SensorType = 0 : b.SensorID = 0 : b.SerialNumber = ""
@@ -118,7 +118,11 @@ Namespace Renriren.Device
                     If ch.Node.@SensorType IsNot Nothing AndAlso TypeOf Me Is Harmony Then ch.Bay.SensorType = [Enum].Parse(GetType(Harmony.BAYTYPE), ch.Node.@SensorType, True)
                 End If
             Next
-        End Sub
+            For Each b In Bays
+                b.ReadFromDevice()
+            Next
+            Return True
+        End Function
 
         Public ReadOnly Property IsClandestine As Boolean
             Get
@@ -164,12 +168,18 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class Harmony
-        Public ReadOnly Property HarmonyIdentification As New IdentificationData
+        Private ReadOnly Ident As New IdentificationData
+        Public ReadOnly Property HarmonyIdentification As IdentificationData
+            Get
+                Ident.Owner = Me
+                Return Ident
+            End Get
+        End Property
 
-        Public Overrides Sub GetIDData()
-            MyBase.GetIDData()
-            If Instrument IsNot Nothing Then HarmonyIdentification.PCBVersion = CInt(Simulator.Num(Instrument, "PCBVersion"))
-        End Sub
+        Public Overrides Function GetIDData() As Boolean
+            If Not MyBase.GetIDData() Then Return False
+            Return HarmonyIdentification.ReadFromDevice()
+        End Function
 
         Partial Public Class IdentificationData
             Public Property PCBVersion As ControlBoardVersion

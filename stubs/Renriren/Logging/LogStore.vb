@@ -16,10 +16,15 @@ Namespace Renriren.Controls
             If dataLog Is Nothing OrElse Not dataLog.Elements("Session").Any() Then Return Nothing
             IO.Directory.CreateDirectory(Folder)
             Dim file As String = IO.Path.Combine(Folder, String.Format("{0}_{1}_{2:yyyyMMddHHmmssfff}.xml", type, String.Join("_", serial.Split(IO.Path.GetInvalidFileNameChars())), Now))
-            Dim x As New XElement("StoredLog", New XAttribute("type", type.ToString()), New XAttribute("serial", serial), New XAttribute("downloaded", Now.ToString("s")),
+            Dim x As New XElement("StoredLog", New XAttribute("type", FamilyName(type)), New XAttribute("serial", serial), New XAttribute("downloaded", Now.ToString("s")),
                                   New XElement(dataLog), New XElement("RawEvents", rawEvents.Select(Function(r) New XElement("Event", r))))
             x.Save(file)
             Return file
+        End Function
+
+        ''' <summary>The family's first declared name (a value several spellings share names itself ambiguously).</summary>
+        Private Shared Function FamilyName(type As Renriren.Device.DeviceType) As String
+            Return GetType(Renriren.Device.DeviceType).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static).First(Function(f) f.GetValue(Nothing).Equals(type)).Name
         End Function
 
         ''' <summary>The stored logs, newest first.</summary>
