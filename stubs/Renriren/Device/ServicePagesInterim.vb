@@ -1,6 +1,5 @@
-' Stand-in for the framework's device model as the service pages call it (channels, bays, enums, process
-' states, live readings): a simulated instrument kept in its <Instrument> element. Interim, until the
-' shell and calibration areas' versions are merged.
+' Stand-in for the framework's device members only the service pages call, on the shell's model (Simulator.vb):
+' channel and bay writes, bay-to-channel links, characterisation and identity blocks, the gas data file.
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
