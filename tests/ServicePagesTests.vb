@@ -7,14 +7,10 @@ Public Class ServicePagesTests
     ''' <summary>A simulated T4: bays 1, 2 and 4 fitted (H2S, O2, CH4), bay 3 empty.</summary>
     Friend Shared Function MakeT4() As T4
         Dim x = <Instrument Family="T4" Serial="T4-000123" Firmware="1.30" PartNumber="T4-X-1-U" SoftwareVersion="1.3" PCBVersion="0">
-                    <Bay Index="1" SensorType="t4_tox" ChannelAID="1"/>
-                    <Bay Index="2" SensorType="Oxygen" ChannelAID="2"/>
-                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
-                    <Bay Index="4" SensorType="t4_flam" ChannelAID="4"/>
-                    <Channel Index="1" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
-                    <Channel Index="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" Decimals="1" BumpTestLevel="18" Applied="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
+                    <Channel Index="1" Bay="1" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14" SensorType="t4_tox"/>
+                    <Channel Index="2" Bay="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" Decimals="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" SensorType="Oxygen"/>
                     <Channel Index="3" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="4" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14"/>
+                    <Channel Index="4" Bay="4" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14" SensorType="t4_flam"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
         Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
@@ -26,9 +22,9 @@ Public Class ServicePagesTests
     ''' <summary>A simulated T3 with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
     Friend Shared Function MakeT3() As T3
         Dim x = <Instrument Family="T3" Serial="T3-000777" Firmware="2.10" OneButtonCalibrationInterval="90">
-                    <Channel Index="1" Gas="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14"/>
-                    <Channel Index="2" Gas="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
-                    <Channel Index="3" Gas="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" Applied="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
+                    <Channel Index="1" Gas="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14"/>
+                    <Channel Index="2" Gas="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
+                    <Channel Index="3" Gas="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
                     <Channel Index="4" Gas="" SensorID="0" SensorType="0"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
@@ -41,14 +37,10 @@ Public Class ServicePagesTests
     ''' <summary>A simulated Gas-Pro: bay 1 flam (ch 1), bay 2 O2 (ch 2), bay 3 empty, bay 4 a dual CO/H2S (ch 3 and 4).</summary>
     Friend Shared Function MakeGasPro() As GasPro
         Dim x = <Instrument Family="GasPro" Serial="GP-004242" Firmware="1.40" PartNumber="GP-A-B-U" SoftwareVersion="1.4" PCBVersion="256">
-                    <Bay Index="1" SensorType="GasProEx" ChannelAID="1"/>
-                    <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
-                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
-                    <Bay Index="4" SensorType="GasProDUAL" ChannelAID="3" ChannelBID="4"/>
-                    <Channel Index="1" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14"/>
-                    <Channel Index="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" BumpTestLevel="18" Applied="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
-                    <Channel Index="3" Gas="CO" SensorID="1002" Range="500" Units="ppm" BumpTestLevel="100" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14"/>
-                    <Channel Index="4" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
+                    <Channel Index="1" Bay="1" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14" SensorType="GasProEx"/>
+                    <Channel Index="2" Bay="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" SensorType="GasProO2"/>
+                    <Channel Index="3" Bay="4" Gas="CO" SensorID="1002" Range="500" Units="ppm" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14" SensorType="GasProDUAL"/>
+                    <Channel Index="4" Bay="4" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14" SensorType="GasProDUAL"/>
                     <Channel Index="5" Gas="" SensorID="0" Range="100"/>
                 </Instrument>
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
@@ -92,8 +84,8 @@ Public Class ServicePagesTests
             WaitFor(Function() page.btnNext.Visible)
         End Using
         Assert.True(page.PageResult)
-        Assert.Equal("t4_tox", Node(d, "Bay", 3).@SensorType)
-        Assert.Equal("3", Node(d, "Bay", 3).@ChannelAID)
+        Assert.Equal("t4_tox", Node(d, "Channel", 3).@SensorType)
+        Assert.Equal("3", Node(d, "Channel", 3).@Bay)
         Assert.Equal("1002", Node(d, "Channel", 3).@SensorID)
         Assert.Equal("1002", Node(d, "Channel", 3).<Characterisation>.@SensorID)
         Assert.Equal("1", d.Instrument.@TEST_GAS_ENABLE)
@@ -111,10 +103,10 @@ Public Class ServicePagesTests
             WaitFor(Function() page.btnNext.Visible)
         End Using
         Assert.True(page.PageResult)
-        Assert.Equal(Harmony.BAYTYPE.Disabled, [Enum].Parse(GetType(Harmony.BAYTYPE), Node(d, "Bay", 1).@SensorType))
-        Assert.Equal("0", Node(d, "Bay", 1).@ChannelAID)
+        Assert.Equal(0, CInt(d.Bays(0).SensorType))
+        Assert.Null(Node(d, "Channel", 1).@Bay)
         Assert.Equal("0", Node(d, "Channel", 1).<Characterisation>.@SensorID)
-        Assert.Equal("t4_flam", Node(d, "Bay", 4).@SensorType)
+        Assert.Equal("t4_flam", Node(d, "Channel", 4).@SensorType)
     End Sub
 
     <Fact>
@@ -171,7 +163,7 @@ Public Class ServicePagesTests
                                                     p.radCustom.Checked = True
                                                     p.dtpCustom.Value = #6/1/2027#
                                                 End Sub)
-        Assert.Equal("2027-06-01", Node(d, "Channel", 1).@CalDue)
+        Assert.Equal(#6/1/2027#.ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
         Assert.Equal(Today.ToString("yyyy-MM-dd"), Node(d, "Channel", 2).@CalDue)
         Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = first.Data.ReportInfo.Key)
         Assert.Equal("T4-000123", report.@DeviceSerial)
@@ -184,7 +176,7 @@ Public Class ServicePagesTests
                                                      p.radMaintain.Checked = True
                                                      p.chkRetrieve.Checked = True
                                                  End Sub)
-        Assert.Equal("2027-06-01", Node(d, "Channel", 1).@CalDue)
+        Assert.Equal(#6/1/2027#.ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
         Dim ch4 = UserDatabaseComms.LoadTable(CalDataContainer.ChannelTable).<Row>.Last(Function(r) CInt(r.@ReportKey) = second.Data.ReportInfo.Key)
         Assert.Equal("CH4", ch4.@GasName)
         Assert.Equal("0", ch4.@Result)
@@ -240,16 +232,20 @@ Public Class ServicePagesTests
         Dim t4 As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.SelectForCal}
         Assert.Equal("1:0,2:0,-,4:0,-", Picked(SelectAll(t4, t4.btnAll, t4.btnNext)))
         Assert.True(t4.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.BumpTestOnly)
+        ' Each level starts at the channel's bump test level.
+        Assert.Equal({25.0F, 18.0F, 50.0F}, {t4.Wizard.Data.SensorCals(0).Level, t4.Wizard.Data.SensorCals(1).Level, t4.Wizard.Data.SensorCals(3).Level})
 
         MakeGasPro()
         Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.SelectForCal}
         Assert.Equal("1:0,2:0,3:0,4:0,-", Picked(SelectAll(gp, gp.btnAll, gp.btnNext)))
         Assert.True(gp.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.Check)
+        Assert.Equal(100.0F, gp.Wizard.Data.SensorCals(2).Level)
 
         MakeT3()
         Dim t3 As New PortablesPro.swpSelectTetraSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectTetraSensors.SelectType.SelectForCal}
         Assert.Equal("1:0,2:0,3:0,-,-", Picked(SelectAll(t3, t3.btnAll, t3.btnNext)))
         Assert.True(t3.Wizard.Data.SensorCals(0).Type = ServiceWizard.CalType.FullCalibration)
+        Assert.Equal(25.0F, t3.Wizard.Data.SensorCals(1).Level)
     End Sub
 
     <Fact>
@@ -291,10 +287,261 @@ Public Class ServicePagesTests
             WaitFor(Function() cal.btnZero.Visible)
             cal.Deinit()
         End Using
-        Assert.Equal(0, wzd.Data.DataContainers(0).Result)
-        Assert.Equal(CInt(Harmony.CAL_RESULT.CAL_RESULT_GAIN_LOW), wzd.Data.DataContainers(3).Result)
+        Assert.Equal(0, CInt(wzd.Data.DataContainers(0).Result))
+        Assert.Equal(CInt(Harmony.CAL_RESULT.GAIN_LOW), CInt(wzd.Data.DataContainers(3).Result))
         Assert.Contains("Calibrate:False", wzd.Events)
         Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
         Assert.Equal("2023-11-14", Node(d, "Channel", 4).@CalDue)
+    End Sub
+    <Fact>
+    Public Sub ZeroThenCalibrateAGasProWithTheHarmonyPage()
+        Dim d = MakeGasPro()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .Type = ServiceWizard.CalType.UserCal}
+        wzd.Data.SensorCals(2) = New ServiceWizard.CalSensorDetails With {.Index = 3, .Level = 100, .Type = ServiceWizard.CalType.UserCal}
+        ' The CO channel has drifted: its zero reads 30 counts high until zeroed.
+        Node(d, "Channel", 3).SetAttributeValue("ZeroADC", 1000)
+        Node(d, "Channel", 3).SetAttributeValue("Baseline", 1030)
+        d.GetMainOutput()
+        Assert.Equal(3.0F, d.Operational.Value(3), 0)
+        Dim zero As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Zero}
+        Using Host(zero)
+            zero.Init()
+            WaitFor(Function() zero.btnZero.Enabled)
+            zero.btnZero.PerformClick()
+            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = AppGlobals.ActiveLanguage.LoadString("Next"))
+            zero.Deinit()
+        End Using
+        Assert.Contains("Zero:True", wzd.Events)
+        Assert.InRange(wzd.Data.SensorCals(2).ZeroADC, 1029.0F, 1031.0F)
+        d.GetMainOutput()
+        Assert.Equal(0.0F, d.Operational.Value(3), 0)
+
+        Dim cal As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Cal}
+        Using Host(cal)
+            cal.Init()
+            Node(d, "Channel", 1).SetAttributeValue("Applied", 50)
+            Node(d, "Channel", 3).SetAttributeValue("Applied", 100)
+            WaitFor(Function() cal.btnZero.Visible)
+            cal.Deinit()
+        End Using
+        Assert.Contains("Calibrate:True", wzd.Events)
+        Assert.Equal({0, 0}, {wzd.Data.DataContainers(0).Result, wzd.Data.DataContainers(2).Result})
+        Assert.Equal(100.0F, wzd.Data.DataContainers(2).PostCal, 0)
+        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 3).@CalDue)
+    End Sub
+    <Fact>
+    Public Sub ZeroThenCalibrateAT3WithTheTetraPage()
+        Dim d = MakeT3()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 100, .Type = ServiceWizard.CalType.FullCalibration}
+        wzd.Data.SensorCals(1) = New ServiceWizard.CalSensorDetails With {.Index = 2, .Level = 25, .Type = ServiceWizard.CalType.FullCalibration}
+        ' The H2S sensor answers the gas at twice its stored sensitivity: beyond what a calibration may correct.
+        Node(d, "Channel", 2).SetAttributeValue("Sensitivity", 10)
+        Node(d, "Channel", 2).SetAttributeValue("Response", 25)
+        Dim zero As New PortablesPro.swpPerformZeroCalTetra(wzd) With {.Mode = PortablesPro.swpPerformZeroCalTetra.ZeroCalMode.Zero}
+        Using Host(zero)
+            zero.Init()
+            ' Every control carries the Tetra licence; the page's own update re-enables Zero.
+            WaitFor(Function() zero.btnZero.Enabled)
+            zero.btnZero.PerformClick()
+            WaitFor(Function() wzd.Events.Contains("Zero:True"))
+            zero.Deinit()
+        End Using
+        Assert.InRange(wzd.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
+
+        Dim cal As New PortablesPro.swpPerformZeroCalTetra(wzd) With {.Mode = PortablesPro.swpPerformZeroCalTetra.ZeroCalMode.Cal}
+        Using Host(cal)
+            cal.Init()
+            Node(d, "Channel", 1).SetAttributeValue("Applied", 100)
+            Node(d, "Channel", 2).SetAttributeValue("Applied", 25)
+            WaitFor(Function() cal.btnZero.Visible)
+            cal.Deinit()
+        End Using
+        Assert.Equal(0, CInt(wzd.Data.DataContainers(0).Result))
+        Assert.Equal(100.0F, wzd.Data.DataContainers(0).PostCal, 0)
+        Assert.Equal(CInt(Harmony.CAL_RESULT.GAIN_HIGH), CInt(wzd.Data.DataContainers(1).Result))
+        Assert.Contains("Calibrate:False", wzd.Events)
+    End Sub
+    ''' <summary>Ticks the sensor-type item of a bay panel.</summary>
+    Private Shared Function TypeItem(pnl As Control) As PortablesPro.SelectSensorTypeItem
+        Dim it = CType(pnl.Controls(0), PortablesPro.SelectSensorTypeItem)
+        it.Checked = True
+        Return it
+    End Function
+
+    <Fact>
+    Public Sub AddSensorChoiceOnAT4RecordsTheBayTypeAndGas()
+        MakeT4()
+        Dim page As New PortablesPro.swpSelectT4Sensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectT4Sensors.SelectType.AddSensor}
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.False(page.btnNext.Enabled)
+            Dim it = TypeItem(page.pnl3)
+            Assert.Equal("CO 0-500ppm", it.cmbGas.Text)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Dim sa = page.Wizard.Data.SensorAdditions.Single()
+        Assert.Equal(3, sa.Index)
+        Assert.Equal(BAYTYPE.DUAL_HCH4, sa.Type)
+        Assert.Equal(1002, sa.GasChannel1.ID)
+        Assert.Equal(3, sa.GasChannel1.ChannelIndex)
+        Assert.True(sa.IncludeDefaults)
+        Assert.True(page.Wizard.Data.SensorCals(2).Type = ServiceWizard.CalType.CompleteResponseCurve)
+    End Sub
+
+    <Fact>
+    Public Sub AddingAGasProSensorPlacesItsGasOnAFreeChannelAndWritesIt()
+        Dim d = MakeGasPro()
+        Dim wzd As New ServiceWizard
+        Dim sel As New PortablesPro.swpSelectGasProSensors(wzd) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.AddSensor}
+        Dim pos As New PortablesPro.swpSelectGasProChannelPos(wzd)
+        Dim moved As Integer = 0
+        AddHandler sel.NextPage, Sub() moved += 1
+        AddHandler pos.NextPage, Sub() moved += 1
+        Using Host(sel)
+            sel.Init()
+            Assert.Equal(0, sel.pnl1.Controls.Count)
+            TypeItem(sel.pnl4)
+            sel.btnNext.PerformClick()
+            WaitFor(Function() moved = 1)
+        End Using
+        Dim gas = wzd.Data.SensorAdditions.Single().GasChannel1
+        Using Host(pos)
+            pos.Init()
+            Assert.True(pos.cmbChannel5.Visible)
+            Assert.False(pos.cmbChannel1.Visible)
+            Assert.False(pos.btnNext.Enabled)
+            ' The user opens channel 5's list and picks the new gas.
+            GetType(System.Windows.Forms.ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pos.cmbChannel5, {EventArgs.Empty})
+            pos.cmbChannel5.SelectedIndex = 0
+            pos.btnNext.PerformClick()
+            WaitFor(Function() moved = 2)
+        End Using
+        Assert.Equal(5, gas.ChannelIndex)
+
+        Dim add As New PortablesPro.swpPerformAdd(wzd)
+        Using Host(add)
+            add.Init()
+            WaitFor(Function() add.btnNext.Visible)
+        End Using
+        Assert.True(add.PageResult)
+        Assert.Equal("3", Node(d, "Channel", 5).@Bay)
+        Assert.Equal(gas.ID.ToString(), Node(d, "Channel", 5).@SensorID)
+        ' The calibration chosen for bay 3 now sits in channel 5's slot.
+        Assert.Equal(5, wzd.Data.SensorCals(4).Index)
+        Assert.Null(wzd.Data.SensorCals(2))
+    End Sub
+    ''' <summary>Answers the next message box with OK, as the user would.</summary>
+    Friend Shared Function AnswerMessageBox() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If TypeOf f Is MessageBoxForm Then f.DialogResult = DialogResult.OK : t.Stop() : Return
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TetraCalDueWriteFailureOffersRetry()
+        Dim d = MakeT3()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 100, .CalResult = 0}
+        wzd.Data.DataContainers(0) = Container(d, 1, 100, 0)
+        Dim page As New PortablesPro.swpCalDueDatesTetra(wzd)
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            ' The instrument stops answering before the write.
+            Dim x = d.Instrument
+            d.Instrument = Nothing
+            Using AnswerMessageBox()
+                page.btnNext.PerformClick()
+                WaitFor(Function() page.btnNext.Enabled)
+            End Using
+            Assert.Equal(AppGlobals.ActiveLanguage.LoadString("Retry"), page.btnNext.Text)
+            Assert.False(moved)
+            d.Instrument = x
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.Equal(Today.AddDays(90).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
+    End Sub
+    <Fact>
+    Public Sub GasProIRHighRangeCalibrationMarksTheChannelCrossCalibrated()
+        Dim d = MakeGasPro()
+        ' Channel 1 is a dual-range IR methane sensor (%LEL switching to %vol).
+        Node(d, "Channel", 1).SetAttributeValue("LELCrossoverThreshold", 5)
+        d.GetIDData()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .CalResult = 0}
+        wzd.Data.DataContainers(0) = Container(d, 1, 50, 0)
+        Dim page As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.HighRangeCal}
+        Using Host(page)
+            page.Init()
+            WaitFor(Function() page.btnZero.Enabled AndAlso d.Instrument.@DoHighRangeCal = "1")
+            page.btnZero.PerformClick()
+            WaitFor(Function() page.btnZero.Enabled AndAlso page.btnZero.Text = AppGlobals.ActiveLanguage.LoadString("Next"))
+            page.Deinit()
+        End Using
+        Assert.True(wzd.Data.DataContainers(0).IsCrossCal)
+        Assert.Equal("2", d.Instrument.@DoHighRangeCal)
+    End Sub
+    <Fact>
+    Public Sub GasProCO2ChannelGetsItsOwnTrueZeroAfterTheOthers()
+        Dim d = MakeGasPro()
+        ' An IR CO2 sensor in bay 3 on channel 5; clean air holds 0.04 %vol CO2.
+        Node(d, "Channel", 5).SetAttributeValue("SensorType", "CO2_IR")
+        Node(d, "Channel", 5).SetAttributeValue("Bay", 3)
+        For Each a In {"Gas=CO2", "SensorID=2002", "Range=5", "Units=%Vol", "CleanAir=0.04", "Response=2000", "Alarm1Type=1", "Alarm1=0.5", "Alarm2=1.5"}
+            Node(d, "Channel", 5).SetAttributeValue(a.Split("="c)(0), a.Split("="c)(1))
+        Next
+        d.GetIDData()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .Type = ServiceWizard.CalType.UserCal}
+        wzd.Data.SensorCals(4) = New ServiceWizard.CalSensorDetails With {.Index = 5, .Level = 2.5, .Type = ServiceWizard.CalType.SetHigh}
+        Dim page As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Zero}
+        Using Host(page)
+            page.Init()
+            Assert.True(page.btnZeroCO2.Visible)
+            WaitFor(Function() page.btnZero.Enabled)
+            page.btnZero.PerformClick()
+            WaitFor(Function() page.btnZeroCO2.Enabled)
+            Assert.Null(Node(d, "Channel", 5).@ZeroADC)
+            Assert.NotNull(Node(d, "Channel", 1).@ZeroADC)
+            page.btnZeroCO2.PerformClick()
+            WaitFor(Function() page.btnNext.Enabled)
+            page.Deinit()
+        End Using
+        Assert.Contains("Zero:True", wzd.Events)
+        Assert.Contains("Zero CO2:True", wzd.Events)
+        Assert.NotNull(Node(d, "Channel", 5).@ZeroADC)
+    End Sub
+    <Fact>
+    Public Sub GasProGasChoiceAfterTheZeroLimitsTheCalibrationToTheTickedChannels()
+        MakeGasPro()
+        Dim wzd As New ServiceWizard
+        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 45, .Type = ServiceWizard.CalType.Check}
+        wzd.Data.SensorCals(2) = New ServiceWizard.CalSensorDetails With {.Index = 3, .Level = 90, .Type = ServiceWizard.CalType.Check}
+        Dim page As New PortablesPro.swpSelectGasProSensors(wzd) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.SelectGas}
+        Dim moved As Boolean = False
+        AddHandler page.NextPage, Sub() moved = True
+        Using Host(page)
+            page.Init()
+            Assert.Equal(0, page.pnl2.Controls.Count)
+            CType(page.pnl1.Controls(0), PortablesPro.CalSensorItem).Checked = True
+            Assert.Equal(1, page.pnl3.Controls.Count)
+            page.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Assert.True(wzd.Data.SensorCals(0).CalNow)
+        Assert.Equal(45.0F, wzd.Data.SensorCals(0).Level)
+        Assert.False(wzd.Data.SensorCals(2).CalNow)
     End Sub
 End Class

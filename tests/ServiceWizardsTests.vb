@@ -3,15 +3,12 @@ Imports Renriren.Device
 Imports Renriren.Controls
 
 Public Class ServiceWizardsTests
+    Implements IDisposable
     ''' <summary>A simulated Gas-Pro with a pump: bay 1 CO (channel 1), bay 2 O2 (channel 2).</summary>
     Friend Shared Function MakeGasPro(Optional pumped As Integer = 1) As GasPro
         Dim x = <Instrument Family="GasPro" Serial="GP-000777" Firmware="1.20" PartNumber="GP-A-B-C" SoftwareVersion="1.2" BoardVersion="2" Pumped=<%= pumped %> PumpMaxRate="150" BatteryScaler="82.5" BatterySoH="82.5">
-                    <Bay Index="1" SensorType="GasProEx" ChannelAID="1"/>
-                    <Bay Index="2" SensorType="GasProO2" ChannelAID="2"/>
-                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
-                    <Bay Index="4" SensorType="None" ChannelAID="0"/>
-                    <Channel Index="1" Gas="CH4" SensorID="2001" Range="100" Sensitivity="12.5" ZeroADC="1010" Alarm1="10" Alarm2="20" CalDue="2023-11-14" BumpDue="2023-07-22"><Characterisation SensorID="2001"/></Channel>
-                    <Channel Index="2" Gas="O2" SensorID="1003" Range="25" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" BumpDue="2023-07-22"><Characterisation SensorID="1003"/></Channel>
+                    <Channel Index="1" Bay="1" Gas="CH4" SensorID="2001" Range="100" Sensitivity="12.5" ZeroADC="1010" Alarm1="10" Alarm2="20" CalDue="2023-11-14" BumpDue="2023-07-22" SensorType="GasProEx"><Characterisation SensorID="2001"/></Channel>
+                    <Channel Index="2" Bay="2" Gas="O2" SensorID="1003" Range="25" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" BumpDue="2023-07-22" SensorType="GasProO2"><Characterisation SensorID="1003"/></Channel>
                     <Channel Index="3" Gas="" SensorID="0" Range="100"/>
                     <Channel Index="4" Gas="" SensorID="0" Range="100"/>
                     <Channel Index="5" Gas="" SensorID="0" Range="100"/>
@@ -24,10 +21,10 @@ Public Class ServiceWizardsTests
 
     ''' <summary>The Service page in a shown window, at its home tiles.</summary>
     Friend Shared Function OpenService(ByRef pg As PortablesPro.pgServicing) As Form
+        IO.Directory.CreateDirectory(TestSupport.DataFolder)
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Height = 900}
         pg = New PortablesPro.pgServicing
         Dim f = ServicePagesTests.Host(pg)
-        AddHandler f.Disposed, Sub() BoxTimer?.Stop() ' no answerer outlives its test
         pg.Init()
         Return f
     End Function
@@ -44,6 +41,12 @@ Public Class ServiceWizardsTests
     End Sub
 
     Private Shared BoxTimer As Timer
+
+    ''' <summary>No answerer outlives its test.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        BoxTimer?.Stop()
+        BoxTimer = Nothing
+    End Sub
 
     ''' <summary>Answers the next message boxes with r, and collects their texts.</summary>
     Friend Shared Function AnswerBoxes(r As DialogResult) As List(Of String)
@@ -162,13 +165,13 @@ Public Class ServiceWizardsTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
-    Friend Shared Sub WaitLong(cond As Func(Of Boolean))
-        Dim t = Now.AddSeconds(40)
+    Friend Shared Sub WaitLong(cond As Func(Of Boolean), Optional state As Func(Of String) = Nothing, Optional secs As Integer = 40)
+        Dim t = Now.AddSeconds(secs)
         While Not cond() AndAlso Now < t
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End While
-        Assert.True(cond(), "timed out")
+        Assert.True(cond(), "timed out " & state?.Invoke())
     End Sub
 
     <Fact>
@@ -214,8 +217,12 @@ Public Class ServiceWizardsTests
     ''' <summary>The instrument's board is swapped for a blank one of the same family.</summary>
     Friend Shared Sub FitBlankBoard(d As Portable)
         Dim fam = d.Instrument.@Family
+        Dim chans = d.Instrument.Elements("Channel").Count
         d.Instrument.RemoveAll()
         d.Instrument.Add(New XAttribute("Family", fam), New XAttribute("Serial", ""), New XAttribute("Firmware", "1.30"), New XAttribute("PartNumber", ""))
+        For i = 1 To chans
+            d.Instrument.Add(<Channel Index=<%= i %> SensorID="0" Range="100"/>)
+        Next
     End Sub
 
     <Fact>
@@ -240,7 +247,7 @@ Public Class ServiceWizardsTests
             Dim x = d.Instrument
             Assert.Equal("T4-000123", x.@Serial)
             Assert.Equal("T4-X-1-U", x.@PartNumber)
-            Dim bay1 = x.Elements("Bay").First(Function(b) b.@Index = "1")
+            Dim bay1 = x.Elements("Channel").First(Function(c) c.@Bay = "1")
             Assert.Equal("t4_tox", bay1.@SensorType)
             Dim ch4 = x.Elements("Channel").First(Function(c) c.@Index = "4")
             Assert.Equal("1004", ch4.@SensorID)
@@ -280,6 +287,10 @@ Public Class ServiceWizardsTests
         End Using
     End Sub
 
+    Friend Shared Function wzdEvents(pg As pgServicing) As List(Of String)
+        Return pg.CurrentWizard.Events
+    End Function
+
     Friend Shared Function FindAll(Of T As Control)(c As Control) As List(Of T)
         Dim l As New List(Of T)
         For Each x As Control In c.Controls
@@ -307,7 +318,7 @@ Public Class ServiceWizardsTests
             ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             wr.btnNext.PerformClick()
-            Dim bay3 = d.Instrument.Elements("Bay").First(Function(b) b.@Index = "3")
+            Dim bay3 = d.Instrument.Elements("Channel").First(Function(c) c.@Bay = "3")
             Assert.Equal(item.SensorType, CInt([Enum].Parse(GetType(Renriren.Device.Device.Harmony.BAYTYPE), bay3.@SensorType)))
             Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First(Function(c) c.@Index = "3").@SensorID)
             Dim al = CType(Page(pg), PortablesPro.swpAlarmLevels)
@@ -332,7 +343,7 @@ Public Class ServiceWizardsTests
             Dim wr = CType(Page(pg), PortablesPro.swpPerformRemove)
             ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
-            Assert.Equal("0", d.Instrument.Elements("Bay").First(Function(b) b.@Index = "1").@ChannelAID)
+            Assert.DoesNotContain(d.Instrument.Elements("Channel"), Function(c) c.@Bay = "1")
             wr.btnNext.PerformClick()
             Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.AlsoSelectForCal, CType(Page(pg), PortablesPro.swpSelectT4Sensors).SelectionType)
         End Using
@@ -350,6 +361,232 @@ Public Class ServiceWizardsTests
             Scan(pg)
             Assert.IsType(Of swpCommonScan)(Page(pg))
             Assert.Equal({AppGlobals.ActiveLanguage.LoadString("ClandestineInvalidScreen")}, boxes)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOnAT4ZeroesCalibratesWritesDueDatesAndReports()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg))
+            ' Any message (e.g. gas still applied) is acknowledged.
+            AnswerBoxes(DialogResult.OK)
+            Dim w As New PortablesPro.wzdPerformCal(pg)
+            pg.SetPage(w)
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.nudLevel.Value = 25
+            sel.btnNext.PerformClick()
+            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            zero.btnZero.PerformClick()
+            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            zero.btnZero.PerformClick()
+            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            ' The user applies the test gas.
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 25)
+            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), Function() st() & "|" & String.Join(",", FindAll(Of System.Windows.Forms.Label)(cal).Where(Function(l) l.Visible AndAlso l.Text <> "").Select(Function(l) l.Name & "=" & l.Text)), 150)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
+            cal.btnZero.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, st)
+            Dim due = CType(Page(pg), PortablesPro.swpCalDueDates)
+            due.btnNext.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            Dim rep = CType(Page(pg), swpReportPage)
+            Assert.Equal("H2S", rep.lvReport.Items(0).Text)
+            rep.btnNext.PerformClick()
+            Assert.Same(pg.HomePage, pg.CurrentWizard)
+        End Using
+        Assert.Equal(CInt(ProcessState.Completed).ToString(), d.Instrument.@PostiveSafety)
+        Dim ch1 = d.Instrument.Elements("Channel").First()
+        Assert.Equal("10", ch1.@Sensitivity)
+        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), ch1.@CalDue)
+        Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceT4SensorBoardReadoptsTheSensorsOnTheNewBoard()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdReplaceT4SensorBoard(pg))
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.ReplaceSensor, sel.SelectionType)
+            Dim item = FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            sel.btnNext.PerformClick()
+            Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
+            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            Assert.True(wr.PageResult)
+            Dim gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
+            Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First().<Characterisation>.@SensorID)
+            wr.btnNext.PerformClick()
+            Assert.IsType(Of PortablesPro.swpAlarmLevels)(Page(pg))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceSensorOnAGasProGoesFromTheChosenSensorToItsChannelPositions()
+        MakeGasPro()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            Dim w As New PortablesPro.wzdReplaceSensor(pg)
+            pg.SetPage(w)
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            Assert.Equal(PortablesPro.swpSelectGasProSensors.SelectType.ReplaceSensor, sel.SelectionType)
+            Dim item = FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.cmbSensor.SelectedIndex = 1
+            item.cmbGas.SelectedIndex = 0
+            sel.btnNext.PerformClick()
+            Assert.IsType(Of PortablesPro.swpSelectGasProChannelPos)(Page(pg))
+            Assert.Equal({1}, w.Data.SensorAdditions.Select(Function(a) a.Index))
+            Assert.False(w.Data.SensorAdditions(0).IncludeDefaults)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceMainBoardFromDefaultsTakesTheEnteredSerialAndTheFittedSensors()
+        Dim d = ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Dim gasId As Integer
+        Using OpenService(pg)
+            Dim w As New PortablesPro.wzdReplaceHarmonyMainBoard(pg)
+            pg.SetPage(w)
+            CType(Page(pg), PortablesPro.swpOldBoardResponsive).srvDefault.PerformClick()
+            FitBlankBoard(d)
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sp = CType(Page(pg), swpSerialNumber)
+            Assert.True(w.Data.Config.IsVirtual)
+            sp.txtSerial.Text = "T4-555000"
+            sp.btnNext.PerformClick()
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            Dim item = FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 2)
+            item.Checked = True
+            item.cmbGas.SelectedIndex = 0
+            gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
+            sel.btnNext.PerformClick()
+            Dim rl = CType(Page(pg), PortablesPro.swpReloadConfig)
+            ServicePagesTests.WaitFor(Function() rl.btnNext.Visible)
+            Assert.True(rl.PageResult)
+        End Using
+        Assert.Equal("T4-555000", d.Instrument.@Serial)
+        Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First(Function(c) c.@Index = "2").@SensorID)
+        Assert.Equal("0", d.Instrument.Elements("Channel").First(Function(c) c.@Index = "1").@SensorID)
+    End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOffersEachFamilyItsOwnSensorPage()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            ServicePagesTests.MakeT3()
+            pg.SetPage(New PortablesPro.wzdPerformCal(pg))
+            Scan(pg)
+            Assert.IsType(Of PortablesPro.swpSelectTetraSensors)(Page(pg))
+            Assert.Equal(PortablesPro.swpSelectTetraSensors.SelectType.SelectForCal, CType(Page(pg), PortablesPro.swpSelectTetraSensors).SelectionType)
+            MakeGasPro()
+            pg.SetPage(New PortablesPro.wzdPerformCal(pg))
+            Scan(pg)
+            Assert.IsType(Of PortablesPro.swpSelectGasProSensors)(Page(pg))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScanListsOnlyTheFamiliesTheWizardAccepts()
+        ServicePagesTests.MakeT4()
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdGasProBattery(pg))
+            Dim s = CType(Page(pg), swpCommonScan)
+            s.Populate()
+            Assert.Equal(0, s.lstDevices.Items.Count)
+            s.btnNext.PerformClick()
+            Assert.Same(s, Page(pg))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOnAGasProChoosesTheGasAfterTheZero()
+        Dim d = MakeGasPro()
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            AnswerBoxes(DialogResult.OK)
+            Dim w As New PortablesPro.wzdPerformCal(pg)
+            pg.SetPage(w)
+            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg))
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.nudLevel.Value = 50
+            sel.btnNext.PerformClick()
+            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            zero.btnZero.PerformClick()
+            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            zero.btnZero.PerformClick()
+            Dim gas = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            Assert.Equal(PortablesPro.swpSelectGasProSensors.SelectType.SelectGas, gas.SelectionType)
+            Dim g = FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 1)
+            g.Checked = True
+            gas.btnNext.PerformClick()
+            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            ' The user applies the test gas.
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 50)
+            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), st)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
+            cal.btnZero.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, st)
+            CType(Page(pg), PortablesPro.swpCalDueDates).btnNext.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            Assert.Equal(0, w.Data.SensorCals(0).CalResult)
+        End Using
+        Assert.Contains(ServiceRecords.GetRecords("GP-000777"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
+    End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOnAT3ZeroesAndCalibratesThroughTheTetraPages()
+        Dim d = ServicePagesTests.MakeT3()
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            AnswerBoxes(DialogResult.OK)
+            Dim w As New PortablesPro.wzdPerformCal(pg)
+            pg.SetPage(w)
+            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg)) & "|" & String.Join(",", FindAll(Of System.Windows.Forms.Label)(Page(pg)).Where(Function(l) l.Visible AndAlso l.Text <> "").Select(Function(l) l.Name & "=" & l.Text))
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectTetraSensors)
+            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
+            item.Checked = True
+            item.nudLevel.Value = 100
+            sel.btnNext.PerformClick()
+            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalTetra)
+            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            zero.btnZero.PerformClick()
+            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            zero.btnZero.PerformClick()
+            Dim gas = CType(Page(pg), PortablesPro.swpSelectTetraSensors)
+            FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 1).Checked = True
+            gas.btnNext.PerformClick()
+            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalTetra)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 100)
+            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), st)
+            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
+            cal.btnZero.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDatesTetra, st)
+            CType(Page(pg), PortablesPro.swpCalDueDatesTetra).btnNext.PerformClick()
+            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            Assert.Equal(0, w.Data.SensorCals(0).CalResult)
         End Using
     End Sub
 End Class

@@ -13,26 +13,7 @@ Namespace Renriren.Device
         Public Property DBComms As UserDatabaseComms = New UserDatabaseComms
     End Class
 
-    Partial Public Class Device
-        Partial Public Class Harmony
-            ''' <summary>The same directions, as the Harmony pages write them (Harmony.AlarmType).</summary>
-            Public Enum AlarmType
-                Descending = 0
-                FallingEdge = 0
-                Ascending = 1
-                RisingEdge = 1
-            End Enum
-        End Class
-    End Class
-
-    Public Class HarmonyOperationalData
-        Public Property DualRangeUnits As String = ""
-        Public ReadOnly Property AllChannelsWarmed As Boolean = True
-    End Class
-
     Partial Public Class Harmony
-        Public ReadOnly Property HarmonyOperational As New HarmonyOperationalData
-
         ''' <summary>The channel at physical position idx (0-based), Nothing past the last.</summary>
         Public Function HarmonyChannelPhysical(idx As Integer) As HarmonyChannel
             Return If(idx < Channels.Count, TryCast(Channels(idx), HarmonyChannel), Nothing)

@@ -3,6 +3,17 @@
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
+    Partial Public Class Portable
+        ''' <summary>Writes a channel's calibration due date; 1 January 1970 keeps the current one.</summary>
+        Public Function SetCalDueDate(ch As Integer, due As Date) As Boolean
+            Dim node = ChannelNode(ch)
+            If node Is Nothing Then Return False
+            If due > #1/1/1970# Then node.SetAttributeValue("CalDue", due.ToString("yyyy-MM-dd"))
+            Channels(ch - 1).ReadFromDevice()
+            Return True
+        End Function
+    End Class
+
     Partial Public Class HarmonyDatabaseComms
         ''' <summary>The default alarm settings of a sensor (row of the GasDefaults.xml file shipped beside the
         ''' program), columns by position: 8-10 alarm 1 level/direction/latching, 11-12 alarm 2 level/direction,
@@ -76,10 +87,10 @@ Namespace Renriren.Device
         Public Function GetLatestSensorCalibration(serial As String, gasName As String, calDueSecs As Long) As List(Of Single)
             Dim reports = LoadTable("Reports").Elements("Row").Where(Function(r) r.@DeviceSerial = serial).ToDictionary(Function(r) CInt(r.@ID), Function(r) CLng(r.@Created))
             Dim best = LoadTable(Renriren.Controls.CalDataContainer.ChannelTable).Elements("Row").
-                Where(Function(r) r.@GasName = gasName AndAlso r.@Result = "0" AndAlso reports.ContainsKey(CInt(r.@ReportKey)) AndAlso Simulator.Num(r, "CalDue") <= calDueSecs).
+                Where(Function(r) r.@GasName = gasName AndAlso r.@Result = "0" AndAlso reports.ContainsKey(CInt(r.@ReportKey)) AndAlso Sim.Num(r, "CalDue") <= calDueSecs).
                 OrderByDescending(Function(r) reports(CInt(r.@ReportKey))).FirstOrDefault()
             If best Is Nothing Then Return New List(Of Single)
-            Return {"CalLevel", "PreCal", "PostCal", "CrossCalLevel"}.Select(Function(n) CSng(Simulator.Num(best, n))).ToList()
+            Return {"CalLevel", "PreCal", "PostCal", "CrossCalLevel"}.Select(Function(n) CSng(Sim.Num(best, n))).ToList()
         End Function
     End Class
 End Namespace

@@ -1,6 +1,5 @@
-' Stand-in for the framework's device-model members the service pages call beyond the shell's and the
-' calibration's model (Simulator.vb, Calibration.vb): channel and bay writes, sensor characterisation data,
-' register access, the gas list and the enums only these pages use.
+' Stand-in for the framework's device members only the service pages call, on the shell's model (Simulator.vb):
+' channel and bay writes, bay-to-channel links, characterisation and identity blocks, the gas data file.
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
@@ -23,10 +22,9 @@ Namespace Renriren.Device
         Success = 0
         Working = 1
         Aborted = 2
-        CrossCalOK = 3
+        CrossCalOK = 8
         Failed = 4
     End Enum
-    ''' <summary>The state that starts a zero or calibration.</summary>
     Public Enum CalibrationState
         INITIALISE = 1
     End Enum
@@ -38,8 +36,13 @@ Namespace Renriren.Device
         AlarmClearToStandard
     End Enum
 
+
     ''' <summary>Reads from / writes to an element's attributes by name.</summary>
     Friend Module Sim
+        Function Num(e As XElement, name As String, Optional def As Double = 0) As Double
+            Dim a = e?.Attribute(name)
+            Return If(a Is Nothing OrElse a.Value = "", def, Double.Parse(a.Value, Globalization.CultureInfo.InvariantCulture))
+        End Function
         Function Str(e As XElement, name As String, Optional def As String = "") As String
             Dim a = e?.Attribute(name)
             Return If(a Is Nothing, def, a.Value)
@@ -68,7 +71,12 @@ Namespace Renriren.Device
     End Module
 
     Partial Public Class Portable
-        ''' <summary>Samples the live readings.</summary>
+        ''' <summary>The channel's element in the instrument (Nothing for a virtual device).</summary>
+        Friend Function ChannelNode(ch As Integer) As XElement
+            Return If(Instrument IsNot Nothing AndAlso ch >= 1 AndAlso ch <= Channels.Count, Channels(ch - 1).Node, Nothing)
+        End Function
+
+        ''' <summary>Refreshes the live readings.</summary>
         Public Function GetMainOutput() As Boolean
             Return Operational.ReadFromDevice()
         End Function
@@ -76,33 +84,61 @@ Namespace Renriren.Device
         Public Sub LoadDefaults()
             Channels.Clear() : Bays.Clear()
             For i As Integer = 1 To If(TypeOf Me Is GasPro, 5, 4)
-                Dim ch As Channel = New HarmonyChannel With {.Parent = Me, .Index = i, .Range = 100, .Alarm1Level = 10, .Alarm2Level = 20, .CalInterval = 180}
-                Channels.Add(ch)
+                Channels.Add(New HarmonyChannel With {.Parent = Me, .Index = i, .Range = 100, .Alarm1Level = 10, .Alarm2Level = 20})
                 If i <= 4 Then Bays.Add(New HarmonyBay With {.Owner = Me, .Index = i})
             Next
         End Sub
     End Class
 
+    Partial Public Class Operational
+        Public ReadOnly Property AllChannelsWarmed As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+        ''' <summary>The unit key of a dual-range channel's upper range.</summary>
+        Public ReadOnly Property DualRangeUnits As String
+            Get
+                Return "%VOL"
+            End Get
+        End Property
+    End Class
 
     Partial Public Class Channel
-        Public Property CalInterval As Integer
         ''' <summary>Settings beyond the shell's channel data, kept as attributes of their own name.</summary>
         Protected Overridable ReadOnly Property Fields As String()
             Get
                 Return {"CalInterval", "Alarm1Latching", "Alarm2Latching"}
             End Get
         End Property
-        ''' <summary>Writes the channel's settings to its element, under the names ReadFromDevice reads.</summary>
+        ''' <summary>The channel's element of the simulated instrument.</summary>
+        Public Property Xml As XElement
+            Get
+                Return Node
+            End Get
+            Set(value As XElement)
+                Node = value
+            End Set
+        End Property
+        ''' <summary>Calibration interval (days), kept on the channel element as CalInterval.</summary>
+        Public Property CalInterval As Integer
+            Get
+                Return CInt(Sim.Num(Node, "CalInterval", 180))
+            End Get
+            Set(value As Integer)
+                Sim.Put(Node, "CalInterval", value)
+            End Set
+        End Property
+        ''' <summary>Writes the channel's settings under the instruments file's attribute names; due dates as yyyy-MM-dd.</summary>
         Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
             If Node Is Nothing Then Return False
-            If Bay IsNot Nothing Then Sim.Put(Node, "Bay", Bay.Index)
-            Sim.Put(Node, "SensorID", SensorID) : Sim.Put(Node, "Gas", Name) : Sim.Put(Node, "Units", Units)
-            Sim.Put(Node, "Range", Range) : Sim.Put(Node, "Decimals", RequiredDP)
+            Sim.Put(Node, "SensorID", SensorID) : Sim.Put(Node, "SensorSerial", SerialNumber) : Sim.Put(Node, "Gas", Name)
+            Sim.Put(Node, "Units", Units) : Sim.Put(Node, "Range", Range) : Sim.Put(Node, "Decimals", RequiredDP)
             Sim.Put(Node, "Alarm1", Alarm1Level) : Sim.Put(Node, "Alarm1Type", Alarm1Type)
             Sim.Put(Node, "Alarm2", Alarm2Level) : Sim.Put(Node, "Alarm2Type", Alarm2Type)
             Sim.Put(Node, "STEL", STWA) : Sim.Put(Node, "TWA", LTWA)
-            If CalDueDate >= 0 Then Sim.Put(Node, "CalDue", InstrumentTime.CalcDate(CalDueDate).ToString("yyyy-MM-dd"))
-            If BumpDueDate >= 0 Then Sim.Put(Node, "BumpDue", InstrumentTime.CalcDate(BumpDueDate).ToString("yyyy-MM-dd"))
+            If CalDueDate > 0 Then Node.SetAttributeValue("CalDue", CalcDate(CalDueDate).ToString("yyyy-MM-dd"))
+            If BumpDueDate > 0 Then Node.SetAttributeValue("BumpDue", CalcDate(BumpDueDate).ToString("yyyy-MM-dd"))
             Sim.Copy(Me, Node, True, Fields)
             Return True
         End Function
@@ -123,8 +159,30 @@ Namespace Renriren.Device
                 _Characterisation = value
             End Set
         End Property
+        Public Property Alarm1Latching As Integer
+            Get
+                Return CInt(Sim.Num(Node, "Alarm1Latching"))
+            End Get
+            Set(value As Integer)
+                Sim.Put(Node, "Alarm1Latching", value)
+            End Set
+        End Property
         Public Property LogThreshold As Single
+            Get
+                Return CSng(Sim.Num(Node, "LogThreshold"))
+            End Get
+            Set(value As Single)
+                Sim.Put(Node, "LogThreshold", value)
+            End Set
+        End Property
         Public Property PIDCorrectionFactor As Single
+            Get
+                Return CSng(Sim.Num(Node, "PIDCorrectionFactor"))
+            End Get
+            Set(value As Single)
+                Sim.Put(Node, "PIDCorrectionFactor", value)
+            End Set
+        End Property
         Protected Overrides ReadOnly Property Fields As String()
             Get
                 Return MyBase.Fields.Concat({"BumpTestEnable", "BumpTestGroup", "FollowOnCalEnable", "LogThreshold", "PIDCorrectionFactor", "AmbientGasLevel"}).ToArray()
@@ -147,7 +205,7 @@ Namespace Renriren.Device
     End Class
 
     ''' <summary>A bay's sensor type and channels: its &lt;Bay&gt; element (Index, SensorType, ChannelAID/ChannelBID)
-    ''' when the instrument has one, else what its channels' Bay and SensorType attributes give.</summary>
+    ''' when the instrument has one, else the channels whose Bay attribute names the bay.</summary>
     Partial Public Class HarmonyBay
         Friend Owner As Portable
         Friend Node As XElement
@@ -172,15 +230,31 @@ Namespace Renriren.Device
                 If Linked(i) IsNot Nothing Then Linked(i).Bay = Me
             Next
         End Sub
+        ''' <summary>Moves the bay onto its channels: Bay (and the bay's SensorType) on ChannelAID/ChannelBID, off the others.</summary>
         Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
             If Owner?.Store Is Nothing Then Return False
             If Node Is Nothing Then Node = New XElement("Bay", New XAttribute("Index", Index)) : Owner.Store.Add(Node)
             Sim.Copy(Me, Node, True, "SensorType", "ChannelAID", "ChannelBID")
+            For Each ch In Owner.Channels
+                If ch.Node Is Nothing Then Continue For
+                If ch.Index = ChannelAID OrElse ch.Index = ChannelBID Then
+                    Sim.Put(ch.Node, "Bay", Index)
+                    If TypeOf Owner Is Harmony Then Sim.Put(ch.Node, "SensorType", SensorType.ToString())
+                ElseIf Sim.Num(ch.Node, "Bay") = Index Then
+                    ch.Node.SetAttributeValue("Bay", Nothing)
+                    If ch.Bay Is Me Then ch.Bay = Nothing
+                End If
+            Next
+            LinkChannels()
             Return True
         End Function
         Public Function ReadFromDevice() As Boolean
-            If Node Is Nothing Then Return False
-            Sim.Copy(Me, Node, False, "SensorType", "ChannelAID", "ChannelBID")
+            If Node IsNot Nothing Then Sim.Copy(Me, Node, False, "SensorType", "ChannelAID", "ChannelBID") : LinkChannels() : Return True
+            If Owner?.Store Is Nothing Then Return False
+            Dim ids = Owner.Channels.Where(Function(c) c.Node IsNot Nothing AndAlso Sim.Num(c.Node, "Bay") = Index).Select(Function(c) c.Index).ToList()
+            ChannelAID = If(ids.Count > 0, ids(0), 0)
+            ChannelBID = If(ids.Count > 1, ids(1), 0)
+            LinkChannels()
             Return True
         End Function
     End Class
@@ -189,6 +263,10 @@ Namespace Renriren.Device
         Partial Public Class Harmony
             Public Enum BAY_SENSOR_TYPE
                 None = 0
+            End Enum
+            Public Enum AlarmType
+                FallingEdge = 0
+                RisingEdge = 1
             End Enum
 
 
@@ -236,11 +314,17 @@ Namespace Renriren.Device
                 End Function
                 Public Function ReadFromDevice() As Boolean
                     If Node Is Nothing Then Return False
+                    IRLinearisation.LELCrossoverThreshold = CSng(Sim.Num(Node, "LELCrossoverThreshold"))
                     Sim.Copy(Me, Node.Element("Characterisation"), False, Fields)
                     Return True
                 End Function
             End Class
 
+            Public ReadOnly Property HarmonyOperational As Operational
+                Get
+                    Return Operational
+                End Get
+            End Property
             Public ReadOnly Property HarmonyChannel(i As Integer) As HarmonyChannel
                 Get
                     Return If(i >= 0 AndAlso i < ChannelCount, TryCast(Channels(i), HarmonyChannel), Nothing)
@@ -274,7 +358,7 @@ Namespace Renriren.Device
         End Property
     End Class
 
-    Public Class DatabaseComms
+    Partial Public Class DatabaseComms
         Public Class ReadWriteObject
             Public Enum FieldType
                 Int
@@ -320,8 +404,7 @@ Namespace Renriren.Device
         Public Shared Function GasFile() As XElement
             Return XElement.Load(GasFilePath)
         End Function
-        ''' <summary>The gases that fit a bay sensor type (0: every gas). A gas's BayType lists the bay types
-        ''' it fits, separated by spaces.</summary>
+        ''' <summary>The gases that fit a bay sensor type (0: every gas).</summary>
         Public Function GetCharacterisationList(n As Integer) As List(Of GasItem)
             Dim all = GasFile().Elements("Gas")
             Dim fits = Function(g As XElement) g.@BayType.Split(" "c).Any(Function(b) [Enum].IsDefined(GetType(Harmony.BAYTYPE), b) AndAlso CInt([Enum].Parse(GetType(Harmony.BAYTYPE), b)) = n)

@@ -9,6 +9,7 @@ Namespace Renriren.Device
         Friend Owner As Portable
     End Class
 
+
     Public Class LanguageInfo
         Public Property Name As String
         Public Property ID As Short
@@ -17,6 +18,7 @@ Namespace Renriren.Device
     Partial Public Class CommsObject
         Public Property GasDBComms As GasDatabaseComms = New HarmonyDatabaseComms(DeviceType.None, Nothing, Nothing)
     End Class
+
 
     ''' <summary>The Modbus link to a connected instrument; here it carries the simulated instrument, whose
     ''' registers are its Register elements (Address, 16-bit Value).</summary>
@@ -27,7 +29,7 @@ Namespace Renriren.Device
             If Instrument Is Nothing Then Return False
             ResultBytes = New Byte(count * 2 - 1) {}
             For i = 0 To count - 1
-                Dim v = CUShort(Simulator.Num(Instrument.Elements("Register").FirstOrDefault(Function(r) Simulator.Num(r, "Address") = start + i), "Value"))
+                Dim v = CUShort(Sim.Num(Instrument.Elements("Register").FirstOrDefault(Function(r) Sim.Num(r, "Address") = start + i), "Value"))
                 ResultBytes(2 * i) = CByte(v >> 8) : ResultBytes(2 * i + 1) = CByte(v And &HFF)
             Next
             Return True
@@ -37,7 +39,7 @@ Namespace Renriren.Device
             If Instrument Is Nothing Then Return False
             For i = 0 To data.Length \ 2 - 1
                 Dim a = start + i
-                Dim r = Instrument.Elements("Register").FirstOrDefault(Function(x) Simulator.Num(x, "Address") = a)
+                Dim r = Instrument.Elements("Register").FirstOrDefault(Function(x) Sim.Num(x, "Address") = a)
                 If r Is Nothing Then r = New XElement("Register", New XAttribute("Address", a)) : Instrument.Add(r)
                 Sim.Put(r, "Value", CInt(data(2 * i)) << 8 Or data(2 * i + 1))
             Next
@@ -77,20 +79,25 @@ Namespace Renriren.Device
                 If Instrument Is Nothing Then Return
                 For Each b In Bays
                     b.Owner = Me
-                    b.Node = Instrument.Elements("Bay").FirstOrDefault(Function(x) Simulator.Num(x, "Index") = b.Index)
+                    b.Node = Instrument.Elements("Bay").FirstOrDefault(Function(x) Sim.Num(x, "Index") = b.Index)
                 Next
                 For Each c In Channels
                     c.Parent = Me
-                    c.Node = ChannelXml(c.Index)
-                    If c.Node Is Nothing Then c.Node = New XElement("Channel", New XAttribute("Index", c.Index)) : Instrument.Add(c.Node)
+                    c.Node = NodeOf("Channel", c.Index)
                 Next
             End Set
         End Property
 
+        Private Function NodeOf(kind As String, index As Integer) As XElement
+            Dim n = Instrument.Elements(kind).FirstOrDefault(Function(x) Sim.Num(x, "Index") = index)
+            If n Is Nothing Then n = New XElement(kind, New XAttribute("Index", index)) : Instrument.Add(n)
+            Return n
+        End Function
+
         Public Function SetBumpDueDate(ch As Integer, due As Date) As Boolean
-            Dim node = ChannelXml(ch)
+            Dim node = ChannelNode(ch)
             If node Is Nothing Then Return False
-            If due <> #1/1/1970# Then Sim.Put(node, "BumpDue", due.ToString("yyyy-MM-dd"))
+            If due > #1/1/1970# Then node.SetAttributeValue("BumpDue", due.ToString("yyyy-MM-dd"))
             Channels(ch - 1).ReadFromDevice()
             Return True
         End Function
@@ -98,12 +105,16 @@ Namespace Renriren.Device
         ''' <summary>Battery and pump values the instrument keeps (PumpCommand: {length, rate}).</summary>
         Public Function GetProcessValue(feature As FeatureType, Optional ch As Integer = 0) As Object
             Select Case feature
-                Case FeatureType.PumpCommand : Return New Single() {CSng(Simulator.Num(Instrument, "PumpLength")), CSng(Simulator.Num(Instrument, "PumpRate"))}
-                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler : Return CSng(Simulator.Num(Instrument, "BatteryScaler", 100))
-                Case FeatureType.BatterySoH : Return CSng(Simulator.Num(Instrument, "BatterySoH", 100))
+                Case FeatureType.PumpCommand : Return New Single() {CSng(Sim.Num(Instrument, "PumpLength")), CSng(Sim.Num(Instrument, "PumpRate"))}
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler : Return CSng(Sim.Num(Instrument, "BatteryScaler", 100))
+                Case FeatureType.BatterySoH : Return CSng(Sim.Num(Instrument, "BatterySoH", 100))
             End Select
             Dim v As Single = 0
             Return v
+        End Function
+
+        Public Overloads Function SetProcessValue(feature As FeatureType, value As Single(), Optional ch As Integer = 0) As Boolean
+            Return SetInstrumentValue(feature, value)
         End Function
 
         Friend Function SetInstrumentValue(feature As FeatureType, value As Single()) As Boolean
@@ -120,29 +131,16 @@ Namespace Renriren.Device
             Return True
         End Function
 
-        ''' <summary>A process of the whole instrument (not a channel's zero, calibration or bump test): its state is
-        ''' kept as an attribute named after the feature; the pump's result as the PumpCommand state.</summary>
-        Friend Function SetInstrumentState(f As FeatureType, state As Integer) As Boolean
-            If Instrument Is Nothing Then Return IsVirtual
-            If f = FeatureType.Pump Then Sim.Put(Instrument, FeatureType.PumpCommand.ToString(), RunPump(state))
-            Sim.Put(Instrument, f.ToString(), state)
-            Return True
-        End Function
-
-        Friend Function GetInstrumentState(f As FeatureType) As Integer
-            Return CInt(Simulator.Num(Instrument, f.ToString()))
-        End Function
-
         ''' <summary>Pump states: 2 runs the pump, 3 regulates it to the commanded rate, 0 stops it. The result
         ''' (read as the PumpCommand state): 0 the pump holds the rate, 1 no pump, 2 the rate is beyond the pump's
         ''' PumpMaxRate, 3 the flow is blocked.</summary>
-        Private Function RunPump(state As Integer) As Integer
+        Friend Function RunPump(state As Integer) As Integer
             Dim last As Integer = GetProcessState(FeatureType.PumpCommand)
             If state <> 3 Then Return last
-            Dim rate As Double = Simulator.Num(Instrument, "PumpRate")
-            If Simulator.Num(Instrument, "Pumped") = 0 Then Return 1
-            If Simulator.Num(Instrument, "PumpBlocked") <> 0 Then Return 3
-            If rate > Simulator.Num(Instrument, "PumpMaxRate", 150) Then Return 2
+            Dim rate As Double = Sim.Num(Instrument, "PumpRate")
+            If Sim.Num(Instrument, "Pumped") = 0 Then Return 1
+            If Sim.Num(Instrument, "PumpBlocked") <> 0 Then Return 3
+            If rate > Sim.Num(Instrument, "PumpMaxRate", 150) Then Return 2
             Sim.Put(Instrument, "PumpFlow", rate)
             Return 0
         End Function
@@ -150,7 +148,6 @@ Namespace Renriren.Device
 
     Partial Public Class Device
         Partial Public Class Harmony
-
             Partial Public Class CharacterisationData
                 Public Sub New(dev As Portable, gasId As Integer)
                     Me.New(dev, gasId, 0)
@@ -163,7 +160,6 @@ Namespace Renriren.Device
                     Return WriteToDevice()
                 End Function
             End Class
-
 
             ''' <summary>A clandestine instrument's learnt IR temperature data.</summary>
             Public Class IRTempLearnData
@@ -181,10 +177,7 @@ Namespace Renriren.Device
                 End Function
             End Class
 
-
             Private _Learn As IRTempLearnData
-
-
 
             Public ReadOnly Property IRTempLearn As IRTempLearnData
                 Get
@@ -193,12 +186,10 @@ Namespace Renriren.Device
                 End Get
             End Property
 
-
         End Class
     End Class
 
     Partial Public Class HarmonyChannel
-        Public Property BumpDueDate As Long
         Public Property AmbientGasLevel As Single
 
         Public Function ReadCrossCalIndex() As Boolean
@@ -244,7 +235,7 @@ Namespace Renriren.Device
         ''' <summary>The battery data stored for an instrument, newest first.</summary>
         Public Function GetBatteryDetails(serial As String) As List(Of BatteryInfo)
             Return LoadTable("BatteryDetails").Elements("Row").Where(Function(r) r.@Serial = serial).Reverse().
-                Select(Function(r) New BatteryInfo With {.Serial = r.@Serial, .AgeScaler = CSng(Simulator.Num(r, "AgeScaler")), .Type = CType([Enum].Parse(GetType(DeviceType), r.@DeviceType), DeviceType)}).ToList()
+                Select(Function(r) New BatteryInfo With {.Serial = r.@Serial, .AgeScaler = CSng(Sim.Num(r, "AgeScaler")), .Type = CType([Enum].Parse(GetType(DeviceType), r.@DeviceType), DeviceType)}).ToList()
         End Function
     End Class
 End Namespace

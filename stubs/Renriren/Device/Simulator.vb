@@ -105,7 +105,7 @@ Namespace Renriren.Device
             Dim els = Store.Elements("Channel").ToList()
             Dim slots As Integer = Math.Max(els.Count, If(Type = DeviceType.GasPro, 5, 4))
             Do While Bays.Count < 4
-                Bays.Add(New HarmonyBay With {.Index = Bays.Count + 1})
+                Bays.Add(New HarmonyBay With {.Index = Bays.Count + 1, .Owner = Me})
             Loop
             For Each b In Bays
                 b.SensorType = 0 : b.SensorID = 0 : b.SerialNumber = ""
