@@ -394,6 +394,26 @@ Public Class ServicePagesTests
     End Sub
 
     <Fact>
+    Public Sub ADualCOH2SSensorChoiceOnAGasProGivesBothGases()
+        MakeGasPro()
+        Dim wzd As New ServiceWizard
+        Dim sel As New PortablesPro.swpSelectGasProSensors(wzd) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.ReplaceSensor}
+        Dim moved As Boolean = False
+        AddHandler sel.NextPage, Sub() moved = True
+        Using Host(sel)
+            sel.Init()
+            Dim it = ServiceWizardsTests.FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 1)
+            it.Checked = True
+            it.cmbSensor.SelectedTag = Harmony.BAYTYPE.DUAL_COH2S
+            sel.btnNext.PerformClick()
+            WaitFor(Function() moved)
+        End Using
+        Dim added = wzd.Data.SensorAdditions.Single()
+        Assert.Equal("CO", added.GasChannel1.Name)
+        Assert.Equal("H2S", added.GasChannel2.Name)
+    End Sub
+
+    <Fact>
     Public Sub AddingAGasProSensorPlacesItsGasOnAFreeChannelAndWritesIt()
         Dim d = MakeGasPro()
         Dim wzd As New ServiceWizard

@@ -89,7 +89,7 @@ Public Class ServiceWizardsTests
         Dim d = ServicePagesTests.MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
-            pg.SetPage(New wzdSerial(pg))
+            pg.SetPage(New PortablesPro.wzdSerial(pg))
             Scan(pg)
             Dim sp = CType(Page(pg), swpSerialNumber)
             Assert.Equal("T4-000123", sp.txtSerial.Text)
@@ -102,6 +102,23 @@ Public Class ServiceWizardsTests
             pg.SetPage(history)
             Assert.Contains(history.lvHistory.Items.Cast(Of ListViewItem)(), Function(i) i.SubItems(4).Text = "Serial T4-999001" AndAlso i.SubItems(1).Text = "T4-999001")
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub SetSerialWithNoInstrumentStoresADefaultRecordOfTheChosenFamily()
+        AppGlobals.ActiveDevice = Nothing
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdSerial(pg))
+            CType(Page(pg), PortablesPro.swpHarmonyDeviceType).srvGasPro.PerformClick()
+            Dim sp = CType(Page(pg), swpSerialNumber)
+            sp.txtSerial.Text = "GP-NEW-01"
+            sp.btnNext.PerformClick()
+            Assert.Same(pg.HomePage, pg.CurrentWizard)
+        End Using
+        Dim rec = DeviceFactory.Open("GP-NEW-01")
+        Assert.Equal(DeviceType.GasPro, rec.Type)
+        Assert.Equal("GP-NEW-01", rec.Serial)
     End Sub
 
     <Fact>

@@ -85,7 +85,10 @@ Namespace Renriren.Device
             Channels.Clear() : Bays.Clear()
             For i As Integer = 1 To If(TypeOf Me Is GasPro, 5, 4)
                 Channels.Add(New HarmonyChannel With {.Parent = Me, .Index = i, .Range = 100, .Alarm1Level = 10, .Alarm2Level = 20})
-                If i <= 4 Then Bays.Add(New HarmonyBay With {.Owner = Me, .Index = i})
+                If i <= 4 Then Bays.Add(New HarmonyBay With {.Owner = Me, .Index = i, .ChannelAID = i})
+            Next
+            For Each b In Bays
+                b.LinkChannels()
             Next
         End Sub
     End Class

@@ -340,7 +340,6 @@ Namespace Renriren.Device
                 CO2ZeroAdjust
                 CO2
                 IRCH4
-                DUAL_COH2S
                 BAYTYPE_4P75
                 BAYTYPE_CARBON
                 BAYTYPE_H2
@@ -386,6 +385,8 @@ Namespace Renriren.Device
                 dPID = DualPID
                 IR_CO2 = CO2_IR
                 BAY_TYPE_KEY_PID = VOCPID
+                ' The Gas-Pro dual CO/H2S bay, as SelectSensorTypeItem names it.
+                DUAL_COH2S = GasProDUAL
             End Enum
         End Class
     End Class

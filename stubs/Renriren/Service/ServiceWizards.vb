@@ -110,44 +110,8 @@ Namespace Renriren.Controls
         End Function
     End Class
 
-    ''' <summary>Set serial number: scan, enter the serial, write it, read it back.</summary>
-    Public Class wzdSerial
-        Inherits ServiceWizard
-
-        Private WithEvents ScanPage As New swpCommonScan(Me)
-        Private WithEvents SerialPage As New swpSerialNumber(Me)
-
-        Public Sub New(pg As pgServicing)
-            MyBase.New(pg)
-        End Sub
-
-        Public Overrides ReadOnly Property ProcessType As pgServicing.ProcessType
-            Get
-                Return pgServicing.ProcessType.SetSerial
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property WizardNameID As String
-            Get
-                Return "ServiceWizard_SetSerial"
-            End Get
-        End Property
-
-        Protected Overrides Function InitPage() As Boolean
-            Return SetPage(ScanPage)
-        End Function
-
-        Private Sub ScanPage_NextPage(sender As Object, e As EventArgs) Handles ScanPage.NextPage
-            SetPage(SerialPage)
-        End Sub
-
-        Private Sub SerialPage_NextPage(sender As Object, e As EventArgs) Handles SerialPage.NextPage
-            GoHome()
-        End Sub
-    End Class
-
     ''' <summary>Enters a serial number: for the wizard's configuration (Data.Config) when it has one, which a
-    ''' later reload writes; otherwise it is written to the active instrument and read back.</summary>
+    ''' later reload writes; otherwise it is written to the active instrument (or stored record) and read back.</summary>
     Public Class swpSerialNumber
         Inherits ServiceWizardPage
 
@@ -183,9 +147,15 @@ Namespace Renriren.Controls
                 lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("InvalidSerial")
                 Return False
             End If
-            If dev.IsVirtual Then
+            If Wizard?.Data.Config IsNot Nothing Then
                 dev.Serial = serial
                 PageResult = True
+            ElseIf dev.IsVirtual Then
+                ' A record with no instrument is stored (named by its serial when it has no name) and read back.
+                dev.Serial = serial
+                If String.IsNullOrEmpty(dev.RecordName) Then dev.RecordName = serial
+                PageResult = dev.SaveRecord() AndAlso Renriren.Device.DeviceFactory.Open(dev.RecordName)?.Serial = serial
+                AddWizardEvent(PageResult, "Serial " & serial)
             Else
                 dev.Instrument.SetAttributeValue("Serial", serial)
                 dev.GetIDData()
