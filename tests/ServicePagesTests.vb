@@ -68,7 +68,7 @@ Public Class ServicePagesTests
         Assert.True(cond(), "timed out")
     End Sub
 
-    Private Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
+    Friend Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
         Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
     End Function
 

@@ -449,8 +449,8 @@ Public Class ServiceWizardsTests
     End Sub
 
     <Fact>
-    Public Sub ReplaceSensorOnAGasProGoesFromTheChosenSensorToItsChannelPositions()
-        MakeGasPro()
+    Public Sub ReplaceSensorOnAGasProWritesTheNewGasAndItsAlarmLevels()
+        Dim d = MakeGasPro()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             Dim w As New PortablesPro.wzdReplaceSensor(pg)
@@ -464,10 +464,25 @@ Public Class ServiceWizardsTests
             item.cmbSensor.SelectedIndex = 1
             item.cmbGas.SelectedIndex = 0
             sel.btnNext.PerformClick()
-            Assert.IsType(Of PortablesPro.swpSelectGasProChannelPos)(Page(pg))
+            Dim pos = CType(Page(pg), PortablesPro.swpSelectGasProChannelPos)
             Assert.Equal({1}, w.Data.SensorAdditions.Select(Function(a) a.Index))
             Assert.False(w.Data.SensorAdditions(0).IncludeDefaults)
+            Dim gasId = w.Data.SensorAdditions(0).GasChannel1.ID
+            ' The user opens channel 1's list and places the new gas there.
+            GetType(System.Windows.Forms.ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pos.cmbChannel1, {EventArgs.Empty})
+            pos.cmbChannel1.SelectedIndex = 0
+            pos.btnNext.PerformClick()
+            Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
+            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            Assert.True(wr.PageResult)
+            wr.btnNext.PerformClick()
+            Assert.Equal(gasId.ToString(), ServicePagesTests.Node(d, "Channel", 1).@SensorID)
+            Dim al = CType(Page(pg), PortablesPro.swpAlarmLevels)
+            al.nudOne1.Value = 3
+            al.btnNext.PerformClick()
+            ServicePagesTests.WaitFor(Function() Not TypeOf Page(pg) Is PortablesPro.swpAlarmLevels)
         End Using
+        Assert.Equal("3", ServicePagesTests.Node(d, "Channel", 1).@Alarm1)
     End Sub
 
     <Fact>
