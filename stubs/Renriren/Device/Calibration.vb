@@ -243,7 +243,7 @@ Namespace Renriren.Device
         ''' <summary>A state of the whole instrument (faults, test gas, alarms, pump, IR high-range calibration, ...):
         ''' kept, and shown on the instrument element under the feature's name.</summary>
         Private Function SetInstrumentState(f As FeatureType, state As Integer) As Boolean
-            If Instrument Is Nothing Then Return DirectCast(Me, Portable).IsVirtual
+            If Instrument Is Nothing Then Return True ' a stored record has no instrument to hold the state
             Instrument.SetAttributeValue(f.ToString(), state)
             Select Case f
                 Case FeatureType.Pump
