@@ -45,6 +45,12 @@ Public Class CalibrationTests
         Return CType(o.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(o), T)
     End Function
 
+    ''' <summary>The channel rows the last tool run stored in the table.</summary>
+    Private Shared Function LastRun(table As String) As List(Of XElement)
+        Dim rows = UserDatabaseComms.LoadTable(table).<Row>.ToList()
+        Return rows.Where(Function(r) r.@ReportKey = rows.Last().@ReportKey).ToList()
+    End Function
+
     ''' <summary>Starts a tool and ticks its channels: Start page, then the channels page.</summary>
     Private Shared Sub StartTool(c As ToolContainer)
         Click(CType(c.CurrentPage, ToolStart).btnStart)
@@ -138,8 +144,7 @@ Public Class CalibrationTests
         Assert.Equal("Passed", CType(c.CurrentPage, PortablesPro.ToolPageComplete).resItem1.Result)
         Click(CType(c.CurrentPage, PortablesPro.ToolPageComplete).btnFinish)
         WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
-        Dim rec = XDocument.Load(IO.Path.Combine(AppGlobals.DataFolder, "Calibrations.xml")).Root.Elements("Record").Last()
-        Assert.Equal("BumpResultSuccess", rec.Element("Channel").@Result)
+        Assert.Equal(CInt(Harmony.CAL_RESULT.BumpResultSuccess).ToString(), LastRun(BumpDataContainer.ChannelTable).First().@Result)
         f.Dispose()
     End Sub
 
@@ -203,6 +208,31 @@ Public Class CalibrationTests
     End Sub
 
     <Fact>
+    Public Sub MaintainKeepsEachPassedChannelsDueDateAndTheServiceWizardFindsTheCalibration()
+        Dim f As Form = Nothing
+        Dim dev As Portable = Instrument("T4")
+        Dim due = dev.Instrument.Elements("Channel").Select(Function(x) x.@CalDue).ToList()
+        Dim pg = OpenPage(dev, f)
+        Dim c As ToolContainer = pg.CaliContainer
+        StartTool(c)
+        Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
+        For Each item In {lvl.lvlItem1, lvl.lvlItem2, lvl.lvlItem3, lvl.lvlItem4}
+            item.GasLevel = 10
+        Next
+        Click(lvl.btnContinue)
+        Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
+        WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
+        Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
+        Assert.True({done.resItem1, done.resItem2, done.resItem3, done.resItem4}.All(Function(r) r.Success))
+        done.radMaintain.Checked = True
+        Click(done.btnFinish)
+        WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+        Assert.Equal(due, dev.Instrument.Elements("Channel").Select(Function(x) x.@CalDue).ToList())
+        Assert.NotEmpty(dev.DBComms.GetLatestSensorCalibration(dev.Serial, dev.Channels(0).Name, dev.Channels(0).CalDueDate))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub AFailedReadLeavesAGapAndIsLogged()
         Dim f As Form = Nothing
         Dim dev As Portable = Instrument("T4")
@@ -235,10 +265,9 @@ Public Class CalibrationTests
             Click(done.btnFinish)
             WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
         Next
-        Dim rec = XDocument.Load(IO.Path.Combine(AppGlobals.DataFolder, "Calibrations.xml")).Root.Elements("Record").Last()
-        Dim co = rec.Elements("Channel").Single(Function(x) x.@Index = "2")
-        Assert.Equal("CO", co.@Gas)
-        Assert.Equal("BumpResultSuccess", co.@Result)
+        Dim co = LastRun(BumpDataContainer.ChannelTable).Single(Function(x) x.@Index = "2")
+        Assert.Equal("CO", co.@GasName)
+        Assert.Equal(CInt(Harmony.CAL_RESULT.BumpResultSuccess).ToString(), co.@Result)
         Assert.Equal("> 30", co.@BumpCriteria)
         f.Dispose()
     End Sub

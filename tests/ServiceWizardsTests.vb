@@ -397,6 +397,8 @@ Public Class ServiceWizardsTests
             Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
             item.Checked = True
             item.nudLevel.Value = 25
+            ' Channel 4 (CH4) is the one the page divides by the flammable factor it reads from the instrument.
+            FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 4).Checked = True
             sel.btnNext.PerformClick()
             Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
             WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
@@ -406,8 +408,12 @@ Public Class ServiceWizardsTests
             Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
             ' The user applies the test gas.
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 25)
+            d.Instrument.Elements("Channel").Last().SetAttributeValue("Applied", 50)
             WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), Function() st() & "|" & String.Join(",", FindAll(Of System.Windows.Forms.Label)(cal).Where(Function(l) l.Visible AndAlso l.Text <> "").Select(Function(l) l.Name & "=" & l.Text)), 150)
+            Assert.All({cal.lblGas1, cal.lblGas2, cal.lblGas4}, Sub(l) Assert.True(Finite(l.Text), l.Text))
+            Assert.Equal("Passed", cal.lblState1.Text)
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
+            d.Instrument.Elements("Channel").Last().SetAttributeValue("Applied", Nothing)
             cal.btnZero.PerformClick()
             WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, st)
             Dim due = CType(Page(pg), PortablesPro.swpCalDueDates)
@@ -415,6 +421,7 @@ Public Class ServiceWizardsTests
             WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
             Dim rep = CType(Page(pg), swpReportPage)
             Assert.Equal("H2S", rep.lvReport.Items(0).Text)
+            Assert.All(rep.lvReport.Items.Cast(Of ListViewItem)(), Sub(i) Assert.True(Finite(i.SubItems(2).Text) AndAlso Finite(i.SubItems(3).Text), i.Text))
             rep.btnNext.PerformClick()
             Assert.Same(pg.HomePage, pg.CurrentWizard)
         End Using
@@ -424,6 +431,12 @@ Public Class ServiceWizardsTests
         Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), ch1.@CalDue)
         Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
     End Sub
+
+    ''' <summary>A number (before any unit) that is neither infinite nor NaN.</summary>
+    Private Shared Function Finite(text As String) As Boolean
+        Dim v As Double
+        Return Double.TryParse(text.Split(" "c)(0), v) AndAlso Not Double.IsInfinity(v) AndAlso Not Double.IsNaN(v)
+    End Function
 
     <Fact>
     Public Sub ReplaceT4SensorBoardReadoptsTheSensorsOnTheNewBoard()
@@ -601,6 +614,7 @@ Public Class ServiceWizardsTests
             Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
             item.Checked = True
             item.nudLevel.Value = 100
+            FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 2).Checked = True
             sel.btnNext.PerformClick()
             Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalTetra)
             WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
@@ -620,5 +634,8 @@ Public Class ServiceWizardsTests
             WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
             Assert.Equal(0, w.Data.SensorCals(0).CalResult)
         End Using
+        ' Only CO was ticked on the gas page: H2S, zeroed but not calibrated, keeps its due date.
+        Assert.Equal("2023-11-14", d.Instrument.Elements("Channel").Single(Function(c) c.@Gas = "H2S").@CalDue)
+        Assert.NotEqual("2023-11-14", d.Instrument.Elements("Channel").Single(Function(c) c.@Gas = "CO").@CalDue)
     End Sub
 End Class

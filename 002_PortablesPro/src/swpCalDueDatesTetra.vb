@@ -119,7 +119,7 @@ Public Class swpCalDueDatesTetra
 
 
             Dim sensPresent As Boolean = tChan IsNot Nothing AndAlso tChan.SensorID <> Renriren.Device.SensorType.None
-            Dim calDataPresent As Boolean = Wizard.Data.SensorCals(i) IsNot Nothing
+            Dim calDataPresent As Boolean = Wizard.Data.SensorCals(i) IsNot Nothing AndAlso Wizard.Data.SensorCals(i).CalNow
 
 
             ' This is cleared when any fitted sensor has no calibration data. The retrieve option
@@ -382,8 +382,8 @@ Public Class swpCalDueDatesTetra
         For i As Integer = 0 To tDev.ChannelCount - 1
             Dim tChan As TetraChannel = tDev.TetraChannel(i)
 
-            ' Untested channels are left unchanged on the device.
-            If Wizard.Data.SensorCals(i) Is Nothing Then Continue For
+            ' Untested channels (not ticked on the gas page either) are left unchanged on the device.
+            If Wizard.Data.SensorCals(i) Is Nothing OrElse Not Wizard.Data.SensorCals(i).CalNow Then Continue For
 
             If Not Wizard.Data.SensorCals(i).CalResult = TetraCalibrationResult.Success Then
                 If AppGlobalsModule.ActiveDevice.SetCalDueDate(tChan.Index, Now()) = False Then

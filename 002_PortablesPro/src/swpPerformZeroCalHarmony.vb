@@ -1095,7 +1095,7 @@ Public Class swpPerformZeroCalHarmony
 
     Private Sub bgwCal_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Dim details As ServiceWizard.CalSensorDetails = CType(e.Result, ServiceWizard.CalSensorDetails)
-        Dim reason As String = LoadEStr(details.CalResult)
+        Dim reason As String = LoadEStr(CType(details.CalResult, Harmony.CAL_RESULT))
         Dim col As Color = If(details.CalResult = 0, Color.ForestGreen, ActiveColourTheme.ErrorText)
         Dim index As Object = details.Index
 

@@ -350,6 +350,18 @@ Public Class swpSelectTetraSensors
                         End If
                     End If
                 Next
+            Case SelectType.SelectGas
+                ' CalNow is cleared on every entry first, so only channels checked now are calibrated.
+                For Each s In Wizard.Data.SensorCals
+                    If s IsNot Nothing Then s.CalNow = False
+                Next
+                For i As Integer = 1 To 4
+                    Dim sensor As CalSensorItem = If(pnlSensor(i).Controls.Count > 0, pnlSensor(i).Controls(0), Nothing)
+                    If sensor IsNot Nothing AndAlso sensor.Checked Then
+                        Wizard.Data.SensorCals(i - 1).CalNow = True
+                        Wizard.Data.SensorCals(i - 1).Level = sensor.nudLevel.Value
+                    End If
+                Next
         End Select
 
 

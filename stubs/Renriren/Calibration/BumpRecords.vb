@@ -1,5 +1,5 @@
-' Stand-in for the framework's stored bump-test lookup: reads the records the calibration tools keep
-' (Calibrations.xml in the data folder, written by ToolContainer.WriteData).
+' Stand-in for the framework's stored bump-test lookup: reads the records the calibration tools keep in the
+' user database (ToolContainer.WriteData: the Reports table and the bump containers' table).
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
@@ -12,12 +12,10 @@ Namespace Renriren.Device
         ''' <summary>The latest passed bump test of the gas on the instrument that set a due date not before dueSecs:
         ''' {bump type, criteria}; empty when there is none.</summary>
         Public Function GetLatestSensorBumpTest(serial As String, gasName As String, dueSecs As Long) As List(Of Object)
-            Dim file As String = IO.Path.Combine(Renriren.Controls.AppGlobals.DataFolder, "Calibrations.xml")
-            If Not IO.File.Exists(file) Then Return New List(Of Object)
             Dim due As Date = InstrumentTime.CalcDate(dueSecs).Date
-            Dim best = XDocument.Load(file).Root.Elements("Record").Where(Function(r) r.@Serial = serial).
-                SelectMany(Function(r) r.Elements("Channel")).
-                LastOrDefault(Function(c) c.@Gas = gasName AndAlso c.@BumpType IsNot Nothing AndAlso c.@Result = "BumpResultSuccess" AndAlso Date.Parse(c.@BumpDue).Date >= due)
+            Dim reports = LoadTable("Reports").Elements("Row").Where(Function(r) r.@DeviceSerial = serial).Select(Function(r) r.@ID).ToList()
+            Dim best = LoadTable(Renriren.Controls.BumpDataContainer.ChannelTable).Elements("Row").
+                LastOrDefault(Function(c) reports.Contains(c.@ReportKey) AndAlso c.@GasName = gasName AndAlso c.@Result = CStr(CInt(Harmony.CAL_RESULT.BumpResultSuccess)) AndAlso InstrumentTime.CalcDate(CLng(Sim.Num(c, "BumpDue"))).Date >= due)
             If best Is Nothing Then Return New List(Of Object)
             Return New List(Of Object) From {CInt(best.@BumpType), best.@BumpCriteria}
         End Function

@@ -161,18 +161,25 @@ Namespace Renriren.Controls
         End Sub
 
         ''' <summary>Keeps the tool's results (channels done, and channels whose result a page brought in from the
-        ''' store): one record per run in Calibrations.xml in the data folder.</summary>
+        ''' store) in the instrument's user database, where the service pages keep their calibration reports: a
+        ''' Reports row per run and a row per channel in its container's table.</summary>
         Public Sub WriteData()
             Dim dev As Portable = CalPage.Device
-            Dim file As String = IO.Path.Combine(AppGlobals.DataFolder, "Calibrations.xml")
-            Dim doc As XDocument = If(IO.File.Exists(file), XDocument.Load(file), New XDocument(New XElement("Records")))
-            Dim rec As New XElement("Record", New XAttribute("Serial", dev.Serial), New XAttribute("Type", Type.ToString()), New XAttribute("Date", Now.ToString("s")))
+            Dim key As Integer
+            dev.DBComms.WriteValuesToTable("Reports", New List(Of DatabaseComms.ReadWriteObject) From {
+                New DatabaseComms.ReadWriteObject("Tool", Type.ToString(), DatabaseComms.ReadWriteObject.FieldType.Str),
+                New DatabaseComms.ReadWriteObject("DeviceType", CInt(dev.Type), DatabaseComms.ReadWriteObject.FieldType.Int),
+                New DatabaseComms.ReadWriteObject("Created", InstrumentTime.CalcSecs(Now), DatabaseComms.ReadWriteObject.FieldType.Int),
+                New DatabaseComms.ReadWriteObject("DeviceSerial", dev.Serial, DatabaseComms.ReadWriteObject.FieldType.Str),
+                New DatabaseComms.ReadWriteObject("DeviceFirmware", dev.Version, DatabaseComms.ReadWriteObject.FieldType.Str)}, key, True, "ID")
             For i = 1 To DataContainers.Count
-                If CalPage.ChannelDone(i) OrElse Not Made.Contains(DataContainers(i - 1)) Then rec.Add(DataContainers(i - 1).ToXml(i))
+                If Not CalPage.ChannelDone(i) AndAlso Made.Contains(DataContainers(i - 1)) Then Continue For
+                Dim c As Object = DataContainers(i - 1) ' a CalDataContainer or BumpDataContainer: its table and row
+                Dim row As List(Of DatabaseComms.ReadWriteObject) = c.GetReadWriteCollection()
+                row.Add(New DatabaseComms.ReadWriteObject("Index", i, DatabaseComms.ReadWriteObject.FieldType.Int))
+                row.Add(New DatabaseComms.ReadWriteObject("ReportKey", key, DatabaseComms.ReadWriteObject.FieldType.Int))
+                dev.DBComms.WriteValuesToTable(c.TableName, row, 0, True, "ID")
             Next
-            doc.Root.Add(rec)
-            IO.Directory.CreateDirectory(AppGlobals.DataFolder)
-            doc.Save(file)
         End Sub
     End Class
 
@@ -299,10 +306,6 @@ Namespace Renriren.Controls
         Public Property Range As Single
         Public Property AlarmOne As Single
         Public Property AlarmTwo As Single
-
-        Friend Overridable Function ToXml(ch As Integer) As XElement
-            Return New XElement("Channel", New XAttribute("Index", ch), New XAttribute("Gas", GasName), New XAttribute("Unit", GasUnit), New XAttribute("Range", Range))
-        End Function
     End Class
 
     Partial Public Class CalDataContainer
@@ -315,12 +318,6 @@ Namespace Renriren.Controls
         Public Property IsCrossCal As Boolean
         Public Property PreCal As Single
         Public Property PostCal As Single
-
-        Friend Overrides Function ToXml(ch As Integer) As XElement
-            Dim x As XElement = MyBase.ToXml(ch)
-            x.Add(New XAttribute("Result", Result.ToString()), New XAttribute("PreCal", PreCal), New XAttribute("PostCal", PostCal), New XAttribute("CalLevel", CalLevel), New XAttribute("CalDue", CalDue.ToString("s")))
-            Return x
-        End Function
     End Class
 
     Partial Public Class BumpDataContainer
@@ -329,11 +326,18 @@ Namespace Renriren.Controls
         Public Property BumpDue As Date
         Public Property BumpType As Integer
         Public Property BumpCriteria As String = ""
+        Public Const ChannelTable As String = "ReportBumpChannels"
+        Public TableName As String = ChannelTable
 
-        Friend Overrides Function ToXml(ch As Integer) As XElement
-            Dim x As XElement = MyBase.ToXml(ch)
-            x.Add(New XAttribute("Result", Result.ToString()), New XAttribute("BumpType", BumpType), New XAttribute("BumpCriteria", BumpCriteria), New XAttribute("BumpDue", BumpDue.ToString("s")))
-            Return x
+        ''' <summary>This channel's fields, as a row of the bump table.</summary>
+        Public Function GetReadWriteCollection() As List(Of DatabaseComms.ReadWriteObject)
+            Dim n = DatabaseComms.ReadWriteObject.FieldType.Number, t = DatabaseComms.ReadWriteObject.FieldType.Text
+            Return New List(Of DatabaseComms.ReadWriteObject) From {
+                New DatabaseComms.ReadWriteObject("GasName", GasName, t), New DatabaseComms.ReadWriteObject("GasUnit", GasUnit, t),
+                New DatabaseComms.ReadWriteObject("Range", Range, n), New DatabaseComms.ReadWriteObject("AlarmOne", AlarmOne, n),
+                New DatabaseComms.ReadWriteObject("AlarmTwo", AlarmTwo, n), New DatabaseComms.ReadWriteObject("BumpType", BumpType, n),
+                New DatabaseComms.ReadWriteObject("BumpCriteria", BumpCriteria, t), New DatabaseComms.ReadWriteObject("BumpDue", InstrumentTime.CalcSecs(BumpDue), n),
+                New DatabaseComms.ReadWriteObject("Result", CInt(Result), n)}
         End Function
     End Class
 End Namespace

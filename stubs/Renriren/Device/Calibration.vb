@@ -182,19 +182,24 @@ Namespace Renriren.Device
             Return list.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Any(Function(n) [Enum].TryParse(Of FeatureType)(n, True, Nothing) AndAlso [Enum].Parse(GetType(FeatureType), n, True).Equals(f))
         End Function
 
-        ''' <summary>The value a process uses next (a gas level, or for a bump test {level, limit %, interval days, stabilisation s}).</summary>
+        ''' <summary>The value a process uses next (a gas level, or for a bump test {level, limit %, interval days, stabilisation s}):
+        ''' kept for the run as ProcessLevel, ProcessLimit and ProcessStabTime, the interval as BumpInterval.</summary>
         Public Function SetProcessValue(f As FeatureType, value As Object, Optional ch As Integer = 0) As Boolean
             If ch = 0 AndAlso ProcessKind(f) Is Nothing Then Return DirectCast(Me, Portable).SetInstrumentValue(f, If(TypeOf value Is Single(), value, {CSng(value)}))
             Dim x As XElement = ChannelXml(ch)
             If x Is Nothing Then Return Instrument IsNot Nothing
             Dim level As Object = If(TypeOf value Is IList, CType(value, IList)(0), value)
             x.SetAttributeValue("ProcessLevel", CSng(level))
-            If TypeOf value Is IList AndAlso CType(value, IList).Count > 2 Then x.SetAttributeValue("BumpInterval", CType(value, IList)(2))
+            Dim list As IList = TryCast(value, IList)
+            x.SetAttributeValue("ProcessLimit", If(list IsNot Nothing AndAlso list.Count > 1, list(1), Nothing))
+            If list IsNot Nothing AndAlso list.Count > 2 Then x.SetAttributeValue("BumpInterval", list(2))
+            x.SetAttributeValue("ProcessStabTime", If(list IsNot Nothing AndAlso list.Count > 3, list(3), Nothing))
             Return True
         End Function
 
         ''' <summary>Starts (1) or stops (0) a process on a channel: the gas it expects goes on the sensor, and the
-        ''' process ends ProcessSeconds (instrument attribute, default 2) later with a result from the readings.</summary>
+        ''' process ends ProcessSeconds (instrument attribute, default 2) later, a bump test after the stabilising time sent,
+        ''' with a result from the readings.</summary>
         Public Function SetProcessState(f As FeatureType, state As Integer, Optional ch As Integer = 0) As Boolean
             If ProcessKind(f) Is Nothing AndAlso f <> FeatureType.StopCalibrate Then Return SetInstrumentState(f, state)
             If Instrument Is Nothing Then Return False
@@ -211,7 +216,7 @@ Namespace Renriren.Device
                 x.SetAttributeValue("Process", kind)
                 x.SetAttributeValue("Result", CInt(Harmony.CAL_RESULT.InProgress))
                 x.SetAttributeValue("Applied", If(kind = "Zero", 0, Num(x, "ProcessLevel", If(kind = "Bump", Num(x, "BumpTestLevel", 0), 0))))
-                x.SetAttributeValue("ProcessEnd", Now.AddSeconds(Num(Instrument, "ProcessSeconds", 2)).ToString("o"))
+                x.SetAttributeValue("ProcessEnd", Now.AddSeconds(Num(x, "ProcessStabTime", Num(Instrument, "ProcessSeconds", 2))).ToString("o"))
             Next
             Return True
         End Function
@@ -328,19 +333,21 @@ Namespace Renriren.Device
                     If res = Harmony.CAL_RESULT.CalResultSuccess Then
                         x.SetAttributeValue("Sensitivity", span)
                         x.SetAttributeValue("LastCal", Now.ToString("yyyy-MM-dd"))
+                        x.SetAttributeValue("CalDueBefore", If(x.@CalDue, ""))
                         x.SetAttributeValue("CalDue", Now.AddDays(Num(x, "CalInterval", 180)).ToString("yyyy-MM-dd"))
                     End If
                 Case Else
-                    ' A bump test: the reading with the gas on must meet the test's criterion.
+                    ' A bump test: the reading with the gas on must meet the test's criterion, a window round the
+                    ' level with the limit the program sent for the run (the channel's stored ones where it sent none).
                     Dim v As Double = Reading(x, r), lo As Double, hi As Double = Double.MaxValue
-                    Dim level As Double = Num(x, "BumpTestLevel", applied)
+                    Dim level As Double = Num(x, "ProcessLevel", Num(x, "BumpTestLevel", applied))
                     Select Case x.@Process
                         Case "Bump" & CInt(FeatureType.BumpTestSmart)
-                            Dim d As Double = level * Num(x, "SerialBumpLimit", 20) / 100
+                            Dim d As Double = level * Num(x, "ProcessLimit", Num(x, "SerialBumpLimit", 20)) / 100
                             lo = level - d : hi = level + 2.5 * d
                         Case "Bump" & CInt(FeatureType.BumpTestAdvanced)
-                            Dim d As Double = applied * Num(x, "BumpLimit", 20) / 100
-                            lo = applied - d : hi = applied + d
+                            Dim d As Double = level * Num(x, "ProcessLimit", Num(x, "BumpLimit", 20)) / 100
+                            lo = level - d : hi = level + d
                         Case Else
                             lo = Num(x, "Alarm1", range / 10)
                             If Num(x, "Alarm1Type", 1) = AlarmType.Descending Then v = -v : lo = -lo

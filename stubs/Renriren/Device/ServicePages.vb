@@ -4,11 +4,12 @@ Imports System.Xml.Linq
 
 Namespace Renriren.Device
     Partial Public Class Portable
-        ''' <summary>Writes a channel's calibration due date; 1 January 1970 keeps the current one.</summary>
+        ''' <summary>Writes a channel's calibration due date; 1 January 1970 keeps the one it had before its last
+        ''' calibration (which set a new one).</summary>
         Public Function SetCalDueDate(ch As Integer, due As Date) As Boolean
             Dim node = ChannelNode(ch)
             If node Is Nothing Then Return False
-            If due > #1/1/1970# Then node.SetAttributeValue("CalDue", due.ToString("yyyy-MM-dd"))
+            node.SetAttributeValue("CalDue", If(due > #1/1/1970#, due.ToString("yyyy-MM-dd"), If(node.@CalDueBefore, node.@CalDue)))
             Channels(ch - 1).ReadFromDevice()
             Return True
         End Function

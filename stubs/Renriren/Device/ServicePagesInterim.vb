@@ -337,12 +337,13 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class T4
+        ''' <summary>Writes one 16-bit register of the instrument's simulated registers (ModbusComms).</summary>
         Public Function Write(address As Integer, value As Integer, kind As ModbusComms.IntegerType) As Boolean
-            Return Instrument IsNot Nothing
+            Return MBComms.WriteRegisters(address, {CByte((value >> 8) And &HFF), CByte(value And &HFF)})
         End Function
+        ''' <summary>Reads count registers of the instrument into MBComms.ResultBytes.</summary>
         Public Function Read(address As Integer, count As Integer) As Boolean
-            MBComms.ResultBytes = New Byte(count * 2 - 1) {}
-            Return Instrument IsNot Nothing
+            Return MBComms.ReadRegisters(address, count)
         End Function
     End Class
 

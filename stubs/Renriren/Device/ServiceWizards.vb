@@ -21,18 +21,33 @@ Namespace Renriren.Device
 
 
     ''' <summary>The Modbus link to a connected instrument; here it carries the simulated instrument, whose
-    ''' registers are its Register elements (Address, 16-bit Value).</summary>
+    ''' registers are its Register elements (Address, 16-bit Value), and the registers it fills from its data.</summary>
     Public Class ModbusComms
         Public Property Instrument As XElement
 
         Public Function ReadRegisters(start As Integer, count As Integer) As Boolean
             If Instrument Is Nothing Then Return False
             ResultBytes = New Byte(count * 2 - 1) {}
+            Dim data = DataRegisters()
             For i = 0 To count - 1
-                Dim v = CUShort(Sim.Num(Instrument.Elements("Register").FirstOrDefault(Function(r) Sim.Num(r, "Address") = start + i), "Value"))
+                Dim r = Instrument.Elements("Register").FirstOrDefault(Function(x) Sim.Num(x, "Address") = start + i)
+                Dim v = If(r Is Nothing AndAlso data.ContainsKey(start + i), data(start + i), CUShort(Sim.Num(r, "Value")))
                 ResultBytes(2 * i) = CByte(v >> 8) : ResultBytes(2 * i + 1) = CByte(v And &HFF)
             Next
             Return True
+        End Function
+
+        ''' <summary>The registers the instrument fills from its data (a Register element overrides them), each pair a
+        ''' float: 143-144 the pump's pressure (PumpMaxRate while PumpBlocked, else the flow it runs at: PumpFlow, else
+        ''' PumpRate), 373-374 the flammable factor (FlamFactor, 1 when the file gives none).</summary>
+        Private Function DataRegisters() As Dictionary(Of Integer, UShort)
+            Dim d As New Dictionary(Of Integer, UShort)
+            Dim pressure = If(Sim.Num(Instrument, "PumpBlocked") <> 0, Sim.Num(Instrument, "PumpMaxRate", 150), Sim.Num(Instrument, "PumpFlow", Sim.Num(Instrument, "PumpRate")))
+            For Each p In {New KeyValuePair(Of Integer, Double)(143, pressure), New KeyValuePair(Of Integer, Double)(373, Sim.Num(Instrument, "FlamFactor", 1))}
+                Dim b = BitConverter.GetBytes(CSng(p.Value))
+                d(p.Key) = CUShort(b(3) * 256 + b(2)) : d(p.Key + 1) = CUShort(b(1) * 256 + b(0))
+            Next
+            Return d
         End Function
 
         Public Function WriteRegisters(start As Integer, data As Byte()) As Boolean
