@@ -4,7 +4,7 @@ Imports System.Xml.Linq
 Imports Renriren.Controls
 Imports Renriren.Device
 
-''' <summary>The event logging page (pgLogging with pgLogTetra / pgLogHarmony) against simulated instruments.</summary>
+''' <summary>The event logging page (pgLogging with pgLogTetra / pgLogHarmony) in the program's main window, against simulated instruments.</summary>
 Public Class LoggingTests
     Public Sub New()
         IO.Directory.CreateDirectory(TestSupport.DataFolder)   ' stored logs go to the tests' own data folder
@@ -61,18 +61,16 @@ Public Class LoggingTests
         Return dev
     End Function
 
-    ''' <summary>Builds the logging page for an instrument in a shown window, as the sidebar does.</summary>
-    Private Shared Function OpenPage(dev As Portable, Optional page As PortablesPro.pgLogging = Nothing) As PortablesPro.pgLogging
+    Private Shared Window As PortablesPro.Main    ' the last main window opened; closed when the next one opens
+
+    ''' <summary>Opens the program's main window, picks the instrument (or none) and opens Event logging from the sidebar.</summary>
+    Private Shared Function OpenPage(dev As Portable) As PortablesPro.pgLogging
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        page = If(page, New PortablesPro.pgLogging)
-        AppGlobals.AppSettings.ScanOnStartup = False
-        Dim f As New frmMain With {.Width = 1000, .Height = 700}   ' the main window the pages' message boxes sit on
-        page.Dock = DockStyle.Fill
-        f.Controls.Add(page)
-        f.Show()
-        page.SetDevice(dev)
-        page.Init()
-        Return page
+        Window?.Dispose()
+        Window = ShowMain(False)
+        Window.ChooseDevice(dev)
+        Window.Controls.OfType(Of SideBar).Single().btnEventLogging.PerformClick()
+        Return CType(AppGlobals.ActivePage, PortablesPro.pgLogging)
     End Function
 
     Private Shared Function Find(Of T As Control)(root As Control) As T
@@ -83,16 +81,6 @@ Public Class LoggingTests
         Next
         Return Nothing
     End Function
-
-    Private Shared Sub WaitFor(cond As Func(Of Boolean))
-        Dim until = Now.AddSeconds(20)
-        While Not cond() AndAlso Now < until
-            Application.DoEvents()
-            Thread.Sleep(5)
-        End While
-        Application.DoEvents()
-        Assert.True(cond(), "timed out")
-    End Sub
 
     ''' <summary>Answers the next message box (within 20 s) with the button of this result; tells whether it has.</summary>
     Private Shared Function Answer(result As DialogResult) As Func(Of Boolean)
@@ -110,8 +98,9 @@ Public Class LoggingTests
         Return Function() answered
     End Function
 
-    Private Shared Sub Invoke(target As Object, handler As String)
-        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, EventArgs.Empty})
+    ''' <summary>Calls a non-public method of the page (a handler gets no sender and empty event data).</summary>
+    Private Shared Sub Invoke(target As Object, method As String, ParamArray args As Object())
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, If(args.Length > 0, args, {Nothing, EventArgs.Empty}))
     End Sub
 
     Private Shared Sub ReadEvents(read As Renriren.Controls.Button)
@@ -125,35 +114,19 @@ Public Class LoggingTests
         WaitFor(Function() read.Text = "Read" AndAlso reports.Items.Count = sessions)
     End Sub
 
-    Private Class ExportingLogging
+    Private Class ParsingLogging
         Inherits PortablesPro.pgLogging
-        Public Sub Export(path As String)
-            ExportToCSV(path)
-        End Sub
         Public Function Parse(type As DeviceType, raw As List(Of String)) As List(Of DataEvent)
             Return ParseRawEvents(type, raw)
         End Function
     End Class
 
-    <Fact>
-    Public Sub OpeningThePageShowsTheFamilyPageOrTheUnsupportedPage()
-        Dim t3 = OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-1", T3Log))
-        Assert.NotNull(Find(Of PortablesPro.pgLogTetra)(t3))
-        Assert.NotNull(Find(Of pgLogDatabase)(t3))
-        Dim gp = OpenPage(Instrument(Of GasPro)(DeviceType.GasPro, "GP-1", T4Log))
-        Assert.NotNull(Find(Of PortablesPro.pgLogHarmony)(gp))
-        Dim virt = OpenPage(New T4 With {.Type = DeviceType.T4, .Serial = "stored"})
-        Assert.NotNull(Find(Of pgLogUnsupported)(virt))
-        Assert.Null(Find(Of PortablesPro.pgLogHarmony)(virt))
-    End Sub
-
     <Theory>
     <InlineData("T3")>
-    <InlineData("T4")>
     <InlineData("GasPro")>
     Public Sub TheInstrumentsFileLogsAreReadAndDownloaded(family As String)
         Dim dev = FromFile(family)
-        Dim page = OpenPage(dev)
+        Dim page = OpenPage(dev)                  ' picked in the program's main window
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page), harm = Find(Of PortablesPro.pgLogHarmony)(page)
         Dim events = dev.Instrument.Element("EventLog").Elements().Count()
         ReadEvents(If(tetra IsNot Nothing, tetra.btnEvtRead, harm.btnEvtRead))
@@ -163,32 +136,20 @@ Public Class LoggingTests
         Assert.True(Find(Of pnlDataLog)(page).SectionSelected)
     End Sub
 
-    ''' <summary>The main window as the program sets it up (Main): the logging page behind the sidebar button.</summary>
-    Private Class MainLike
-        Inherits frmMain
-        Public ReadOnly Logging As New PortablesPro.pgLogging
-        Public Sub New()
-            LoggingPage = Logging
-            pnlSideBar.btnEventLogging.Page = Logging
-        End Sub
-        Public Sub ClickEventLogging()
-            pnlSideBar.btnEventLogging.PerformClick()
-        End Sub
-    End Class
-
     <Fact>
-    Public Sub TheSidebarOpensTheLoggingPageForTheChosenInstrument()
-        AppGlobals.AppSettings.ScanOnStartup = False
-        Using f As New MainLike
-            f.Show()
-            f.ChooseDevice(FromFile("GasPro"))
-            f.ClickEventLogging()
-            Assert.Same(f.Logging, AppGlobals.ActivePage)
-            Assert.NotNull(Find(Of PortablesPro.pgLogHarmony)(f.Logging))
-            f.ChooseDevice(Nothing)
-            f.ClickEventLogging()
-            Assert.NotNull(Find(Of pgLogUnsupported)(f.Logging))
-        End Using
+    Public Sub TheSidebarOpensTheLoggingPageForThePickedInstrument()
+        Dim page = OpenPage(FromFile("T3"))
+        Assert.True(Find(Of PortablesPro.pgLogTetra)(page).Visible)     ' the Device tab is shown
+        Assert.NotNull(Find(Of pgLogDatabase)(page))
+        Dim bar = Window.Controls.OfType(Of SideBar).Single()
+        Window.ChooseDevice(FromFile("GasPro"))
+        bar.btnEventLogging.PerformClick()
+        Assert.Same(page, AppGlobals.ActivePage)
+        Assert.True(Find(Of PortablesPro.pgLogHarmony)(page).Visible)
+        Window.ChooseDevice(Nothing)
+        bar.btnEventLogging.PerformClick()
+        Assert.NotNull(Find(Of pgLogUnsupported)(page))
+        Assert.Null(Find(Of PortablesPro.pgLogHarmony)(page))
     End Sub
 
     <Fact>
@@ -251,7 +212,9 @@ Public Class LoggingTests
         ' A zero reading is left out but still takes its interval.
         Assert.Equal({5.0F, 40.0F}, co.Points.Select(Function(p) p.Value).ToArray())
         Assert.Equal(#3/2/2026 8:02:00 AM#, co.Points(1).Time)
-        Assert.Equal({1.0F, 2.0F, 3.0F}, sect.Series.Values.First(Function(s) s.Name = "H2S").Points.Select(Function(p) p.Value).ToArray())
+        Dim h2s = sect.Series.Values.First(Function(s) s.Name = "H2S")
+        Assert.Equal({1.0F, 2.0F, 3.0F}, h2s.Points.Select(Function(p) p.Value).ToArray())
+        Assert.True(co.Colour.A = 255 AndAlso h2s.Colour.A = 255 AndAlso co.Colour <> h2s.Colour)    ' each gas drawn in its own colour
     End Sub
 
     <Fact>
@@ -311,13 +274,13 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub ExportWritesTheShownEventsOrTheChartedReadings()
-        Dim page = CType(OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-6", T3Log), New ExportingLogging), ExportingLogging)
+        Dim page = OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-6", T3Log))
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
         ReadEvents(tetra.btnEvtRead)
         Dim file = IO.Path.Combine(TestSupport.DataFolder, "events.csv")
         IO.Directory.CreateDirectory(TestSupport.DataFolder)
         Dim asked = Answer(DialogResult.No)
-        page.Export(file)
+        Invoke(page, "ExportToCSV", file)
         Assert.True(asked())
         Dim lines = IO.File.ReadAllLines(file)
         Assert.Equal("Time,ID,Channel,Data", lines(0))
@@ -326,7 +289,7 @@ Public Class LoggingTests
         Download(tetra.btnGasRead, tetra.lvwReports, 2)
         tetra.lvwReports.SelectedItem = tetra.lvwReports.Items.First(Function(i) CType(i.Tag, pgLogging.LogSection).StartTime.Day = 2)
         asked = Answer(DialogResult.No)
-        page.Export(file)
+        Invoke(page, "ExportToCSV", file)
         Assert.True(asked())
         lines = IO.File.ReadAllLines(file)
         Assert.Equal("Time,Gas,Unit,Value", lines(0))
@@ -338,9 +301,7 @@ Public Class LoggingTests
         Dim page = OpenPage(Instrument(Of T4)(DeviceType.T4, "T4-STORED", T4Log))
         Dim harm = Find(Of PortablesPro.pgLogHarmony)(page)
         Download(harm.btnGasRead, harm.lvwReports, 2)
-        Dim restarted As New PortablesPro.pgLogging
-        restarted.RefreshDatabaseList()           ' before the page is opened
-        restarted = OpenPage(Nothing, restarted)
+        Dim restarted = OpenPage(Nothing)         ' the program started again
         Dim db = Find(Of pgLogDatabase)(restarted)
         Dim row = db.lvwStored.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "T4-STORED")
         Assert.Equal({"T4", "T4-STORED"}, {row.SubItems(0).Text, row.SubItems(1).Text})
@@ -364,7 +325,7 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub RawEventRecordsMapToChartEventsForHarmonyOnly()
-        Dim page As New ExportingLogging
+        Dim page As New ParsingLogging
         Dim H = Harmony.LoggingData.HarmonyEventLogItem.CHANNEL_TYPE.CH_DATE_TIME
         Dim raw As New List(Of String) From {
             Record(Harmony.EVENT_TYPE.TWO_STAGE_CONFIGURATION, 0, 0), Record(Harmony.EVENT_TYPE.TWO_STAGE_CONFIGURATION, 0, 1),

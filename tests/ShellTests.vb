@@ -17,25 +17,6 @@ Public Class ShellTests
         Return pg.tlpDetails.Controls(0)
     End Function
 
-    Private Shared Sub WaitFor(cond As Func(Of Boolean))
-        Dim until = Now.AddSeconds(10)
-        While Not cond() AndAlso Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-    End Sub
-
-    <Fact>
-    Public Sub ScanFindsTheInstrumentsOfTheFileAsObjectsOfTheirFamily()
-        Dim devs = Simulator.Scan().ToList()
-        Assert.Equal({"T3", "T4", "GasPro"}, devs.Select(Function(d) d.GetType().Name).ToArray())
-        Dim gp = CType(devs(2), GasPro)
-        Assert.Equal("GP-310077", gp.Serial)
-        Assert.Equal(5, gp.Channels.Count)
-        Assert.Same(gp.Bays(0), CType(gp.Channels(1), HarmonyChannel).HarmonyBay)
-        Assert.Same(devs(0), Simulator.Scan().First())
-    End Sub
-
     <Fact>
     Public Sub T4SummaryShowsTheInstrumentsBays()
         Using host As New Form

@@ -2,33 +2,30 @@ Imports Renriren.Controls
 Imports Renriren.Device
 
 Public Class StartTests
-    Private Shared Sub WaitFor(cond As Func(Of Boolean))
-        Dim until = Now.AddSeconds(10)
-        While Not cond() AndAlso Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-    End Sub
-
     <Fact>
     Public Sub MainOpensWithItsPagesBoundAndPickingAnInstrumentShowsItsSummary()
-        AppGlobals.AppSettings.ScanOnStartup = True
-        AppGlobals.AppSettings.AutoAcceptFirst = False
-        Using box As New SettingsTests.BoxAnswerer(DialogResult.No), f As New PortablesPro.Main
-            f.Show()
+        Dim s = AppGlobals.AppSettings     ' scan every port and rate, pick nothing by itself
+        s.ScanAllPorts = True : s.StopScanOnFirst = False : s.AutoAcceptFirst = False
+        s.BaudRates = New List(Of String) From {"9600", "14400", "19200", "28800", "38400"}
+        Using box As New SettingsTests.BoxAnswerer(DialogResult.No), f = ShowMain(True)
             WaitFor(Function() f.Devices.Count = 3)
+            Assert.Equal({"T3-100234", "T4-204518", "GP-310077"}, f.Devices.Select(Function(d) d.Serial).ToArray())
+            Assert.Equal({"T3", "T4", "GasPro"}, f.Devices.Select(Function(d) d.GetType().Name).ToArray())
             Assert.Same(f, AppGlobals.MainForm)
             Dim bar = f.Controls.OfType(Of SideBar).Single()
+            Dim menu = f.Controls.OfType(Of MenuPanel).Single()
             Assert.IsType(Of PortablesPro.pgLogging)(bar.btnEventLogging.Page)
             Assert.IsType(Of PortablesPro.pgServicing)(bar.btnService.Page)
             Assert.IsType(Of pgFleet)(bar.btnFleet.Page)
             Assert.Equal("HomePage", AppGlobals.ActivePage.Name)
-            For Each d In f.Devices
-                f.ChooseDevice(d)
+            Assert.Equal(4, menu.cmbDevices.Items.Count)
+            For i = 1 To 3
+                menu.cmbDevices.SelectedIndex = i
+                Dim d = f.Devices(i - 1)
                 Assert.Same(d, AppGlobals.ActiveDevice)
-                Assert.IsType(Of PortablesPro.pgSummary)(AppGlobals.ActivePage)
-                Assert.Same(bar.btnSummary.Page, AppGlobals.ActivePage)
-                Assert.Equal(d.Serial, CType(AppGlobals.ActivePage, PortablesPro.pgSummary).tlpDetails.Controls(0).Controls.Find("lblDeviceSerial", True).Single().Text)
+                Dim pg = Assert.IsType(Of PortablesPro.pgSummary)(AppGlobals.ActivePage)
+                Assert.Same(bar.btnSummary.Page, pg)
+                Assert.Equal(d.Serial, pg.tlpDetails.Controls(0).Controls.Find("lblDeviceSerial", True).Single().Text)
             Next
             bar.btnFleet.PerformClick()
             Assert.Same(bar.btnFleet.Page, AppGlobals.ActivePage)

@@ -22,4 +22,23 @@ Public Module TestSupport
         End Using
         Return n
     End Function
+
+    ''' <summary>Runs the message loop until the condition holds; fails the test after timeout seconds.</summary>
+    Public Sub WaitFor(condition As Func(Of Boolean), Optional timeout As Integer = 20)
+        Dim until = Now.AddSeconds(timeout)
+        While Not condition()
+            Assert.True(Now < until, "timed out")
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        End While
+    End Sub
+
+    ''' <summary>The program's main window, made as My.Application makes it at a start (no instrument selected yet) and shown.</summary>
+    Public Function ShowMain(scanAtStart As Boolean) As PortablesPro.Main
+        Renriren.Controls.AppGlobals.AppSettings.ScanOnStartup = scanAtStart
+        Renriren.Controls.AppGlobals.ActiveDevice = Nothing
+        Dim f As New PortablesPro.Main
+        f.Show()
+        Return f
+    End Function
 End Module

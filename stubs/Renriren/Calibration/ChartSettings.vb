@@ -7,11 +7,12 @@ Namespace Renriren.Controls
         Public Property ChartColours As New List(Of String)
         Private _ChartGasColour As Color()
 
-        ''' <summary>Channel 1..8's colour on the live chart (index 0 unused).</summary>
+        ''' <summary>The channels' colours: the live chart counts channels from 1, the data-log charts and the
+        ''' calibration wizards from 0.</summary>
         Public ReadOnly Property ChartGasColour As Color()
             Get
                 If _ChartGasColour Is Nothing Then
-                    _ChartGasColour = {Color.Empty, Color.Red, Color.RoyalBlue, Color.Green, Color.Orange, Color.Purple, Color.Brown, Color.Magenta, Color.Teal}
+                    _ChartGasColour = {Color.Olive, Color.Red, Color.RoyalBlue, Color.Green, Color.Orange, Color.Purple, Color.Brown, Color.Magenta, Color.Teal}
                     For i = 1 To Math.Min(8, ChartColours.Count)
                         _ChartGasColour(i) = Color.FromArgb(CInt(ChartColours(i - 1)))
                     Next

@@ -270,6 +270,8 @@ Namespace Renriren.Controls
             Me.Logging = logging
             Controls.AddRange({lvwStored, btnOpen})
             AddHandler lvwStored.DoubleClick, AddressOf btnOpen_Click
+            ' Mono lays a list rebuilt on a hidden tab out with its rows over its header: rebuild it when shown.
+            AddHandler lvwStored.VisibleChanged, Sub() If lvwStored.Visible Then RefreshList()
         End Sub
 
         Public Overrides Sub Init()

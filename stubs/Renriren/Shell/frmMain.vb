@@ -43,7 +43,9 @@ Namespace Renriren.Controls
             SetActiveDevice()
         End Sub
 
+        ''' <summary>Enables the buttons for the selected instrument and hands it to the shared logging page.</summary>
         Public Sub SetActiveDevice()
+            btnEventLogging.Page?.SetDevice(AppGlobals.ActiveDevice)
             For Each b In Buttons
                 b.Enabled = b.Page IsNot Nothing AndAlso (AppGlobals.ActiveDevice IsNot Nothing OrElse Not b.NeedsDevice)
             Next
@@ -200,19 +202,12 @@ Namespace Renriren.Controls
             SelectDevice(dev)
         End Sub
 
+        ''' <summary>Builds the instrument's pages (the program's main window binds them).</summary>
         Protected Overridable Sub SetUpPages(dev As Renriren.Device.Device)
-            pnlSideBar.btnStatus.Page = Extensions.GetOrCreate(StatusPages, dev)
-            StatusPages(dev).SetDevice(dev)
         End Sub
 
+        ''' <summary>Shows the selected instrument (the program's main window does).</summary>
         Protected Overridable Sub SelectDevice(dev As Renriren.Device.Device)
-            Device = dev
-            AppGlobals.ActiveDevice = dev
-            LoggingPage?.SetDevice(dev)
-            pnlSideBar.SetActiveDevice()
-            pnlMenu.SetActiveDevice()
-            SetActivePage(If(dev Is Nothing, HomePage, pnlSideBar.btnStatus.Page))
-            If Not bgwTimeCheck.IsBusy Then bgwTimeCheck.RunWorkerAsync(dev)
         End Sub
 
         Protected Overridable Function GetSettingsDialog() As Dialog
