@@ -6,8 +6,8 @@ Public Class ServiceWizardsTests
     Implements IDisposable
     ''' <summary>A simulated Gas-Pro with a pump: bay 1 CO (channel 1), bay 2 O2 (channel 2).</summary>
     Friend Shared Function MakeGasPro(Optional pumped As Integer = 1) As GasPro
-        Dim x = <Instrument Family="GasPro" Serial="GP-000777" Firmware="1.20" PartNumber="GP-A-B-C" SoftwareVersion="1.2" BoardVersion="2" Pumped=<%= pumped %> PumpMaxRate="150" BatteryScaler="82.5" BatterySoH="82.5">
-                    <Channel Index="1" Bay="1" Gas="CH4" SensorID="2001" Range="100" Sensitivity="12.5" ZeroADC="1010" Alarm1="10" Alarm2="20" CalDue="2023-11-14" BumpDue="2023-07-22" SensorType="GasProEx"><Characterisation SensorID="2001"/></Channel>
+        Dim x = <Instrument Family="GasPro" Serial="GP-000777" Firmware="1.20" PartNumber="GP-A-B-C" SoftwareVersion="1.2" BoardVersion="2" Pumped=<%= pumped %> PumpMaxRate="150" BatteryScaler="82.5">
+                    <Channel Index="1" Bay="1" Gas="CH4" SensorID="2001" Range="100" Sensitivity="12.5" ZeroADC="1010" Alarm1="10" Alarm2="20" CalDue="2023-11-14" BumpDue="2023-07-22" SensorType="GasProEx" CalInterval="90" Alarm1Latching="1" LogThreshold="2.5" PIDCorrectionFactor="1.4"><Characterisation SensorID="2001"/></Channel>
                     <Channel Index="2" Bay="2" Gas="O2" SensorID="1003" Range="25" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" BumpDue="2023-07-22" SensorType="GasProO2"><Characterisation SensorID="1003"/></Channel>
                     <Channel Index="3" Gas="" SensorID="0" Range="100"/>
                     <Channel Index="4" Gas="" SensorID="0" Range="100"/>
@@ -33,19 +33,27 @@ Public Class ServiceWizardsTests
         Return pg.CurrentWizard.CurrentPage
     End Function
 
-    ''' <summary>Picks the simulated instrument on the scan page shown now.</summary>
+    Private Shared ReadOnly Connected As New List(Of XElement)
+
+    ''' <summary>Connects the active simulated instrument (until the test ends) and picks it, the last one
+    ''' connected, on the scan page shown now.</summary>
     Friend Shared Sub Scan(pg As pgServicing)
+        Dim x = AppGlobals.ActiveDevice.Instrument
+        If x.Parent Is Nothing Then Simulator.Instruments.Root.Add(x) : Connected.Add(x)
         Dim s = CType(Page(pg), swpCommonScan)
         s.Populate()
+        s.lstDevices.SelectedIndex = s.lstDevices.Items.Count - 1
         s.btnNext.PerformClick()
     End Sub
 
     Private Shared BoxTimer As Timer
 
-    ''' <summary>No answerer outlives its test.</summary>
+    ''' <summary>No answerer or connected instrument outlives its test.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         BoxTimer?.Stop()
         BoxTimer = Nothing
+        Connected.ForEach(Sub(x) x.Remove())
+        Connected.Clear()
     End Sub
 
     ''' <summary>Answers the next message boxes with r, and collects their texts.</summary>
@@ -105,17 +113,34 @@ Public Class ServiceWizardsTests
     End Sub
 
     <Fact>
-    Public Sub SetSerialWithNoInstrumentStoresADefaultRecordOfTheChosenFamily()
+    Public Sub SetSerialScanListsTheConnectedInstrumentsWithFamilyAndSerial()
         AppGlobals.ActiveDevice = Nothing
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             pg.SetPage(New PortablesPro.wzdSerial(pg))
-            CType(Page(pg), PortablesPro.swpHarmonyDeviceType).srvGasPro.PerformClick()
-            Dim sp = CType(Page(pg), swpSerialNumber)
-            sp.txtSerial.Text = "GP-NEW-01"
-            sp.btnNext.PerformClick()
-            Assert.Same(pg.HomePage, pg.CurrentWizard)
+            Dim listed = CType(Page(pg), swpCommonScan).lstDevices.Items.Cast(Of Object).Select(Function(i) i.ToString())
+            Assert.Equal(Simulator.Instruments.Root.Elements("Instrument").Select(Function(x) Renriren.Controls.GetFriendlyName([Enum].Parse(GetType(DeviceType), x.@Family)) & "  " & x.@Serial), listed)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub SetSerialWithNoInstrumentStoresADefaultRecordOfTheChosenFamily()
+        AppGlobals.ActiveDevice = Nothing
+        Dim all = Simulator.Instruments.Root.Elements("Instrument").ToList()
+        all.ForEach(Sub(x) x.Remove())
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Try
+            Using OpenService(pg)
+                pg.SetPage(New PortablesPro.wzdSerial(pg))
+                CType(Page(pg), PortablesPro.swpHarmonyDeviceType).srvGasPro.PerformClick()
+                Dim sp = CType(Page(pg), swpSerialNumber)
+                sp.txtSerial.Text = "GP-NEW-01"
+                sp.btnNext.PerformClick()
+                Assert.Same(pg.HomePage, pg.CurrentWizard)
+            End Using
+        Finally
+            Simulator.Instruments.Root.Add(all)
+        End Try
         Dim rec = DeviceFactory.Open("GP-NEW-01")
         Assert.Equal(DeviceType.GasPro, rec.Type)
         Assert.Equal("GP-NEW-01", rec.Serial)
@@ -155,6 +180,7 @@ Public Class ServiceWizardsTests
             Dim p = CType(Page(pg), PortablesPro.swpPerformPumpCal)
             Assert.True(pg.HomeButtonLocked)
             WaitLong(Function() p.btnNext.Visible)
+            Assert.True(p.tlpPage.ClientRectangle.Contains(p.btnNext.Bounds))
             Assert.False(pg.HomeButtonLocked)
             Assert.Equal("120", d.Instrument.@PumpFlow)
             Assert.Equal("120", d.Instrument.@PumpRate)
@@ -277,7 +303,7 @@ Public Class ServiceWizardsTests
     End Sub
 
     <Fact>
-    Public Sub FirmwareOnAGasProGoesThroughBoardReplacement()
+    Public Sub FirmwareOnAGasProGoesThroughBoardReplacementKeepingItsSettings()
         Dim d = MakeGasPro()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
@@ -301,6 +327,7 @@ Public Class ServiceWizardsTests
             Dim ch1 = d.Instrument.Elements("Channel").First()
             Assert.Equal(12.5, CDbl(ch1.@Sensitivity), 3)
             Assert.Equal("1010", ch1.@ZeroADC)
+            Assert.Equal({"90", "1", "2.5", "1.4"}, {"CalInterval", "Alarm1Latching", "LogThreshold", "PIDCorrectionFactor"}.Select(Function(a) ch1.Attribute(a)?.Value))
         End Using
     End Sub
 
@@ -361,6 +388,7 @@ Public Class ServiceWizardsTests
             ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             Assert.DoesNotContain(d.Instrument.Elements("Channel"), Function(c) c.@Bay = "1")
+            Assert.Equal("0", ServicePagesTests.Node(d, "Channel", 1).@SensorID)
             wr.btnNext.PerformClick()
             Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.AlsoSelectForCal, CType(Page(pg), PortablesPro.swpSelectT4Sensors).SelectionType)
         End Using
@@ -445,6 +473,32 @@ Public Class ServiceWizardsTests
             Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First().<Characterisation>.@SensorID)
             wr.btnNext.PerformClick()
             Assert.IsType(Of PortablesPro.swpAlarmLevels)(Page(pg))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceSensorPutsTheNewGasInTheChannelAndTheSummaryShowsIt()
+        Dim d = ServicePagesTests.MakeT4()
+        ' Bay 2 holds a CO sensor; an O2 sensor takes its place.
+        Dim ch2 = ServicePagesTests.Node(d, "Channel", 2)
+        ch2.SetAttributeValue("Gas", "CO") : ch2.SetAttributeValue("SensorID", 1002) : ch2.SetAttributeValue("Units", "ppm")
+        ch2.SetAttributeValue("Range", 500) : ch2.SetAttributeValue("Decimals", 0)
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            pg.SetPage(New PortablesPro.wzdReplaceSensor(pg))
+            CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectT4Sensors)
+            FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 2).Checked = True
+            sel.btnNext.PerformClick()
+            Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
+            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            Assert.True(wr.PageResult)
+            Using host As New Form
+                Dim v = CType(ShellTests.ShowSummary(Simulator.Scan().First(Function(x) x.Instrument Is d.Instrument), host), PortablesPro.sumT4)
+                Assert.Equal("O2", v.pnlBay2.lblHeader.Text)
+                Assert.Equal("0 - 25.0 " & PortablesPro.AppGlobalsModule.LoadStr("UnitPercentVol"), v.pnlBay2.lblLine1.Text)
+            End Using
         End Using
     End Sub
 
@@ -534,15 +588,12 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub ScanListsOnlyTheFamiliesTheWizardAccepts()
-        ServicePagesTests.MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             pg.SetPage(New PortablesPro.wzdGasProBattery(pg))
             Dim s = CType(Page(pg), swpCommonScan)
-            s.Populate()
-            Assert.Equal(0, s.lstDevices.Items.Count)
-            s.btnNext.PerformClick()
-            Assert.Same(s, Page(pg))
+            Dim gasPros = Simulator.Instruments.Root.Elements("Instrument").Where(Function(x) x.@Family = "GasPro").Select(Function(x) "Gas-Pro  " & x.@Serial)
+            Assert.Equal(gasPros, s.lstDevices.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         End Using
     End Sub
 

@@ -7,7 +7,7 @@ Public Class ShellTests
     End Function
 
     ''' <summary>Shows pgSummary for dev in a window and returns the family view it chose.</summary>
-    Private Shared Function ShowSummary(dev As Portable, host As Form) As Control
+    Friend Shared Function ShowSummary(dev As Portable, host As Form) As Control
         Dim pg As New PortablesPro.pgSummary With {.Dock = DockStyle.Fill}
         host.Size = New Size(1100, 800)
         host.Controls.Add(pg)

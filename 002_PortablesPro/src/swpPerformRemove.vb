@@ -39,7 +39,7 @@ Public Class swpPerformRemove
 
 
             Select Case ActiveDevice.Type
-                Case DeviceType.T4, DeviceType.GasPro
+                Case DeviceType.HXG3, DeviceType.Tetra, DeviceType.T4, DeviceType.GasPro
                     ' Remove indices are 1-based bay numbers, while Bays is indexed from zero.
                     Dim bay As HarmonyBay = ActiveDevice.Bays([rem] - 1)
                     ' A bay carries up to two channels; an empty slot is skipped.

@@ -212,13 +212,28 @@ Namespace Renriren.Controls
     Public Class TableLayoutPanel
         Inherits System.Windows.Forms.TableLayoutPanel
 
-        ''' <summary>A span past the last column is cut to fit, as WinForms does (Mono's layout would throw).</summary>
+        ''' <summary>A span past the last column is cut to fit, as WinForms does (Mono's layout would throw). With no
+        ''' percent row, the space left over goes to the last row even when it has an absolute height, as WinForms
+        ''' does (Mono gives it to the last row that has none, so a control in an absolute last row gets no height).</summary>
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
             For Each c As Control In Controls
                 Dim col As Integer = GetColumn(c)
                 If ColumnCount > 0 AndAlso col >= 0 AndAlso col + GetColumnSpan(c) > ColumnCount Then SetColumnSpan(c, Math.Max(1, ColumnCount - col))
             Next
-            MyBase.OnLayout(levent)
+            Dim last = If(RowCount > 0 AndAlso RowStyles.Count = RowCount, RowStyles(RowCount - 1), Nothing)
+            Dim expand = last IsNot Nothing AndAlso last.SizeType = SizeType.Absolute AndAlso Not RowStyles.Cast(Of RowStyle).Any(Function(s) s.SizeType = SizeType.Percent)
+            If expand Then
+                ' As the only percent row, the last row takes what the others leave (with nothing left, its height).
+                SuspendLayout()
+                last.SizeType = SizeType.Percent
+                MyBase.OnLayout(levent)
+                last.SizeType = SizeType.Absolute
+                Dim h = GetRowHeights()
+                If h.Length <> RowCount OrElse h(RowCount - 1) < last.Height Then MyBase.OnLayout(levent)
+                ResumeLayout(False)
+            Else
+                MyBase.OnLayout(levent)
+            End If
             GrowSpannedRows()
         End Sub
 

@@ -123,15 +123,9 @@ Namespace Renriren.Device
                 Node = value
             End Set
         End Property
-        ''' <summary>Calibration interval (days), kept on the channel element as CalInterval.</summary>
-        Public Property CalInterval As Integer
-            Get
-                Return CInt(Sim.Num(Node, "CalInterval", 180))
-            End Get
-            Set(value As Integer)
-                Sim.Put(Node, "CalInterval", value)
-            End Set
-        End Property
+        ''' <summary>Calibration interval (days): read from the channel element's CalInterval and written back with
+        ''' the channel, as are the other Fields (the object holds what it read).</summary>
+        Public Property CalInterval As Integer = 180
         ''' <summary>Writes the channel's settings under the instruments file's attribute names; due dates as yyyy-MM-dd.</summary>
         Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
             If Node Is Nothing Then Return False
@@ -155,7 +149,7 @@ Namespace Renriren.Device
         ''' <summary>The sensor data of the channel, written to the channel's element.</summary>
         Public Property Characterisation As Harmony.CharacterisationData
             Get
-                _Characterisation.Node = Node
+                _Characterisation.Node = Node : _Characterisation.Channel = Me
                 Return _Characterisation
             End Get
             Set(value As Harmony.CharacterisationData)
@@ -164,33 +158,30 @@ Namespace Renriren.Device
         End Property
         Public Property Alarm1Latching As Integer
             Get
-                Return CInt(Sim.Num(Node, "Alarm1Latching"))
+                Return MyBase.Alarm1Latching
             End Get
             Set(value As Integer)
-                Sim.Put(Node, "Alarm1Latching", value)
+                MyBase.Alarm1Latching = value
             End Set
         End Property
         Public Property LogThreshold As Single
-            Get
-                Return CSng(Sim.Num(Node, "LogThreshold"))
-            End Get
-            Set(value As Single)
-                Sim.Put(Node, "LogThreshold", value)
-            End Set
-        End Property
         Public Property PIDCorrectionFactor As Single
-            Get
-                Return CSng(Sim.Num(Node, "PIDCorrectionFactor"))
-            End Get
-            Set(value As Single)
-                Sim.Put(Node, "PIDCorrectionFactor", value)
-            End Set
-        End Property
         Protected Overrides ReadOnly Property Fields As String()
             Get
                 Return MyBase.Fields.Concat({"BumpTestEnable", "BumpTestGroup", "FollowOnCalEnable", "LogThreshold", "PIDCorrectionFactor", "AmbientGasLevel"}).ToArray()
             End Get
         End Property
+        ''' <summary>Takes gas id's entry from the gas list (name, units, range, decimals) into the channel and its
+        ''' element, as the Sensors page's write does; an id the list lacks (0: no sensor) changes only the id.</summary>
+        Friend Sub TakeGas(id As Integer)
+            SensorID = id
+            For Each row As DataRow In Parent.GasDBComms.GetCharacterisation(id).Rows
+                Name = CStr(row("DisplayName")) : DisplayUnits = CInt(row("DisplayUnits"))
+                Range = CSng(row("Range")) : RequiredDP = CInt(row("DP"))
+            Next
+            Sim.Put(Node, "SensorID", SensorID) : Sim.Put(Node, "Gas", Name) : Sim.Put(Node, "Units", Units)
+            Sim.Put(Node, "Range", Range) : Sim.Put(Node, "Decimals", RequiredDP)
+        End Sub
         Public Function WriteCrossCal() As Boolean
             Return Node IsNot Nothing
         End Function
@@ -306,6 +297,7 @@ Namespace Renriren.Device
                     Return True
                 End Function
                 Friend Node As XElement
+                Friend Channel As HarmonyChannel
                 Private Shared ReadOnly Fields As String() = {"SensorID", "BayIndex", "DisplayName", "IdealGain", "UserGain", "ZeroLevel", "CalOriginalGain", "Damping"}
                 Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
                     If Node Is Nothing Then Return False
@@ -313,11 +305,14 @@ Namespace Renriren.Device
                     Sim.Copy(Me, c, True, Fields)
                     Node.SetElementValue("Characterisation", Nothing)
                     Node.Add(c)
+                    ' A new sensor: the channel takes its gas's entry from the gas list (no sensor: the channel is empty).
+                    If Channel IsNot Nothing AndAlso Sim.Num(Node, "SensorID") <> SensorID Then Channel.TakeGas(SensorID)
                     Return True
                 End Function
                 Public Function ReadFromDevice() As Boolean
                     If Node Is Nothing Then Return False
                     IRLinearisation.LELCrossoverThreshold = CSng(Sim.Num(Node, "LELCrossoverThreshold"))
+                    SensorID = CInt(Sim.Num(Node, "SensorID"))  ' the channel's sensor, unless a stored characterisation names one
                     Sim.Copy(Me, Node.Element("Characterisation"), False, Fields)
                     Return True
                 End Function

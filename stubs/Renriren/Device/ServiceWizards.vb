@@ -102,12 +102,12 @@ Namespace Renriren.Device
             Return True
         End Function
 
-        ''' <summary>Battery and pump values the instrument keeps (PumpCommand: {length, rate}).</summary>
+        ''' <summary>Battery and pump values the instrument keeps (PumpCommand: {length, rate}); the battery's state
+        ''' of health and its age scaler are one value, BatteryScaler.</summary>
         Public Function GetProcessValue(feature As FeatureType, Optional ch As Integer = 0) As Object
             Select Case feature
                 Case FeatureType.PumpCommand : Return New Single() {CSng(Sim.Num(Instrument, "PumpLength")), CSng(Sim.Num(Instrument, "PumpRate"))}
-                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler : Return CSng(Sim.Num(Instrument, "BatteryScaler", 100))
-                Case FeatureType.BatterySoH : Return CSng(Sim.Num(Instrument, "BatterySoH", 100))
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler, FeatureType.BatterySoH : Return CSng(Sim.Num(Instrument, "BatteryScaler", 100))
             End Select
             Dim v As Single = 0
             Return v
@@ -123,7 +123,7 @@ Namespace Renriren.Device
                 Case FeatureType.PumpCommand
                     Sim.Put(Instrument, "PumpLength", value(0))
                     Sim.Put(Instrument, "PumpRate", value(1))
-                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler
+                Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler, FeatureType.BatterySoH
                     Sim.Put(Instrument, "BatteryScaler", value(0))
                 Case Else
                     Sim.Put(Instrument, feature.ToString(), value(0))

@@ -58,15 +58,16 @@ End Namespace
 
 Namespace Renriren.Device
     Partial Public Class Portable
-        ''' <summary>The instruments connected now: a new object on each simulated instrument connected (interim: the active one's).</summary>
+        ''' <summary>The instruments connected now, as the simulator's scan finds them: a new object on each, read
+        ''' from it (an object the wizard holds, e.g. an extracted board, is not read over).</summary>
         Public Shared Function ScanInstruments() As List(Of Portable)
             Dim l As New List(Of Portable)
-            Dim a = Renriren.Controls.AppGlobals.ActiveDevice
-            If a Is Nothing OrElse a.IsVirtual Then Return l
-            Dim d = CType(Activator.CreateInstance(a.GetType()), Portable)
-            d.Type = a.Type
-            d.Instrument = a.Instrument
-            l.Add(d)
+            For Each found In Simulator.Scan()
+                Dim d = Simulator.Create(found.Type)
+                d.Instrument = found.Instrument
+                d.GetIDData()
+                l.Add(d)
+            Next
             Return l
         End Function
     End Class
