@@ -32,14 +32,12 @@ Public Class CalibrationTests
         c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub WaitFor(cond As Func(Of Boolean), Optional secs As Integer = 20)
-        Dim until As Date = Now.AddSeconds(secs)
-        While Not cond() AndAlso Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-        Assert.True(cond(), "timed out")
-    End Sub
+    ''' <summary>The tool page on show in the container.</summary>
+    Private Shared Function Shown(c As ToolContainer) As ToolPage
+        ' Without a licence the tool's tab is off the tab control: shown on its own, its pages tell which one is up.
+        c.Pages(0).Parent.Visible = True
+        Return c.Pages.Single(Function(p) p.Visible)
+    End Function
 
     Private Shared Function Field(Of T)(o As Object, name As String) As T
         Return CType(o.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(o), T)
@@ -53,8 +51,8 @@ Public Class CalibrationTests
 
     ''' <summary>Starts a tool and ticks its channels: Start page, then the channels page.</summary>
     Private Shared Sub StartTool(c As ToolContainer)
-        Click(CType(c.CurrentPage, ToolStart).btnStart)
-        Click(CType(c.CurrentPage, ToolPageChannels).btnNext)
+        Click(CType(Shown(c), ToolStart).btnStart)
+        Click(CType(Shown(c), ToolPageChannels).btnNext)
     End Sub
 
     <Fact>
@@ -84,16 +82,16 @@ Public Class CalibrationTests
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.CaliContainer
         StartTool(c)
-        Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
+        Dim lvl = CType(Shown(c), PortablesPro.ToolPageLevel)
         lvl.lvlItem1.GasLevel = 25
         Click(lvl.btnContinue)
-        Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
-        WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
+        Click(CType(Shown(c), PortablesPro.ToolPageButtons).btnA)
+        WaitFor(Function() TypeOf Shown(c) Is PortablesPro.ToolPageComplete)
         Dim x As XElement = dev.Instrument.Elements("Channel").First()
         Assert.Equal("25", x.@CalLevel)
         Assert.Equal(Now.AddDays(180).ToString("yyyy-MM-dd"), x.@CalDue)
-        Click(CType(c.CurrentPage, PortablesPro.ToolPageComplete).btnFinish)
-        WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+        Click(CType(Shown(c), PortablesPro.ToolPageComplete).btnFinish)
+        WaitFor(Function() TypeOf Shown(c) Is ToolStart)
         f.Dispose()
     End Sub
 
@@ -107,16 +105,16 @@ Public Class CalibrationTests
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.ZeroContainer
         StartTool(c)
-        WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
+        WaitFor(Function() TypeOf Shown(c) Is PortablesPro.ToolPageComplete)
         For Each x In dev.Instrument.Elements("Channel")
             Assert.Equal(x.@Baseline, x.@ZeroADC)
         Next
-        Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
+        Dim done = CType(Shown(c), PortablesPro.ToolPageComplete)
         Assert.Equal("Passed", done.resItem1.Result)
         Assert.True(done.resItem2.Visible)
         Assert.Equal(Color.ForestGreen, pg.cdevZero.prcBay1.GradientColorA)
         Click(done.btnFinish)
-        Assert.IsType(Of ToolStart)(c.CurrentPage)
+        Assert.IsType(Of ToolStart)(Shown(c))
         f.Dispose()
     End Sub
 
@@ -130,20 +128,20 @@ Public Class CalibrationTests
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.BumpContainer
         StartTool(c)
-        Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
-        Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
+        Click(CType(Shown(c), PortablesPro.ToolPageButtons).btnA)
+        Dim lvl = CType(Shown(c), PortablesPro.ToolPageLevel)
         Assert.Equal(CDec(dev.Channels(0).BumpTestLevel), lvl.lvlItem1.GasLevel)
         Click(lvl.btnContinue)
-        Dim interval = CType(c.CurrentPage, PortablesPro.ToolPageInterval)
+        Dim interval = CType(Shown(c), PortablesPro.ToolPageInterval)
         interval.nudInterval.Value = 30
         Click(interval.btnGo)
-        WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
+        WaitFor(Function() TypeOf Shown(c) Is PortablesPro.ToolPageComplete)
         Dim x As XElement = dev.Instrument.Elements("Channel").First()
         Assert.Equal(Now.AddDays(30).ToString("yyyy-MM-dd"), x.@BumpDue)
         Assert.Equal("30", x.@BumpInterval)
-        Assert.Equal("Passed", CType(c.CurrentPage, PortablesPro.ToolPageComplete).resItem1.Result)
-        Click(CType(c.CurrentPage, PortablesPro.ToolPageComplete).btnFinish)
-        WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+        Assert.Equal("Passed", CType(Shown(c), PortablesPro.ToolPageComplete).resItem1.Result)
+        Click(CType(Shown(c), PortablesPro.ToolPageComplete).btnFinish)
+        WaitFor(Function() TypeOf Shown(c) Is ToolStart)
         Assert.Equal(CInt(Harmony.CAL_RESULT.BumpResultSuccess).ToString(), LastRun(BumpDataContainer.ChannelTable).First().@Result)
         f.Dispose()
     End Sub
@@ -188,19 +186,19 @@ Public Class CalibrationTests
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.CaliContainer
         StartTool(c)
-        Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
+        Dim lvl = CType(Shown(c), PortablesPro.ToolPageLevel)
         lvl.lvlItem1.GasLevel = 0
         lvl.lvlItem2.GasLevel = 100
         Click(lvl.btnContinue)
-        Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
-        WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
-        Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
+        Click(CType(Shown(c), PortablesPro.ToolPageButtons).btnA)
+        WaitFor(Function() TypeOf Shown(c) Is PortablesPro.ToolPageComplete)
+        Dim done = CType(Shown(c), PortablesPro.ToolPageComplete)
         Assert.Equal("Failed: no gas detected", done.resItem1.Result)
         Assert.False(done.resItem1.Success)
         Assert.True(done.resItem2.Success)
         Assert.Equal(Color.Firebrick, pg.cdevCal.prcBay1.GradientColorA)
         Click(done.btnFinish)
-        WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+        WaitFor(Function() TypeOf Shown(c) Is ToolStart)
         Dim chans = dev.Instrument.Elements("Channel").ToList()
         Assert.Equal(Now.ToString("yyyy-MM-dd"), chans(0).@CalDue)
         Assert.Equal(Now.AddDays(180).ToString("yyyy-MM-dd"), chans(1).@CalDue)
@@ -215,18 +213,18 @@ Public Class CalibrationTests
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.CaliContainer
         StartTool(c)
-        Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
+        Dim lvl = CType(Shown(c), PortablesPro.ToolPageLevel)
         For Each item In {lvl.lvlItem1, lvl.lvlItem2, lvl.lvlItem3, lvl.lvlItem4}
             item.GasLevel = 10
         Next
         Click(lvl.btnContinue)
-        Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
-        WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
-        Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
+        Click(CType(Shown(c), PortablesPro.ToolPageButtons).btnA)
+        WaitFor(Function() TypeOf Shown(c) Is PortablesPro.ToolPageComplete)
+        Dim done = CType(Shown(c), PortablesPro.ToolPageComplete)
         Assert.True({done.resItem1, done.resItem2, done.resItem3, done.resItem4}.All(Function(r) r.Success))
         done.radMaintain.Checked = True
         Click(done.btnFinish)
-        WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+        WaitFor(Function() TypeOf Shown(c) Is ToolStart)
         Assert.Equal(due, dev.Instrument.Elements("Channel").Select(Function(x) x.@CalDue).ToList())
         Assert.NotEmpty(dev.DBComms.GetLatestSensorCalibration(dev.Serial, dev.Channels(0).Name, dev.Channels(0).CalDueDate))
         f.Dispose()
@@ -252,18 +250,18 @@ Public Class CalibrationTests
         Dim pg = OpenPage(dev, f)
         Dim c As ToolContainer = pg.BumpContainer
         For run = 1 To 2
-            Click(CType(c.CurrentPage, ToolStart).btnStart)
-            Dim chans = CType(c.CurrentPage, ToolPageChannels)
+            Click(CType(Shown(c), ToolStart).btnStart)
+            Dim chans = CType(Shown(c), ToolPageChannels)
             If run = 2 Then CType(chans.flpChannels.Controls(1), System.Windows.Forms.CheckBox).Checked = False
             Click(chans.btnNext)
-            Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
-            Click(CType(c.CurrentPage, PortablesPro.ToolPageLevel).btnContinue)
-            Click(CType(c.CurrentPage, PortablesPro.ToolPageInterval).btnGo)
-            WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
-            Dim done = CType(c.CurrentPage, PortablesPro.ToolPageComplete)
+            Click(CType(Shown(c), PortablesPro.ToolPageButtons).btnA)
+            Click(CType(Shown(c), PortablesPro.ToolPageLevel).btnContinue)
+            Click(CType(Shown(c), PortablesPro.ToolPageInterval).btnGo)
+            WaitFor(Function() TypeOf Shown(c) Is PortablesPro.ToolPageComplete)
+            Dim done = CType(Shown(c), PortablesPro.ToolPageComplete)
             done.chkExisting.Checked = True
             Click(done.btnFinish)
-            WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
+            WaitFor(Function() TypeOf Shown(c) Is ToolStart)
         Next
         Dim co = LastRun(BumpDataContainer.ChannelTable).Single(Function(x) x.@Index = "2")
         Assert.Equal("CO", co.@GasName)

@@ -60,7 +60,7 @@ Public Class SensorsTests
         f.Controls.Add(pg)
         f.Show()
         pg.Init()
-        ServicePagesTests.WaitFor(Function() pg.Enabled)
+        WaitFor(Function() pg.Enabled)
         Return pg
     End Function
 
@@ -288,7 +288,7 @@ Public Class SensorsTests
         f.Controls.Add(pg)
         f.Show()
         pg.Init()
-        ServicePagesTests.WaitFor(Function() pg.ActiveConfigPage.Enabled)
+        WaitFor(Function() pg.ActiveConfigPage.Enabled)
         Return pg
     End Function
 

@@ -59,55 +59,16 @@ Public Class ServicePagesTests
         Return f
     End Function
 
-    Friend Shared Sub WaitFor(cond As Func(Of Boolean))
-        Dim t = Now.AddSeconds(20)
-        While Not cond() AndAlso Now < t
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-        Assert.True(cond(), "timed out")
-    End Sub
+    ''' <summary>The service records stored since there were n ("action:success").</summary>
+    Friend Shared Function Recorded(n As Integer) As List(Of String)
+        Return ServiceRecords.GetRecords(Nothing).Skip(n).Select(Function(r) r.@Action & ":" & r.@Success).ToList()
+    End Function
 
     Friend Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
         Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
     End Function
 
-    <Fact>
-    Public Sub AddSensorWritesTheNewBayAndChannelToTheInstrument()
-        Dim d = MakeT4()
-        Dim wzd As New ServiceWizard
-        wzd.Data.SensorAdditions.Add(New ServiceWizard.AddSensorDetails With {.Index = 3, .Type = BAYTYPE.t4_tox, .IncludeDefaults = True,
-                                     .GasChannel1 = New GasDatabaseComms.GasItem With {.ID = 1002, .ChannelIndex = 3}})
-        Dim page As New PortablesPro.swpPerformAdd(wzd)
-        Using Host(page)
-            page.Init()
-            WaitFor(Function() page.btnNext.Visible)
-        End Using
-        Assert.True(page.PageResult)
-        Assert.Equal("t4_tox", Node(d, "Channel", 3).@SensorType)
-        Assert.Equal("3", Node(d, "Channel", 3).@Bay)
-        Assert.Equal("1002", Node(d, "Channel", 3).@SensorID)
-        Assert.Equal("1002", Node(d, "Channel", 3).<Characterisation>.@SensorID)
-        Assert.Equal("1", d.Instrument.@TEST_GAS_ENABLE)
-        Assert.Contains("Write:True", wzd.Events)
-    End Sub
 
-    <Fact>
-    Public Sub RemoveSensorClearsTheBayOnTheInstrument()
-        Dim d = MakeT4()
-        Dim wzd As New ServiceWizard
-        wzd.Data.SensorRemoveIndices.Add(1)
-        Dim page As New PortablesPro.swpPerformRemove(wzd)
-        Using Host(page)
-            page.Init()
-            WaitFor(Function() page.btnNext.Visible)
-        End Using
-        Assert.True(page.PageResult)
-        Assert.Equal(0, CInt(d.Bays(0).SensorType))
-        Assert.Null(Node(d, "Channel", 1).@Bay)
-        Assert.Equal("0", Node(d, "Channel", 1).<Characterisation>.@SensorID)
-        Assert.Equal("t4_flam", Node(d, "Channel", 4).@SensorType)
-    End Sub
 
     <Fact>
     Public Sub AlarmLevelsStartFromTheSensorDefaultsAndAreWrittenToTheInstrument()
@@ -264,6 +225,7 @@ Public Class ServicePagesTests
         Node(d, "Channel", 4).SetAttributeValue("Sensitivity", 10)
         Node(d, "Channel", 4).SetAttributeValue("Response", 3)
         Dim wzd As New ServiceWizard
+        Dim n = ServiceRecords.GetRecords(Nothing).Count
         wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 25}
         wzd.Data.SensorCals(3) = New ServiceWizard.CalSensorDetails With {.Index = 4, .Level = 50}
         Dim zero As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Zero}
@@ -275,7 +237,7 @@ Public Class ServicePagesTests
             WaitFor(Function() zero.btnZero.Text = "Continue")
             zero.Deinit()
         End Using
-        Assert.Contains("Zero:True", wzd.Events)
+        Assert.Contains("Zero:true", Recorded(n))
         Assert.InRange(wzd.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
 
         Dim cal As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Cal}
@@ -289,79 +251,9 @@ Public Class ServicePagesTests
         End Using
         Assert.Equal(0, CInt(wzd.Data.DataContainers(0).Result))
         Assert.Equal(CInt(Harmony.CAL_RESULT.GAIN_LOW), CInt(wzd.Data.DataContainers(3).Result))
-        Assert.Contains("Calibrate:False", wzd.Events)
+        Assert.Contains("Calibrate:false", Recorded(n))
         Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
         Assert.Equal("2023-11-14", Node(d, "Channel", 4).@CalDue)
-    End Sub
-    <Fact>
-    Public Sub ZeroThenCalibrateAGasProWithTheHarmonyPage()
-        Dim d = MakeGasPro()
-        Dim wzd As New ServiceWizard
-        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .Type = ServiceWizard.CalType.UserCal}
-        wzd.Data.SensorCals(2) = New ServiceWizard.CalSensorDetails With {.Index = 3, .Level = 100, .Type = ServiceWizard.CalType.UserCal}
-        ' The CO channel has drifted: its zero reads 30 counts high until zeroed.
-        Node(d, "Channel", 3).SetAttributeValue("ZeroADC", 1000)
-        Node(d, "Channel", 3).SetAttributeValue("Baseline", 1030)
-        d.GetMainOutput()
-        Assert.Equal(3.0F, d.Operational.Value(3), 0)
-        Dim zero As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Zero}
-        Using Host(zero)
-            zero.Init()
-            WaitFor(Function() zero.btnZero.Enabled)
-            zero.btnZero.PerformClick()
-            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = AppGlobals.ActiveLanguage.LoadString("Next"))
-            zero.Deinit()
-        End Using
-        Assert.Contains("Zero:True", wzd.Events)
-        Assert.InRange(wzd.Data.SensorCals(2).ZeroADC, 1029.0F, 1031.0F)
-        d.GetMainOutput()
-        Assert.Equal(0.0F, d.Operational.Value(3), 0)
-
-        Dim cal As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Cal}
-        Using Host(cal)
-            cal.Init()
-            Node(d, "Channel", 1).SetAttributeValue("Applied", 50)
-            Node(d, "Channel", 3).SetAttributeValue("Applied", 100)
-            WaitFor(Function() cal.btnZero.Visible)
-            cal.Deinit()
-        End Using
-        Assert.Contains("Calibrate:True", wzd.Events)
-        Assert.Equal({0, 0}, {wzd.Data.DataContainers(0).Result, wzd.Data.DataContainers(2).Result})
-        Assert.Equal(100.0F, wzd.Data.DataContainers(2).PostCal, 0)
-        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 3).@CalDue)
-    End Sub
-    <Fact>
-    Public Sub ZeroThenCalibrateAT3WithTheTetraPage()
-        Dim d = MakeT3()
-        Dim wzd As New ServiceWizard
-        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 100, .Type = ServiceWizard.CalType.FullCalibration}
-        wzd.Data.SensorCals(1) = New ServiceWizard.CalSensorDetails With {.Index = 2, .Level = 25, .Type = ServiceWizard.CalType.FullCalibration}
-        ' The H2S sensor answers the gas at twice its stored sensitivity: beyond what a calibration may correct.
-        Node(d, "Channel", 2).SetAttributeValue("Sensitivity", 10)
-        Node(d, "Channel", 2).SetAttributeValue("Response", 25)
-        Dim zero As New PortablesPro.swpPerformZeroCalTetra(wzd) With {.Mode = PortablesPro.swpPerformZeroCalTetra.ZeroCalMode.Zero}
-        Using Host(zero)
-            zero.Init()
-            ' Every control carries the Tetra licence; the page's own update re-enables Zero.
-            WaitFor(Function() zero.btnZero.Enabled)
-            zero.btnZero.PerformClick()
-            WaitFor(Function() wzd.Events.Contains("Zero:True"))
-            zero.Deinit()
-        End Using
-        Assert.InRange(wzd.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
-
-        Dim cal As New PortablesPro.swpPerformZeroCalTetra(wzd) With {.Mode = PortablesPro.swpPerformZeroCalTetra.ZeroCalMode.Cal}
-        Using Host(cal)
-            cal.Init()
-            Node(d, "Channel", 1).SetAttributeValue("Applied", 100)
-            Node(d, "Channel", 2).SetAttributeValue("Applied", 25)
-            WaitFor(Function() cal.btnZero.Visible)
-            cal.Deinit()
-        End Using
-        Assert.Equal(0, CInt(wzd.Data.DataContainers(0).Result))
-        Assert.Equal(100.0F, wzd.Data.DataContainers(0).PostCal, 0)
-        Assert.Equal(CInt(Harmony.CAL_RESULT.GAIN_HIGH), CInt(wzd.Data.DataContainers(1).Result))
-        Assert.Contains("Calibrate:False", wzd.Events)
     End Sub
     ''' <summary>Ticks the sensor-type item of a bay panel.</summary>
     Private Shared Function TypeItem(pnl As Control) As PortablesPro.SelectSensorTypeItem
@@ -524,6 +416,7 @@ Public Class ServicePagesTests
         Next
         d.GetIDData()
         Dim wzd As New ServiceWizard
+        Dim n = ServiceRecords.GetRecords(Nothing).Count
         wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 50, .Type = ServiceWizard.CalType.UserCal}
         wzd.Data.SensorCals(4) = New ServiceWizard.CalSensorDetails With {.Index = 5, .Level = 2.5, .Type = ServiceWizard.CalType.SetHigh}
         Dim page As New PortablesPro.swpPerformZeroCalHarmony(wzd) With {.Mode = PortablesPro.swpPerformZeroCalHarmony.ZeroCalMode.Zero}
@@ -539,29 +432,8 @@ Public Class ServicePagesTests
             WaitFor(Function() page.btnNext.Enabled)
             page.Deinit()
         End Using
-        Assert.Contains("Zero:True", wzd.Events)
-        Assert.Contains("Zero CO2:True", wzd.Events)
+        Assert.Contains("Zero:true", Recorded(n))
+        Assert.Contains("Zero CO2:true", Recorded(n))
         Assert.NotNull(Node(d, "Channel", 5).@ZeroADC)
-    End Sub
-    <Fact>
-    Public Sub GasProGasChoiceAfterTheZeroLimitsTheCalibrationToTheTickedChannels()
-        MakeGasPro()
-        Dim wzd As New ServiceWizard
-        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 45, .Type = ServiceWizard.CalType.Check}
-        wzd.Data.SensorCals(2) = New ServiceWizard.CalSensorDetails With {.Index = 3, .Level = 90, .Type = ServiceWizard.CalType.Check}
-        Dim page As New PortablesPro.swpSelectGasProSensors(wzd) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.SelectGas}
-        Dim moved As Boolean = False
-        AddHandler page.NextPage, Sub() moved = True
-        Using Host(page)
-            page.Init()
-            Assert.Equal(0, page.pnl2.Controls.Count)
-            CType(page.pnl1.Controls(0), PortablesPro.CalSensorItem).Checked = True
-            Assert.Equal(1, page.pnl3.Controls.Count)
-            page.btnNext.PerformClick()
-            WaitFor(Function() moved)
-        End Using
-        Assert.True(wzd.Data.SensorCals(0).CalNow)
-        Assert.Equal(45.0F, wzd.Data.SensorCals(0).Level)
-        Assert.False(wzd.Data.SensorCals(2).CalNow)
     End Sub
 End Class

@@ -30,7 +30,7 @@ Public Class ServiceWizardsTests
     End Function
 
     Friend Shared Function Page(pg As pgServicing) As ServiceWizardPage
-        Return pg.CurrentWizard.CurrentPage
+        Return pg.CurrentWizard.Controls.OfType(Of ServiceWizardPage)().Single()
     End Function
 
     Private Shared ReadOnly Connected As New List(Of XElement)
@@ -178,10 +178,10 @@ Public Class ServiceWizardsTests
             pg.SetPage(New PortablesPro.wzdGasProPump(pg))
             Scan(pg)
             Dim p = CType(Page(pg), PortablesPro.swpPerformPumpCal)
-            Assert.True(pg.HomeButtonLocked)
-            WaitLong(Function() p.btnNext.Visible)
+            Assert.False(Home(pg).Enabled)
+            WaitFor(Function() p.btnNext.Visible, 40)
             Assert.True(p.tlpPage.ClientRectangle.Contains(p.btnNext.Bounds))
-            Assert.False(pg.HomeButtonLocked)
+            Assert.True(Home(pg).Enabled)
             Assert.Equal("120", d.Instrument.@PumpFlow)
             Assert.Equal("120", d.Instrument.@PumpRate)
             p.btnNext.PerformClick()
@@ -208,15 +208,6 @@ Public Class ServiceWizardsTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
-    Friend Shared Sub WaitLong(cond As Func(Of Boolean), Optional state As Func(Of String) = Nothing, Optional secs As Integer = 40)
-        Dim t = Now.AddSeconds(secs)
-        While Not cond() AndAlso Now < t
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-        Assert.True(cond(), "timed out " & state?.Invoke())
-    End Sub
-
     <Fact>
     Public Sub GasProBatteryExtractStoresTheDataAndRestoreWritesItBack()
         Dim d = MakeGasPro()
@@ -226,7 +217,7 @@ Public Class ServiceWizardsTests
             Scan(pg)
             CType(Page(pg), PortablesPro.swpBatteryOption).srvExtract.PerformClick()
             Dim act = CType(Page(pg), PortablesPro.swpBatteryAction)
-            ServicePagesTests.WaitFor(Function() act.btnNext.Visible)
+            WaitFor(Function() act.btnNext.Visible)
             Assert.Equal(82.5F, New UserDatabaseComms().GetBatteryDetails("GP-000777").First().AgeScaler)
             act.btnNext.PerformClick()
             ' The new battery: initialise it, then load the extracted data.
@@ -236,7 +227,7 @@ Public Class ServiceWizardsTests
             ' Its Next button needs the BatteryPack licence: pressed from behind the check.
             Assert.False(sel.btnNext.Visible)
             Click(sel.btnNext)
-            ServicePagesTests.WaitFor(Function() act.btnNext.Visible AndAlso act.PageResult)
+            WaitFor(Function() act.btnNext.Visible AndAlso act.PageResult)
             Assert.Equal("82.5", d.Instrument.@BatteryScaler)
             act.btnNext.PerformClick()
             Assert.Same(pg.HomePage, pg.CurrentWizard)
@@ -252,7 +243,7 @@ Public Class ServiceWizardsTests
             Scan(pg)
             CType(Page(pg), PortablesPro.swpBatteryOption).srvInit.PerformClick()
             Dim act = CType(Page(pg), PortablesPro.swpBatteryAction)
-            ServicePagesTests.WaitFor(Function() act.btnNext.Visible)
+            WaitFor(Function() act.btnNext.Visible)
             Assert.Equal("100", d.Instrument.@BatteryScaler)
         End Using
     End Sub
@@ -278,14 +269,14 @@ Public Class ServiceWizardsTests
             CType(Page(pg), PortablesPro.swpOldBoardResponsive).srvExtract.PerformClick()
             Scan(pg)
             Dim ex = CType(Page(pg), PortablesPro.swpExtractConfig)
-            ServicePagesTests.WaitFor(Function() ex.btnNext.Visible)
+            WaitFor(Function() ex.btnNext.Visible)
             Assert.True(ex.PageResult)
             ex.btnNext.PerformClick()
             FitBlankBoard(d)
             CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
             Scan(pg)
             Dim rl = CType(Page(pg), PortablesPro.swpReloadConfig)
-            ServicePagesTests.WaitFor(Function() rl.btnNext.Visible)
+            WaitFor(Function() rl.btnNext.Visible)
             Assert.True(rl.PageResult)
             Dim x = d.Instrument
             Assert.Equal("T4-000123", x.@Serial)
@@ -310,7 +301,7 @@ Public Class ServiceWizardsTests
             pg.SetPage(New PortablesPro.wzdFirmware(pg))
             Scan(pg)
             Dim ex = CType(Page(pg), PortablesPro.swpExtractConfig)
-            ServicePagesTests.WaitFor(Function() ex.btnNext.Visible)
+            WaitFor(Function() ex.btnNext.Visible)
             Assert.Equal(82.5F, ex.BatteryAgeScaler)
             ex.btnNext.PerformClick()
             Dim info = CType(Page(pg), PortablesPro.swpInfoPage)
@@ -319,7 +310,7 @@ Public Class ServiceWizardsTests
             info.srvContinue.PerformClick()
             Scan(pg)
             Dim rl = CType(Page(pg), PortablesPro.swpReloadConfig)
-            ServicePagesTests.WaitFor(Function() rl.btnNext.Visible)
+            WaitFor(Function() rl.btnNext.Visible)
             Assert.True(rl.PageResult)
             Assert.Equal("GP-000777", d.Instrument.@Serial)
             Assert.Equal("82.5", d.Instrument.@BatteryScaler)
@@ -331,8 +322,8 @@ Public Class ServiceWizardsTests
         End Using
     End Sub
 
-    Friend Shared Function wzdEvents(pg As pgServicing) As List(Of String)
-        Return pg.CurrentWizard.Events
+    Private Shared Function Home(pg As pgServicing) As Button
+        Return FindAll(Of Button)(pg).Single(Function(b) b.Name = "btnHome")
     End Function
 
     Friend Shared Function FindAll(Of T As Control)(c As Control) As List(Of T)
@@ -359,15 +350,16 @@ Public Class ServiceWizardsTests
             Dim gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
             sel.btnNext.PerformClick()
             Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
-            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             wr.btnNext.PerformClick()
             Dim bay3 = d.Instrument.Elements("Channel").First(Function(c) c.@Bay = "3")
             Assert.Equal(item.SensorType, CInt([Enum].Parse(GetType(Renriren.Device.Device.Harmony.BAYTYPE), bay3.@SensorType)))
-            Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First(Function(c) c.@Index = "3").@SensorID)
+            Dim ch3 = ServicePagesTests.Node(d, "Channel", 3)
+            Assert.Equal({"3", gasId.ToString(), gasId.ToString(), "1"}, {ch3.@Bay, ch3.@SensorID, ch3.<Characterisation>.@SensorID, d.Instrument.@TEST_GAS_ENABLE})
             Dim al = CType(Page(pg), PortablesPro.swpAlarmLevels)
             al.btnNext.PerformClick()
-            ServicePagesTests.WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpSelectT4Sensors)
+            WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpSelectT4Sensors)
             Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.AlsoSelectForCal, CType(Page(pg), PortablesPro.swpSelectT4Sensors).SelectionType)
         End Using
         Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Wizard = "ServiceWizard_AddSensor" AndAlso r.@Action = "Write" AndAlso r.@Success = "true")
@@ -385,10 +377,12 @@ Public Class ServiceWizardsTests
             FindAll(Of PortablesPro.SelectSensorItem)(sel).Single(Function(i) i.Index = 1).Checked = True
             sel.btnNext.PerformClick()
             Dim wr = CType(Page(pg), PortablesPro.swpPerformRemove)
-            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             Assert.DoesNotContain(d.Instrument.Elements("Channel"), Function(c) c.@Bay = "1")
             Assert.Equal("0", ServicePagesTests.Node(d, "Channel", 1).@SensorID)
+            Assert.Equal("0", ServicePagesTests.Node(d, "Channel", 1).<Characterisation>.@SensorID)
+            Assert.Equal("t4_flam", ServicePagesTests.Node(d, "Channel", 4).@SensorType)
             wr.btnNext.PerformClick()
             Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.AlsoSelectForCal, CType(Page(pg), PortablesPro.swpSelectT4Sensors).SelectionType)
         End Using
@@ -415,7 +409,6 @@ Public Class ServiceWizardsTests
         Dim lang = AppGlobals.ActiveLanguage
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
-            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg))
             ' Any message (e.g. gas still applied) is acknowledged.
             AnswerBoxes(DialogResult.OK)
             Dim w As New PortablesPro.wzdPerformCal(pg)
@@ -429,24 +422,24 @@ Public Class ServiceWizardsTests
             FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 4).Checked = True
             sel.btnNext.PerformClick()
             Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
-            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            WaitFor(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), 40)
             zero.btnZero.PerformClick()
-            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), 40)
             zero.btnZero.PerformClick()
             Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
             ' The user applies the test gas.
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 25)
             d.Instrument.Elements("Channel").Last().SetAttributeValue("Applied", 50)
-            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), Function() st() & "|" & String.Join(",", FindAll(Of System.Windows.Forms.Label)(cal).Where(Function(l) l.Visible AndAlso l.Text <> "").Select(Function(l) l.Name & "=" & l.Text)), 150)
+            WaitFor(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), 150)
             Assert.All({cal.lblGas1, cal.lblGas2, cal.lblGas4}, Sub(l) Assert.True(Finite(l.Text), l.Text))
             Assert.Equal("Passed", cal.lblState1.Text)
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
             d.Instrument.Elements("Channel").Last().SetAttributeValue("Applied", Nothing)
             cal.btnZero.PerformClick()
-            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, st)
+            WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, 40)
             Dim due = CType(Page(pg), PortablesPro.swpCalDueDates)
             due.btnNext.PerformClick()
-            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            WaitFor(Function() TypeOf Page(pg) Is swpReportPage, 40)
             Dim rep = CType(Page(pg), swpReportPage)
             Assert.Equal("H2S", rep.lvReport.Items(0).Text)
             Assert.All(rep.lvReport.Items.Cast(Of ListViewItem)(), Sub(i) Assert.True(Finite(i.SubItems(2).Text) AndAlso Finite(i.SubItems(3).Text), i.Text))
@@ -480,7 +473,7 @@ Public Class ServiceWizardsTests
             item.Checked = True
             sel.btnNext.PerformClick()
             Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
-            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             Dim gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
             Assert.Equal(gasId.ToString(), d.Instrument.Elements("Channel").First().<Characterisation>.@SensorID)
@@ -505,7 +498,7 @@ Public Class ServiceWizardsTests
             FindAll(Of PortablesPro.SelectSensorTypeItem)(sel).Single(Function(i) i.Index = 2).Checked = True
             sel.btnNext.PerformClick()
             Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
-            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             Using host As New Form
                 Dim v = CType(ShellTests.ShowSummary(Simulator.Scan().First(Function(x) x.Instrument Is d.Instrument), host), PortablesPro.sumT4)
@@ -540,14 +533,14 @@ Public Class ServiceWizardsTests
             pos.cmbChannel1.SelectedIndex = 0
             pos.btnNext.PerformClick()
             Dim wr = CType(Page(pg), PortablesPro.swpPerformAdd)
-            ServicePagesTests.WaitFor(Function() wr.btnNext.Visible)
+            WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             wr.btnNext.PerformClick()
             Assert.Equal(gasId.ToString(), ServicePagesTests.Node(d, "Channel", 1).@SensorID)
             Dim al = CType(Page(pg), PortablesPro.swpAlarmLevels)
             al.nudOne1.Value = 3
             al.btnNext.PerformClick()
-            ServicePagesTests.WaitFor(Function() Not TypeOf Page(pg) Is PortablesPro.swpAlarmLevels)
+            WaitFor(Function() Not TypeOf Page(pg) Is PortablesPro.swpAlarmLevels)
         End Using
         Assert.Equal("3", ServicePagesTests.Node(d, "Channel", 1).@Alarm1)
     End Sub
@@ -575,7 +568,7 @@ Public Class ServiceWizardsTests
             gasId = CType(item.GasType, GasDatabaseComms.GasItem).ID
             sel.btnNext.PerformClick()
             Dim rl = CType(Page(pg), PortablesPro.swpReloadConfig)
-            ServicePagesTests.WaitFor(Function() rl.btnNext.Visible)
+            WaitFor(Function() rl.btnNext.Visible)
             Assert.True(rl.PageResult)
         End Using
         Assert.Equal("T4-555000", d.Instrument.@Serial)
@@ -619,7 +612,6 @@ Public Class ServiceWizardsTests
             AnswerBoxes(DialogResult.OK)
             Dim w As New PortablesPro.wzdPerformCal(pg)
             pg.SetPage(w)
-            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg))
             Scan(pg)
             Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
             Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
@@ -627,9 +619,9 @@ Public Class ServiceWizardsTests
             item.nudLevel.Value = 50
             sel.btnNext.PerformClick()
             Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
-            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            WaitFor(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), 40)
             zero.btnZero.PerformClick()
-            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), 40)
             zero.btnZero.PerformClick()
             Dim gas = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
             Assert.Equal(PortablesPro.swpSelectGasProSensors.SelectType.SelectGas, gas.SelectionType)
@@ -639,14 +631,16 @@ Public Class ServiceWizardsTests
             Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
             ' The user applies the test gas.
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 50)
-            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), st)
+            WaitFor(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), 40)
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
             cal.btnZero.PerformClick()
-            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, st)
+            WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, 40)
             CType(Page(pg), PortablesPro.swpCalDueDates).btnNext.PerformClick()
-            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            WaitFor(Function() TypeOf Page(pg) Is swpReportPage, 40)
             Assert.Equal(0, w.Data.SensorCals(0).CalResult)
+            Assert.Equal(50.0F, w.Data.DataContainers(0).PostCal, 0)
         End Using
+        Assert.Equal(Today.AddDays(90).ToString("yyyy-MM-dd"), d.Instrument.Elements("Channel").First().@CalDue)
         Assert.Contains(ServiceRecords.GetRecords("GP-000777"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
     End Sub
 
@@ -659,7 +653,6 @@ Public Class ServiceWizardsTests
             AnswerBoxes(DialogResult.OK)
             Dim w As New PortablesPro.wzdPerformCal(pg)
             pg.SetPage(w)
-            Dim st As Func(Of String) = Function() Page(pg).GetType().Name & "|" & String.Join(",", FindAll(Of Button)(Page(pg)).Select(Function(b) b.Name & "=" & b.Text & b.Visible & b.Enabled)) & "|" & String.Join(",", wzdEvents(pg)) & "|" & String.Join(",", FindAll(Of System.Windows.Forms.Label)(Page(pg)).Where(Function(l) l.Visible AndAlso l.Text <> "").Select(Function(l) l.Name & "=" & l.Text))
             Scan(pg)
             Dim sel = CType(Page(pg), PortablesPro.swpSelectTetraSensors)
             Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
@@ -668,22 +661,24 @@ Public Class ServiceWizardsTests
             FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 2).Checked = True
             sel.btnNext.PerformClick()
             Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalTetra)
-            WaitLong(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), st)
+            WaitFor(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), 40)
             zero.btnZero.PerformClick()
-            WaitLong(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), st)
+            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), 40)
             zero.btnZero.PerformClick()
             Dim gas = CType(Page(pg), PortablesPro.swpSelectTetraSensors)
             FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 1).Checked = True
             gas.btnNext.PerformClick()
             Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalTetra)
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 100)
-            WaitLong(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), st)
+            WaitFor(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), 40)
             d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
             cal.btnZero.PerformClick()
-            WaitLong(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDatesTetra, st)
+            WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDatesTetra, 40)
             CType(Page(pg), PortablesPro.swpCalDueDatesTetra).btnNext.PerformClick()
-            WaitLong(Function() TypeOf Page(pg) Is swpReportPage, st)
+            WaitFor(Function() TypeOf Page(pg) Is swpReportPage, 40)
             Assert.Equal(0, w.Data.SensorCals(0).CalResult)
+            Assert.InRange(w.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
+            Assert.Equal(100.0F, w.Data.DataContainers(0).PostCal, 0)
         End Using
         ' Only CO was ticked on the gas page: H2S, zeroed but not calibrated, keeps its due date.
         Assert.Equal("2023-11-14", d.Instrument.Elements("Channel").Single(Function(c) c.@Gas = "H2S").@CalDue)

@@ -118,13 +118,6 @@ Namespace Renriren.Controls
             pages(0).Visible = True
         End Sub
 
-        ''' <summary>The page on show.</summary>
-        Public ReadOnly Property CurrentPage As ToolPage
-            Get
-                Return Pages(Current)
-            End Get
-        End Property
-
         ''' <summary>The tool starts: fresh result containers, one per channel, filled from the instrument.</summary>
         Friend Sub Start()
             Type = Feature

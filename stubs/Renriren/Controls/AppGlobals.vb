@@ -110,6 +110,11 @@ Namespace Renriren.Controls
         Public Shared Function CalcDate(secs As Long) As Date
             Return #1/1/1970#.AddSeconds(secs)
         End Function
+
+        Public Shared Function GetCRC(bytes As Byte()) As UShort
+            Return Renriren.Device.AppGlobals.GetCRC(bytes)
+        End Function
+        Public Shared ReadOnly Property Sidebar As New SidebarPanel
     End Class
 
     Public Module AppGlobalsModule
@@ -141,6 +146,10 @@ Namespace Renriren.Controls
         Public Sub InitLicensing(ctrl As Control)
             AppGlobals.LicenseManager.Apply(ctrl)
         End Sub
+
+        Public Function InvertImage(img As Image) As Image
+            Return AppGlobals.InvertImage(img)
+        End Function
     End Module
 
     Public Module Extensions

@@ -13,6 +13,11 @@ Namespace Renriren.Controls
         Public Property LicenseType As LicenseType
         Public Property LicenseAction As LicenseAction
         Public Property OverrideColor As Boolean
+
+        ''' <summary>Shows Prefix, the translated Identifier and Suffix.</summary>
+        Public Sub LoadString()
+            Text = Prefix & AppGlobals.ActiveLanguage.LoadString(Identifier) & Suffix
+        End Sub
     End Class
 
     Public Class TextBox
@@ -160,6 +165,24 @@ Namespace Renriren.Controls
             SelectedIndex = If(index >= -1 AndAlso index < Items.Count, index, If(def < Items.Count, def, -1))
             IsChanged = False
         End Sub
+
+        ''' <summary>Selects the item at the stored index (a number) without marking the box changed.</summary>
+        Public Sub InitValue(value As Object)
+            InitValue(CInt(value), -1)
+        End Sub
+        ''' <summary>Adds an item showing text that carries tag.</summary>
+        Public Function AddItem(text As String, tag As Object) As TaggedItem
+            Dim i As New TaggedItem With {.Text = text, .Tag = tag}
+            Items.Add(i)
+            Return i
+        End Function
+        Public Class TaggedItem
+            Public Property Text As String
+            Public Property Tag As Object
+            Public Overrides Function ToString() As String
+                Return Text
+            End Function
+        End Class
     End Class
 
     Public Class NumericUpDown
@@ -189,6 +212,17 @@ Namespace Renriren.Controls
             If Not String.IsNullOrEmpty(UnitString) Then Text = Text & " " & UnitString
             Updating = False
         End Sub
+
+        ''' <summary>The value; one outside Minimum..Maximum is brought to the nearer limit (callers set values
+        ''' before the range is set up).</summary>
+        Public Shadows Property Value As Decimal
+            Get
+                Return MyBase.Value
+            End Get
+            Set(v As Decimal)
+                MyBase.Value = Math.Min(Maximum, Math.Max(Minimum, v))
+            End Set
+        End Property
     End Class
 
     Public Class DateTimePicker

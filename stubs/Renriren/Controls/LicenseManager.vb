@@ -140,5 +140,18 @@ Namespace Renriren.Controls
                 End If
             End If
         End Sub
+
+        Public Enum Types
+            advanced = LicenseType.Advanced
+        End Enum
     End Class
+
+    ''' <summary>The licence levels the pages compare with LicenseManager.Type, on the scale of LicenseManager.LicenseType.</summary>
+    Public Enum LicenceType
+        None = LicenseManager.LicenseType.None
+        Basic = LicenseManager.LicenseType.Basic
+        Pro = LicenseManager.LicenseType.Pro
+        Professional = LicenseManager.LicenseType.Professional
+        Admin = LicenseManager.LicenseType.Administrator
+    End Enum
 End Namespace

@@ -76,6 +76,29 @@ Namespace Renriren.Controls
         Public Overridable Sub InitLicensing()
             AppGlobals.LicenseManager.Apply(Me)
         End Sub
+
+        ''' <summary>While a job runs, the tab controls that hold the page may not change tab.</summary>
+        Public Sub SetUILock(lock As Boolean)
+            Dim p As Control = Parent
+            While p IsNot Nothing
+                If TypeOf p Is TabControl Then CType(p, TabControl).TabChangeLock = lock
+                p = p.Parent
+            End While
+        End Sub
+
+        Public Overridable Sub SuspendDrawing(Optional ctrl As Control = Nothing)
+            _Suspended = If(ctrl, Me)
+            _Suspended.SuspendLayout()
+        End Sub
+        Private _Suspended As Control
+
+        Public Overridable Sub ResumeDrawing()
+            Call If(_Suspended, Me).ResumeLayout(True)
+        End Sub
+
+        ''' <summary>Runs when the page is left.</summary>
+        Public Overridable Sub Deinit()
+        End Sub
     End Class
 
     ''' <summary>The themed message box behind CrowconMessageBox.</summary>

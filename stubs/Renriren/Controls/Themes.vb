@@ -67,4 +67,12 @@ Namespace Renriren.Controls
             End Get
         End Property
     End Class
+
+    Public Module ThemeColours
+        ''' <summary>The top colour of a theme colour's gradient (themes here are flat: the colour itself).</summary>
+        <Runtime.CompilerServices.Extension>
+        Public Function Top(c As Color) As Color
+            Return c
+        End Function
+    End Module
 End Namespace

@@ -11,6 +11,7 @@ Namespace Renriren.Device
         Public Property Version As String = ""
         ''' <summary>The simulated instrument's state (Nothing for a virtual device: a stored configuration).</summary>
         Public Property Instrument As XElement
+        Public Property DBComms As UserDatabaseComms = New UserDatabaseComms
     End Class
 
     Partial Public Class Device
@@ -34,6 +35,15 @@ Namespace Renriren.Device
     ''' <summary>The Harmony platform (T4 and Gas-Pro).</summary>
     Partial Public Class Harmony
         Inherits Device.Harmony
+        ''' <summary>The channel at physical position idx (0-based), Nothing past the last.</summary>
+        Public Function HarmonyChannelPhysical(idx As Integer) As HarmonyChannel
+            Return If(idx < Channels.Count, TryCast(Channels(idx), HarmonyChannel), Nothing)
+        End Function
+
+        ''' <summary>Unlocks the instrument for processes (refused by an instrument that does not answer).</summary>
+        Public Function SetProtect() As Boolean
+            Return AreYouThere()
+        End Function
     End Class
 
     Partial Public Class T4
@@ -47,6 +57,9 @@ Namespace Renriren.Device
     ''' <summary>The Tetra platform (T3).</summary>
     Partial Public Class TetraBase
         Inherits Portable
+        Public Function TetraChannel(idx As Integer) As TetraChannel
+            Return CType(Channels(idx), TetraChannel)
+        End Function
     End Class
 
     Partial Public Class T3

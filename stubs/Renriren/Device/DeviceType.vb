@@ -44,4 +44,18 @@ Namespace Renriren.Device
         HWEL = 31
         FlexorA4BoardType = 13
     End Enum
+
+    Public Enum AlarmType
+        Descending = 0
+        FallingEdge = 0
+        Ascending = 1
+        RisingEdge = 1
+    End Enum
+
+    Public Enum TxRxState
+        None
+        Idle = None
+        Busy
+        RX_Logs
+    End Enum
 End Namespace

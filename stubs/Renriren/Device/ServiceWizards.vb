@@ -60,6 +60,10 @@ Namespace Renriren.Device
             Next
             Return True
         End Function
+
+        ''' <summary>A long job pins the link's activity indicator to one state (the stand-in has no indicator).</summary>
+        Public Sub LockFeedback(state As TxRxState)
+        End Sub
     End Class
 
     Public Module DeviceConversions

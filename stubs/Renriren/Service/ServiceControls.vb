@@ -56,12 +56,6 @@ Namespace Renriren.Controls
             lblDevices.Text = If(String.IsNullOrEmpty(Devices), "", AppGlobals.ActiveLanguage.LoadString(Devices))
         End Sub
 
-        Public ReadOnly Property HeaderText As String
-            Get
-                Return lblHeader.Text
-            End Get
-        End Property
-
         Public Sub PerformClick()
             RaiseEvent Clicked(Me, EventArgs.Empty)
             RaiseEvent ServiceItemSelected(Me, New ServiceItemSelectedEventArgs(ProcessType))

@@ -79,12 +79,6 @@ Namespace Renriren.Controls
                 btnHome.Enabled = Not lock
             End If
         End Sub
-
-        Public ReadOnly Property HomeButtonLocked As Boolean
-            Get
-                Return Not btnHome.Enabled
-            End Get
-        End Property
     End Class
 
     Public Class ServiceWizard
@@ -188,15 +182,6 @@ Namespace Renriren.Controls
             End Get
         End Property
 
-        Public ReadOnly Property CurrentPage As ServiceWizardPage
-            Get
-                Return RootWizard._CurrentPage
-            End Get
-        End Property
-
-        ''' <summary>The steps recorded by this wizard chain in this run ("action:success").</summary>
-        Public ReadOnly Property Events As New List(Of String)
-
         Public Overridable ReadOnly Property WizardNameID As String
             Get
                 Return ""
@@ -258,7 +243,6 @@ Namespace Renriren.Controls
         ''' <summary>Stores a service record for the active instrument in the data store, under the tool the user started.</summary>
         Public Sub AddWizardEvent(success As Boolean, action As String)
             ServiceRecords.Add(AppGlobals.ActiveDevice, RootWizard.WizardNameID, action, success)
-            RootWizard.Events.Add(action & ":" & success)
         End Sub
     End Class
 

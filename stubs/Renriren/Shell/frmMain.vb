@@ -52,6 +52,35 @@ Namespace Renriren.Controls
         End Sub
     End Class
 
+    ''' <summary>A device's sidebar item: mutes and unmutes its instrument.</summary>
+    Public Class DeviceControl
+        Public ReadOnly Property Device As Renriren.Device.Portable
+        Public Sub New(dev As Renriren.Device.Portable)
+            Device = dev
+        End Sub
+        Public ReadOnly Property Muted As Boolean
+            Get
+                Return Device IsNot Nothing AndAlso Device.IsMuted
+            End Get
+        End Property
+        Public Sub HandleMute()
+            If Muted Then Device.Instrument.SetAttributeValue("Muted", Nothing) Else Device?.Mute()
+        End Sub
+    End Class
+
+    Public Class SidebarPanel
+        Private ReadOnly Items As New Dictionary(Of Renriren.Device.Portable, DeviceControl)
+        ''' <summary>The active device's item.</summary>
+        Public ReadOnly Property ActiveControl As DeviceControl
+            Get
+                Dim d = AppGlobals.ActiveDevice
+                If d Is Nothing Then Return New DeviceControl(Nothing)
+                If Not Items.ContainsKey(d) Then Items(d) = New DeviceControl(d)
+                Return Items(d)
+            End Get
+        End Property
+    End Class
+
     Partial Public Class MenuPanel
         Public ReadOnly btnScan As New Button With {.Name = "btnScan", .Identifier = "Scan", .Size = New Size(100, 30)}
         Public ReadOnly cmbDevices As New System.Windows.Forms.ComboBox With {.Name = "cmbDevices", .DropDownStyle = ComboBoxStyle.DropDownList, .Width = 260}
