@@ -79,12 +79,12 @@ Public Class CalibrationTests
         Dim c As ToolContainer = pg.CaliContainer
         StartTool(c)
         Dim lvl = CType(c.CurrentPage, PortablesPro.ToolPageLevel)
-        lvl.lvlItem1.GasLevel = 25
+        lvl.lvlItem1.GasLevel = 15
         Click(lvl.btnContinue)
         Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
         WaitFor(Function() TypeOf c.CurrentPage Is PortablesPro.ToolPageComplete)
         Dim x As XElement = dev.Instrument.Elements("Channel").First()
-        Assert.Equal("25", x.@CalLevel)
+        Assert.Equal("15", x.@CalLevel)
         Assert.Equal(Now.AddDays(180).ToString("yyyy-MM-dd"), x.@CalDue)
         Click(CType(c.CurrentPage, PortablesPro.ToolPageComplete).btnFinish)
         WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
@@ -224,7 +224,7 @@ Public Class CalibrationTests
         For run = 1 To 2
             Click(CType(c.CurrentPage, ToolStart).btnStart)
             Dim chans = CType(c.CurrentPage, ToolPageChannels)
-            If run = 2 Then CType(chans.flpChannels.Controls(1), System.Windows.Forms.CheckBox).Checked = False
+            If run = 2 Then CType(chans.flpChannels.Controls(2), System.Windows.Forms.CheckBox).Checked = False
             Click(chans.btnNext)
             Click(CType(c.CurrentPage, PortablesPro.ToolPageButtons).btnA)
             Click(CType(c.CurrentPage, PortablesPro.ToolPageLevel).btnContinue)
@@ -236,7 +236,7 @@ Public Class CalibrationTests
             WaitFor(Function() TypeOf c.CurrentPage Is ToolStart)
         Next
         Dim rec = XDocument.Load(IO.Path.Combine(AppGlobals.DataFolder, "Calibrations.xml")).Root.Elements("Record").Last()
-        Dim co = rec.Elements("Channel").Single(Function(x) x.@Index = "2")
+        Dim co = rec.Elements("Channel").Single(Function(x) x.@Index = "3")
         Assert.Equal("CO", co.@Gas)
         Assert.Equal("BumpResultSuccess", co.@Result)
         Assert.Equal("> 30", co.@BumpCriteria)

@@ -206,10 +206,17 @@ Public Class SensorsTests
     End Sub
 
     <Fact>
-    Public Sub GasPro_AScannedInstrumentShowsItsBaysAndChannels()
-        Dim pg = Open(Of pgGasProSensors)(Simulator.Scan().OfType(Of GasPro).First())
-        Assert.Equal(30D, pg.ChanSection.nudOne1.Value)
-        Assert.Equal("H2S", pg.ChanSection.txtName2.Text)
+    Public Sub TheScannedHarmonyInstrumentsShowEveryBayAndGasUnchanged()
+        Dim gp = Open(Of pgGasProSensors)(Simulator.Scan().OfType(Of GasPro).First())
+        Assert.Equal("H2S", gp.ChanSection.txtName2.Text)
+        Dim t4 = Open(Of pgT4Sensors)(Simulator.Scan().OfType(Of T4).First())
+        For i = 1 To 4
+            Assert.True(gp.BaySection.cmbBay(i).SelectedIndex > 0 AndAlso t4.BaySection(i).SelectedIndex > 0)
+        Next
+        Dim g = gp.ChanSection, c = t4.ChanSection
+        Assert.Equal({"SO2", "H2S", "Cl2", "CO2", "ETO", "H2S", "O2", "CO", "CH4"},
+                     New Control() {g.cmbGas1, g.cmbGas2, g.cmbGas3, g.cmbGas4, g.cmbGas5, c.cmbGas1, c.cmbGas2, c.cmbGas3, c.cmbGas4}.Select(Function(x) x.Text))
+        Assert.False(g.IsChanged OrElse c.IsChanged)
     End Sub
 
     <Fact>

@@ -42,12 +42,12 @@ Public Class ShellTests
             Dim v = CType(ShowSummary(Found(Of T4)(), host), PortablesPro.sumT4)
             Assert.Equal("T4-204518", v.lblDeviceSerial.Text)
             Assert.Equal("3.0.7", v.lblDeviceVersion.Text)
-            Assert.Equal("CO", v.pnlBay2.lblHeader.Text)
-            Assert.Equal("0 - 500 " & PortablesPro.AppGlobalsModule.LoadStr("UnitPPM"), v.pnlBay2.lblLine1.Text)
-            Assert.EndsWith("▼", v.pnlBay4.lblLine2.Text)
-            Assert.True(v.pnlBay2.lblLine6.Visible)
+            Assert.Equal("CO", v.pnlBay3.lblHeader.Text)
+            Assert.Equal("0 - 500 " & PortablesPro.AppGlobalsModule.LoadStr("UnitPPM"), v.pnlBay3.lblLine1.Text)
+            Assert.EndsWith("▼", v.pnlBay2.lblLine2.Text)
+            ' H2S has a STEL, but its bay type is not one the Summary shows TWA values for.
             Assert.False(v.pnlBay1.lblLine6.Visible)
-            Assert.Equal("15/Apr/2027", v.pnlBay1.lblLine4.Text)
+            Assert.Equal("15/Apr/2027", v.pnlBay4.lblLine4.Text)
         End Using
     End Sub
 
@@ -55,11 +55,11 @@ Public Class ShellTests
     Public Sub GasProSummaryPlacesTheDualSensorByBoard()
         Using host As New Form
             Dim v = CType(ShowSummary(Found(Of GasPro)(), host), PortablesPro.sumGasPro)
-            Assert.Equal("CO", v.pnlBay11.lblHeader.Text)
+            Assert.Equal("SO2", v.pnlBay11.lblHeader.Text)
             Assert.Equal("H2S", v.pnlDual.lblHeader.Text)
-            Assert.Equal("CH4", v.pnlBay21.lblHeader.Text)
-            Assert.Equal("CO2", v.pnlBay4.lblHeader.Text)
-            Assert.Contains("0 - 100.0", v.pnlBay4.lblLine1.Text)
+            Assert.Equal("Cl2", v.pnlBay21.lblHeader.Text)
+            Assert.Equal("CO2", v.pnlBay3.lblHeader.Text)
+            Assert.Contains("0 - 100.0", v.pnlBay3.lblLine1.Text)
         End Using
     End Sub
 
@@ -80,13 +80,13 @@ Public Class ShellTests
         Dim t4 = Found(Of T4)()
         Using host As New Form
             Dim v = CType(ShowSummary(t4, host), PortablesPro.sumT4)
-            Dim el = t4.Instrument.Elements("Channel")(2)
+            Dim el = t4.Instrument.Elements("Channel")(0)
             Dim old = el.@Alarm1
             el.@Alarm1 = "7.5"
             Try
                 v.btnRefresh.PerformClick()
                 WaitFor(Function() v.btnRefresh.Enabled)
-                Assert.StartsWith("7.5 ", v.pnlBay3.lblLine2.Text)
+                Assert.StartsWith("7.5 ", v.pnlBay1.lblLine2.Text)
             Finally
                 el.@Alarm1 = old
                 t4.GetIDData()

@@ -338,7 +338,6 @@ Namespace Renriren.Device
                 colr
                 t4_tox
                 CO2ZeroAdjust
-                CO2
                 IRCH4
                 BAYTYPE_4P75
                 BAYTYPE_CARBON
@@ -384,6 +383,8 @@ Namespace Renriren.Device
                 O2 = Oxygen
                 dPID = DualPID
                 IR_CO2 = CO2_IR
+                ' The CO2 infrared bay: the Sensors page offers IR_CO2, the Summary and Save copy test CO2.
+                CO2 = CO2_IR
                 BAY_TYPE_KEY_PID = VOCPID
                 ' The Gas-Pro dual CO/H2S bay, as SelectSensorTypeItem names it.
                 DUAL_COH2S = GasProDUAL
