@@ -83,12 +83,12 @@ Public Class CalibrationTests
         Dim c As ToolContainer = pg.CaliContainer
         StartTool(c)
         Dim lvl = CType(Shown(c), PortablesPro.ToolPageLevel)
-        lvl.lvlItem1.GasLevel = 25
+        lvl.lvlItem1.GasLevel = 15
         Click(lvl.btnContinue)
         Click(CType(Shown(c), PortablesPro.ToolPageButtons).btnA)
         WaitFor(Function() TypeOf Shown(c) Is PortablesPro.ToolPageComplete)
         Dim x As XElement = dev.Instrument.Elements("Channel").First()
-        Assert.Equal("25", x.@CalLevel)
+        Assert.Equal("15", x.@CalLevel)
         Assert.Equal(Now.AddDays(180).ToString("yyyy-MM-dd"), x.@CalDue)
         Click(CType(Shown(c), PortablesPro.ToolPageComplete).btnFinish)
         WaitFor(Function() TypeOf Shown(c) Is ToolStart)
@@ -252,7 +252,7 @@ Public Class CalibrationTests
         For run = 1 To 2
             Click(CType(Shown(c), ToolStart).btnStart)
             Dim chans = CType(Shown(c), ToolPageChannels)
-            If run = 2 Then CType(chans.flpChannels.Controls(1), System.Windows.Forms.CheckBox).Checked = False
+            If run = 2 Then CType(chans.flpChannels.Controls(2), System.Windows.Forms.CheckBox).Checked = False
             Click(chans.btnNext)
             Click(CType(Shown(c), PortablesPro.ToolPageButtons).btnA)
             Click(CType(Shown(c), PortablesPro.ToolPageLevel).btnContinue)
@@ -263,7 +263,7 @@ Public Class CalibrationTests
             Click(done.btnFinish)
             WaitFor(Function() TypeOf Shown(c) Is ToolStart)
         Next
-        Dim co = LastRun(BumpDataContainer.ChannelTable).Single(Function(x) x.@Index = "2")
+        Dim co = LastRun(BumpDataContainer.ChannelTable).Single(Function(x) x.@Index = "3")
         Assert.Equal("CO", co.@GasName)
         Assert.Equal(CInt(Harmony.CAL_RESULT.BumpResultSuccess).ToString(), co.@Result)
         Assert.Equal("> 30", co.@BumpCriteria)
