@@ -236,10 +236,11 @@ Public Class CalibrationTests
         Dim dev As Portable = Instrument("T4")
         dev.Instrument.SetAttributeValue("Present", "false")
         Dim pg = OpenPage(dev, f)
-        Dim gas = Field(Of DataVisualization.Charting.Chart)(pg, "chrtGas")
+        Dim points = Field(Of DataVisualization.Charting.Chart)(pg, "chrtGas").Series(0).Points
         Dim log As String = IO.Path.Combine(AppGlobals.DataFolder, "Log.txt")
         WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains("Failed retrieving output values."))
-        Assert.True(gas.Series(0).Points.All(Function(p) p.IsEmpty))
+        ' Only the empty point the page starts with: nothing is plotted for the failed reads.
+        Assert.True(points.Count = 1 AndAlso points(0).IsEmpty)
         f.Dispose()
     End Sub
 

@@ -449,7 +449,7 @@ Public Class pgCalibrate
 
     Private Sub SetChannelControls(ByVal idx As Integer)
 
-        ' Channels count as in use only on the four listed device types, within ChannelCount and
+        ' Channels count as in use only on the six listed device types, within ChannelCount and
         ' with a sensor ID above 0. On any other type, all eight rows are hidden.
         Dim InUse As Boolean = False
 

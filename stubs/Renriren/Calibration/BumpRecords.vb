@@ -3,9 +3,6 @@
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
-    Partial Public Class DatabaseComms
-    End Class
-
     Partial Public Class UserDatabaseComms
         Inherits DatabaseComms
 

@@ -174,10 +174,30 @@ Namespace Renriren.Controls
 End Namespace
 
 Namespace Renriren.Device.AppGlobals
-    Public Module Times
+    Public Module DeviceGlobals
         ''' <summary>A Date as instrument time (seconds since 1 January 1970).</summary>
         Public Function CalcSecs(d As Date) As Long
             Return CLng((d - #1/1/1970#).TotalSeconds)
+        End Function
+        ''' <summary>The database provider the data layer is built on (the data store here is plain XML files).</summary>
+        Public ReadOnly Property DefaultDBFactory As Object = Nothing
+        Public Function CalcDate(secs As Long) As Date
+            Return #1/1/1970#.AddSeconds(secs)
+        End Function
+        ''' <summary>The IEEE single at offset in the instrument's register bytes (big-endian words).</summary>
+        Public Function FloatFromBytes(bytes As Byte(), offset As Integer) As Single
+            Return BitConverter.ToSingle({bytes(offset + 3), bytes(offset + 2), bytes(offset + 1), bytes(offset)}, 0)
+        End Function
+        ''' <summary>CRC-16 (Modbus polynomial A001, start FFFF).</summary>
+        Public Function GetCRC(bytes As Byte()) As UShort
+            Dim crc As Integer = &HFFFF
+            For Each b In bytes
+                crc = crc Xor b
+                For i = 1 To 8
+                    crc = If((crc And 1) <> 0, (crc >> 1) Xor &HA001, crc >> 1)
+                Next
+            Next
+            Return CUShort(crc)
         End Function
     End Module
 End Namespace

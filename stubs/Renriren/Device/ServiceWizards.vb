@@ -259,13 +259,6 @@ Namespace Renriren.Device
     End Class
 End Namespace
 
-Namespace Renriren.Device.AppGlobals
-    Public Module Factories
-        ''' <summary>The database provider the data layer is built on (the data store here is plain XML files).</summary>
-        Public ReadOnly Property DefaultDBFactory As Object = Nothing
-    End Module
-End Namespace
-
 Namespace Renriren.Controls
     Public Class Globs
         Public Enum AppType
