@@ -74,10 +74,11 @@ Public Class ConfigurationTests
     End Function
 
     ''' <summary>The code behind the licence gate of a write: the changed, visible sections go into the device
-    ''' object and are written to the instrument, as bgwWrite does once the gate lets it through.</summary>
-    Friend Shared Function WriteBehindGate(page As ConfigPage) As List(Of Integer)
+    ''' object and are written to the instrument (with the sections the page adds: more), as bgwWrite does once
+    ''' the gate lets it through.</summary>
+    Friend Shared Function WriteBehindGate(page As ConfigPage, ParamArray more As Integer()) As List(Of Integer)
         Dim d = page.Device
-        Dim sections As New List(Of Integer)
+        Dim sections As New List(Of Integer)(more)
         For Each s In page.Controls.OfType(Of ConfigSection)()
             If s.IsChanged AndAlso s.Visible Then s.TryToDataStructure() : sections.Add(s.SectionID)
         Next
@@ -271,6 +272,24 @@ Public Class ConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub GasProPcb512SavedCopyPutsTheCO2BaySecond()
+        Dim d = MakeDevice(DeviceType.GasPro, "GP-512")
+        d.Instrument.SetAttributeValue("PCBVersion", 512)
+        d.Instrument.Add(<Channel Bay="1" SensorID="2002" SensorType="CO2" Gas="CO2"/>, <Channel Bay="2" SensorID="1010" SensorType="GasProDUAL" Gas="CO"/>,
+                         <Channel Bay="2" SensorID="1012" SensorType="GasProDUAL" Gas="H2S"/>)
+        d.GetIDData()
+        Dim f As Form = Nothing
+        Dim pg = Open(d, f)
+        Using f
+            Assert.True(pg.SaveCopy("PCB 512 copy"))
+        End Using
+        Dim v = DeviceFactory.Open("PCB 512 copy")
+        Assert.Equal({"CO", "H2S", "CO2"}, v.Channels.Take(3).Select(Function(c) c.Name))
+        Assert.Equal(Harmony.BAYTYPE.CO2, v.Bays(1).SensorType)
+        Assert.Equal(3, v.Bays(1).ChannelAID)
+    End Sub
+
+    <Fact>
     Public Sub LoadTakesAnotherDevicesSettings()
         Dim other = MakeDevice(DeviceType.T4, "T4-7", logging:=90, home:="OTHER SITE")
         Dim f As Form = Nothing
@@ -353,7 +372,7 @@ Public Class ConfigurationTests
             ' Dark, opaque pixels become the background, light ones the foreground.
             Assert.Equal(Color.Black.ToArgb(), img.GetPixel(10, 30).ToArgb())
             Assert.Equal(0, img.GetPixel(50, 30).A)
-            Assert.Contains(4, WriteBehindGate(page))
+            Assert.Contains(4, WriteBehindGate(page, 5))
         End Using
         Dim stored = CType(Reconnect(d), GasPro).HarmonyConfiguration.Splash2Image
         Assert.Equal(New Size(64, 64), stored.Size)

@@ -165,6 +165,32 @@ Public Class SensorsTests
     End Function
 
     <Fact>
+    Public Sub T4_AlarmOneLatchingIsReadAndWritten()
+        Dim d = MakeT4()
+        Node(d, "Channel", 2).SetAttributeValue("Alarm1Latching", 1)
+        Dim pg = Open(Of pgT4Sensors)(d)
+        Assert.Equal(1, pg.ChanSection.cmbOneLatch2.SelectedIndex) ' Latched
+        pg.ChanSection.cmbOneLatch1.SelectedIndex = 1
+        pg.ChanSection.TryToDataStructure()
+        Assert.True(d.Channels(0).WriteToDevice())
+        Assert.Equal(1, Open(Of pgT4Sensors)(MakeT4From(d)).ChanSection.cmbOneLatch1.SelectedIndex)
+    End Sub
+
+    <Fact>
+    Public Sub T4_ARefusedBayWriteShowsTheInstrumentsBayTypeAgain()
+        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = New XElement(Simulator.Instruments.Root.Elements("Instrument").First(Function(e) e.@Family = "T4"))}
+        d.GetIDData()
+        Dim pg = Open(Of pgT4Sensors)(d)
+        pg.BaySection.cmbBay3.SelectedIndex = 2 ' IR, not written
+        Dim result = CloseProgressWhenDone()
+        pg.WriteToActive()
+        Assert.False(result().Success)
+        ServicePagesTests.WaitFor(Function() pg.Enabled)
+        Assert.Equal(BAYTYPE.Combustible, d.HarmonyBay(2).SensorType)
+        Assert.Equal("CO", pg.ChanSection.cmbGas3.Text)
+    End Sub
+
+    <Fact>
     Public Sub T4_WriteWithoutLicenceIsRefused()
         Dim d = MakeT4()
         Dim pg = Open(Of pgT4Sensors)(d)
@@ -207,9 +233,9 @@ Public Class SensorsTests
 
     <Fact>
     Public Sub TheScannedHarmonyInstrumentsShowEveryBayAndGasUnchanged()
+        Dim t4 = Open(Of pgT4Sensors)(Simulator.Scan().OfType(Of T4).First())
         Dim gp = Open(Of pgGasProSensors)(Simulator.Scan().OfType(Of GasPro).First())
         Assert.Equal("H2S", gp.ChanSection.txtName2.Text)
-        Dim t4 = Open(Of pgT4Sensors)(Simulator.Scan().OfType(Of T4).First())
         For i = 1 To 4
             Assert.True(gp.BaySection.cmbBay(i).SelectedIndex > 0 AndAlso t4.BaySection(i).SelectedIndex > 0)
         Next

@@ -125,7 +125,7 @@ Public Class pgGasProConfiguration
         If gp.HarmonyIdentification.PCBVersion = 512 Then
             Dim co2Bay As HarmonyBay = virt.Bays(0)
             Dim otherBay As HarmonyBay = virt.Bays(1)
-            If otherBay.SensorType = Harmony.BAYTYPE.CO2 Then
+            If co2Bay.SensorType = Harmony.BAYTYPE.CO2 Then
                 otherBay.Index = 1
                 co2Bay.Index = 2
                 virt.Bays(0) = otherBay

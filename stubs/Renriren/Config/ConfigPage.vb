@@ -54,7 +54,8 @@ Namespace Renriren.Controls
             Return False
         End Function
 
-        ''' <summary>Gives the section the page's device and runs its Init; what it then shows is its unchanged state.</summary>
+        ''' <summary>Gives the section the page's device and runs its Init; what it then shows is its unchanged state,
+        ''' and its height fits the rows Init shows.</summary>
         Protected Sub TryInit(section As ConfigSection)
             If section Is Nothing Then Return
             section.Device = _Device
@@ -64,6 +65,7 @@ Namespace Renriren.Controls
                 AppGlobals.OutMsg(section.Name & ": " & ex.Message, False)
             End Try
             section.ClearChanged(section)
+            section.ResumeDrawing()
         End Sub
 
         ''' <summary>Re-evaluates every section's changed state (ForceChanged sections count as changed).</summary>

@@ -156,14 +156,14 @@ Namespace Renriren.Controls
             Invalidate(True)
         End Sub
 
-        ''' <summary>Sets the height to the visible content.</summary>
+        ''' <summary>Sets the height, and the minimum size a page restores (Splash.Size = Splash.MinimumSize), to the visible content.</summary>
         Protected Sub CalculateSize()
             If DisableAutosize Then Return
             Dim bottom As Integer = 0
             For Each c As Control In Controls
                 If c.Visible AndAlso c.Dock <> DockStyle.Fill AndAlso c.Dock <> DockStyle.Bottom Then bottom = Math.Max(bottom, c.Top + c.PreferredSize.Height)
             Next
-            If bottom > 0 Then Height = bottom + Padding.Bottom
+            If bottom > 0 Then MinimumSize = New Size(0, bottom + Padding.Bottom) : Height = bottom + Padding.Bottom
         End Sub
 
         ''' <summary>The header in the left column: primary colour and bold while the section is changed.</summary>

@@ -29,7 +29,8 @@ Namespace Renriren.Device
             Return True
         End Function
 
-        ''' <summary>Writes the block to the instrument, reporting each listed section to the worker.</summary>
+        ''' <summary>Writes the listed sections of the block (all when none are listed) to the instrument, reporting
+        ''' each listed section to the worker.</summary>
         Public Overridable Function WriteToDevice(sections As List(Of Integer), worker As BackgroundWorker) As Boolean
             If Owner.Instrument Is Nothing Then Return False
             If sections IsNot Nothing AndAlso worker IsNot Nothing AndAlso worker.WorkerReportsProgress Then
@@ -37,8 +38,13 @@ Namespace Renriren.Device
                     worker.ReportProgress(0, "WritingToDevice")
                 Next
             End If
-            Save(Owner.Instrument)
+            Save(Owner.Instrument, sections)
             Return True
+        End Function
+
+        ''' <summary>The configuration section (Harmony.CONFIG_SECTION) a member is written with; -1: with any.</summary>
+        Protected Overridable Function SectionOf(member As String) As Integer
+            Return -1
         End Function
 
         ''' <summary>Reads a virtual device's stored record.</summary>
@@ -58,11 +64,12 @@ Namespace Renriren.Device
             If el IsNot Nothing Then LoadObject(Me, el)
         End Sub
 
-        Friend Overridable Sub Save(store As XElement)
-            If ElementName Is Nothing Then SaveObject(Me, store, True) : Return
+        Friend Overridable Sub Save(store As XElement, Optional sections As List(Of Integer) = Nothing)
+            Dim keep = Function(m As String) sections Is Nothing OrElse SectionOf(m) < 0 OrElse sections.Contains(SectionOf(m))
+            If ElementName Is Nothing Then SaveObject(Me, store, True, keep) : Return
             Dim el = store.Element(ElementName)
             If el Is Nothing Then el = New XElement(ElementName) : store.Add(el)
-            SaveObject(Me, el)
+            SaveObject(Me, el, False, keep)
         End Sub
 
         Private Shared Iterator Function Members(obj As Object) As IEnumerable(Of MemberInfo)
@@ -111,8 +118,9 @@ Namespace Renriren.Device
             Next
         End Sub
 
-        Friend Shared Sub SaveObject(obj As Object, el As XElement, Optional attributes As Boolean = False)
+        Friend Shared Sub SaveObject(obj As Object, el As XElement, Optional attributes As Boolean = False, Optional keep As Func(Of String, Boolean) = Nothing)
             For Each m In Members(obj)
+                If keep IsNot Nothing AndAlso Not keep(m.Name) Then Continue For
                 Dim t = MemberType(m)
                 Dim v = GetMember(m, obj)
                 If IsSimple(t) Then

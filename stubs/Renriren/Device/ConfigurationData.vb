@@ -22,6 +22,9 @@ Namespace Renriren.Device
             Public Sub New(owner As Portable)
                 MyBase.New(owner, "Configuration")
             End Sub
+            Protected Overrides Function SectionOf(member As String) As Integer
+                Return Renriren.Device.Harmony.CONFIG_SECTION.GENERAL
+            End Function
         End Class
 
         Protected Overrides Function NewConfiguration() As DataBlock
@@ -168,8 +171,22 @@ Namespace Renriren.Device
                 If store.Attribute("SelectedLanguage") IsNot Nothing Then SelectedLanguage = CShort(store.@SelectedLanguage)
             End Sub
 
-            Friend Overrides Sub Save(store As XElement)
-                MyBase.Save(store)
+            ''' <summary>The section of each setting, as the configuration sections edit them.</summary>
+            Protected Overrides Function SectionOf(member As String) As Integer
+                Select Case member
+                    Case "CalDueLockout", "BumpLock", "GlobalBumpTestEnable", "BumpTestIntermittentInterval", "BumpCalInterval", "GlobalFollowOnCalEnable" : Return CONFIG_SECTION.CAL_BUMP
+                    Case "PositiveSafety" : Return CONFIG_SECTION.POSITIVE_SAFETY
+                    Case "Splash2Enable", "Splash2Line1", "Splash2Line2" : Return CONFIG_SECTION.SPLASH
+                    Case "Splash1Image", "Splash2Image" : Return CONFIG_SECTION.SPLASH_IMAGE
+                    Case "Alarm1Tune", "Alarm2Tune", "TWATune", "Volume" : Return CONFIG_SECTION.SOUNDER
+                    Case "User1", "User2", "User3", "User4", "User5", "SelectedUser" : Return CONFIG_SECTION.USERS
+                    Case Else : Return CONFIG_SECTION.GENERAL
+                End Select
+            End Function
+
+            Friend Overrides Sub Save(store As XElement, Optional sections As List(Of Integer) = Nothing)
+                MyBase.Save(store, sections)
+                If sections IsNot Nothing AndAlso Not sections.Contains(CONFIG_SECTION.GENERAL) Then Return
                 store.SetAttributeValue("Pumped", Pumped)
                 store.SetAttributeValue("SelectedLanguage", SelectedLanguage)
             End Sub

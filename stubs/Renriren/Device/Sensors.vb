@@ -59,8 +59,10 @@ Namespace Renriren.Device
             For Each b In Bays
                 b.WriteToDevice()
             Next
-            For Each c In Channels
+            ' In channel-number order: a page that renumbers channels (a Gas-Pro bay swap) stores them so.
+            For Each c In Channels.OrderBy(Function(x) x.Index)
                 c.WriteToDevice()
+                If c.Node IsNot Nothing Then c.Node.Remove() : Store.Add(c.Node)
             Next
         End Sub
     End Class
@@ -84,7 +86,7 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class Channel
-        Public Property Alarm1Latching As Integer
+        Public Overridable Property Alarm1Latching As Integer
         Public Property Alarm2Latching As Integer
 
         ''' <summary>Stores the channel in a virtual device's record.</summary>

@@ -162,7 +162,7 @@ Namespace Renriren.Device
                 _Characterisation = value
             End Set
         End Property
-        Public Property Alarm1Latching As Integer
+        Public Overrides Property Alarm1Latching As Integer
             Get
                 Return CInt(Sim.Num(Node, "Alarm1Latching"))
             End Get
@@ -229,7 +229,7 @@ Namespace Renriren.Device
         Public Sub LinkChannels()
             Dim ids = {0, ChannelAID, ChannelBID}
             For i = 1 To 2
-                Linked(i) = If(ids(i) > 0 AndAlso ids(i) <= Owner.ChannelCount, TryCast(Owner.Channels(ids(i) - 1), HarmonyChannel), Nothing)
+                Linked(i) = If(ids(i) > 0, TryCast(Owner.Channels.FirstOrDefault(Function(c) c.Index = ids(i)), HarmonyChannel), Nothing)
                 If Linked(i) IsNot Nothing Then Linked(i).Bay = Me
             Next
         End Sub
@@ -237,7 +237,7 @@ Namespace Renriren.Device
         Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
             If Owner?.Store Is Nothing Then Return False
             If Node Is Nothing Then Node = New XElement("Bay", New XAttribute("Index", Index)) : Owner.Store.Add(Node)
-            Sim.Copy(Me, Node, True, "SensorType", "ChannelAID", "ChannelBID")
+            Sim.Copy(Me, Node, True, "Index", "SensorType", "ChannelAID", "ChannelBID")
             For Each ch In Owner.Channels
                 If ch.Node Is Nothing Then Continue For
                 If ch.Index = ChannelAID OrElse ch.Index = ChannelBID Then
@@ -254,7 +254,11 @@ Namespace Renriren.Device
         Public Function ReadFromDevice() As Boolean
             If Node IsNot Nothing Then Sim.Copy(Me, Node, False, "SensorType", "ChannelAID", "ChannelBID") : LinkChannels() : Return True
             If Owner?.Store Is Nothing Then Return False
-            Dim ids = Owner.Channels.Where(Function(c) c.Node IsNot Nothing AndAlso Sim.Num(c.Node, "Bay") = Index).Select(Function(c) c.Index).ToList()
+            Dim mine = Owner.Channels.Where(Function(c) c.Node IsNot Nothing AndAlso Sim.Num(c.Node, "Bay") = Index).ToList()
+            Dim ids = mine.Select(Function(c) c.Index).ToList()
+            ' The sensor type, as GetIDData reads it: from the bay's first channel with a sensor.
+            Dim fitted = mine.FirstOrDefault(Function(c) Sim.Num(c.Node, "SensorID") > 0)?.Node.@SensorType
+            If TypeOf Owner Is Harmony Then SensorType = If(fitted Is Nothing, 0, [Enum].Parse(GetType(Harmony.BAYTYPE), fitted, True))
             ChannelAID = If(ids.Count > 0, ids(0), 0)
             ChannelBID = If(ids.Count > 1, ids(1), 0)
             LinkChannels()
@@ -411,7 +415,7 @@ Namespace Renriren.Device
         Public Function GetCharacterisationList(n As Integer) As List(Of GasItem)
             Dim all = GasFile().Elements("Gas")
             Dim fits = Function(g As XElement) g.@BayType.Split(" "c).Any(Function(b) [Enum].IsDefined(GetType(Harmony.BAYTYPE), b) AndAlso CInt([Enum].Parse(GetType(Harmony.BAYTYPE), b)) = n)
-            If n <> 0 AndAlso all.Any(fits) Then all = all.Where(fits)
+            If n <> 0 Then all = all.Where(fits)
             Return all.Select(Function(g) New GasItem With {.ID = CInt(g.@ID), .Name = g.@Name, .SensorName = g.@SensorName}).ToList()
         End Function
     End Class
