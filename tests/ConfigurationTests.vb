@@ -51,15 +51,6 @@ Public Class ConfigurationTests
         Return pg
     End Function
 
-    Friend Shared Sub WaitFor(cond As Func(Of Boolean))
-        Dim t = Now.AddSeconds(20)
-        While Not cond() AndAlso Now < t
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-        Assert.True(cond(), "timed out")
-    End Sub
-
     ''' <summary>Closes the progress dialog once it shows a result; gives that result.</summary>
     Friend Shared Function WhenProgressDone() As Func(Of Boolean?)
         Dim result As Boolean? = Nothing

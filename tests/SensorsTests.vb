@@ -185,7 +185,7 @@ Public Class SensorsTests
         Dim result = CloseProgressWhenDone()
         pg.WriteToActive()
         Assert.False(result().Success)
-        ServicePagesTests.WaitFor(Function() pg.Enabled)
+        WaitFor(Function() pg.Enabled)
         Assert.Equal(BAYTYPE.Combustible, d.HarmonyBay(2).SensorType)
         Assert.Equal("CO", pg.ChanSection.cmbGas3.Text)
     End Sub

@@ -11,7 +11,7 @@ Namespace Renriren.Controls
         Public ReadOnly btnSaveCopy As New Button With {.Identifier = "SaveCopy", .AutoSize = True, .Name = "btnSaveCopy"}
         Public ReadOnly btnLoad As New Button With {.Identifier = "LoadConfig", .AutoSize = True, .Name = "btnLoad"}
         Public ReadOnly pnlSections As New System.Windows.Forms.Panel With {.Dock = DockStyle.Fill, .Name = "pnlSections"}
-        Public ReadOnly scrVertical As New VerticalScrollBar With {.Dock = DockStyle.Right, .Name = "scrVertical"}
+        Public ReadOnly scrVertical As New ScrollBar With {.Dock = DockStyle.Right, .Name = "scrVertical"}
 
         ''' <summary>The page title id.</summary>
         Public Overridable ReadOnly Property HeaderID As String

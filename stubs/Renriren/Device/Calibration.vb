@@ -296,11 +296,6 @@ Namespace Renriren.Device
             Return Nothing
         End Function
 
-        Friend Shared Function Num(x As XElement, name As String, def As Double) As Double
-            Dim a As XAttribute = x?.Attribute(name)
-            Return If(a Is Nothing, def, Double.Parse(a.Value, Globalization.CultureInfo.InvariantCulture))
-        End Function
-
         ''' <summary>The reading (in gas units) the sensor gives now with the calibration the instrument holds.</summary>
         Friend Shared Function Reading(x As XElement, raw As Double) As Double
             Return (raw - Num(x, "ZeroADC", Baseline(x))) / Num(x, "Sensitivity", Num(x, "Response", 10))
@@ -378,7 +373,7 @@ Namespace Renriren.Device
         Private _SerialBumpInterval As Short
         Public Property BumpTestLevel As Single
             Get
-                Return CSng(Device.Num(Node, "BumpTestLevel", Range / 2))
+                Return CSng(Sim.Num(Node, "BumpTestLevel", Range / 2))
             End Get
             Set(value As Single)
                 Sim.Put(Node, "BumpTestLevel", value)
@@ -386,17 +381,17 @@ Namespace Renriren.Device
         End Property
         Public ReadOnly Property SerialBumpLimit As Single
             Get
-                Return CSng(Device.Num(Node, "SerialBumpLimit", 20))
+                Return CSng(Sim.Num(Node, "SerialBumpLimit", 20))
             End Get
         End Property
         Public ReadOnly Property BumpLimit As Single
             Get
-                Return CSng(Device.Num(Node, "BumpLimit", 20))
+                Return CSng(Sim.Num(Node, "BumpLimit", 20))
             End Get
         End Property
         Public Property BumpStabTime As Integer
             Get
-                Return CInt(Device.Num(Node, "BumpStabTime", 5))
+                Return CInt(Sim.Num(Node, "BumpStabTime", 5))
             End Get
             Set(value As Integer)
                 Sim.Put(Node, "BumpStabTime", value)
@@ -405,7 +400,7 @@ Namespace Renriren.Device
         ''' <summary>The interval chosen for the next bump test (kept in memory; the test sends it).</summary>
         Public Property SerialBumpInterval As Short
             Get
-                Return If(_SerialBumpInterval > 0, _SerialBumpInterval, CShort(Device.Num(Node, "BumpInterval", 1)))
+                Return If(_SerialBumpInterval > 0, _SerialBumpInterval, CShort(Sim.Num(Node, "BumpInterval", 1)))
             End Get
             Set(value As Short)
                 _SerialBumpInterval = value
@@ -451,5 +446,17 @@ Namespace Renriren.Device
             Next
             Return True
         End Function
+
+        Public ReadOnly Property AllChannelsWarmed As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+        ''' <summary>The unit key of a dual-range channel's upper range.</summary>
+        Public ReadOnly Property DualRangeUnits As String
+            Get
+                Return "%VOL"
+            End Get
+        End Property
     End Class
 End Namespace

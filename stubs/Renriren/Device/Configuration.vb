@@ -96,8 +96,9 @@ Namespace Renriren.Device
             Return t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse t Is GetType(Date) OrElse t Is GetType(Decimal)
         End Function
 
-        Friend Shared Sub LoadObject(obj As Object, el As XElement, Optional attributes As Boolean = False)
+        Friend Shared Sub LoadObject(obj As Object, el As XElement, Optional attributes As Boolean = False, Optional keep As Func(Of String, Boolean) = Nothing)
             For Each m In Members(obj)
+                If keep IsNot Nothing AndAlso Not keep(m.Name) Then Continue For
                 Dim t = MemberType(m)
                 Dim c As XElement = el.Element(m.Name)
                 If attributes AndAlso IsSimple(t) Then c = If(el.Attribute(m.Name) Is Nothing, Nothing, New XElement(m.Name, el.Attribute(m.Name).Value))

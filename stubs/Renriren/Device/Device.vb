@@ -60,6 +60,13 @@ Namespace Renriren.Device
         Public Function TetraChannel(idx As Integer) As TetraChannel
             Return CType(Channels(idx), TetraChannel)
         End Function
+
+        ''' <summary>The instrument's clock (as GetDateTime).</summary>
+        Public ReadOnly Property DeviceTime As Date
+            Get
+                Return GetDateTime()
+            End Get
+        End Property
     End Class
 
     Partial Public Class T3

@@ -58,4 +58,43 @@ Namespace Renriren.Device
         Busy
         RX_Logs
     End Enum
+
+    Public Enum SensorType
+        None = 0
+    End Enum
+
+    Public Enum GasType
+        Sensor_Oxygen = 1
+    End Enum
+
+    Public Enum TetraGasType
+        Unknown = 0
+    End Enum
+
+    Public Enum CalibrationResult
+        Failed = -1
+        Success = 0
+    End Enum
+
+    Public Enum TetraCalibrationResult
+        OK = 0
+        Success = 0
+        Working = 1
+        Aborted = 2
+        CrossCalOK = 8
+        Failed = 4
+    End Enum
+
+    Public Enum CalibrationState
+        INITIALISE = 1
+    End Enum
+
+    Public Enum DeviceFeatureState
+        PIDDisabled
+    End Enum
+
+    Public Enum DeviceServiceState
+        GasStandardClear
+        AlarmClearToStandard
+    End Enum
 End Namespace

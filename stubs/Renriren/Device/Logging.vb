@@ -87,10 +87,6 @@ Namespace Renriren.Device
             Return If(inst?.Element("DataLog")?.Elements("Session").ToList(), New List(Of XElement))
         End Function
 
-        Public Function Att(e As XElement, name As String, Optional def As String = "0") As String
-            Return If(e.Attribute(name)?.Value, def)
-        End Function
-
         Public Function Values(reading As XElement) As Single()
             Return reading.Value.Split({" "c, ";"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(v) Single.Parse(v, Globalization.CultureInfo.InvariantCulture)).ToArray()
         End Function
@@ -110,7 +106,7 @@ Namespace Renriren.Device
         End Function
 
         Public Function RawOf(e As XElement, id As Integer) As String
-            Return RawRecord(id, CInt(Att(e, "Channel")), CDate(e.@Time), CInt(Att(e, "Int")), CByte(Att(e, "Byte")), CSng(Val(Att(e, "Float"))), Att(e, "Text", ""))
+            Return RawRecord(id, CInt(Sim.Str(e, "Channel", "0")), CDate(e.@Time), CInt(Sim.Str(e, "Int", "0")), CByte(Sim.Str(e, "Byte", "0")), CSng(Val(Sim.Str(e, "Float", "0"))), Sim.Str(e, "Text", ""))
         End Function
 
         ''' <summary>Writes a downloaded data log, with the instrument's event records, to the data store.</summary>
@@ -147,7 +143,7 @@ Namespace Renriren.Device
                         If worker.CancellationPending Then Exit For
                         Dim s = sessions(i)
                         Dim sect As New TetraLogSection With {.Time = CDate(s.@Start)}
-                        Dim subs As New TetraLogSubSection With {.Interval = CInt(Att(s, "Interval", "60"))}
+                        Dim subs As New TetraLogSubSection With {.Interval = CInt(Sim.Str(s, "Interval", "60"))}
                         For Each c In s.Elements("Gas")
                             subs.Name.Add(c.@Name)
                             subs.Unit.Add(c.@Units)
@@ -168,8 +164,8 @@ Namespace Renriren.Device
                     If worker.CancellationPending Then Exit For
                     Dim e = events(i)
                     Dim itm As New TetraEventLogItem With {.Time = CDate(e.@Time), .EventID = CType([Enum].Parse(GetType(TetraEventType), e.@Id), TetraEventType),
-                        .Channel = CType(CInt(Att(e, "Channel")), TetraEventLogItem.CHANNEL_TYPE), .IntData = CInt(Att(e, "Int")), .EventByte = CByte(Att(e, "Byte")),
-                        .FloatData = CSng(Val(Att(e, "Float")))}
+                        .Channel = CType(CInt(Sim.Str(e, "Channel", "0")), TetraEventLogItem.CHANNEL_TYPE), .IntData = CInt(Sim.Str(e, "Int", "0")), .EventByte = CByte(Sim.Str(e, "Byte", "0")),
+                        .FloatData = CSng(Val(Sim.Str(e, "Float", "0")))}
                     itm.Raw = RawOf(e, itm.EventID)
                     items.Add(itm)
                     worker.ReportProgress(100 * (i + 1) \ events.Count, itm)
@@ -376,7 +372,7 @@ Namespace Renriren.Device
                     For Each s In SessionsOf(Dev.Instrument)
                         If worker.CancellationPending Then Exit For
                         Dim sect As New HarmonyLogSection With {.Time = CDate(s.@Start)}
-                        Dim subs As New HarmonyLogSubSection With {.Interval = CInt(Att(s, "Interval", "60"))}
+                        Dim subs As New HarmonyLogSubSection With {.Interval = CInt(Sim.Str(s, "Interval", "60"))}
                         Dim chans = s.Elements("Gas").ToList()
                         For i = 0 To Math.Min(chans.Count, 8) - 1
                             subs.Name(i) = chans(i).@Name
@@ -406,7 +402,7 @@ Namespace Renriren.Device
                 For i = 0 To records.Count - 1
                     If worker.CancellationPending Then Exit For
                     Dim itm = Decode(records(i).Split(","c).Select(Function(b) Byte.Parse(b)).ToArray())
-                    itm.StringData = Att(events(i), "Text", "")
+                    itm.StringData = Sim.Str(events(i), "Text", "")
                     items.Add(itm)
                     worker.ReportProgress(100 * (i + 1) \ records.Count, itm)
                 Next

@@ -14,15 +14,85 @@ Namespace Renriren.Device
     End Enum
 
     Partial Public Class Device
-        Public Function CheckID(serial As String) As Boolean
-            Return DirectCast(Me, Portable).CheckID(serial)
-        End Function
-
         Partial Public Class Harmony
             ''' <summary>Bay i (0-based), the same object as Bays(i).</summary>
             Public ReadOnly Property HarmonyBay(i As Integer) As HarmonyBay
                 Get
                     Return Bays(i)
+                End Get
+            End Property
+
+            Public Enum BAY_SENSOR_TYPE
+                None = 0
+            End Enum
+            Public Enum AlarmType
+                FallingEdge = 0
+                RisingEdge = 1
+            End Enum
+
+
+            Public Class CharacterisationData
+                Friend Owner As Portable
+                Public Property SensorID As Integer
+                Public Property BayIndex As Integer
+                Public Property DisplayName As String = ""
+                Public Property IdealGain As Single = 1
+                Public Property UserGain As Single = 1
+                Public Property ZeroLevel As Single
+                Public Property CalOriginalGain As Single
+                Public Property Damping As Integer
+                Public Property IRLinearisation As New IRLinearisationData
+                Public Class IRLinearisationData
+                    Public Property LELCrossoverThreshold As Single
+                End Class
+                Public Sub New()
+                End Sub
+                ''' <summary>The characterisation of a gas from the gas database, for a bay in the given mode.</summary>
+                Public Sub New(dev As Portable, gasId As Integer, bayMode As Integer)
+                    Owner = dev
+                    SensorID = gasId
+                    Dim g = dev.GasDBComms.GetCharacterisationList(0).FirstOrDefault(Function(x) x.ID = gasId)
+                    If g IsNot Nothing Then DisplayName = g.Name
+                End Sub
+                ''' <summary>Zero counts and gain (units per count) of the channel.</summary>
+                Public Function ReadCalibrationData() As Boolean
+                    If Not ReadFromDevice() Then Return False
+                    If Node.Element("Characterisation")?.Attribute("UserGain") IsNot Nothing Then Return True
+                    ZeroLevel = CSng(Sim.Num(Node, "ZeroADC", Device.Baseline(Node)))
+                    UserGain = CSng(1 / Sim.Num(Node, "Sensitivity", Sim.Num(Node, "Response", 10)))
+                    IdealGain = UserGain
+                    Return True
+                End Function
+                Friend Node As XElement
+                Friend Channel As HarmonyChannel
+                Private Shared ReadOnly Fields As String() = {"SensorID", "BayIndex", "DisplayName", "IdealGain", "UserGain", "ZeroLevel", "CalOriginalGain", "Damping"}
+                Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
+                    If Node Is Nothing Then Return False
+                    Dim c As New XElement("Characterisation")
+                    Sim.Copy(Me, c, True, Fields)
+                    Node.SetElementValue("Characterisation", Nothing)
+                    Node.Add(c)
+                    ' A new sensor: the channel takes its gas's entry from the gas list (no sensor: the channel is empty).
+                    If Channel IsNot Nothing AndAlso Sim.Num(Node, "SensorID") <> SensorID Then Channel.TakeGas(SensorID)
+                    Return True
+                End Function
+                Public Function ReadFromDevice() As Boolean
+                    If Node Is Nothing Then Return False
+                    IRLinearisation.LELCrossoverThreshold = CSng(Sim.Num(Node, "LELCrossoverThreshold"))
+                    SensorID = CInt(Sim.Num(Node, "SensorID"))  ' the channel's sensor, unless a stored characterisation names one
+                    Sim.Copy(Me, Node.Element("Characterisation"), False, Fields)
+                    Return True
+                End Function
+            End Class
+
+            Public ReadOnly Property HarmonyOperational As Operational
+                Get
+                    Return Operational
+                End Get
+            End Property
+            Public ReadOnly Property HarmonyChannel(i As Integer) As HarmonyChannel
+                Get
+                    Return If(i >= 0 AndAlso i < ChannelCount, TryCast(Channels(i), HarmonyChannel), Nothing)
                 End Get
             End Property
         End Class
@@ -71,7 +141,7 @@ Namespace Renriren.Device
         ''' <summary>The TankPro variant (PID allowed in bay 3, IR not).</summary>
         Public ReadOnly Property IsTankPro As Boolean
             Get
-                Return Simulator.Num(Store, "TankPro") <> 0
+                Return Sim.Num(Store, "TankPro") <> 0
             End Get
         End Property
     End Class
@@ -86,7 +156,7 @@ Namespace Renriren.Device
     End Class
 
     Partial Public Class Channel
-        Public Overridable Property Alarm1Latching As Integer
+        Public Property Alarm1Latching As Integer
         Public Property Alarm2Latching As Integer
 
         ''' <summary>Stores the channel in a virtual device's record.</summary>
@@ -120,7 +190,42 @@ Namespace Renriren.Device
         End Function
     End Class
 
-    Partial Public Class GasDatabaseComms
+    Public Class GasDatabaseComms
+        Inherits DatabaseComms
+        Public Class GasItemBase
+        End Class
+        Public Class GasItem
+            Inherits GasItemBase
+            Public Property ID As Integer
+            Public Property Name As String = ""
+            Public Property SensorName As String = ""
+            Public Property ChannelIndex As Integer
+            Public Enum GasTypes
+                hGASITEM_ALL = 0
+                hGASITEM_IR = 1
+                hGASITEM_TOX = 2
+            End Enum
+            Public Overrides Function ToString() As String
+                Return SensorName
+            End Function
+        End Class
+        Public Class DualGasItem
+            Inherits GasItemBase
+            Public Property Primary As GasItem
+            Public Property Secondary As GasItem
+        End Class
+        ''' <summary>The gas data file shipped beside the program.</summary>
+        Public Shared ReadOnly Property GasFilePath As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GasDefaults.xml")
+        Public Shared Function GasFile() As XElement
+            Return XElement.Load(GasFilePath)
+        End Function
+        ''' <summary>The gases that fit a bay sensor type (0: every gas).</summary>
+        Public Function GetCharacterisationList(n As Integer) As List(Of GasItem)
+            Dim all = GasFile().Elements("Gas")
+            Dim fits = Function(g As XElement) g.@BayType.Split(" "c).Any(Function(b) [Enum].IsDefined(GetType(Harmony.BAYTYPE), b) AndAlso CInt([Enum].Parse(GetType(Harmony.BAYTYPE), b)) = n)
+            If n <> 0 Then all = all.Where(fits)
+            Return all.Select(Function(g) New GasItem With {.ID = CInt(g.@ID), .Name = g.@Name, .SensorName = g.@SensorName}).ToList()
+        End Function
         ''' <summary>Whether the gas list file is present.</summary>
         Public ReadOnly Property Exists As Boolean
             Get

@@ -15,7 +15,10 @@ Namespace Renriren.Device
         End Function
     End Class
 
-    Partial Public Class HarmonyDatabaseComms
+    Public Class HarmonyDatabaseComms
+        Inherits GasDatabaseComms
+        Public Sub New(type As DeviceType, factory As Object, x As Object)
+        End Sub
         ''' <summary>The default alarm settings of a sensor (row of the GasDefaults.xml file shipped beside the
         ''' program), columns by position: 8-10 alarm 1 level/direction/latching, 11-12 alarm 2 level/direction,
         ''' 13 STWA, 14 LTWA. A part code of its own (e.g. "U", "H") wins over the sensor's general row.</summary>
@@ -35,6 +38,23 @@ Namespace Renriren.Device
     End Class
 
     ''' <summary>The user data store: each table is Data/&lt;table&gt;.xml in the data folder, one Row element per record.</summary>
+    Partial Public Class DatabaseComms
+        Public Class ReadWriteObject
+            Public Enum FieldType
+                Int
+                Number = Int
+                Str
+                Text = Str
+            End Enum
+            Public Property Field As String
+            Public Property Value As Object
+            Public Property Type As FieldType
+            Public Sub New(field As String, value As Object, type As FieldType)
+                Me.Field = field : Me.Value = value : Me.Type = type
+            End Sub
+        End Class
+    End Class
+
     Public Class UserDatabaseComms
         Inherits DatabaseComms
 

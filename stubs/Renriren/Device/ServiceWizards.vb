@@ -64,6 +64,22 @@ Namespace Renriren.Device
         ''' <summary>A long job pins the link's activity indicator to one state (the stand-in has no indicator).</summary>
         Public Sub LockFeedback(state As TxRxState)
         End Sub
+
+        Public Enum IntegerType
+            Holding
+        End Enum
+        Public Property ResultBytes As Byte()
+    End Class
+
+    Partial Public Class T4
+        ''' <summary>Writes one 16-bit register of the instrument's simulated registers (ModbusComms).</summary>
+        Public Function Write(address As Integer, value As Integer, kind As ModbusComms.IntegerType) As Boolean
+            Return MBComms.WriteRegisters(address, {CByte((value >> 8) And &HFF), CByte(value And &HFF)})
+        End Function
+        ''' <summary>Reads count registers of the instrument into MBComms.ResultBytes.</summary>
+        Public Function Read(address As Integer, count As Integer) As Boolean
+            Return MBComms.ReadRegisters(address, count)
+        End Function
     End Class
 
     Public Module DeviceConversions

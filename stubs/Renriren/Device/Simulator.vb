@@ -5,6 +5,27 @@ Imports System.Globalization
 Imports System.Xml.Linq
 
 Namespace Renriren.Device
+    ''' <summary>Reads from / writes to an element's attributes by name.</summary>
+    Friend Module Sim
+        Function Num(e As XElement, name As String, Optional def As Double = 0) As Double
+            Dim a = e?.Attribute(name)
+            Return If(a Is Nothing OrElse a.Value = "", def, Double.Parse(a.Value, CultureInfo.InvariantCulture))
+        End Function
+        Function Str(e As XElement, name As String, Optional def As String = "") As String
+            Dim a = e?.Attribute(name)
+            Return If(a Is Nothing, def, a.Value)
+        End Function
+        Sub Put(e As XElement, name As String, value As Object)
+            If e Is Nothing Then Return
+            e.SetAttributeValue(name, If(TypeOf value Is IFormattable, CType(value, IFormattable).ToString(Nothing, CultureInfo.InvariantCulture), value))
+        End Sub
+        ''' <summary>Copies the named properties of obj to (toElement) or from the element's attributes.</summary>
+        Sub Copy(obj As Object, e As XElement, toElement As Boolean, ParamArray names As String())
+            If e Is Nothing Then Return
+            If toElement Then DataBlock.SaveObject(obj, e, True, AddressOf names.Contains) Else DataBlock.LoadObject(obj, e, True, AddressOf names.Contains)
+        End Sub
+    End Module
+
     Public NotInheritable Class Simulator
         Private Shared _Doc As XDocument
         Private Shared ReadOnly Found As New Dictionary(Of XElement, Portable)
@@ -46,11 +67,6 @@ Namespace Renriren.Device
                 Case DeviceType.GasPro : Return New GasPro
                 Case Else : Throw New NotSupportedException("No simulated instrument of type " & t.ToString())
             End Select
-        End Function
-
-        Friend Shared Function Num(el As XElement, name As String, Optional def As Double = 0) As Double
-            Dim v As String = el?.Attribute(name)?.Value
-            Return If(String.IsNullOrEmpty(v), def, Double.Parse(v, CultureInfo.InvariantCulture))
         End Function
 
         ''' <summary>A date attribute as instrument time (seconds since 1970); -1 when missing (shown as unknown).</summary>
@@ -108,7 +124,7 @@ Namespace Renriren.Device
                 Bays.Add(New HarmonyBay With {.Index = Bays.Count + 1, .Owner = Me})
             Loop
             For Each b In Bays
-                b.SensorType = 0 : b.SensorID = 0 : b.SerialNumber = ""
+                b.SensorType = 0 : b.SensorID = 0
             Next
             Do While Channels.Count > slots
                 Channels.RemoveAt(Channels.Count - 1)
@@ -121,7 +137,7 @@ Namespace Renriren.Device
                 ch.Index = i + 1
                 ch.ReadFromDevice()
                 If ch.Bay IsNot Nothing AndAlso ch.SensorID > 0 AndAlso ch.Bay.SensorID <= 0 Then
-                    ch.Bay.SensorID = ch.SensorID : ch.Bay.SerialNumber = ch.SerialNumber
+                    ch.Bay.SensorID = ch.SensorID
                     If ch.Node.@SensorType IsNot Nothing AndAlso TypeOf Me Is Harmony Then ch.Bay.SensorType = [Enum].Parse(GetType(Harmony.BAYTYPE), ch.Node.@SensorType, True)
                 End If
             Next
@@ -153,7 +169,7 @@ Namespace Renriren.Device
 
         ''' <summary>The instrument's clock: the PC's time plus the instrument's offset.</summary>
         Public Function GetDateTime() As Date
-            Return Now.AddSeconds(Simulator.Num(Instrument, "ClockOffset"))
+            Return Now.AddSeconds(Sim.Num(Instrument, "ClockOffset"))
         End Function
 
         Public Function SetDateTime(d As Date) As Boolean
@@ -173,6 +189,27 @@ Namespace Renriren.Device
                 Return Instrument?.@Muted = "True"
             End Get
         End Property
+
+        ''' <summary>The channel's element in the instrument (Nothing for a virtual device).</summary>
+        Friend Function ChannelNode(ch As Integer) As XElement
+            Return If(Instrument IsNot Nothing AndAlso ch >= 1 AndAlso ch <= Channels.Count, Channels(ch - 1).Node, Nothing)
+        End Function
+
+        ''' <summary>Refreshes the live readings.</summary>
+        Public Function GetMainOutput() As Boolean
+            Return Operational.ReadFromDevice()
+        End Function
+
+        Public Sub LoadDefaults()
+            Channels.Clear() : Bays.Clear()
+            For i As Integer = 1 To If(TypeOf Me Is GasPro, 5, 4)
+                Channels.Add(New HarmonyChannel With {.Parent = Me, .Index = i, .Range = 100, .Alarm1Level = 10, .Alarm2Level = 20})
+                If i <= 4 Then Bays.Add(New HarmonyBay With {.Owner = Me, .Index = i, .ChannelAID = i})
+            Next
+            For Each b In Bays
+                b.LinkChannels()
+            Next
+        End Sub
     End Class
 
     Partial Public Class Harmony
@@ -210,40 +247,50 @@ Namespace Renriren.Device
         Public Property BumpDueDate As Long = -1
         Public Property FirstCalDate As Long = -1
 
-        ''' <summary>The live reading: the gas applied to the channel now.</summary>
-        Public ReadOnly Property Reading As Single
-            Get
-                Return CSng(Simulator.Num(Node, "Applied"))
-            End Get
-        End Property
-
-        Public ReadOnly Property Counts As Integer
-            Get
-                Return CInt(Simulator.Num(Node, "Counts"))
-            End Get
-        End Property
-
         ''' <summary>Copies the channel's settings from the instrument (an empty slot reads as SensorID 0).</summary>
         Public Overridable Function ReadFromDevice() As Boolean
             If Parent?.Store Is Nothing Then Return False
-            Dim b As Integer = CInt(Simulator.Num(Node, "Bay"))
+            Dim b As Integer = CInt(Sim.Num(Node, "Bay"))
             If Node?.@Bay IsNot Nothing OrElse Node Is Nothing Then Bay = If(b >= 1 AndAlso b <= Parent.Bays.Count, Parent.Bays(b - 1), Nothing)
-            SensorID = CInt(Simulator.Num(Node, "SensorID"))
+            SensorID = CInt(Sim.Num(Node, "SensorID"))
             SerialNumber = If(Node?.@SensorSerial, "")
             Name = If(Node?.@Gas, "")
             Units = If(Node?.@Units, "")
-            Range = CSng(Simulator.Num(Node, "Range"))
-            RequiredDP = CInt(Simulator.Num(Node, "Decimals"))
-            Alarm1Level = CSng(Simulator.Num(Node, "Alarm1"))
-            Alarm1Type = CInt(Simulator.Num(Node, "Alarm1Type"))
-            Alarm2Level = CSng(Simulator.Num(Node, "Alarm2"))
-            Alarm2Type = CInt(Simulator.Num(Node, "Alarm2Type"))
-            STWA = CSng(Simulator.Num(Node, "STEL"))
-            LTWA = CSng(Simulator.Num(Node, "TWA"))
+            Range = CSng(Sim.Num(Node, "Range"))
+            RequiredDP = CInt(Sim.Num(Node, "Decimals"))
+            Alarm1Level = CSng(Sim.Num(Node, "Alarm1"))
+            Alarm1Type = CInt(Sim.Num(Node, "Alarm1Type"))
+            Alarm2Level = CSng(Sim.Num(Node, "Alarm2"))
+            Alarm2Type = CInt(Sim.Num(Node, "Alarm2Type"))
+            STWA = CSng(Sim.Num(Node, "STEL"))
+            LTWA = CSng(Sim.Num(Node, "TWA"))
             CalDueDate = Simulator.Secs(Node, "CalDue")
             BumpDueDate = Simulator.Secs(Node, "BumpDue")
             FirstCalDate = Simulator.Secs(Node, "FirstCal")
             Sim.Copy(Me, Node, False, Fields)
+            Return True
+        End Function
+
+        ''' <summary>Settings beyond the shell's channel data, kept as attributes of their own name.</summary>
+        Protected Overridable ReadOnly Property Fields As String()
+            Get
+                Return {"CalInterval", "Alarm1Latching", "Alarm2Latching"}
+            End Get
+        End Property
+        ''' <summary>Calibration interval (days): read from the channel element's CalInterval and written back with
+        ''' the channel, as are the other Fields (the object holds what it read).</summary>
+        Public Property CalInterval As Integer = 180
+        ''' <summary>Writes the channel's settings under the instruments file's attribute names; due dates as yyyy-MM-dd.</summary>
+        Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
+            If Node Is Nothing Then Return False
+            Sim.Put(Node, "SensorID", SensorID) : Sim.Put(Node, "SensorSerial", SerialNumber) : Sim.Put(Node, "Gas", Name)
+            Sim.Put(Node, "Units", Units) : Sim.Put(Node, "Range", Range) : Sim.Put(Node, "Decimals", RequiredDP)
+            Sim.Put(Node, "Alarm1", Alarm1Level) : Sim.Put(Node, "Alarm1Type", Alarm1Type)
+            Sim.Put(Node, "Alarm2", Alarm2Level) : Sim.Put(Node, "Alarm2Type", Alarm2Type)
+            Sim.Put(Node, "STEL", STWA) : Sim.Put(Node, "TWA", LTWA)
+            If CalDueDate > 0 Then Node.SetAttributeValue("CalDue", CalcDate(CalDueDate).ToString("yyyy-MM-dd"))
+            If BumpDueDate > 0 Then Node.SetAttributeValue("BumpDue", CalcDate(BumpDueDate).ToString("yyyy-MM-dd"))
+            Sim.Copy(Me, Node, True, Fields)
             Return True
         End Function
     End Class
@@ -279,6 +326,45 @@ Namespace Renriren.Device
                 Return Bay
             End Get
         End Property
+
+        Public Overrides Function ReadFromDevice() As Boolean
+            Return MyBase.ReadFromDevice() AndAlso Characterisation.ReadFromDevice()
+        End Function
+        Private _Characterisation As New Harmony.CharacterisationData
+        ''' <summary>The sensor data of the channel, written to the channel's element.</summary>
+        Public Property Characterisation As Harmony.CharacterisationData
+            Get
+                _Characterisation.Node = Node : _Characterisation.Channel = Me
+                Return _Characterisation
+            End Get
+            Set(value As Harmony.CharacterisationData)
+                _Characterisation = value
+            End Set
+        End Property
+        Public Property LogThreshold As Single
+        Public Property PIDCorrectionFactor As Single
+        Protected Overrides ReadOnly Property Fields As String()
+            Get
+                Return MyBase.Fields.Concat({"BumpTestEnable", "BumpTestGroup", "FollowOnCalEnable", "LogThreshold", "PIDCorrectionFactor", "AmbientGasLevel"}).ToArray()
+            End Get
+        End Property
+        ''' <summary>Takes gas id's entry from the gas list (name, units, range, decimals) into the channel and its
+        ''' element, as the Sensors page's write does; an id the list lacks (0: no sensor) changes only the id.</summary>
+        Friend Sub TakeGas(id As Integer)
+            SensorID = id
+            For Each row As DataRow In Parent.GasDBComms.GetCharacterisation(id).Rows
+                Name = CStr(row("DisplayName")) : DisplayUnits = CInt(row("DisplayUnits"))
+                Range = CSng(row("Range")) : RequiredDP = CInt(row("DP"))
+            Next
+            Sim.Put(Node, "SensorID", SensorID) : Sim.Put(Node, "Gas", Name) : Sim.Put(Node, "Units", Units)
+            Sim.Put(Node, "Range", Range) : Sim.Put(Node, "Decimals", RequiredDP)
+        End Sub
+        Public Function WriteCrossCal() As Boolean
+            Return Node IsNot Nothing
+        End Function
+        Public Function LF02SetZeroPoint(n As Integer) As Boolean
+            Return Node IsNot Nothing
+        End Function
     End Class
 
     Partial Public Class TetraChannel
@@ -286,17 +372,80 @@ Namespace Renriren.Device
         Public Property SensorType As Integer
 
         Public Overrides Function ReadFromDevice() As Boolean
-            SensorType = CInt(Simulator.Num(Node, "SensorType"))
+            SensorType = CInt(Sim.Num(Node, "SensorType"))
             Return MyBase.ReadFromDevice()
         End Function
+
+        Protected Overrides ReadOnly Property Fields As String()
+            Get
+                Return MyBase.Fields.Concat({"SensorType", "LoggingThreshold", "BumpLevelHigh", "BumpLevelLow", "BumpEnable"}).ToArray()
+            End Get
+        End Property
     End Class
 
-    ''' <summary>A sensor bay (1-4), filled from the channels that name it.</summary>
+    ''' <summary>A bay's sensor type and channels: its &lt;Bay&gt; element (Index, SensorType, ChannelAID/ChannelBID)
+    ''' when the instrument has one, else the channels whose Bay attribute names the bay.</summary>
+        ''' <summary>Attaches the channel objects named by ChannelAID/ChannelBID to this bay.</summary>
+        ''' <summary>Moves the bay onto its channels: Bay (and the bay's SensorType) on ChannelAID/ChannelBID, off the others.</summary>
     Partial Public Class HarmonyBay
         Public Property Index As Integer
         Public Property SensorType As Harmony.BAYTYPE
         Public Property SensorID As Integer
-        Public Property SerialNumber As String = ""
+
+        Friend Owner As Portable
+        Friend Node As XElement
+        Public Property ChannelAID As Integer
+        Public Property ChannelBID As Integer
+        Private ReadOnly Linked(2) As HarmonyChannel
+        Public ReadOnly Property Channel(i As Integer) As HarmonyChannel
+            Get
+                Return If(i = 1 OrElse i = 2, Linked(i), Nothing)
+            End Get
+        End Property
+        Default Public ReadOnly Property Item(i As Integer) As HarmonyChannel
+            Get
+                Return Channel(i)
+            End Get
+        End Property
+        ''' <summary>Attaches the channel objects named by ChannelAID/ChannelBID to this bay.</summary>
+        Public Sub LinkChannels()
+            Dim ids = {0, ChannelAID, ChannelBID}
+            For i = 1 To 2
+                Linked(i) = If(ids(i) > 0, TryCast(Owner.Channels.FirstOrDefault(Function(c) c.Index = ids(i)), HarmonyChannel), Nothing)
+                If Linked(i) IsNot Nothing Then Linked(i).Bay = Me
+            Next
+        End Sub
+        ''' <summary>Moves the bay onto its channels: Bay (and the bay's SensorType) on ChannelAID/ChannelBID, off the others.</summary>
+        Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
+            If Owner?.Store Is Nothing Then Return False
+            If Node Is Nothing Then Node = New XElement("Bay", New XAttribute("Index", Index)) : Owner.Store.Add(Node)
+            Sim.Copy(Me, Node, True, "Index", "SensorType", "ChannelAID", "ChannelBID")
+            For Each ch In Owner.Channels
+                If ch.Node Is Nothing Then Continue For
+                If ch.Index = ChannelAID OrElse ch.Index = ChannelBID Then
+                    Sim.Put(ch.Node, "Bay", Index)
+                    If TypeOf Owner Is Harmony Then Sim.Put(ch.Node, "SensorType", SensorType.ToString())
+                ElseIf Sim.Num(ch.Node, "Bay") = Index Then
+                    ch.Node.SetAttributeValue("Bay", Nothing)
+                    If ch.Bay Is Me Then ch.Bay = Nothing
+                End If
+            Next
+            LinkChannels()
+            Return True
+        End Function
+        Public Function ReadFromDevice() As Boolean
+            If Node IsNot Nothing Then Sim.Copy(Me, Node, False, "SensorType", "ChannelAID", "ChannelBID") : LinkChannels() : Return True
+            If Owner?.Store Is Nothing Then Return False
+            Dim mine = Owner.Channels.Where(Function(c) c.Node IsNot Nothing AndAlso Sim.Num(c.Node, "Bay") = Index).ToList()
+            Dim ids = mine.Select(Function(c) c.Index).ToList()
+            ' The sensor type, as GetIDData reads it: from the bay's first channel with a sensor.
+            Dim fitted = mine.FirstOrDefault(Function(c) Sim.Num(c.Node, "SensorID") > 0)?.Node.@SensorType
+            If TypeOf Owner Is Harmony Then SensorType = If(fitted Is Nothing, 0, [Enum].Parse(GetType(Harmony.BAYTYPE), fitted, True))
+            ChannelAID = If(ids.Count > 0, ids(0), 0)
+            ChannelBID = If(ids.Count > 1, ids(1), 0)
+            LinkChannels()
+            Return True
+        End Function
     End Class
 
     Partial Public Class Device

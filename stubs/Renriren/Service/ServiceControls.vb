@@ -1,5 +1,4 @@
-' Stand-in for the framework's servicing controls: the home/choice tiles (srvItem, srvCustomItem), the themed
-' scroll bar.
+' Stand-in for the framework's servicing controls: the home/choice tiles (srvItem, srvCustomItem).
 Imports LicenseType = Renriren.Controls.LicenseManager.LicenseType
 Imports LicenseAction = Renriren.Controls.LicenseManager.LicenseAction
 
@@ -83,41 +82,5 @@ Namespace Renriren.Controls
                 lblDevices.Text = value
             End Set
         End Property
-    End Class
-
-    Public Class ScrollBar
-        Inherits System.Windows.Forms.VScrollBar
-
-        Public Enum ScrollBarOrientation
-            Vertical
-            Horizontal
-        End Enum
-
-        Private _Control As Control
-        Public Property Orientation As ScrollBarOrientation
-
-        ''' <summary>The control this bar scrolls (its AutoScrollPosition follows Value).</summary>
-        Public Property Control As Control
-            Get
-                Return _Control
-            End Get
-            Set(value As Control)
-                _Control = value
-            End Set
-        End Property
-
-        Public Shadows Property Value As Integer
-            Get
-                Return MyBase.Value
-            End Get
-            Set(v As Integer)
-                MyBase.Value = Math.Max(Minimum, Math.Min(Maximum, v))
-            End Set
-        End Property
-
-        Protected Overrides Sub OnValueChanged(e As EventArgs)
-            MyBase.OnValueChanged(e)
-            If TypeOf _Control Is ScrollableControl Then CType(_Control, ScrollableControl).AutoScrollPosition = New Point(0, MyBase.Value)
-        End Sub
     End Class
 End Namespace

@@ -1,10 +1,17 @@
 ' Stand-in for the framework's vertical scroll bar that scrolls a bound (auto-scrolling) control.
 Namespace Renriren.Controls
-    Public Class VerticalScrollBar
+    Public Class ScrollBar
         Inherits VScrollBar
         Private WithEvents _Control As ScrollableControl
 
-        ''' <summary>The control this bar scrolls.</summary>
+        Public Enum ScrollBarOrientation
+            Vertical
+            Horizontal
+        End Enum
+
+        Public Property Orientation As ScrollBarOrientation
+
+        ''' <summary>The control this bar scrolls (its AutoScrollPosition follows Value).</summary>
         Public Property Control As Control
             Get
                 Return _Control
@@ -12,6 +19,16 @@ Namespace Renriren.Controls
             Set(value As Control)
                 _Control = TryCast(value, ScrollableControl)
                 RefreshBar()
+            End Set
+        End Property
+
+        ''' <summary>The position; one outside Minimum..Maximum is brought to the nearer limit.</summary>
+        Public Shadows Property Value As Integer
+            Get
+                Return MyBase.Value
+            End Get
+            Set(v As Integer)
+                MyBase.Value = Math.Max(Minimum, Math.Min(Maximum, v))
             End Set
         End Property
 
@@ -26,9 +43,9 @@ Namespace Renriren.Controls
             Value = Math.Min(Math.Max(0, -_Control.AutoScrollPosition.Y), Math.Max(0, Maximum - LargeChange + 1))
         End Sub
 
-        Protected Overrides Sub OnScroll(se As ScrollEventArgs)
-            MyBase.OnScroll(se)
-            If _Control IsNot Nothing Then _Control.AutoScrollPosition = New Point(0, se.NewValue)
+        Protected Overrides Sub OnValueChanged(e As EventArgs)
+            MyBase.OnValueChanged(e)
+            If _Control IsNot Nothing Then _Control.AutoScrollPosition = New Point(0, MyBase.Value)
         End Sub
 
         Private Sub Control_Changed(sender As Object, e As EventArgs) Handles _Control.Resize, _Control.Layout
