@@ -1,6 +1,7 @@
 ' Stand-in for the framework's sensor data of the device model: the bay and channel members, gas
 ' characterisation and correction factors that the Sensors pages (pgGasProSensors, pgT3Sensors,
-' pgT4Sensors and their bay/channel sections) read and write on the simulated instrument or a stored copy.
+' pgT4Sensors and their bay/channel sections) read and write on the simulated instrument or a stored copy,
+' and the gas list (GasDefaults.xml beside the program).
 Imports System.ComponentModel
 Imports System.Xml.Linq
 

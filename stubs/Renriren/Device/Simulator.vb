@@ -1,6 +1,7 @@
 ' Stand-in for the instruments and the framework's scan: no serial port is opened. A scan reads the
 ' instruments file (PORTABLESPRO_INSTRUMENTS, else Instruments.xml beside the program) and gives one device
-' object per <Instrument> element; each object reads its identity, bays and channels from that element.
+' object per <Instrument> element; each object reads its identity, bays and channels from that element, and
+' the channel and bay writes put them back (Sim reads and writes the elements' attributes).
 Imports System.Globalization
 Imports System.Xml.Linq
 
