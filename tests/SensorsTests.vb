@@ -246,6 +246,12 @@ Public Class SensorsTests
     End Sub
 
     <Fact>
+    Public Sub T4_GasGroupFitsItsRowsAndTheAlarmsShowBelowIt()
+        Dim c = Open(Of pgT4Sensors)(Simulator.Scan().OfType(Of T4).First()).ChanSection
+        Assert.True(c.tlpGas.Bottom <= c.tlpAlarm.Top AndAlso c.tlpAlarm.Bottom <= c.Height)
+    End Sub
+
+    <Fact>
     Public Sub GasPro_OpenReadsAndVirtualBayChangeFillsChannels()
         Dim d = MakeGasPro()
         Dim pg = Open(Of pgGasProSensors)(d)

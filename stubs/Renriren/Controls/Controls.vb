@@ -294,6 +294,15 @@ Namespace Renriren.Controls
         Public Property Collapsable As Boolean
         Public Property Collapsed As Boolean
         Public Property ListStyle As Boolean
+
+        ''' <summary>A group's preferred height holds its docked-fill child's preferred height, as WinForms does
+        ''' (Mono measures that child's bounds, which fill the group, so an AutoSize group grew at every layout).</summary>
+        Public Overrides Function GetPreferredSize(proposedSize As Size) As Size
+            Dim sz = MyBase.GetPreferredSize(proposedSize)
+            Dim fill = Controls.Cast(Of Control).FirstOrDefault(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
+            If fill Is Nothing Then Return sz
+            Return New Size(sz.Width, Height - DisplayRectangle.Height + fill.GetPreferredSize(New Size(DisplayRectangle.Width, 0)).Height + fill.Margin.Vertical)
+        End Function
     End Class
 
     Public Class TableLayoutPanel
