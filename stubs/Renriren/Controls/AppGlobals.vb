@@ -108,7 +108,7 @@ Namespace Renriren.Controls
 
         ''' <summary>Instrument time (seconds since 1 January 1970) as a Date.</summary>
         Public Shared Function CalcDate(secs As Long) As Date
-            Return #1/1/1970#.AddSeconds(secs)
+            Return Renriren.Device.AppGlobals.CalcDate(secs)
         End Function
 
         Public Shared Function GetCRC(bytes As Byte()) As UShort

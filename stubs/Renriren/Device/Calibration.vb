@@ -99,7 +99,7 @@ Namespace Renriren.Device
     ''' <summary>Instrument time: seconds since 1 January 1970.</summary>
     Public Module InstrumentTime
         Public Function CalcDate(secs As Long) As Date
-            Return #1/1/1970#.AddSeconds(secs)
+            Return AppGlobals.CalcDate(secs)
         End Function
 
         Public Function CalcSecs(d As Date) As UInteger
