@@ -221,6 +221,7 @@ Public Class ConfigurationTests
         Using f
             Dim page = CType(pg.ActiveConfigPage, PortablesPro.pgT4Configuration)
             page.General.txtHome.Text = "REFUSED"
+            page.General.cmbBacklight.SelectedIndex = 0
             page.DateTime.dtpDateTime.Value = Now.AddHours(2)
             page.Lang.cmbLanguage.SelectedItem = "Deutsch"
             Dim done = WhenProgressDone()
@@ -228,6 +229,8 @@ Public Class ConfigurationTests
             Assert.False(done())
             WaitFor(Function() page.Enabled)
             Assert.Equal("ACME GAS", page.General.txtHome.Text)
+            ' The instrument lists no backlight setting: the re-read shows its default, not the refused edit.
+            Assert.Equal(1, page.General.cmbBacklight.SelectedIndex)
         End Using
         Assert.Equal("ACME GAS", CType(Reconnect(d), T4).HarmonyConfiguration.HomeScreenText)
         Assert.InRange((d.GetDateTime() - Now).TotalMinutes, 119, 121)

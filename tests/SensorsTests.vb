@@ -26,7 +26,7 @@ Public Class SensorsTests
                     <Bay Index="2" SensorType="None" ChannelAID="0"/>
                     <Bay Index="3" SensorType="None" ChannelAID="0"/>
                     <Bay Index="4" SensorType="ETO" ChannelAID="5"/>
-                    <Channel Index="1" Gas="SO2" SensorID="1005" Range="20" Units="ppm" Alarm1Type="1" Alarm2Type="1" Alarm1="1" Alarm2="5" CalInterval="180"/>
+                    <Channel Index="1" Gas="SO2" SensorID="1015" Range="20" Units="ppm" Alarm1Type="1" Alarm2Type="1" Alarm1="1" Alarm2="5" CalInterval="180"/>
                     <Channel Index="2" Gas="" SensorID="0" Range="100"/>
                     <Channel Index="3" Gas="" SensorID="0" Range="100"/>
                     <Channel Index="4" Gas="" SensorID="0" Range="100"/>

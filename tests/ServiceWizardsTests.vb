@@ -151,7 +151,7 @@ Public Class ServiceWizardsTests
         Dim d = ServicePagesTests.MakeT4()
         Dim fw = IO.Path.Combine(TestSupport.DataFolder, "T4_140.fw")
         IO.Directory.CreateDirectory(TestSupport.DataFolder)
-        IO.File.WriteAllText(fw, "<Firmware Family=""T4"" Version=""1.40""/>")
+        IO.File.WriteAllText(fw, "<Firmware Family=""T4"" Version=""3.1.0""/>")
         Dim other = IO.Path.Combine(TestSupport.DataFolder, "GP_130.fw")
         IO.File.WriteAllText(other, "<Firmware Family=""GasPro"" Version=""1.30""/>")
         Dim pg As PortablesPro.pgServicing = Nothing
@@ -161,13 +161,18 @@ Public Class ServiceWizardsTests
             Dim p = CType(Page(pg), swpFirmwareUpdate)
             Assert.False(p.Program(other))
             Assert.Equal("1.30", d.Instrument.@Firmware)
+            Assert.False(p.Program(""))
+            Assert.Equal(AppGlobals.ActiveLanguage.LoadString("Failed"), p.lblStatus.Text)
             Assert.True(p.Program(fw))
-            Assert.Equal("1.40", d.Instrument.@Firmware)
-            Assert.Equal("1.40", AppGlobals.ActiveDevice.Version)
+            Assert.Equal("3.1.0", d.Instrument.@Firmware)
+            Assert.Equal("3.1.0", AppGlobals.ActiveDevice.Version)
+            Assert.Equal("3.10", d.Instrument.@SoftwareVersion)
+            ' A later scan reads the instrument again.
+            Assert.Contains(Portable.ScanInstruments(), Function(x) x.Version = "3.1.0")
             p.btnNext.PerformClick()
             Assert.Same(pg.HomePage, pg.CurrentWizard)
         End Using
-        Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Action = "Firmware 1.40" AndAlso r.@Success = "true")
+        Assert.Contains(ServiceRecords.GetRecords("T4-000123"), Function(r) r.@Action = "Firmware 3.1.0" AndAlso r.@Success = "true")
     End Sub
 
     <Fact>
@@ -642,6 +647,45 @@ Public Class ServiceWizardsTests
         End Using
         Assert.Equal(Today.AddDays(90).ToString("yyyy-MM-dd"), d.Instrument.Elements("Channel").First().@CalDue)
         Assert.Contains(ServiceRecords.GetRecords("GP-000777"), Function(r) r.@Wizard = "ServiceWizard_PerformCal" AndAlso r.@Action = "Calibrate" AndAlso r.@Success = "true")
+    End Sub
+
+    <Fact>
+    Public Sub PerformCalibrationOfTheShippedGasProsCO2PassesAndFollowsTheResponse()
+        Dim x As New XElement(Simulator.Instruments.Root.Elements("Instrument").First(Function(i) i.@Family = "GasPro"))
+        x.SetAttributeValue("Serial", "GP-CO2")
+        Dim co2 = x.Elements("Channel").Single(Function(c) c.@Gas = "CO2")
+        co2.SetAttributeValue("Response", 1100)
+        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
+        d.GetIDData()
+        AppGlobals.ActiveDevice = d
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim pg As PortablesPro.pgServicing = Nothing
+        Using OpenService(pg)
+            AnswerBoxes(DialogResult.OK)
+            Dim w As New PortablesPro.wzdPerformCal(pg)
+            pg.SetPage(w)
+            Scan(pg)
+            Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 4)
+            item.Checked = True
+            item.nudLevel.Value = 2.5D
+            sel.btnNext.PerformClick()
+            CType(Page(pg), PortablesPro.swpBackgroundGas).srvAmbient.PerformClick()
+            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            WaitFor(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), 40)
+            zero.btnZero.PerformClick()
+            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), 40)
+            zero.btnZero.PerformClick()
+            Dim gas = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+            FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 4).Checked = True
+            gas.btnNext.PerformClick()
+            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+            co2.SetAttributeValue("Applied", 2.5)
+            WaitFor(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), 40)
+            co2.SetAttributeValue("Applied", 0.04)
+            Assert.Equal(0, w.Data.SensorCals(3).CalResult)
+        End Using
+        Assert.InRange(CDbl(co2.@Sensitivity), 1099, 1101)
     End Sub
 
     <Fact>

@@ -96,12 +96,16 @@ Namespace Renriren.Device
             Return t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse t Is GetType(Date) OrElse t Is GetType(Decimal)
         End Function
 
+        ''' <summary>Reads obj's members from el. Reading the attributes comes first (a block's element is read after
+        ''' them): there a member the instrument leaves out takes its default, as on a new connection.</summary>
         Friend Shared Sub LoadObject(obj As Object, el As XElement, Optional attributes As Boolean = False, Optional keep As Func(Of String, Boolean) = Nothing)
+            Dim defaults = If(Not attributes, Nothing, If(obj.GetType().GetConstructor(Type.EmptyTypes) IsNot Nothing, Activator.CreateInstance(obj.GetType()), Activator.CreateInstance(obj.GetType(), New Object() {Nothing})))
             For Each m In Members(obj)
                 If keep IsNot Nothing AndAlso Not keep(m.Name) Then Continue For
                 Dim t = MemberType(m)
                 Dim c As XElement = el.Element(m.Name)
                 If attributes AndAlso IsSimple(t) Then c = If(el.Attribute(m.Name) Is Nothing, Nothing, New XElement(m.Name, el.Attribute(m.Name).Value))
+                If c Is Nothing AndAlso defaults IsNot Nothing Then SetMember(m, obj, GetMember(m, defaults))
                 If c Is Nothing Then Continue For
                 If t.IsEnum Then
                     SetMember(m, obj, [Enum].Parse(t, c.Value, True))

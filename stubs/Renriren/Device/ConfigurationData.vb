@@ -164,11 +164,13 @@ Namespace Renriren.Device
                 MyBase.New(owner, "Configuration")
             End Sub
 
-            ''' <summary>The pump and language choice are also kept on the &lt;Instrument&gt; element itself.</summary>
+            ''' <summary>The pump is also kept on the &lt;Instrument&gt; element itself; the language chosen is the one its
+            ''' &lt;Language&gt; element names (its ID in the language list, 0 when it names none).</summary>
             Friend Overrides Sub Load(store As XElement)
                 MyBase.Load(store)
                 If store.Attribute("Pumped") IsNot Nothing Then Pumped = CShort(store.@Pumped)
-                If store.Attribute("SelectedLanguage") IsNot Nothing Then SelectedLanguage = CShort(store.@SelectedLanguage)
+                Dim shown = store.Element("Language")?.Element("Name")?.Value
+                SelectedLanguage = If(Owner?.GasDBComms.GetLanguages().FirstOrDefault(Function(l) l.Name = shown)?.ID, 0S)
             End Sub
 
             ''' <summary>The section of each setting, as the configuration sections edit them.</summary>
@@ -188,7 +190,6 @@ Namespace Renriren.Device
                 MyBase.Save(store, sections)
                 If sections IsNot Nothing AndAlso Not sections.Contains(CONFIG_SECTION.GENERAL) Then Return
                 store.SetAttributeValue("Pumped", Pumped)
-                store.SetAttributeValue("SelectedLanguage", SelectedLanguage)
             End Sub
 
             ''' <summary>Reads splash image n (1 or 2) from the instrument.</summary>

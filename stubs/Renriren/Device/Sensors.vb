@@ -55,17 +55,25 @@ Namespace Renriren.Device
                     Dim g = dev.GasDBComms.GetCharacterisationList(0).FirstOrDefault(Function(x) x.ID = gasId)
                     If g IsNot Nothing Then DisplayName = g.Name
                 End Sub
-                ''' <summary>Zero counts and gain (units per count) of the channel.</summary>
+                ''' <summary>Zero counts and gain of the channel: units per count, on an infrared bay the zero counts per
+                ''' count of a unit of gas.</summary>
                 Public Function ReadCalibrationData() As Boolean
                     If Not ReadFromDevice() Then Return False
                     If Node.Element("Characterisation")?.Attribute("UserGain") IsNot Nothing Then Return True
                     ZeroLevel = CSng(Sim.Num(Node, "ZeroADC", Device.Baseline(Node)))
-                    UserGain = CSng(1 / Sim.Num(Node, "Sensitivity", Sim.Num(Node, "Response", 10)))
+                    UserGain = CSng(If(IsInfrared, ZeroLevel, 1) / Sim.Num(Node, "Sensitivity", Sim.Num(Node, "Response", 10)))
                     IdealGain = UserGain
                     Return True
                 End Function
                 Friend Node As XElement
                 Friend Channel As HarmonyChannel
+                ''' <summary>Whether the channel's bay is one of the infrared types the calibration page scales by the zero.</summary>
+                Friend ReadOnly Property IsInfrared As Boolean
+                    Get
+                        Dim t As BAYTYPE
+                        Return [Enum].TryParse(Node?.@SensorType, True, t) AndAlso {BAYTYPE.IR_Industrial, BAYTYPE.IR_Commercial, BAYTYPE.IRMFour, BAYTYPE.CO2_IR}.Contains(t)
+                    End Get
+                End Property
                 Private Shared ReadOnly Fields As String() = {"SensorID", "BayIndex", "DisplayName", "IdealGain", "UserGain", "ZeroLevel", "CalOriginalGain", "Damping"}
                 Public Function WriteToDevice(Optional a As Object = Nothing, Optional b As Object = Nothing) As Boolean
                     If Node Is Nothing Then Return False

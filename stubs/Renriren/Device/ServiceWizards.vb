@@ -191,7 +191,7 @@ Namespace Renriren.Device
                 Public Function WriteCalibrationData() As Boolean
                     If Node Is Nothing OrElse UserGain = 0 Then Return False
                     Sim.Put(Node, "ZeroADC", ZeroLevel)
-                    Sim.Put(Node, "Sensitivity", 1 / UserGain)
+                    Sim.Put(Node, "Sensitivity", If(IsInfrared, ZeroLevel, 1) / UserGain)
                     Return WriteToDevice()
                 End Function
             End Class

@@ -201,10 +201,16 @@ Namespace Renriren.Device
             Return Operational.ReadFromDevice()
         End Function
 
+        ''' <summary>A new unit of the family: each channel has the settings the gas list gives the sensor the family
+        ''' fits at that position (T4: H2S, O2, CO, CH4; Gas-Pro: SO2, H2S, Cl2, CO2, ETO), as the shipped units.</summary>
         Public Sub LoadDefaults()
             Channels.Clear() : Bays.Clear()
-            For i As Integer = 1 To If(TypeOf Me Is GasPro, 5, 4)
-                Channels.Add(New HarmonyChannel With {.Parent = Me, .Index = i, .Range = 100, .Alarm1Level = 10, .Alarm2Level = 20})
+            Dim ids = If(TypeOf Me Is GasPro, {1015, 1014, 1008, 2002, 1009}, {1001, 1003, 1002, 1004})
+            For i As Integer = 1 To ids.Length
+                Dim g = GasDatabaseComms.GasFile().Elements("Gas").First(Function(x) CInt(x.@ID) = ids(i - 1))
+                Channels.Add(New HarmonyChannel With {.Parent = Me, .Index = i, .Range = CSng(Sim.Num(g, "Range")),
+                    .Alarm1Level = CSng(Sim.Num(g, "Alarm1")), .Alarm1Type = CInt(Sim.Num(g, "Alarm1Dir")), .Alarm1Latching = CInt(Sim.Num(g, "Alarm1Latch")),
+                    .Alarm2Level = CSng(Sim.Num(g, "Alarm2")), .Alarm2Type = CInt(Sim.Num(g, "Alarm2Dir")), .STWA = CSng(Sim.Num(g, "STWA")), .LTWA = CSng(Sim.Num(g, "LTWA"))})
                 If i <= 4 Then Bays.Add(New HarmonyBay With {.Owner = Me, .Index = i, .ChannelAID = i})
             Next
             For Each b In Bays

@@ -85,7 +85,7 @@ Namespace Renriren.Controls
             Try
                 fw = XElement.Load(file)
             Catch ex As Exception
-                lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("Failed") & ": " & ex.Message
+                lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("Failed")
                 Return False
             End Try
             Dim family As Renriren.Device.DeviceType
@@ -99,7 +99,9 @@ Namespace Renriren.Controls
                 Application.DoEvents()
             Next
             dev.Instrument.SetAttributeValue("Firmware", fw.@Version)
-            dev.Instrument.SetAttributeValue("SoftwareVersion", fw.@Version)
+            ' The software version is the firmware version as a number: 3.1.0 gives 3.10.
+            Dim parts = fw.@Version.Split("."c)
+            dev.Instrument.SetAttributeValue("SoftwareVersion", parts(0) & "." & String.Concat(parts.Skip(1)))
             dev.GetIDData()
             PageResult = dev.Version = fw.@Version
             LockHomeButton(False)
@@ -229,7 +231,7 @@ Namespace Renriren.Controls
             For Each c In Wizard.Data.DataContainers
                 If c Is Nothing Then Continue For
                 lvReport.Items.Add(New ListViewItem({c.GasName, c.CalLevel.ToString(), c.PreCal.ToString(), c.PostCal.ToString(),
-                    AppGlobals.ActiveLanguage.LoadString(If(c.Result = 0, "Completed", "Failed")), c.CalDue.ToShortDateString()}))
+                    AppGlobals.ActiveLanguage.LoadString(If(c.Result = 0, "Completed", If(c.Result = -1, "NotTested", "Failed"))), c.CalDue.ToShortDateString()}))
             Next
         End Sub
     End Class

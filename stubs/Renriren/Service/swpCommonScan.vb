@@ -38,13 +38,16 @@ Namespace Renriren.Controls
             If PopulateOnEntry Then Populate()
         End Sub
 
-        ''' <summary>Lists the instruments connected now whose family passes the filter.</summary>
+        ''' <summary>Lists the instruments connected now whose family passes the filter; the active instrument (else
+        ''' the first) is selected.</summary>
         Public Sub Populate()
             lstDevices.Items.Clear()
+            Dim active = AppGlobals.ActiveDevice?.Instrument
             For Each d In Renriren.Device.Portable.ScanInstruments()
                 If Filter Is Nothing OrElse Filter.Contains(d.Type) Then lstDevices.Items.Add(New DeviceItem With {.Device = d})
             Next
-            If lstDevices.Items.Count > 0 Then lstDevices.SelectedIndex = 0
+            Dim at = lstDevices.Items.Cast(Of DeviceItem)().ToList().FindIndex(Function(i) active IsNot Nothing AndAlso i.Device.Instrument Is active)
+            If lstDevices.Items.Count > 0 Then lstDevices.SelectedIndex = Math.Max(0, at)
         End Sub
 
         ''' <summary>Reads the chosen instrument fully, makes it the active device and moves on.</summary>
