@@ -218,6 +218,17 @@ Public Class LoggingTests
     End Sub
 
     <Fact>
+    Public Sub TheDownloadedSessionsShowInTheDeviceTabsListAndAClickedRowChartsItsSession()
+        Dim page = OpenPage(FromFile("T3"))
+        Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
+        Download(tetra.btnGasRead, tetra.lvwReports, 2)
+        Dim rows = tetra.lvwReports.Controls.OfType(Of ListView).Single()
+        Assert.True(rows.GetItemRect(1).Bottom <= rows.ClientSize.Height AndAlso tetra.grpGasData.Bottom <= tetra.Height)
+        rows.Items(1).Selected = True
+        Assert.Same(CType(rows.Items(1).Tag, ListViewExItem).Tag, Find(Of pnlDataLog)(page).Sections.Single())
+    End Sub
+
+    <Fact>
     Public Sub ClearingTheDataLogLeavesNothingToDownload()
         Dim dev = Instrument(Of T3)(DeviceType.T3, "T3-4", T3Log)
         Dim page = OpenPage(dev)

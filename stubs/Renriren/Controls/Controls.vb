@@ -301,7 +301,7 @@ Namespace Renriren.Controls
             Dim sz = MyBase.GetPreferredSize(proposedSize)
             Dim fill = Controls.Cast(Of Control).FirstOrDefault(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
             If fill Is Nothing Then Return sz
-            Return New Size(sz.Width, Height - DisplayRectangle.Height + fill.GetPreferredSize(New Size(DisplayRectangle.Width, 0)).Height + fill.Margin.Vertical)
+            Return New Size(sz.Width, Height - DisplayRectangle.Height + fill.GetPreferredSize(New Size(DisplayRectangle.Width, 0)).Height)
         End Function
     End Class
 

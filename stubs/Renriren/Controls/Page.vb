@@ -131,6 +131,7 @@ Namespace Renriren.Controls
             chkDontShow.Text = AppGlobals.ActiveLanguage.LoadString("DontShowAgain")
             chkDontShow.Visible = dontshow
             Controls.Add(lblText)
+            lblText.MinimumSize = lblText.GetPreferredSize(New Size(lblText.MaximumSize.Width, 0))   ' the wrapped height (Mono sizes the box for one line)
             If img IsNot Nothing Then Controls.Add(New System.Windows.Forms.PictureBox With {.Image = img, .Dock = DockStyle.Left, .SizeMode = PictureBoxSizeMode.CenterImage, .Width = 32})
             Controls.Add(chkDontShow)
             Controls.Add(buttons)

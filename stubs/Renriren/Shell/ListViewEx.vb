@@ -64,6 +64,12 @@ Namespace Renriren.Controls
             Controls.Add(lv)
         End Sub
 
+        ''' <summary>An AutoSize list (GrowOnly) is never measured shorter than it is, as in WinForms (Mono measures its docked list as nothing).</summary>
+        Public Overrides Function GetPreferredSize(proposedSize As Size) As Size
+            Dim sz = MyBase.GetPreferredSize(proposedSize)
+            Return If(AutoSizeMode = AutoSizeMode.GrowOnly, New Size(sz.Width, Math.Max(sz.Height, Height)), sz)
+        End Function
+
         Public ReadOnly Property CheckedItems As List(Of ListViewExItem)
             Get
                 Return Items.Where(Function(i) i.Checked).ToList()
