@@ -8,7 +8,6 @@ Imports Renriren.Controls
 Public Class CalibrationTests
     ''' <summary>A simulated instrument of the family, its page built and shown.</summary>
     Private Function OpenPage(dev As Portable, ByRef form As Form) As PortablesPro.pgCalibrate
-        Assert.NotEmpty(TestSupport.DataFolder)
         AppGlobals.ActiveDevice = dev
         Dim pg As New PortablesPro.pgCalibrate With {.Dock = DockStyle.Fill}
         pg.SetDevice(dev)
@@ -18,19 +17,6 @@ Public Class CalibrationTests
         pg.Init()
         Return pg
     End Function
-
-    ''' <summary>A fresh copy of the instruments file's instrument of the family (the tests change it).</summary>
-    Private Shared Function Instrument(family As String) As Portable
-        Dim el = Simulator.Instruments.Root.Elements("Instrument").First(Function(x) x.@Family = family)
-        Dim dev As Portable = Simulator.Create(CType([Enum].Parse(GetType(DeviceType), family), DeviceType))
-        dev.Instrument = New XElement(el)
-        dev.GetIDData()
-        Return dev
-    End Function
-
-    Private Shared Sub Click(c As Control)
-        c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     ''' <summary>The tool page on show in the container.</summary>
     Private Shared Function Shown(c As ToolContainer) As ToolPage

@@ -1,4 +1,4 @@
-' Tests of the Configuration page (issue 4): open and read per family, change tracking, write (behind
+' Tests of the Configuration page: open and read per family, change tracking, write (behind
 ' the licence gate), save a named copy and open it, load another device's settings, clock and language.
 Imports System.Xml.Linq
 Imports Renriren.Controls

@@ -44,23 +44,6 @@ Public Class LoggingTests
         "<Reading>1 0</Reading><Reading>2 0</Reading></Session>" &
         "</DataLog></Instrument>"
 
-    ''' <summary>A simulated instrument from this XML, read as a scan reads it.</summary>
-    Private Shared Function Instrument(Of T As Portable)(type As DeviceType, serial As String, xml As String) As T
-        Dim dev As Portable = Simulator.Create(type)
-        dev.Instrument = XElement.Parse(xml)
-        dev.Instrument.SetAttributeValue("Serial", serial)
-        dev.GetIDData()
-        Return CType(dev, T)
-    End Function
-
-    ''' <summary>A fresh copy of the instruments file's instrument of the family.</summary>
-    Private Shared Function FromFile(family As String) As Portable
-        Dim dev As Portable = Simulator.Create(CType([Enum].Parse(GetType(DeviceType), family), DeviceType))
-        dev.Instrument = New XElement(Simulator.Instruments.Root.Elements("Instrument").First(Function(x) x.@Family = family))
-        dev.GetIDData()
-        Return dev
-    End Function
-
     Private Shared Window As PortablesPro.Main    ' the last main window opened; closed when the next one opens
 
     ''' <summary>Opens the program's main window, picks the instrument (or none) and opens Event logging from the sidebar.</summary>
@@ -80,22 +63,6 @@ Public Class LoggingTests
             If inner IsNot Nothing Then Return inner
         Next
         Return Nothing
-    End Function
-
-    ''' <summary>Answers the next message box (within 20 s) with the button of this result; tells whether it has.</summary>
-    Private Shared Function Answer(result As DialogResult) As Func(Of Boolean)
-        Dim answered As Boolean = False, until = Now.AddSeconds(20)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               If Now > until Then t.Stop()
-                               For Each f In Application.OpenForms.OfType(Of MessageBoxForm).ToList()
-                                   t.Stop()
-                                   answered = True
-                                   f.DialogResult = result
-                               Next
-                           End Sub
-        t.Start()
-        Return Function() answered
     End Function
 
     ''' <summary>Calls a non-public method of the page (a handler gets no sender and empty event data).</summary>
@@ -125,7 +92,7 @@ Public Class LoggingTests
     <InlineData("T3")>
     <InlineData("GasPro")>
     Public Sub TheInstrumentsFileLogsAreReadAndDownloaded(family As String)
-        Dim dev = FromFile(family)
+        Dim dev = Instrument(family)
         Dim page = OpenPage(dev)                  ' picked in the program's main window
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page), harm = Find(Of PortablesPro.pgLogHarmony)(page)
         Dim events = dev.Instrument.Element("EventLog").Elements().Count()
@@ -138,11 +105,11 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub TheSidebarOpensTheLoggingPageForThePickedInstrument()
-        Dim page = OpenPage(FromFile("T3"))
+        Dim page = OpenPage(Instrument("T3"))
         Assert.True(Find(Of PortablesPro.pgLogTetra)(page).Visible)     ' the Device tab is shown
         Assert.NotNull(Find(Of pgLogDatabase)(page))
         Dim bar = Window.Controls.OfType(Of SideBar).Single()
-        Window.ChooseDevice(FromFile("GasPro"))
+        Window.ChooseDevice(Instrument("GasPro"))
         bar.btnEventLogging.PerformClick()
         Assert.Same(page, AppGlobals.ActivePage)
         Assert.True(Find(Of PortablesPro.pgLogHarmony)(page).Visible)
@@ -154,7 +121,7 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub ReadingTheT3EventLogGroupsItBySessionWithoutTheRawColumn()
-        Dim page = OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-2", T3Log))
+        Dim page = OpenPage(Instrument("T3", "T3-2", T3Log))
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
         ReadEvents(tetra.btnEvtRead)
         Dim list = page.GetListView()
@@ -170,7 +137,7 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub ReadingTheT4EventLogDecodesDataAndMarkers()
-        Dim page = OpenPage(Instrument(Of T4)(DeviceType.T4, "T4-1", T4Log))
+        Dim page = OpenPage(Instrument("T4", "T4-1", T4Log))
         Dim harm = Find(Of PortablesPro.pgLogHarmony)(page)
         ReadEvents(harm.btnEvtRead)
         Dim list = page.GetListView()
@@ -182,15 +149,16 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub ClearingTheEventLogIsGatedAndEmptiesTheInstrumentLog()
-        Dim dev = Instrument(Of T4)(DeviceType.T4, "T4-2", T4Log)
+        Dim dev = Instrument("T4", "T4-2", T4Log)
         Dim page = OpenPage(dev)
         Dim harm = Find(Of PortablesPro.pgLogHarmony)(page)
         Assert.False(harm.btnEvtClear.Enabled)
         ReadEvents(harm.btnEvtRead)
         Assert.False(harm.btnEvtClear.Enabled)    ' re-enabling after a read keeps the licence gate
-        Dim confirmed = Answer(DialogResult.Yes)
-        Invoke(harm, "btnEvtClear_Click")
-        Assert.True(confirmed())          ' from behind the licence check
+        Using confirmed As New BoxAnswerer(DialogResult.Yes)
+            Invoke(harm, "btnEvtClear_Click")
+            Assert.NotEmpty(confirmed.Texts)          ' from behind the licence check
+        End Using
         WaitFor(Function() harm.Enabled)
         Assert.Empty(dev.Instrument.Element("EventLog").Elements())
         Assert.NotEmpty(dev.Instrument.Element("DataLog").Elements())
@@ -200,7 +168,7 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub DownloadingTheDataLogListsAndStoresTheSessions()
-        Dim page = OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-3", T3Log))
+        Dim page = OpenPage(Instrument("T3", "T3-3", T3Log))
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
         Download(tetra.btnGasRead, tetra.lvwReports, 2)
         Dim stored = LogStore.List().Select(Function(f) XElement.Load(f)).First(Function(x) x.@serial = "T3-3")
@@ -214,30 +182,32 @@ Public Class LoggingTests
         Assert.Equal(#3/2/2026 8:02:00 AM#, co.Points(1).Time)
         Dim h2s = sect.Series.Values.First(Function(s) s.Name = "H2S")
         Assert.Equal({1.0F, 2.0F, 3.0F}, h2s.Points.Select(Function(p) p.Value).ToArray())
-        Assert.True(co.Colour.A = 255 AndAlso h2s.Colour.A = 255 AndAlso co.Colour <> h2s.Colour)    ' each gas drawn in its own colour
+        Assert.Equal({AppGlobals.AppSettings.ChartGasColour(1), AppGlobals.AppSettings.ChartGasColour(2)}, {co.Colour, h2s.Colour})    ' each gas in its channel's colour, as on the Calibration page
     End Sub
 
     <Fact>
     Public Sub ClearingTheDataLogLeavesNothingToDownload()
-        Dim dev = Instrument(Of T3)(DeviceType.T3, "T3-4", T3Log)
+        Dim dev = Instrument("T3", "T3-4", T3Log)
         Dim page = OpenPage(dev)
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
         Assert.False(tetra.btnGasClear.Enabled)
-        Dim confirmed = Answer(DialogResult.Yes)
-        Invoke(tetra, "btnGasClear_Click")
-        Assert.True(confirmed())
+        Using confirmed As New BoxAnswerer(DialogResult.Yes)
+            Invoke(tetra, "btnGasClear_Click")
+            Assert.NotEmpty(confirmed.Texts)
+        End Using
         WaitFor(Function() tetra.Enabled)
         Assert.Empty(dev.Instrument.Element("DataLog").Elements())
-        Dim told = Answer(DialogResult.OK)        ' "There are no logs on the device."
-        tetra.btnGasRead.PerformClick()
-        WaitFor(Function() tetra.btnGasRead.Text = "Read" AndAlso told())
+        Using told As New BoxAnswerer        ' "There are no logs on the device."
+            tetra.btnGasRead.PerformClick()
+            WaitFor(Function() tetra.btnGasRead.Text = "Read" AndAlso told.Texts.Count > 0)
+        End Using
         Assert.Empty(tetra.lvwReports.Items)
         Assert.False(LogStore.List().Any(Function(f) XElement.Load(f).@serial = "T3-4"))
     End Sub
 
     <Fact>
     Public Sub ChartingASessionShowsItsReadingsAndAlarmMarkers()
-        Dim page = OpenPage(Instrument(Of GasPro)(DeviceType.GasPro, "GP-2", T4Log))
+        Dim page = OpenPage(Instrument("GasPro", "GP-2", T4Log))
         Dim harm = Find(Of PortablesPro.pgLogHarmony)(page)
         ReadEvents(harm.btnEvtRead)
         Download(harm.btnGasRead, harm.lvwReports, 2)
@@ -261,7 +231,7 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub SwitchingModesSwapsTheListAndTheChart()
-        Dim page = OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-5", T3Log))
+        Dim page = OpenPage(Instrument("T3", "T3-5", T3Log))
         Dim pnlLog = page.GetListView().Parent
         Dim filterTab = CType(Find(Of CheckedListBox)(page).Parent, TabPage)
         page.SetMode(False)
@@ -274,23 +244,25 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub ExportWritesTheShownEventsOrTheChartedReadings()
-        Dim page = OpenPage(Instrument(Of T3)(DeviceType.T3, "T3-6", T3Log))
+        Dim page = OpenPage(Instrument("T3", "T3-6", T3Log))
         Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
         ReadEvents(tetra.btnEvtRead)
         Dim file = IO.Path.Combine(TestSupport.DataFolder, "events.csv")
         IO.Directory.CreateDirectory(TestSupport.DataFolder)
-        Dim asked = Answer(DialogResult.No)
-        Invoke(page, "ExportToCSV", file)
-        Assert.True(asked())
+        Using asked As New BoxAnswerer(DialogResult.No)
+            Invoke(page, "ExportToCSV", file)
+            Assert.NotEmpty(asked.Texts)
+        End Using
         Dim lines = IO.File.ReadAllLines(file)
         Assert.Equal("Time,ID,Channel,Data", lines(0))
         Assert.Equal(8, lines.Length)
         Assert.Equal("02/Mar/2026 08:12:00,Alarm 1 off,Channel 1,12.25", lines(3))
         Download(tetra.btnGasRead, tetra.lvwReports, 2)
         tetra.lvwReports.SelectedItem = tetra.lvwReports.Items.First(Function(i) CType(i.Tag, pgLogging.LogSection).StartTime.Day = 2)
-        asked = Answer(DialogResult.No)
-        Invoke(page, "ExportToCSV", file)
-        Assert.True(asked())
+        Using asked As New BoxAnswerer(DialogResult.No)
+            Invoke(page, "ExportToCSV", file)
+            Assert.NotEmpty(asked.Texts)
+        End Using
         lines = IO.File.ReadAllLines(file)
         Assert.Equal("Time,Gas,Unit,Value", lines(0))
         Assert.Contains("2026-03-02T08:02:00,CO,ppm,40", lines)
@@ -298,7 +270,7 @@ Public Class LoggingTests
 
     <Fact>
     Public Sub AStoredT4LogIsListedAfterARestartAndOpensWithItsMarkers()
-        Dim page = OpenPage(Instrument(Of T4)(DeviceType.T4, "T4-STORED", T4Log))
+        Dim page = OpenPage(Instrument("T4", "T4-STORED", T4Log))
         Dim harm = Find(Of PortablesPro.pgLogHarmony)(page)
         Download(harm.btnGasRead, harm.lvwReports, 2)
         Dim restarted = OpenPage(Nothing)         ' the program started again

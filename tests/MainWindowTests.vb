@@ -20,7 +20,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ScanLooksOnlyAtTheChosenPortsAndRatesAndCanStopAtTheFirstAndAcceptIt()
         Dim s = AppGlobals.AppSettings
-        Using f = ShowMain(False), box As New SettingsTests.BoxAnswerer(DialogResult.No)
+        Using f = ShowMain(False), box As New BoxAnswerer(DialogResult.No)
             Try
                 s.ScanAllPorts = False : s.COMPorts = New List(Of String) From {"COM4", "COM5"} : s.BaudRates = New List(Of String) From {"19200"}
                 s.StopScanOnFirst = False : s.AutoAcceptFirst = False
@@ -44,7 +44,7 @@ Public Class MainWindowTests
     Public Sub ClockCheckOffersToSetAnInstrumentClockThatIsOut()
         Dim t4 = Simulator.Scan().OfType(Of T4).First()
         t4.SetDateTime(Now.AddHours(2))
-        Using f = ShowMain(False), box As New SettingsTests.BoxAnswerer(DialogResult.Yes)
+        Using f = ShowMain(False), box As New BoxAnswerer(DialogResult.Yes)
             f.ChooseDevice(t4)
             WaitFor(Function() box.Texts.Count > 0 AndAlso Math.Abs((t4.GetDateTime() - Now).TotalSeconds) < 5)
             Assert.Contains("T4-204518", box.Texts.Single())

@@ -4,51 +4,6 @@ Imports Renriren.Controls
 Imports BAYTYPE = Renriren.Device.Device.Harmony.BAYTYPE
 
 Public Class SensorsTests
-    Private Shared Function MakeT4() As T4
-        Dim x = <Instrument Family="T4" Serial="T4-000555" Firmware="1.30">
-                    <Bay Index="1" SensorType="FacePlate" ChannelAID="1"/>
-                    <Bay Index="2" SensorType="EC34" ChannelAID="2"/>
-                    <Bay Index="3" SensorType="Empty" ChannelAID="3"/>
-                    <Bay Index="4" SensorType="LDL" ChannelAID="4"/>
-                    <Channel Index="1" Gas="H2S" SensorID="1001" Range="100" Units="ppm" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" STEL="10" TWA="5" CalInterval="180"/>
-                    <Channel Index="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" Decimals="1" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalInterval="180"/>
-                    <Channel Index="3" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="4" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalInterval="180" PIDCorrectionFactor="1"/>
-                </Instrument>
-        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
-        d.GetIDData()
-        Return d
-    End Function
-
-    Private Shared Function MakeGasPro() As GasPro
-        Dim x = <Instrument Family="GasPro" Serial="GP-000556" Firmware="1.40" PCBVersion="0">
-                    <Bay Index="1" SensorType="SO2" ChannelAID="1" ChannelBID="0"/>
-                    <Bay Index="2" SensorType="None" ChannelAID="0"/>
-                    <Bay Index="3" SensorType="None" ChannelAID="0"/>
-                    <Bay Index="4" SensorType="ETO" ChannelAID="5"/>
-                    <Channel Index="1" Gas="SO2" SensorID="1005" Range="20" Units="ppm" Alarm1Type="1" Alarm2Type="1" Alarm1="1" Alarm2="5" CalInterval="180"/>
-                    <Channel Index="2" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="3" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="4" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="5" Gas="ETO" SensorID="1009" Range="10" Units="ppm" Alarm1Type="1" Alarm2Type="1" Alarm1="1" Alarm2="5" CalInterval="180"/>
-                </Instrument>
-        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
-        d.GetIDData()
-        Return d
-    End Function
-
-    Private Shared Function MakeT3() As T3
-        Dim x = <Instrument Family="T3" Serial="T3-000557" Firmware="2.10">
-                    <Channel Index="1" Gas="CO" SensorID="1002" SensorType="1" Units="PPM" Range="500" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200"/>
-                    <Channel Index="2" Gas="H2S" SensorID="1001" SensorType="2" Units="PPM" Range="100" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" STEL="10" TWA="5"/>
-                    <Channel Index="3" Gas="" SensorID="0" SensorType="0"/>
-                    <Channel Index="4" Gas="" SensorID="0" SensorType="0"/>
-                </Instrument>
-        Dim d As New T3 With {.Type = DeviceType.T3, .Instrument = x}
-        d.GetIDData()
-        Return d
-    End Function
-
     ''' <summary>Hosts the family page in a window and runs its read.</summary>
     Private Shared Function Open(Of P As {ConfigPage, New})(d As Portable) As P
         If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
@@ -62,10 +17,6 @@ Public Class SensorsTests
         pg.Init()
         WaitFor(Function() pg.Enabled)
         Return pg
-    End Function
-
-    Private Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
-        Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
     End Function
 
     ''' <summary>Closes the progress dialog once it shows a result, and keeps that result.</summary>
@@ -83,7 +34,9 @@ Public Class SensorsTests
 
     <Fact>
     Public Sub T4_OpenReadsBaysAndChannels()
-        Dim pg = Open(Of pgT4Sensors)(MakeT4())
+        Dim d = MakeT4()
+        Node(d, "Channel", 1).SetAttributeValue("SensorType", "FacePlate")
+        Dim pg = Open(Of pgT4Sensors)(d)
         Assert.Equal("H2S", pg.ChanSection.cmbGas1.Text)
         Assert.Equal(5D, pg.ChanSection.nudOne1.Value)
         Assert.Equal(2, pg.BaySection.cmbBay1.SelectedIndex) ' FacePlate
@@ -178,8 +131,7 @@ Public Class SensorsTests
 
     <Fact>
     Public Sub T4_ARefusedBayWriteShowsTheInstrumentsBayTypeAgain()
-        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = New XElement(Simulator.Instruments.Root.Elements("Instrument").First(Function(e) e.@Family = "T4"))}
-        d.GetIDData()
+        Dim d = CType(Instrument("T4"), T4)
         Dim pg = Open(Of pgT4Sensors)(d)
         pg.BaySection.cmbBay3.SelectedIndex = 2 ' IR, not written
         Dim result = CloseProgressWhenDone()
@@ -255,7 +207,7 @@ Public Class SensorsTests
     Public Sub GasPro_OpenReadsAndVirtualBayChangeFillsChannels()
         Dim d = MakeGasPro()
         Dim pg = Open(Of pgGasProSensors)(d)
-        Assert.Equal(1D, pg.ChanSection.nudOne1.Value)
+        Assert.Equal(20D, pg.ChanSection.nudOne1.Value)
         Assert.False(pg.BaySection.cmbBay(1).Enabled) ' a real unit keeps its bays
         Assert.True(pg.WriteCopyToDatabase("GP copy"))
         Dim copy = DeviceFactory.Open("GP copy")
@@ -263,12 +215,12 @@ Public Class SensorsTests
         Assert.True(v.BaySection.cmbBay(2).Enabled)
         v.BaySection.cmbBay(2).SelectedIndex = 1 ' NO2
         Dim ch = CType(copy.Bays(1), HarmonyBay).ChannelAID
-        Assert.Equal(3, ch)
-        Assert.True(v.ChanSection.cmbGas3.Visible)
-        v.ChanSection.cmbGas3.SelectedIndex = 0
-        Assert.Equal("NO2", v.ChanSection.txtName3.Text)
-        Assert.Equal(90D, v.ChanSection.nudCalInterval3.Value)
-        Assert.Equal(10D, v.ChanSection.nudBumpLevel3.Value)
+        Assert.Equal(2, ch)
+        Assert.True(v.ChanSection.cmbGas2.Visible)
+        v.ChanSection.cmbGas2.SelectedIndex = 0
+        Assert.Equal("NO2", v.ChanSection.txtName2.Text)
+        Assert.Equal(90D, v.ChanSection.nudCalInterval2.Value)
+        Assert.Equal(10D, v.ChanSection.nudBumpLevel2.Value)
         Dim result = CloseProgressWhenDone()
         v.WriteToActive()
         Assert.True(result().Success)

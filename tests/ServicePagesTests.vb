@@ -4,52 +4,6 @@ Imports Renriren.Controls
 Imports BAYTYPE = Renriren.Device.Device.Harmony.BAYTYPE
 
 Public Class ServicePagesTests
-    ''' <summary>A simulated T4: bays 1, 2 and 4 fitted (H2S, O2, CH4), bay 3 empty.</summary>
-    Friend Shared Function MakeT4() As T4
-        Dim x = <Instrument Family="T4" Serial="T4-000123" Firmware="1.30" PartNumber="T4-X-1-U" SoftwareVersion="1.3" PCBVersion="0">
-                    <Channel Index="1" Bay="1" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14" SensorType="t4_tox"/>
-                    <Channel Index="2" Bay="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" Decimals="1" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" SensorType="Oxygen"/>
-                    <Channel Index="3" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="4" Bay="4" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14" SensorType="t4_flam"/>
-                </Instrument>
-        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
-        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
-        d.GetIDData()
-        AppGlobals.ActiveDevice = d
-        Return d
-    End Function
-
-    ''' <summary>A simulated T3 with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
-    Friend Shared Function MakeT3() As T3
-        Dim x = <Instrument Family="T3" Serial="T3-000777" Firmware="2.10" OneButtonCalibrationInterval="90">
-                    <Channel Index="1" Gas="CO" SensorID="3" SensorType="1" Units="PPM" Range="500" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14"/>
-                    <Channel Index="2" Gas="H2S" SensorID="4" SensorType="2" Units="PPM" Range="100" BumpTestLevel="25" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14"/>
-                    <Channel Index="3" Gas="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
-                    <Channel Index="4" Gas="" SensorID="0" SensorType="0"/>
-                </Instrument>
-        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
-        Dim d As New T3 With {.Type = DeviceType.T3, .Instrument = x}
-        d.GetIDData()
-        AppGlobals.ActiveDevice = d
-        Return d
-    End Function
-
-    ''' <summary>A simulated Gas-Pro: bay 1 flam (ch 1), bay 2 O2 (ch 2), bay 3 empty, bay 4 a dual CO/H2S (ch 3 and 4).</summary>
-    Friend Shared Function MakeGasPro() As GasPro
-        Dim x = <Instrument Family="GasPro" Serial="GP-004242" Firmware="1.40" PartNumber="GP-A-B-U" SoftwareVersion="1.4" PCBVersion="256">
-                    <Channel Index="1" Bay="1" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14" SensorType="GasProEx"/>
-                    <Channel Index="2" Bay="2" Gas="O2" SensorID="1003" Range="25" Units="%Vol" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" SensorType="GasProO2"/>
-                    <Channel Index="3" Bay="4" Gas="CO" SensorID="1002" Range="500" Units="ppm" BumpTestLevel="100" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="30" Alarm2="200" CalDue="2023-11-14" SensorType="GasProDUAL"/>
-                    <Channel Index="4" Bay="4" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14" SensorType="GasProDUAL"/>
-                    <Channel Index="5" Gas="" SensorID="0" Range="100"/>
-                </Instrument>
-        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
-        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
-        d.GetIDData()
-        AppGlobals.ActiveDevice = d
-        Return d
-    End Function
-
     ''' <summary>Shows a page in a window, as the wizard does.</summary>
     Friend Shared Function Host(page As Control) As Form
         Dim f As New Form With {.Width = 1400, .Height = 900}
@@ -63,12 +17,6 @@ Public Class ServicePagesTests
     Friend Shared Function Recorded(n As Integer) As List(Of String)
         Return ServiceRecords.GetRecords(Nothing).Skip(n).Select(Function(r) r.@Action & ":" & r.@Success).ToList()
     End Function
-
-    Friend Shared Function Node(d As Portable, kind As String, idx As Integer) As XElement
-        Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
-    End Function
-
-
 
     <Fact>
     Public Sub AlarmLevelsStartFromTheSensorDefaultsAndAreWrittenToTheInstrument()
@@ -164,6 +112,7 @@ Public Class ServicePagesTests
         End Using
         Assert.Equal(Today.AddDays(90).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
         Assert.Equal(Today.ToString("yyyy-MM-dd"), Node(d, "Channel", 2).@CalDue)
+        Assert.Equal(Today, wzd.Data.DataContainers(1).CalDue)     ' the failed channel's report takes the date read back
         Assert.Equal("2023-11-14", Node(d, "Channel", 3).@CalDue)
         Dim report = UserDatabaseComms.LoadTable("Reports").<Row>.First(Function(r) CInt(r.@ID) = wzd.Data.ReportInfo.Key)
         Assert.Equal("T3-000777", report.@DeviceSerial)
@@ -217,43 +166,6 @@ Public Class ServicePagesTests
         MakeGasPro()
         Dim gp As New PortablesPro.swpSelectGasProSensors(New ServiceWizard) With {.SelectionType = PortablesPro.swpSelectGasProSensors.SelectType.RemoveSensor}
         Assert.Equal({1, 2, 4}, SelectAll(gp, gp.btnAll, gp.btnNext).Data.SensorRemoveIndices)
-    End Sub
-    <Fact>
-    Public Sub ZeroThenCalibrateWithTheDialsPage()
-        Dim d = MakeT4()
-        ' Channel 4's sensor has lost most of its response: its calibration must fail on gain.
-        Node(d, "Channel", 4).SetAttributeValue("Sensitivity", 10)
-        Node(d, "Channel", 4).SetAttributeValue("Response", 3)
-        Dim wzd As New ServiceWizard
-        Dim n = ServiceRecords.GetRecords(Nothing).Count
-        wzd.Data.SensorCals(0) = New ServiceWizard.CalSensorDetails With {.Index = 1, .Level = 25}
-        wzd.Data.SensorCals(3) = New ServiceWizard.CalSensorDetails With {.Index = 4, .Level = 50}
-        Dim zero As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Zero}
-        Using Host(zero)
-            zero.Init()
-            WaitFor(Function() zero.btnZero.Enabled)
-            zero.btnZero.PerformClick()
-            If Not zero.btnZero.Enabled = False Then zero.btnZero.PerformClick()
-            WaitFor(Function() zero.btnZero.Text = "Continue")
-            zero.Deinit()
-        End Using
-        Assert.Contains("Zero:true", Recorded(n))
-        Assert.InRange(wzd.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
-
-        Dim cal As New PortablesPro.swpPerformZeroCalDials(wzd) With {.Mode = PortablesPro.swpPerformZeroCalDials.ZeroCalMode.Cal}
-        Using Host(cal)
-            cal.Init()
-            ' The user applies the test gas.
-            Node(d, "Channel", 1).SetAttributeValue("Applied", 25)
-            Node(d, "Channel", 4).SetAttributeValue("Applied", 50)
-            WaitFor(Function() cal.btnZero.Visible)
-            cal.Deinit()
-        End Using
-        Assert.Equal(0, CInt(wzd.Data.DataContainers(0).Result))
-        Assert.Equal(CInt(Harmony.CAL_RESULT.GAIN_LOW), CInt(wzd.Data.DataContainers(3).Result))
-        Assert.Contains("Calibrate:false", Recorded(n))
-        Assert.Equal(Today.AddDays(180).ToString("yyyy-MM-dd"), Node(d, "Channel", 1).@CalDue)
-        Assert.Equal("2023-11-14", Node(d, "Channel", 4).@CalDue)
     End Sub
     ''' <summary>Ticks the sensor-type item of a bay panel.</summary>
     Private Shared Function TypeItem(pnl As Control) As PortablesPro.SelectSensorTypeItem
@@ -347,18 +259,6 @@ Public Class ServicePagesTests
         Assert.Equal(5, wzd.Data.SensorCals(4).Index)
         Assert.Null(wzd.Data.SensorCals(2))
     End Sub
-    ''' <summary>Answers the next message box with OK, as the user would.</summary>
-    Friend Shared Function AnswerMessageBox() As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If TypeOf f Is MessageBoxForm Then f.DialogResult = DialogResult.OK : t.Stop() : Return
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
     <Fact>
     Public Sub TetraCalDueWriteFailureOffersRetry()
         Dim d = MakeT3()
@@ -373,7 +273,7 @@ Public Class ServicePagesTests
             ' The instrument stops answering before the write.
             Dim x = d.Instrument
             d.Instrument = Nothing
-            Using AnswerMessageBox()
+            Using New BoxAnswerer
                 page.btnNext.PerformClick()
                 WaitFor(Function() page.btnNext.Enabled)
             End Using

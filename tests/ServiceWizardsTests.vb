@@ -4,21 +4,6 @@ Imports Renriren.Controls
 
 Public Class ServiceWizardsTests
     Implements IDisposable
-    ''' <summary>A simulated Gas-Pro with a pump: bay 1 CO (channel 1), bay 2 O2 (channel 2).</summary>
-    Friend Shared Function MakeGasPro(Optional pumped As Integer = 1) As GasPro
-        Dim x = <Instrument Family="GasPro" Serial="GP-000777" Firmware="1.20" PartNumber="GP-A-B-C" SoftwareVersion="1.2" BoardVersion="2" Pumped=<%= pumped %> PumpMaxRate="150" BatteryScaler="82.5">
-                    <Channel Index="1" Bay="1" Gas="CH4" SensorID="2001" Range="100" Sensitivity="12.5" ZeroADC="1010" Alarm1="10" Alarm2="20" CalDue="2023-11-14" BumpDue="2023-07-22" SensorType="GasProEx" CalInterval="90" Alarm1Latching="1" LogThreshold="2.5" PIDCorrectionFactor="1.4"><Characterisation SensorID="2001"/></Channel>
-                    <Channel Index="2" Bay="2" Gas="O2" SensorID="1003" Range="25" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14" BumpDue="2023-07-22" SensorType="GasProO2"><Characterisation SensorID="1003"/></Channel>
-                    <Channel Index="3" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="4" Gas="" SensorID="0" Range="100"/>
-                    <Channel Index="5" Gas="" SensorID="0" Range="100"/>
-                </Instrument>
-        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
-        d.GetIDData()
-        AppGlobals.ActiveDevice = d
-        Return d
-    End Function
-
     ''' <summary>The Service page in a shown window, at its home tiles.</summary>
     Friend Shared Function OpenService(ByRef pg As PortablesPro.pgServicing) As Form
         IO.Directory.CreateDirectory(TestSupport.DataFolder)
@@ -46,35 +31,15 @@ Public Class ServiceWizardsTests
         s.btnNext.PerformClick()
     End Sub
 
-    Private Shared BoxTimer As Timer
-
-    ''' <summary>No answerer or connected instrument outlives its test.</summary>
+    ''' <summary>No connected instrument outlives its test.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        BoxTimer?.Stop()
-        BoxTimer = Nothing
         Connected.ForEach(Sub(x) x.Remove())
         Connected.Clear()
     End Sub
 
-    ''' <summary>Answers the next message boxes with r, and collects their texts.</summary>
-    Friend Shared Function AnswerBoxes(r As DialogResult) As List(Of String)
-        Dim texts As New List(Of String)
-        If BoxTimer IsNot Nothing Then BoxTimer.Stop()
-        Dim t As New Timer With {.Interval = 50}
-        BoxTimer = t
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.OfType(Of MessageBoxForm)().ToList()
-                                   texts.Add(f.lblText.Text)
-                                   f.DialogResult = r
-                               Next
-                           End Sub
-        t.Start()
-        Return texts
-    End Function
-
     <Fact>
     Public Sub HomeShowsTheUnlicensedTilesAndATileOpensItsWizard()
-        ServicePagesTests.MakeT4()
+        MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             Dim home = CType(pg.HomePage, PortablesPro.pgServiceHome)
@@ -94,7 +59,7 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub SetSerialWritesTheInstrumentAndHistoryListsIt()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             pg.SetPage(New PortablesPro.wzdSerial(pg))
@@ -148,7 +113,7 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub FirmwareProgramsTheFileAndRefusesAnotherFamily()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim fw = IO.Path.Combine(TestSupport.DataFolder, "T4_140.fw")
         IO.Directory.CreateDirectory(TestSupport.DataFolder)
         IO.File.WriteAllText(fw, "<Firmware Family=""T4"" Version=""1.40""/>")
@@ -194,18 +159,12 @@ Public Class ServiceWizardsTests
     Public Sub GasProPumpRefusesAnInstrumentWithoutPump()
         MakeGasPro(pumped:=0)
         Dim pg As PortablesPro.pgServicing = Nothing
-        Using OpenService(pg)
+        Using f = OpenService(pg), box As New BoxAnswerer
             pg.SetPage(New PortablesPro.wzdGasProPump(pg))
-            Dim boxes = AnswerBoxes(DialogResult.OK)
             Scan(pg)
             Assert.IsType(Of swpCommonScan)(Page(pg))
-            Assert.Equal({AppGlobals.ActiveLanguage.LoadString("NoPumpFitted")}, boxes)
+            Assert.Equal({AppGlobals.ActiveLanguage.LoadString("NoPumpFitted")}, box.Texts)
         End Using
-    End Sub
-
-    ''' <summary>Clicks a button the licence keeps hidden.</summary>
-    Friend Shared Sub Click(b As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -220,13 +179,18 @@ Public Class ServiceWizardsTests
             WaitFor(Function() act.btnNext.Visible)
             Assert.Equal(82.5F, New UserDatabaseComms().GetBatteryDetails("GP-000777").First().AgeScaler)
             act.btnNext.PerformClick()
+            Assert.Same(act, Page(pg))          ' after Extract the wizard stays on the action page
             ' The new battery: initialise it, then load the extracted data.
             d.Instrument.SetAttributeValue("BatteryScaler", 100)
+            pg.SetPage(New PortablesPro.wzdGasProBattery(pg))
+            Scan(pg)
+            CType(Page(pg), PortablesPro.swpBatteryOption).srvRestore.PerformClick()
             Dim sel = CType(Page(pg), PortablesPro.swpBatterySelectScaler)
             Assert.Equal(82.5F, sel.cmbScaler.SelectedItem)
             ' Its Next button needs the BatteryPack licence: pressed from behind the check.
             Assert.False(sel.btnNext.Visible)
             Click(sel.btnNext)
+            act = CType(Page(pg), PortablesPro.swpBatteryAction)
             WaitFor(Function() act.btnNext.Visible AndAlso act.PageResult)
             Assert.Equal("82.5", d.Instrument.@BatteryScaler)
             act.btnNext.PerformClick()
@@ -261,7 +225,7 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub ReplaceMainBoardExtractsTheOldBoardAndReloadsItIntoTheNewOne()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             Dim w As New PortablesPro.wzdReplaceHarmonyMainBoard(pg)
@@ -296,6 +260,7 @@ Public Class ServiceWizardsTests
     <Fact>
     Public Sub FirmwareOnAGasProGoesThroughBoardReplacementKeepingItsSettings()
         Dim d = MakeGasPro()
+        Node(d, "Channel", 1).SetAttributeValue("Sensitivity", 12.5) : Node(d, "Channel", 1).SetAttributeValue("ZeroADC", 1010)
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             pg.SetPage(New PortablesPro.wzdFirmware(pg))
@@ -337,7 +302,7 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub AddSensorToAnEmptyBayWritesItThenAlarmLevelsThenOffersCalibration()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             pg.SetPage(New PortablesPro.wzdAddSensor(pg))
@@ -355,7 +320,7 @@ Public Class ServiceWizardsTests
             wr.btnNext.PerformClick()
             Dim bay3 = d.Instrument.Elements("Channel").First(Function(c) c.@Bay = "3")
             Assert.Equal(item.SensorType, CInt([Enum].Parse(GetType(Renriren.Device.Device.Harmony.BAYTYPE), bay3.@SensorType)))
-            Dim ch3 = ServicePagesTests.Node(d, "Channel", 3)
+            Dim ch3 = Node(d, "Channel", 3)
             Assert.Equal({"3", gasId.ToString(), gasId.ToString(), "1"}, {ch3.@Bay, ch3.@SensorID, ch3.<Characterisation>.@SensorID, d.Instrument.@TEST_GAS_ENABLE})
             Dim al = CType(Page(pg), PortablesPro.swpAlarmLevels)
             al.btnNext.PerformClick()
@@ -367,7 +332,7 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub RemoveSensorClearsTheBayThenOffersCalibration()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             pg.SetPage(New PortablesPro.wzdRemoveSensor(pg))
@@ -380,9 +345,9 @@ Public Class ServiceWizardsTests
             WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             Assert.DoesNotContain(d.Instrument.Elements("Channel"), Function(c) c.@Bay = "1")
-            Assert.Equal("0", ServicePagesTests.Node(d, "Channel", 1).@SensorID)
-            Assert.Equal("0", ServicePagesTests.Node(d, "Channel", 1).<Characterisation>.@SensorID)
-            Assert.Equal("t4_flam", ServicePagesTests.Node(d, "Channel", 4).@SensorType)
+            Assert.Equal("0", Node(d, "Channel", 1).@SensorID)
+            Assert.Equal("0", Node(d, "Channel", 1).<Characterisation>.@SensorID)
+            Assert.Equal("t4_flam", Node(d, "Channel", 4).@SensorType)
             wr.btnNext.PerformClick()
             Assert.Equal(PortablesPro.swpSelectT4Sensors.SelectType.AlsoSelectForCal, CType(Page(pg), PortablesPro.swpSelectT4Sensors).SelectionType)
         End Using
@@ -393,24 +358,22 @@ Public Class ServiceWizardsTests
         Dim d = MakeGasPro()
         d.Instrument.SetAttributeValue("Clandestine", "True")
         Dim pg As PortablesPro.pgServicing = Nothing
-        Using OpenService(pg)
+        Using f = OpenService(pg), box As New BoxAnswerer
             pg.SetPage(New PortablesPro.wzdAddSensor(pg))
             CType(Page(pg), PortablesPro.swpInfoPage).srvContinue.PerformClick()
-            Dim boxes = AnswerBoxes(DialogResult.OK)
             Scan(pg)
             Assert.IsType(Of swpCommonScan)(Page(pg))
-            Assert.Equal({AppGlobals.ActiveLanguage.LoadString("ClandestineInvalidScreen")}, boxes)
+            Assert.Equal({AppGlobals.ActiveLanguage.LoadString("ClandestineInvalidScreen")}, box.Texts)
         End Using
     End Sub
 
     <Fact>
     Public Sub PerformCalibrationOnAT4ZeroesCalibratesWritesDueDatesAndReports()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim lang = AppGlobals.ActiveLanguage
         Dim pg As PortablesPro.pgServicing = Nothing
-        Using OpenService(pg)
-            ' Any message (e.g. gas still applied) is acknowledged.
-            AnswerBoxes(DialogResult.OK)
+        ' Any message (e.g. gas still applied) is acknowledged.
+        Using f = OpenService(pg), box As New BoxAnswerer
             Dim w As New PortablesPro.wzdPerformCal(pg)
             pg.SetPage(w)
             Scan(pg)
@@ -461,7 +424,7 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub ReplaceT4SensorBoardReadoptsTheSensorsOnTheNewBoard()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
             pg.SetPage(New PortablesPro.wzdReplaceT4SensorBoard(pg))
@@ -484,9 +447,9 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub ReplaceSensorPutsTheNewGasInTheChannelAndTheSummaryShowsIt()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         ' Bay 2 holds a CO sensor; an O2 sensor takes its place.
-        Dim ch2 = ServicePagesTests.Node(d, "Channel", 2)
+        Dim ch2 = Node(d, "Channel", 2)
         ch2.SetAttributeValue("Gas", "CO") : ch2.SetAttributeValue("SensorID", 1002) : ch2.SetAttributeValue("Units", "ppm")
         ch2.SetAttributeValue("Range", 500) : ch2.SetAttributeValue("Decimals", 0)
         Dim pg As PortablesPro.pgServicing = Nothing
@@ -536,18 +499,18 @@ Public Class ServiceWizardsTests
             WaitFor(Function() wr.btnNext.Visible)
             Assert.True(wr.PageResult)
             wr.btnNext.PerformClick()
-            Assert.Equal(gasId.ToString(), ServicePagesTests.Node(d, "Channel", 1).@SensorID)
+            Assert.Equal(gasId.ToString(), Node(d, "Channel", 1).@SensorID)
             Dim al = CType(Page(pg), PortablesPro.swpAlarmLevels)
             al.nudOne1.Value = 3
             al.btnNext.PerformClick()
             WaitFor(Function() Not TypeOf Page(pg) Is PortablesPro.swpAlarmLevels)
         End Using
-        Assert.Equal("3", ServicePagesTests.Node(d, "Channel", 1).@Alarm1)
+        Assert.Equal("3", Node(d, "Channel", 1).@Alarm1)
     End Sub
 
     <Fact>
     Public Sub ReplaceMainBoardFromDefaultsTakesTheEnteredSerialAndTheFittedSensors()
-        Dim d = ServicePagesTests.MakeT4()
+        Dim d = MakeT4()
         Dim pg As PortablesPro.pgServicing = Nothing
         Dim gasId As Integer
         Using OpenService(pg)
@@ -580,7 +543,7 @@ Public Class ServiceWizardsTests
     Public Sub PerformCalibrationOffersEachFamilyItsOwnSensorPage()
         Dim pg As PortablesPro.pgServicing = Nothing
         Using OpenService(pg)
-            ServicePagesTests.MakeT3()
+            MakeT3()
             pg.SetPage(New PortablesPro.wzdPerformCal(pg))
             Scan(pg)
             Assert.IsType(Of PortablesPro.swpSelectTetraSensors)(Page(pg))
@@ -608,8 +571,7 @@ Public Class ServiceWizardsTests
         Dim d = MakeGasPro()
         Dim lang = AppGlobals.ActiveLanguage
         Dim pg As PortablesPro.pgServicing = Nothing
-        Using OpenService(pg)
-            AnswerBoxes(DialogResult.OK)
+        Using f = OpenService(pg), box As New BoxAnswerer
             Dim w As New PortablesPro.wzdPerformCal(pg)
             pg.SetPage(w)
             Scan(pg)
@@ -646,11 +608,10 @@ Public Class ServiceWizardsTests
 
     <Fact>
     Public Sub PerformCalibrationOnAT3ZeroesAndCalibratesThroughTheTetraPages()
-        Dim d = ServicePagesTests.MakeT3()
+        Dim d = MakeT3()
         Dim lang = AppGlobals.ActiveLanguage
         Dim pg As PortablesPro.pgServicing = Nothing
-        Using OpenService(pg)
-            AnswerBoxes(DialogResult.OK)
+        Using f = OpenService(pg), box As New BoxAnswerer
             Dim w As New PortablesPro.wzdPerformCal(pg)
             pg.SetPage(w)
             Scan(pg)
@@ -676,6 +637,10 @@ Public Class ServiceWizardsTests
             WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDatesTetra, 40)
             CType(Page(pg), PortablesPro.swpCalDueDatesTetra).btnNext.PerformClick()
             WaitFor(Function() TypeOf Page(pg) Is swpReportPage, 40)
+            ' H2S, zeroed but not ticked on the gas page, is reported as not tested, with its due date.
+            Dim rows = CType(Page(pg), swpReportPage).lvReport.Items.Cast(Of ListViewItem)().ToList()
+            Assert.Equal({"CO", "H2S", "O2"}, rows.Select(Function(i) i.Text))
+            Assert.Equal({"-9999", #11/14/2023#.ToShortDateString()}, {rows(1).SubItems(1).Text, rows(1).SubItems(5).Text})
             Assert.Equal(0, w.Data.SensorCals(0).CalResult)
             Assert.InRange(w.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
             Assert.Equal(100.0F, w.Data.DataContainers(0).PostCal, 0)

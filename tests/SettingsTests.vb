@@ -4,26 +4,6 @@ Imports ConfigurableConnection
 
 <Collection("Connection file")>
 Public Class SettingsTests
-    ''' <summary>Answers every message box that opens with its first button and keeps its text.</summary>
-    Friend Class BoxAnswerer
-        Implements IDisposable
-        Public ReadOnly Texts As New List(Of String)
-        Private WithEvents T As New Timer With {.Interval = 50, .Enabled = True}
-        Private ReadOnly Answer As DialogResult
-        Public Sub New(Optional answer As DialogResult = DialogResult.OK)
-            Me.Answer = answer
-        End Sub
-        Private Sub Tick() Handles T.Tick
-            For Each f In Application.OpenForms.OfType(Of MessageBoxForm).ToList()
-                Texts.Add(f.lblText.Text)
-                f.DialogResult = Answer
-            Next
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            T.Dispose()
-        End Sub
-    End Class
-
     Private Shared Sub Click(dlg As Form, handler As String)
         dlg.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dlg, {Nothing, EventArgs.Empty})
     End Sub

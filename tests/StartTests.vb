@@ -7,7 +7,7 @@ Public Class StartTests
         Dim s = AppGlobals.AppSettings     ' scan every port and rate, pick nothing by itself
         s.ScanAllPorts = True : s.StopScanOnFirst = False : s.AutoAcceptFirst = False
         s.BaudRates = New List(Of String) From {"9600", "14400", "19200", "28800", "38400"}
-        Using box As New SettingsTests.BoxAnswerer(DialogResult.No), f = ShowMain(True)
+        Using box As New BoxAnswerer(DialogResult.No), f = ShowMain(True)
             WaitFor(Function() f.Devices.Count = 3)
             Assert.Equal({"T3-100234", "T4-204518", "GP-310077"}, f.Devices.Select(Function(d) d.Serial).ToArray())
             Assert.Equal({"T3", "T4", "GasPro"}, f.Devices.Select(Function(d) d.GetType().Name).ToArray())
@@ -36,7 +36,7 @@ Public Class StartTests
     <Fact>
     Public Sub ASecondLaunchIsToldAnotherCopyRuns()
         Dim app As New PortablesPro.My.MyApplication
-        Using box As New SettingsTests.BoxAnswerer
+        Using box As New BoxAnswerer
             app.GetType().GetMethod("MyApplication_StartupNextInstance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, {Nothing, Nothing})
             Assert.Equal({PortablesPro.AppGlobalsModule.LoadStr("OneInstance")}, box.Texts.ToArray())
         End Using
@@ -45,7 +45,7 @@ Public Class StartTests
     <Fact>
     Public Sub ACrashIsLoggedReportedAndRemembered()
         Dim app As New PortablesPro.My.MyApplication
-        Using box As New SettingsTests.BoxAnswerer(DialogResult.Yes)
+        Using box As New BoxAnswerer(DialogResult.Yes)
             Dim ex As New InvalidOperationException("boom at start")
             app.GetType().GetMethod("MyApplication_UnhandledException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, {Nothing, New Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs(True, ex)})
             Assert.Equal({PortablesPro.AppGlobalsModule.LoadStr("ClosedAbnormally")}, box.Texts.ToArray())

@@ -132,8 +132,8 @@ Partial Public Class dlgSettings
 
         'Select baud rates
         For i As Integer = 0 To lstBaud.Items.Count - 1
-            ' Every listed rate starts checked whatever BaudRates holds, so saving without changes
-            ' stores all five rates.
+            ' A listed rate starts checked only when BaudRates holds it, so saving without changes
+            ' stores the saved rates that are listed.
             lstBaud.Items(i).Checked = AppSettings.BaudRates.Contains(lstBaud.Items(i).Text)
         Next
 
@@ -243,7 +243,7 @@ Partial Public Class dlgSettings
         'Check directory exists
         If Not System.IO.Directory.Exists(txtOutput.Text) Then
             CrowconMessageBox(Me, LoadStr("NoOutputFolder"), LoadStr("Information"), MessageBoxButtons.OK, My.Resources.ic_warning_amber_18dp, False, "")
-            ' The tab indices 0, 1 and 4 must follow the page order, or the jump lands away from
+            ' The tab indices 0, 1 and 3 must follow the page order, or the jump lands away from
             ' the field that failed.
             tcSettings.SelectedIndex = 0
             txtOutput.Focus()

@@ -458,7 +458,7 @@ Public Class pgCalibrate
                 If idx <= CType(Device, Portable).ChannelCount Then
                     If CType(CType(Device, Portable).Channels(idx - 1), HarmonyChannel).SensorID > 0 Then InUse = True
                 End If
-            Case DeviceType.T3, DeviceType.T3v2, DeviceType.Quattro
+            Case DeviceType.T3, DeviceType.Quattro
                 If idx <= CType(Device, Portable).ChannelCount Then
                     If CType(Device, TetraBase).TetraChannel(idx - 1).SensorID > 0 Then InUse = True
                 End If

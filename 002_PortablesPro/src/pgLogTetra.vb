@@ -435,7 +435,7 @@ Public Class pgLogTetra
                 Dim ser As pgLogging.GasSeries = newSect.GetSeries(N, U, i)
 
                 'Set the series colour.
-                ser.Colour = AppSettings.ChartGasColour(i)
+                ser.Colour = AppSettings.ChartGasColour(i + 1)
 
                 For Each datalog As TetraBase.LoggingData.TetraDataLogItem In subsect.Items
                     Dim value = datalog.Value(i)

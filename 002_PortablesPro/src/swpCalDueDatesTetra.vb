@@ -389,6 +389,7 @@ Public Class swpCalDueDatesTetra
                 If AppGlobalsModule.ActiveDevice.SetCalDueDate(tChan.Index, Now()) = False Then
                     Exit Sub
                 End If
+                Wizard.Data.DataContainers(i).CalDue = CalcDate(tChan.CalDueDate)
                 Continue For
             End If
 

@@ -299,7 +299,7 @@ Public Class swpPerformZeroCalTetra
 
                 ' A channel that exists but has no calibration requested still gets a data record.
                 ' It holds -9999 for the levels and readings and a Result of -1.
-                If chanExists And calsDue = False AndAlso Wizard.Data.SensorCals(idx) Is Nothing Then
+                If chanExists And calsDue = False Then
                     Wizard.Data.DataContainers(idx) = New CalDataContainer
                     Wizard.Data.DataContainers(idx).AlarmOne = chan.Alarm1Level
                     Wizard.Data.DataContainers(idx).AlarmTwo = chan.Alarm2Level

@@ -87,9 +87,6 @@ Partial Public Class wzdGasProBattery
         ' servicing home page.
         If BatteryActionPage.PageAction <> BatteryAction.Extract Then
             MyBase.ServicePage.GoHome()
-        Else
-            ' After Extract (the battery is then changed) the extracted data can be restored.
-            SetPage(SelectScalerPage)
         End If
     End Sub
 

@@ -10,7 +10,6 @@ Namespace Renriren.Controls
 
         ''' <summary>Nothing while running; then whether the write succeeded.</summary>
         Public ReadOnly Property Success As Boolean?
-        Public ReadOnly Property Message As String = ""
 
         Public Sub New()
             Size = New Size(420, 300)
@@ -34,10 +33,9 @@ Namespace Renriren.Controls
 
         ''' <summary>Shows the result (a text id or text already translated) and lets the user close the dialog.</summary>
         Public Sub SetResult(msg As String, success As Boolean)
-            _Message = AppGlobals.ActiveLanguage.LoadString(msg)
             _Success = success
             If success Then prgSteps.Value = prgSteps.Maximum
-            lstSteps.Items.Add(_Message)
+            lstSteps.Items.Add(AppGlobals.ActiveLanguage.LoadString(msg))
             btnOK.Enabled = True
             btnOK.Focus()
         End Sub

@@ -2,7 +2,7 @@
 Imports System.Drawing.Imaging
 
 Namespace Renriren.Controls
-    Partial Public Class AppGlobals
+    Public Class AppGlobals
         Private Shared _Settings As Settings
         Private Shared _Language As Language
         Private Shared ReadOnly _License As New LicenseManager
@@ -114,10 +114,27 @@ Namespace Renriren.Controls
         Public Shared Function GetCRC(bytes As Byte()) As UShort
             Return Renriren.Device.AppGlobals.GetCRC(bytes)
         End Function
+
+        ''' <summary>A picture of an instrument family: its name on a blank tile.</summary>
+        Public Shared Function GetDeviceImage(t As Renriren.Device.DeviceType, size As AppGlobalsModule.ImageSize, grey As Boolean) As Image
+            Dim px As Integer = If(size = AppGlobalsModule.ImageSize.Huge, 128, 48)
+            Dim bmp As New Bitmap(px, px)
+            Using g = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                TextRenderer.DrawText(g, AppGlobalsModule.GetFriendlyName(t), New Font("Segoe UI", px \ 8), New Rectangle(0, 0, px, px), If(grey, Color.Gray, Color.Black))
+            End Using
+            Return bmp
+        End Function
         Public Shared ReadOnly Property Sidebar As New SidebarPanel
     End Class
 
     Public Module AppGlobalsModule
+        Public Enum ImageSize
+            Small
+            Large
+            Huge
+        End Enum
+
         Public ReadOnly Property AppLicenseManager As LicenseManager
             Get
                 Return AppGlobals.LicenseManager
@@ -164,11 +181,9 @@ Namespace Renriren.Controls
         End Function
     End Module
 
-    ''' <summary>The program hands the framework a key made from its name at start; the stand-in keeps it.</summary>
+    ''' <summary>The program hands the framework a key made from its name at start; the stand-in has no use for it.</summary>
     Public Class HandShakeObject
-        Public Shared Property Key As String
         Public Sub New(key As String)
-            HandShakeObject.Key = key
         End Sub
     End Class
 End Namespace

@@ -73,7 +73,7 @@ Namespace Renriren.Controls
         Public Property ChartColours As New List(Of String)
         Private _ChartGasColour As Color()
 
-        ''' <summary>The channels' colours: the live chart counts channels from 1, the data-log charts and the
+        ''' <summary>The channels' colours: the live chart and the data-log charts count channels from 1, the
         ''' calibration wizards from 0.</summary>
         Public ReadOnly Property ChartGasColour As Color()
             Get

@@ -103,7 +103,7 @@ Namespace Renriren.Device
         End Function
 
         Public Function CalcSecs(d As Date) As UInteger
-            Return CUInt(Math.Max(0, (d - #1/1/1970#).TotalSeconds))
+            Return CUInt(Math.Max(0, AppGlobals.CalcSecs(d)))
         End Function
     End Module
 

@@ -289,25 +289,4 @@ Namespace Renriren.Controls
             config.LoadDefaults()
         End Sub
     End Class
-
-    Partial Public Class AppGlobals
-        ''' <summary>A picture of an instrument family: its name on a blank tile.</summary>
-        Public Shared Function GetDeviceImage(t As Renriren.Device.DeviceType, size As AppGlobalsModule.ImageSize, grey As Boolean) As Image
-            Dim px As Integer = If(size = AppGlobalsModule.ImageSize.Huge, 128, 48)
-            Dim bmp As New Bitmap(px, px)
-            Using g = Graphics.FromImage(bmp)
-                g.Clear(Color.White)
-                TextRenderer.DrawText(g, AppGlobalsModule.GetFriendlyName(t), New Font("Segoe UI", px \ 8), New Rectangle(0, 0, px, px), If(grey, Color.Gray, Color.Black))
-            End Using
-            Return bmp
-        End Function
-    End Class
-
-    Partial Public Module AppGlobalsModule
-        Public Enum ImageSize
-            Small
-            Large
-            Huge
-        End Enum
-    End Module
 End Namespace

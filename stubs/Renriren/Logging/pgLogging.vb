@@ -245,7 +245,7 @@ Namespace Renriren.Controls
                     For j = 0 To Math.Min(chans.Count, v.Length) - 1
                         Dim index As Integer = If(type = DeviceType.GasPro OrElse type = DeviceType.T4, j + 1, j)
                         Dim ser = sect.GetSeries(chans(j).@Name, chans(j).@Units, index)
-                        ser.Colour = AppGlobals.AppSettings.ChartGasColour(index)
+                        ser.Colour = AppGlobals.AppSettings.ChartGasColour(j + 1)
                         ser.AddPoint(time, Single.Parse(v(j), Globalization.CultureInfo.InvariantCulture))
                     Next
                     time = time.AddSeconds(CInt(If(s.@Interval, "60")))
