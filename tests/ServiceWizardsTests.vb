@@ -680,7 +680,7 @@ Public Class ServiceWizardsTests
             ' H2S, zeroed but not ticked on the gas page, is reported as not tested, with its due date.
             Dim rows = CType(Page(pg), swpReportPage).lvReport.Items.Cast(Of ListViewItem)().ToList()
             Assert.Equal({"CO", "H2S", "O2"}, rows.Select(Function(i) i.Text))
-            Assert.Equal({"-9999", #11/14/2023#.ToShortDateString()}, {rows(1).SubItems(1).Text, rows(1).SubItems(5).Text})
+            Assert.Equal({"-9999", lang.LoadString("NotTested"), #11/14/2023#.ToShortDateString()}, {rows(1).SubItems(1).Text, rows(1).SubItems(4).Text, rows(1).SubItems(5).Text})
             Assert.Equal(0, w.Data.SensorCals(0).CalResult)
             Assert.InRange(w.Data.SensorCals(0).ZeroADC, 999.0F, 1001.0F)
             Assert.Equal(100.0F, w.Data.DataContainers(0).PostCal, 0)
