@@ -571,36 +571,45 @@ Public Class ServiceWizardsTests
         End Using
     End Sub
 
+    ''' <summary>Runs Perform calibration on the active Gas-Pro until the calibration has a result: channel index
+    ''' ticked at level, zeroed (on ambient air where the wizard asks), ticked on the gas page, and the gas applied to
+    ''' chan while the page calibrates, then put back.</summary>
+    Private Shared Function CalibrateGasPro(pg As pgServicing, index As Integer, level As Decimal, chan As XElement) As PortablesPro.wzdPerformCal
+        Dim lang = AppGlobals.ActiveLanguage
+        Dim w As New PortablesPro.wzdPerformCal(pg)
+        pg.SetPage(w)
+        Scan(pg)
+        Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+        Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = index)
+        item.Checked = True
+        item.nudLevel.Value = level
+        sel.btnNext.PerformClick()
+        If TypeOf Page(pg) Is PortablesPro.swpBackgroundGas Then CType(Page(pg), PortablesPro.swpBackgroundGas).srvAmbient.PerformClick()
+        Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+        WaitFor(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), 40)
+        zero.btnZero.PerformClick()
+        WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), 40)
+        zero.btnZero.PerformClick()
+        Dim gas = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
+        Assert.Equal(PortablesPro.swpSelectGasProSensors.SelectType.SelectGas, gas.SelectionType)
+        FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = index).Checked = True
+        gas.btnNext.PerformClick()
+        Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
+        ' The user applies the test gas.
+        Dim air = chan.@Applied
+        chan.SetAttributeValue("Applied", level)
+        WaitFor(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), 40)
+        chan.SetAttributeValue("Applied", air)
+        Return w
+    End Function
+
     <Fact>
     Public Sub PerformCalibrationOnAGasProChoosesTheGasAfterTheZero()
         Dim d = MakeGasPro()
-        Dim lang = AppGlobals.ActiveLanguage
         Dim pg As PortablesPro.pgServicing = Nothing
         Using f = OpenService(pg), box As New BoxAnswerer
-            Dim w As New PortablesPro.wzdPerformCal(pg)
-            pg.SetPage(w)
-            Scan(pg)
-            Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
-            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
-            item.Checked = True
-            item.nudLevel.Value = 50
-            sel.btnNext.PerformClick()
-            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
-            WaitFor(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), 40)
-            zero.btnZero.PerformClick()
-            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), 40)
-            zero.btnZero.PerformClick()
-            Dim gas = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
-            Assert.Equal(PortablesPro.swpSelectGasProSensors.SelectType.SelectGas, gas.SelectionType)
-            Dim g = FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 1)
-            g.Checked = True
-            gas.btnNext.PerformClick()
-            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
-            ' The user applies the test gas.
-            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", 50)
-            WaitFor(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), 40)
-            d.Instrument.Elements("Channel").First().SetAttributeValue("Applied", Nothing)
-            cal.btnZero.PerformClick()
+            Dim w = CalibrateGasPro(pg, 1, 50, d.Instrument.Elements("Channel").First())
+            CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony).btnZero.PerformClick()
             WaitFor(Function() TypeOf Page(pg) Is PortablesPro.swpCalDueDates, 40)
             CType(Page(pg), PortablesPro.swpCalDueDates).btnNext.PerformClick()
             WaitFor(Function() TypeOf Page(pg) Is swpReportPage, 40)
@@ -617,31 +626,9 @@ Public Class ServiceWizardsTests
         Dim co2 = d.Instrument.Elements("Channel").Single(Function(c) c.@Gas = "CO2")
         co2.SetAttributeValue("Response", 1100)
         AppGlobals.ActiveDevice = d
-        Dim lang = AppGlobals.ActiveLanguage
         Dim pg As PortablesPro.pgServicing = Nothing
         Using f = OpenService(pg), box As New BoxAnswerer
-            Dim w As New PortablesPro.wzdPerformCal(pg)
-            pg.SetPage(w)
-            Scan(pg)
-            Dim sel = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
-            Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 4)
-            item.Checked = True
-            item.nudLevel.Value = 2.5D
-            sel.btnNext.PerformClick()
-            CType(Page(pg), PortablesPro.swpBackgroundGas).srvAmbient.PerformClick()
-            Dim zero = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
-            WaitFor(Function() zero.btnZero.Visible AndAlso zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Zero"), 40)
-            zero.btnZero.PerformClick()
-            WaitFor(Function() zero.btnZero.Enabled AndAlso zero.btnZero.Text = lang.LoadString("Next"), 40)
-            zero.btnZero.PerformClick()
-            Dim gas = CType(Page(pg), PortablesPro.swpSelectGasProSensors)
-            FindAll(Of PortablesPro.CalSensorItem)(gas).Single(Function(i) i.Index = 4).Checked = True
-            gas.btnNext.PerformClick()
-            Dim cal = CType(Page(pg), PortablesPro.swpPerformZeroCalHarmony)
-            co2.SetAttributeValue("Applied", 2.5)
-            WaitFor(Function() cal.btnZero.Visible AndAlso cal.btnZero.Text = lang.LoadString("Next"), 40)
-            co2.SetAttributeValue("Applied", 0.04)
-            Assert.Equal(0, w.Data.SensorCals(3).CalResult)
+            Assert.Equal(0, CalibrateGasPro(pg, 4, 2.5D, co2).Data.SensorCals(3).CalResult)
         End Using
         Assert.InRange(CDbl(co2.@Sensitivity), 1099, 1101)
     End Sub

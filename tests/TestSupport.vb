@@ -79,15 +79,29 @@ Public Module TestSupport
     ''' <summary>A simulated instrument read as a scan reads it: a fresh copy of the instruments file's one of the
     ''' family, or the one this XML gives, with this serial.</summary>
     Friend Function Instrument(family As String, Optional serial As String = Nothing, Optional xml As String = Nothing) As Portable
-        Dim dev As Portable = Simulator.Create(CType([Enum].Parse(GetType(DeviceType), family), DeviceType))
-        dev.Instrument = If(xml Is Nothing, New XElement(Simulator.Instruments.Root.Elements("Instrument").First(Function(x) x.@Family = family)), XElement.Parse(xml))
-        If serial IsNot Nothing Then dev.Instrument.SetAttributeValue("Serial", serial)
+        Dim x = If(xml Is Nothing, New XElement(Simulator.Instruments.Root.Elements("Instrument").First(Function(i) i.@Family = family)), XElement.Parse(xml))
+        If serial IsNot Nothing Then x.SetAttributeValue("Serial", serial)
+        Return Read(x)
+    End Function
+
+    ''' <summary>The simulated instrument x read as a scan reads it.</summary>
+    Private Function Read(x As XElement) As Portable
+        Dim dev As Portable = Simulator.Create(CType([Enum].Parse(GetType(DeviceType), x.@Family), DeviceType))
+        dev.Instrument = x
         dev.GetIDData()
         Return dev
     End Function
 
     Friend Function Node(d As Portable, kind As String, idx As Integer) As XElement
         Return d.Instrument.Elements(kind).First(Function(e) CInt(e.@Index) = idx)
+    End Function
+
+    ''' <summary>The simulated instrument x, read as a scan reads it, made the active instrument (with a main window).</summary>
+    Private Function Activate(x As XElement) As Portable
+        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
+        Dim d = Read(x)
+        AppGlobals.ActiveDevice = d
+        Return d
     End Function
 
     ''' <summary>A simulated T4, the active instrument: bays 1, 2 and 4 fitted (H2S, O2, CH4), bay 3 empty.</summary>
@@ -98,11 +112,7 @@ Public Module TestSupport
                     <Channel Index="3" Gas="" SensorID="0" Range="100"/>
                     <Channel Index="4" Bay="4" Gas="CH4" SensorID="1004" Range="100" Units="%LEL" BumpTestLevel="50" BumpStabTime="2" Alarm1Type="1" Alarm2Type="1" Alarm1="20" Alarm2="40" CalDue="2023-11-14" SensorType="t4_flam"/>
                 </Instrument>
-        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
-        Dim d As New T4 With {.Type = DeviceType.T4, .Instrument = x}
-        d.GetIDData()
-        AppGlobals.ActiveDevice = d
-        Return d
+        Return CType(Activate(x), T4)
     End Function
 
     ''' <summary>A simulated T3, the active instrument, with three sensors (CO, H2S, O2) and a 90-day calibration interval.</summary>
@@ -113,11 +123,7 @@ Public Module TestSupport
                     <Channel Index="3" Gas="O2" SensorID="1" SensorType="3" Units="%VOL" Range="25" BumpTestLevel="18" CleanAir="20.9" Alarm2Type="1" Alarm1="19" Alarm2="23.5" CalDue="2023-11-14"/>
                     <Channel Index="4" Gas="" SensorID="0" SensorType="0"/>
                 </Instrument>
-        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
-        Dim d As New T3 With {.Type = DeviceType.T3, .Instrument = x}
-        d.GetIDData()
-        AppGlobals.ActiveDevice = d
-        Return d
+        Return CType(Activate(x), T3)
     End Function
 
     ''' <summary>A simulated Gas-Pro, the active instrument, with a pump: bay 1 flam (ch 1), bay 2 O2 (ch 2), bay 3
@@ -130,10 +136,6 @@ Public Module TestSupport
                     <Channel Index="4" Bay="4" Gas="H2S" SensorID="1001" Range="100" Units="ppm" BumpTestLevel="25" Alarm1Type="1" Alarm2Type="1" Alarm1="5" Alarm2="10" CalDue="2023-11-14" SensorType="GasProDUAL"/>
                     <Channel Index="5" Gas="" SensorID="0" Range="100"/>
                 </Instrument>
-        If AppGlobals.MainForm Is Nothing Then AppGlobals.MainForm = New frmMain With {.Size = New Size(1400, 900)}
-        Dim d As New GasPro With {.Type = DeviceType.GasPro, .Instrument = x}
-        d.GetIDData()
-        AppGlobals.ActiveDevice = d
-        Return d
+        Return CType(Activate(x), GasPro)
     End Function
 End Module

@@ -89,8 +89,7 @@ Namespace Renriren.Controls
         ''' <summary>A page whose sections hold controls past its right edge scrolls sideways to them, as WinForms AutoScroll
         ''' does (Mono's scrolls only as wide as the page's docked sections).</summary>
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
-            Dim right = AllSections(Me).SelectMany(Function(s) s.Controls.Cast(Of Control)).Where(Function(c) c.Visible AndAlso c.Dock = DockStyle.None).Select(Function(c) c.Right).DefaultIfEmpty().Max()
-            If AutoScroll Then AutoScrollMinSize = New Size(right, 0)
+            If AutoScroll Then AutoScrollMinSize = New Size(AllSections(Me).SelectMany(Function(s) s.Controls.Cast(Of Control)).Where(Function(c) c.Visible AndAlso c.Dock = DockStyle.None).Select(Function(c) c.Right).DefaultIfEmpty().Max(), 0)
             MyBase.OnLayout(e)
         End Sub
 

@@ -206,8 +206,9 @@ Namespace Renriren.Device
         Public Sub LoadDefaults()
             Channels.Clear() : Bays.Clear()
             Dim ids = If(TypeOf Me Is GasPro, {1015, 1014, 1008, 2002, 1009}, {1001, 1003, 1002, 1004})
+            Dim gases = GasDatabaseComms.GasFile().Elements("Gas").ToList()
             For i As Integer = 1 To ids.Length
-                Dim g = GasDatabaseComms.GasFile().Elements("Gas").First(Function(x) CInt(x.@ID) = ids(i - 1))
+                Dim g = gases.First(Function(x) CInt(x.@ID) = ids(i - 1))
                 Channels.Add(New HarmonyChannel With {.Parent = Me, .Index = i, .Range = CSng(Sim.Num(g, "Range")),
                     .Alarm1Level = CSng(Sim.Num(g, "Alarm1")), .Alarm1Type = CInt(Sim.Num(g, "Alarm1Dir")), .Alarm1Latching = CInt(Sim.Num(g, "Alarm1Latch")),
                     .Alarm2Level = CSng(Sim.Num(g, "Alarm2")), .Alarm2Type = CInt(Sim.Num(g, "Alarm2Dir")), .STWA = CSng(Sim.Num(g, "STWA")), .LTWA = CSng(Sim.Num(g, "LTWA"))})
