@@ -183,13 +183,7 @@ Public Class LoggingTests
         Dim h2s = sect.Series.Values.First(Function(s) s.Name = "H2S")
         Assert.Equal({1.0F, 2.0F, 3.0F}, h2s.Points.Select(Function(p) p.Value).ToArray())
         Assert.Equal({AppGlobals.AppSettings.ChartGasColour(1), AppGlobals.AppSettings.ChartGasColour(2)}, {co.Colour, h2s.Colour})    ' each gas in its channel's colour, as on the Calibration page
-    End Sub
-
-    <Fact>
-    Public Sub TheDownloadedSessionsShowInTheDeviceTabsListAndAClickedRowChartsItsSession()
-        Dim page = OpenPage(Instrument("T3"))
-        Dim tetra = Find(Of PortablesPro.pgLogTetra)(page)
-        Download(tetra.btnGasRead, tetra.lvwReports, 2)
+        ' Both sessions show in the Device tab's list, and a clicked row charts its session.
         Dim rows = tetra.lvwReports.Controls.OfType(Of ListView).Single()
         Assert.True(rows.GetItemRect(1).Bottom <= rows.ClientSize.Height AndAlso tetra.grpGasData.Bottom <= tetra.Height)
         rows.Items(1).Selected = True

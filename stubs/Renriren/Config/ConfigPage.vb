@@ -87,10 +87,13 @@ Namespace Renriren.Controls
         End Sub
 
         ''' <summary>A page whose sections hold controls past its right edge scrolls sideways to them, as WinForms AutoScroll
-        ''' does (Mono's scrolls only as wide as the page's docked sections).</summary>
+        ''' does (Mono's scrolls only as wide as the page's docked sections), and stays where it was scrolled when it is
+        ''' laid out again (Mono's goes back to the left).</summary>
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            Dim scrolled = AutoScrollPosition
             If AutoScroll Then AutoScrollMinSize = New Size(AllSections(Me).SelectMany(Function(s) s.Controls.Cast(Of Control)).Where(Function(c) c.Visible AndAlso c.Dock = DockStyle.None).Select(Function(c) c.Right).DefaultIfEmpty().Max(), 0)
             MyBase.OnLayout(e)
+            If AutoScroll Then AutoScrollPosition = New Point(-scrolled.X, -scrolled.Y)
         End Sub
 
         Protected Sub RefreshScrollbar()

@@ -211,7 +211,8 @@ Namespace Renriren.Device
                 Dim g = gases.First(Function(x) CInt(x.@ID) = ids(i - 1))
                 Channels.Add(New HarmonyChannel With {.Parent = Me, .Index = i, .Range = CSng(Sim.Num(g, "Range")),
                     .Alarm1Level = CSng(Sim.Num(g, "Alarm1")), .Alarm1Type = CInt(Sim.Num(g, "Alarm1Dir")), .Alarm1Latching = CInt(Sim.Num(g, "Alarm1Latch")),
-                    .Alarm2Level = CSng(Sim.Num(g, "Alarm2")), .Alarm2Type = CInt(Sim.Num(g, "Alarm2Dir")), .STWA = CSng(Sim.Num(g, "STWA")), .LTWA = CSng(Sim.Num(g, "LTWA"))})
+                    .Alarm2Level = CSng(Sim.Num(g, "Alarm2")), .Alarm2Type = CInt(Sim.Num(g, "Alarm2Dir")), .STWA = CSng(Sim.Num(g, "STWA")), .LTWA = CSng(Sim.Num(g, "LTWA")),
+                    .PIDCorrectionFactor = 1})
                 If i <= 4 Then Bays.Add(New HarmonyBay With {.Owner = Me, .Index = i, .ChannelAID = i})
             Next
             For Each b In Bays

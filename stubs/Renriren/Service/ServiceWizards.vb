@@ -93,15 +93,20 @@ Namespace Renriren.Controls
                 lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("UnacceptableDeviceType")
                 Return False
             End If
+            ' The software version is the firmware version as a number: 3.1.0 gives 3.10; a file without a dotted number is refused.
+            Dim parts = If(fw.@Version, "").Split("."c)
+            Dim software = parts(0) & "." & String.Concat(parts.Skip(1))
+            If parts.Length < 2 OrElse Not Double.TryParse(software, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then
+                lblStatus.Text = AppGlobals.ActiveLanguage.LoadString("Failed")
+                Return False
+            End If
             LockHomeButton(True)
             For i = 1 To prgProgram.Max
                 prgProgram.Value = i
                 Application.DoEvents()
             Next
             dev.Instrument.SetAttributeValue("Firmware", fw.@Version)
-            ' The software version is the firmware version as a number: 3.1.0 gives 3.10.
-            Dim parts = fw.@Version.Split("."c)
-            dev.Instrument.SetAttributeValue("SoftwareVersion", parts(0) & "." & String.Concat(parts.Skip(1)))
+            dev.Instrument.SetAttributeValue("SoftwareVersion", software)
             dev.GetIDData()
             PageResult = dev.Version = fw.@Version
             LockHomeButton(False)
