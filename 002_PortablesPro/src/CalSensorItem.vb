@@ -70,7 +70,7 @@ Public Class CalSensorItem
                 Dim Name As String = c.Name
 
                 lblName.Text = Name
-                lblInfo.Text = "0-" & c.Range.ToString("N" & c.RequiredDP.ToString) & " " & LoadStr("Unit" & c.Units.ToString) &
+                lblInfo.Text = "0-" & c.Range.ToString("N" & c.RequiredDP.ToString) & " " & c.Units &
                     Environment.NewLine & LoadStr("Cal_Due") & ": " & AppGlobals.CalcDate(c.CalDueDate).ToString("dd/MMM/yyyy")
                 nudLevel.Maximum = c.Range
                 nudLevel.DecimalPlaces = 2
