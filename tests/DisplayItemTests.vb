@@ -48,12 +48,15 @@ Public Class DisplayItemTests
         item.Init("CO")
         item.StartProg(20)
         Dim max As Integer = item.prgBar.Max
-        Assert.InRange(max, 300000000, 310000000)
+        Assert.InRange(max, 30000, 31000)
         item.StopProg()
         Assert.Equal(item.prgBar.Max, item.prgBar.Value)
         item.Continuous = True
         item.StartProg(1)
         Assert.Equal(max, item.prgBar.Max)
+        item.Continuous = False
+        item.StartProg(300)
+        Assert.InRange(item.prgBar.Max, 310000, 311000)
     End Sub
 
     <Fact>

@@ -44,9 +44,8 @@ Public Class ProgItem
 
         End If
         InitTime = System.DateTime.Now
-        ' Max is in ticks (10,000,000 per second) and covers max plus 10 seconds: max 20 gives
-        ' 300,000,000. CInt overflows when max is above about 204.
-        Me.prgBar.Max = CInt(DateTime.Now.AddSeconds(CDbl(max + 10)).Ticks - InitTime.Ticks)
+        ' Max is in milliseconds and covers max plus 10 seconds: max 20 gives 30,000.
+        Me.prgBar.Max = CInt((DateTime.Now.AddSeconds(CDbl(max + 10)) - InitTime).TotalMilliseconds)
         Me.prgBar.Value = 0
         FirstValue = False
         Me.Timer.Start()
@@ -68,12 +67,17 @@ Public Class ProgItem
     End Property
 
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
-        ' Elapsed ticks since StartProg, in the same unit as Max. The timer stops once this
+        ' Elapsed milliseconds since StartProg, in the same unit as Max. The timer stops once this
         ' reaches Max, max plus 10 seconds after the start.
-        Dim val As Integer = CInt(System.DateTime.Now.Ticks - InitTime.Ticks)
+        Dim val As Integer = CInt((System.DateTime.Now - InitTime).TotalMilliseconds)
         Me.prgBar.Value = val
         If Me.prgBar.Value >= Me.prgBar.Max Then
             Me.Timer.Stop()
         End If
+    End Sub
+
+    Private Sub ProgItem_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        Me.Timer.Stop()
+        Me.Timer.Dispose()
     End Sub
 End Class
