@@ -92,7 +92,7 @@ Public Class SelectSensorItem
                                 ' SensorID.
                                 If item.SensorName.Contains(Chan.DisplayName) Then sensor = item
                             Next
-                            SensorID = sensor.ID
+                            If sensor IsNot Nothing Then SensorID = sensor.ID
 
                         End If
                     Case Else
