@@ -205,7 +205,7 @@ Public Class SelectSensorTypeItem
 		End If
 
 		If gasindex = -1 And cmbGas.Items.Count > 0 Then gasindex = 0
-		SensorID = GasList(gasindex).ID
+		If gasindex >= 0 Then SensorID = GasList(gasindex).ID
 
 		cmbGas.SelectedIndex = gasindex
 	End Sub
