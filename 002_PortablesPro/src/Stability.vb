@@ -243,9 +243,9 @@ Public Class Stability
     Public ReadOnly Property IsStable As Boolean
         Get
             ' Both bounds are exclusive. Example: range 0..100, RecommendedValue 50,
-            ' ThresholdPercent 25 gives stable only for 50 < Value < 75.
-            Return Value > RecommendedValue + MinValue * (ThresholdPercent / 100.0F) And
-                Value < RecommendedValue + MaxValue * (ThresholdPercent / 100.0F)
+            ' ThresholdPercent 25 gives stable only for 37.5 < Value < 62.5.
+            Return Value > RecommendedValue - (MaxValue - MinValue) * (ThresholdPercent / 200.0F) And
+                Value < RecommendedValue + (MaxValue - MinValue) * (ThresholdPercent / 200.0F)
         End Get
     End Property
 
@@ -276,7 +276,9 @@ Public Class Stability
         Dim gr As Graphics = e.Graphics
 
         gr.SmoothingMode = SmoothingMode.HighQuality
-        gr.FillRectangle(New SolidBrush(Color.Transparent), New Rectangle(0, 0, Me.Width, Me.Height))
+        Using transparentBrush As New SolidBrush(Color.Transparent)
+            gr.FillRectangle(transparentBrush, New Rectangle(0, 0, Me.Width, Me.Height))
+        End Using
 
         ' The scale bitmap is rebuilt only when a scale property or the size has changed;
         ' otherwise the cached image is reused.
@@ -285,6 +287,7 @@ Public Class Stability
             _width = Me.Width
             _height = Me.Height
 
+            If backgroundImg IsNot Nothing Then backgroundImg.Dispose()
             backgroundImg = New Bitmap(_width, _height)
 
             Dim g As Graphics = Graphics.FromImage(backgroundImg)
@@ -313,12 +316,17 @@ Public Class Stability
             ' Draw dial shadow.
             Dim darkPen As New Pen(ActiveColourTheme.Border)
             g.DrawEllipse(darkPen, _x, _y, _width, _height)
+            gradientBrush.Dispose()
+            brush.Dispose()
+            bluePen.Dispose()
+            darkPen.Dispose()
 
             ' DrawCalibration and DrawBands also read _width, so it must already be the inset
             ' width at this point.
             DrawCalibration(g, rectImg, _width / 2 + _x, _height / 2 + _y)
 
             DrawBands(g)
+            g.Dispose()
 
             requiresRedraw = False
         End If
@@ -384,11 +392,15 @@ Public Class Stability
             pointerBrush = New LinearGradientBrush(pts(0), pts(2), Color.FromArgb(100, ActiveColourTheme.BackGround), Color.LawnGreen)
         End If
         g.FillPolygon(pointerBrush, pts)
+        brushHairLine.Dispose()
+        pointerBrush.Dispose()
 
         Dim rect As New Rectangle(_x, _y, _width, _height)
         DrawCenterPoint(g, rect, _width / 2 + _x, _height / 2 + _y)
 
         gr.DrawImage(img, 0, 0)
+        g.Dispose()
+        img.Dispose()
     End Sub
 
     Private Sub DrawCenterPoint(ByVal g As Graphics, ByVal rect As Rectangle, ByVal cX As Integer, ByVal cY As Integer)
@@ -397,6 +409,7 @@ Public Class Stability
         Dim rf As New RectangleF(cX - w / 2, cY - w / 2, w, w)
         Dim gradientBrush As LinearGradientBrush = New LinearGradientBrush(rect, ActiveColourTheme.ForeGround, Color.FromArgb(100, ActiveColourTheme.BackGround), Drawing2D.LinearGradientMode.Vertical)
         g.FillEllipse(gradientBrush, rf)
+        gradientBrush.Dispose()
 
         ' Draw inside circle.
         w = _width / 7
@@ -406,6 +419,7 @@ Public Class Stability
             gradientBrush = New LinearGradientBrush(rect, ActiveColourTheme.BackGround, Color.LawnGreen, Drawing2D.LinearGradientMode.ForwardDiagonal)
         End If
         g.FillEllipse(gradientBrush, rf)
+        gradientBrush.Dispose()
     End Sub
 
     Private Sub DrawCalibration(ByVal g As Graphics, ByVal rect As Rectangle, ByVal cX As Integer, ByVal cY As Integer)
@@ -444,6 +458,10 @@ Public Class Stability
             sf.Alignment = StringAlignment.Center
             Dim fn As Font = New Font("Segoe UI", CSng(_width / 23), Me.Font.Style)
             g.DrawString(step1.ToString, fn, stepBrush, New PointF(x3, y3), sf)
+            stepBrush.Dispose()
+            sf.Dispose()
+            fn.Dispose()
+            stringFormat.Dispose()
             step1 += (Me.MaxValue - Me.MinValue) / (no - 1)
             ' Rounding to 2 decimals stops float error from piling up across labels. Example:
             ' 0..100 with 10 divisions gives labels 0, 10, ..., 100.
@@ -463,6 +481,8 @@ Public Class Stability
                 g.DrawLine(smallPen, x1, y1, x2, y2)
             Next
         Next
+        bigPen.Dispose()
+        smallPen.Dispose()
     End Sub
 
     Private Sub DrawBands(ByVal g As Graphics)
@@ -475,6 +495,7 @@ Public Class Stability
         ' GDI+ arc angles run clockwise from the positive x axis, so 85° to 275° covers the whole
         ' left-half scale in red.
         g.DrawArc(p, rf, 85.0F, 190)
+        p.Dispose()
 
         p = New Pen(Color.FromArgb(200, Color.LawnGreen), _width / 50)
         rf = New Rectangle(rectImg.X + space, rectImg.Y + space,
@@ -491,11 +512,13 @@ Public Class Stability
         ' and sweep 45°.
         Dim start As Single = angle - 180.0F * threshold / 200.0F
 
-        ' Clamps the band's start to 135° and its end to 405° (135 + 270).
-        If start <= 135 Then start = 135
+        ' Clamps the band's start to fromAngle (90°) and its end to toAngle (270°).
+        If start <= fromAngle Then start = fromAngle
         Dim sweep As Single = 180.0F * threshold / 100.0F
-        If start + sweep > 135 + 270 Then sweep = 135 + 270 - start
+        If start + sweep > toAngle Then sweep = toAngle - start
         g.DrawArc(p, rf, start, sweep)
+        p.Dispose()
+        p1.Dispose()
 
     End Sub
 
@@ -556,10 +579,10 @@ Public Class Stability
                     workingValue -= 0.5
 
                 Case Else
-                    Select Case diffSource
-                        Case Is > 0.1 : workingValue -= 0.1
-                        Case Is > 0.5 : workingValue -= 0.3
-                        Case Is > 1 : workingValue -= 0.5
+                    Select Case -diffSource
+                        Case Is < 0.1 : workingValue -= 0.1
+                        Case Is < 0.5 : workingValue -= 0.3
+                        Case Is < 1 : workingValue -= 0.5
                         Case Else : workingValue -= 1
                     End Select
             End Select
