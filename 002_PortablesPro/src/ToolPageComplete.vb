@@ -169,7 +169,7 @@ Public Class ToolPageComplete
         Next
         ' The due-date choice applies only to passed channels, so it is offered only when at least
         ' one passed.
-        tlpCal.Visible = config And anySuccess
+        tlpCal.Visible = config And anySuccess And Not ActiveDevice.IsVirtual
         btnFinish.Enabled = True
     End Sub
     Private Sub btnFinish_Click(sender As Object, e As EventArgs) Handles btnFinish.Click
@@ -239,10 +239,11 @@ Public Class ToolPageComplete
 
         Dim ch As Channel
 
-        For fbIndex As Integer = 1 To 5
+        For fbIndex As Integer = 1 To ActiveDevice.ChannelCount
             Dim chIndex As Integer
             If ActiveDevice.Type = DeviceType.GasPro Then
                 ch = CType(ActiveDevice, GasPro).HarmonyChannelPhysical(fbIndex - 1)
+                If ch Is Nothing Then Continue For
                 ' On a GasPro, the device call needs the channel's own Index, not the display
                 ' position.
                 chIndex = CType(ch, HarmonyChannel).Index
@@ -291,12 +292,14 @@ Public Class ToolPageComplete
     Private Sub bgwBump_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwBump.DoWork
         Dim ch As HarmonyChannel
 
-        For fbIndex As Integer = 1 To 5
+        For fbIndex As Integer = 1 To ActiveDevice.ChannelCount
             If ActiveDevice.Type = DeviceType.GasPro Then
                 ch = CType(ActiveDevice, GasPro).HarmonyChannelPhysical(fbIndex - 1)
             Else
-                ch = ActiveDevice.Channels(fbIndex - 1)
+                ch = TryCast(ActiveDevice.Channels(fbIndex - 1), HarmonyChannel)
             End If
+            ' A T3's channels are not Harmony channels, and a GasPro position may have no channel.
+            If ch Is Nothing Then Continue For
 
             If Container.CalPage.ChannelDone(fbIndex) Then
                 ' Re-read so BumpDueDateTime reflects the test just done.
@@ -341,6 +344,11 @@ Public Class ToolPageComplete
     Private Sub bgw_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _
          bgwCal.RunWorkerCompleted, bgwBump.RunWorkerCompleted
         ' Both workers finish here; nothing is written unless Finish started the work.
+        If e.Error IsNot Nothing Then
+            CrowconMessageBox(ParentForm, LoadStr("Failed"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            OnCancel()
+            Return
+        End If
         If Done Then
             Container.WriteData()
             OnCancel()
