@@ -43,7 +43,7 @@ Public Class ToolPageLevel
                         ' unit and range lookups.
                         Dim phChan As HarmonyChannel = TryCast(CType(ActiveDevice, GasPro).HarmonyChannelPhysical(i - 1), HarmonyChannel)
                         chan = phChan
-                        devIdx = phChan.Index
+                        If phChan IsNot Nothing Then devIdx = phChan.Index
                     Else
                         chan = ActiveDevice.Channels(i - 1)
                         ' Channels is zero-based, while the gas, unit and range lookups take the
