@@ -210,7 +210,7 @@ Public Class ToolPageProg
     Public States As List(Of Integer)
     Public CompletePage As ToolPageComplete
     Private Sub bgwProgress_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwProgress.RunWorkerCompleted
-        If e.Result Then
+        If e.Error Is Nothing AndAlso CBool(e.Result) Then
             CompletePage.States = States
             OnNextPage()
         Else
