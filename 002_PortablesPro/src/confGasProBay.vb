@@ -212,7 +212,7 @@ Partial Public Class confGasProBay
                 If item.Type = currType Then
                     ' Only the entry that matches the stored sensor type is preselected. A type
                     ' missing from the list leaves the combo without a selection, and
-                    ' ToDataStructure needs a BayComboItem selected in every bay.
+                    ' ToDataStructure then keeps the stored type for that bay.
                     Me.cmbBay(i).InitValue(Me.cmbBay(i).Items.IndexOf(item), 0)
                     Exit For
                 End If
@@ -222,7 +222,10 @@ Partial Public Class confGasProBay
 
     Public Overrides Sub ToDataStructure()
         For i As Integer = 1 To 4
-            DirectCast(Harmony.Bays(i - 1), HarmonyBay).SensorType = CType(Me.cmbBay(i).SelectedItem, BayComboItem).Type
+            Dim selected As BayComboItem = TryCast(Me.cmbBay(i).SelectedItem, BayComboItem)
+            If selected IsNot Nothing Then
+                DirectCast(Harmony.Bays(i - 1), HarmonyBay).SensorType = selected.Type
+            End If
         Next
     End Sub
 
