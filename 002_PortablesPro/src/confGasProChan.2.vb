@@ -275,7 +275,7 @@ Partial Public Class confGasProChan
             If Harmony.IsVirtual Then
                 If Me.cmbGas(ctr).Visible Then
                     o = CType(Me.cmbGas(ctr).SelectedItem, ComboGasItem)
-                    h.SensorID = CType(o.ID, Short)
+                    If o IsNot Nothing Then h.SensorID = CType(o.ID, Short)
                 Else
                     h.SensorID = 0
                     h.Bay = Nothing
