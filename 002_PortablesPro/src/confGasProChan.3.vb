@@ -30,6 +30,7 @@ Partial Public Class confGasProChan
         ' Drawing is suspended only outside initialisation, and ResumeDrawing below runs under the
         ' same condition.
         If Not IsInit Then SuspendDrawing()
+        Try
 
         Dim i As Integer = 0
         'load up in the relevant fields
@@ -140,9 +141,11 @@ Partial Public Class confGasProChan
 
             End If
 
-            If Not IsInit Then ResumeDrawing()
-
         End If
+
+        Finally
+            If Not IsInit Then ResumeDrawing()
+        End Try
 
     End Sub
 
@@ -317,8 +320,9 @@ Partial Public Class confGasProChan
             ' clears the highlight.
             Me(i).ForeColor = If(chanChanged, ActiveColourTheme.Primary, ActiveColourTheme.ForeGround)
             lblAlarmChan(i).ForeColor = If(chanChanged, ActiveColourTheme.Primary, ActiveColourTheme.ForeGround)
-            Me(i).Font = New Font(Me(i).Font, If(chanChanged, FontStyle.Bold, FontStyle.Regular))
-            lblAlarmChan(i).Font = New Font(lblAlarmChan(i).Font, If(chanChanged, FontStyle.Bold, FontStyle.Regular))
+            Dim fs As FontStyle = If(chanChanged, FontStyle.Bold, FontStyle.Regular)
+            If Me(i).Font.Style <> fs Then Me(i).Font = New Font(Me(i).Font, fs)
+            If lblAlarmChan(i).Font.Style <> fs Then lblAlarmChan(i).Font = New Font(lblAlarmChan(i).Font, fs)
         Next
 
         MyBase.ChildItemChanged(sender, e)
