@@ -116,6 +116,7 @@ Public Class confGasProGeneral
         With DirectCast(dev, Renriren.Device.Harmony).HarmonyConfiguration
             chkAllowUserConfig.Checked = .UserConfigAdjust <> 0
             cmbStartup.SelectedIndex = .StartupZeroAction
+            chkPumped.Checked = .Pumped <> 0
             cmbBacklight.SelectedIndex = .BacklightControl
             cmbConfidence.SelectedIndex = .ConfidenceEnable
             nudConfidence.Value = .ConfidenceInterval
