@@ -9,6 +9,8 @@ Public Class confGasProSplash
     Private CustomImage As Bitmap = Nothing
     Private CustomBitmap As Bitmap = Nothing
     Private ScrollOffset As Integer = 0
+    Private ReadOnly HeaderFontSmall As New Font("Consolas", 8)
+    Private ReadOnly HeaderFontLarge As New Font("Consolas", 12)
     Private Threshold As Integer = 128
     Private DeviceIcon As Boolean = False
     Public ConfigPage As pgConfiguration = Nothing
@@ -127,7 +129,13 @@ Public Class confGasProSplash
 
         Using o = New OpenFileDialog
             If o.ShowDialog() = DialogResult.OK Then
-                CustomImage = New Bitmap(o.FileName)
+                Try
+                    Using b = New Bitmap(o.FileName)
+                        CustomImage = New Bitmap(b)
+                    End Using
+                Catch ex As ArgumentException
+                    Exit Sub
+                End Try
                 trkContrast.Value = 128
                 chkInvert.Checked = False
                 UpdateImage()
@@ -147,7 +155,9 @@ Public Class confGasProSplash
         ' A fresh 64×64 bitmap on every call, with the source stretched to fit whatever its aspect
         ' ratio.
         CustomBitmap = New Bitmap(64, 64)
-        Graphics.FromImage(CustomBitmap).DrawImage(CustomImage, 0, 0, 64, 64)
+        Using g = Graphics.FromImage(CustomBitmap)
+            g.DrawImage(CustomImage, 0, 0, 64, 64)
+        End Using
 
         Dim Background As Color
         Dim Foreground As Color
@@ -200,9 +210,9 @@ Public Class confGasProSplash
                 End If
             Next
             txt = txt.Substring(0, SpacePos) & Environment.NewLine & txt.Substring(If(SpaceFound, SpacePos + 1, SpacePos), txt.Length - If(SpaceFound, SpacePos + 1, SpacePos))
-            lblHeader.Font = New Font("Consolas", 8)
+            lblHeader.Font = HeaderFontSmall
         Else
-            lblHeader.Font = New Font("Consolas", 12)
+            lblHeader.Font = HeaderFontLarge
         End If
         lblHeader.Text = txt
     End Sub
