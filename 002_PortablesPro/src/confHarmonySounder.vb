@@ -5,6 +5,7 @@ Public Class confHarmonySounder
     Inherits ConfigSection
 
     Private Playing As Boolean = False
+    Private PendingSend As Boolean = False
     Private ReadOnly Property Harmony As Harmony
         Get
             Return Device
@@ -90,7 +91,11 @@ Public Class confHarmonySounder
         End If
         btnPlayback.Refresh()
         If sendMessage Then
-            bgwPreview.RunWorkerAsync(cmbPreview.SelectedIndex)
+            If bgwPreview.IsBusy Then
+                PendingSend = True
+            Else
+                bgwPreview.RunWorkerAsync(cmbPreview.SelectedIndex)
+            End If
         End If
 
     End Sub
@@ -122,5 +127,13 @@ Public Class confHarmonySounder
         ' The device numbers tones from 1, so list index 0 is sent as tone 1. Zero stops the tone,
         ' and Playing has already been toggled before the worker runs.
         Harmony.SetProcessState(FeatureType.Tones, CUShort(If(Playing, e.Argument + 1, 0)))
+    End Sub
+
+    Private Sub bgwPreview_RunWorkerCompleted(sender As Object, e As ComponentModel.RunWorkerCompletedEventArgs) Handles bgwPreview.RunWorkerCompleted
+        ' A toggle made while the worker was busy is sent now, using the current Playing state.
+        If PendingSend Then
+            PendingSend = False
+            bgwPreview.RunWorkerAsync(cmbPreview.SelectedIndex)
+        End If
     End Sub
 End Class
