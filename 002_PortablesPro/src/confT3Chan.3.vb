@@ -254,7 +254,7 @@ Partial Public Class confT3Chan
         nudThreshold(idx).UnitString = sUnit
 
         nudBumpHigh(idx).UnitString = sUnit
-        nudBumpHigh(idx).UnitString = sUnit
+        nudBumpLow(idx).UnitString = sUnit
 
         nudLong(idx).UnitString = sUnit
         nudShort(idx).UnitString = sUnit
@@ -329,6 +329,7 @@ Partial Public Class confT3Chan
 
                 chan.BumpLevelHigh = CSng(nudBumpHigh(i).Value)
                 chan.BumpLevelLow = CSng(nudBumpLow(i).Value)
+                chan.BumpEnable = chkCalEnable(i).Checked
             End If
         Next
     End Sub
@@ -471,7 +472,7 @@ Partial Public Class confT3Chan
                     cmbTwoDirection(i).SelectedIndex = .Alarm2Type
                     nudShort(i).Value = .STWA
                     nudLong(i).Value = .LTWA
-                    cmbTwoLatching(i).SelectedIndex = .Alarm2Latching
+                    cmbTwoLatching(i).SelectedIndex = If(.Alarm2Latching > 0, 1, 0)
                     txtGasUnits(i).Text = .Units
                 End If
             End With
@@ -496,6 +497,7 @@ Partial Public Class confT3Chan
 
         If nudTwoLevel(i).IsChanged Then result = True
         If cmbTwoDirection(i).IsChanged Then result = True
+        If cmbTwoLatching(i).IsChanged Then result = True
 
         If nudShort(i).IsChanged Then result = True
         If nudLong(i).IsChanged Then result = True
@@ -519,10 +521,11 @@ Partial Public Class confT3Chan
             Me(i).ForeColor = If(changed, ActiveColourTheme.Primary, ActiveColourTheme.ForeGround)
             lblAlarmChan(i).ForeColor = If(changed, ActiveColourTheme.Primary, ActiveColourTheme.ForeGround)
 
-            ' A new Font is built from the current one each time, so only the style changes and
-            ' the family and size stay.
-            Me(i).Font = New Font(Me(i).Font, If(changed, FontStyle.Bold, FontStyle.Regular))
-            lblAlarmChan(i).Font = New Font(lblAlarmChan(i).Font, If(changed, FontStyle.Bold, FontStyle.Regular))
+            ' A new Font is built from the current one only when the style must change, so only
+            ' the style changes and the family and size stay.
+            Dim style As FontStyle = If(changed, FontStyle.Bold, FontStyle.Regular)
+            If Me(i).Font.Style <> style Then Me(i).Font = New Font(Me(i).Font, style)
+            If lblAlarmChan(i).Font.Style <> style Then lblAlarmChan(i).Font = New Font(lblAlarmChan(i).Font, style)
         Next
 
         ' The base handler runs after the per-channel highlighting.
