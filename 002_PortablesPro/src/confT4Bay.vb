@@ -158,7 +158,9 @@ Public Partial Class confT4Bay
         ' Combos are numbered 1 to 4 while Bays is indexed from 0, so bay i is written to Bays(i -
         ' 1).
         For i = 1 To 4
-            Harmony.Bays(i - 1).SensorType = CType(Me(i).SelectedItem, BayComboItem).Type
+            If Me(i).SelectedItem IsNot Nothing Then
+                Harmony.Bays(i - 1).SensorType = CType(Me(i).SelectedItem, BayComboItem).Type
+            End If
         Next
 
     End Sub
