@@ -498,9 +498,9 @@ Partial Public Class confT4Chan
                     cmbTwoDirection(idx).SelectedIndex = CType(chan, Channel).Alarm2Type
                     nudShort(idx).Value = CType(chan, Channel).STWA
                     nudLong(idx).Value = CType(chan, Channel).LTWA
-                    ' Same seconds-to-days rule as the gas change handler: a stored 7776000 shows
+                    ' Values above the 730 day box maximum are seconds: a stored 7776000 shows
                     ' as 90 days.
-                    nudCalInterval(idx).Value = If(chan.CalInterval > 720, chan.CalInterval / (24 * 60 * 60), chan.CalInterval)
+                    nudCalInterval(idx).Value = If(chan.CalInterval > 2 * 365, chan.CalInterval / (24 * 60 * 60), chan.CalInterval)
                     If idx = 4 Then
                         nudFactor4.Value = chan.PIDCorrectionFactor
                     End If
@@ -537,8 +537,9 @@ Partial Public Class confT4Chan
             Me(i).ForeColor = If(bIsChanged, AppGlobalsModule.ActiveColourTheme.Primary, AppGlobalsModule.ActiveColourTheme.ForeGround)
             lblAlarmChan(i).ForeColor = If(bIsChanged, AppGlobalsModule.ActiveColourTheme.Primary, AppGlobalsModule.ActiveColourTheme.ForeGround)
 
-            Me(i).Font = New Font(Me(i).Font, If(bIsChanged, FontStyle.Bold, FontStyle.Regular))
-            lblAlarmChan(i).Font = New Font(lblAlarmChan(i).Font, If(bIsChanged, FontStyle.Bold, FontStyle.Regular))
+            Dim st As FontStyle = If(bIsChanged, FontStyle.Bold, FontStyle.Regular)
+            If Me(i).Font.Style <> st Then Me(i).Font = New Font(Me(i).Font, st)
+            If lblAlarmChan(i).Font.Style <> st Then lblAlarmChan(i).Font = New Font(lblAlarmChan(i).Font, st)
         Next
         MyBase.ChildItemChanged(sender, e)
     End Sub
