@@ -244,7 +244,7 @@ Partial Class confT4General
         Me.chkHomeFlip.Location = New System.Drawing.Point(203, 62)
         Me.chkHomeFlip.Name = "chkHomeFlip"
         Me.chkHomeFlip.Padding = New System.Windows.Forms.Padding(0, 5, 0, 4)
-        Me.chkHomeFlip.PartnerLabel = Me.lblAllowCal
+        Me.chkHomeFlip.PartnerLabel = Me.lblHomeFlip
         Me.chkHomeFlip.Prefix = Nothing
         Me.chkHomeFlip.Size = New System.Drawing.Size(144, 23)
         Me.chkHomeFlip.Suffix = Nothing
