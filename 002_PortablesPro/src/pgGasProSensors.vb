@@ -60,6 +60,7 @@ Public Class pgGasProSensors
         ChanSection.SuspendDrawing()
         ' While IsInit is set, bay change events skip CheckChanVisible; it runs once after both
         ' sections load.
+        IsInit = True
         ChanSection.IsInit = True
         TryInit(BaySection)
         TryInit(ChanSection)
@@ -140,7 +141,7 @@ Public Class pgGasProSensors
     End Sub
 
     Private Sub bgwWrite_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwWrite.RunWorkerCompleted
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             Progress.SetResult("Success", True)
         Else
             Progress.SetResult("Failed", False)
