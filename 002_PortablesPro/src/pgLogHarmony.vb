@@ -53,6 +53,7 @@ Public Class pgLogHarmony
             ' Start Logs
             Logging.SetMode(True)
             Logging.Clear()
+            CurrentGroup = Nothing
             Logging.AddColumn(LoadStr("Time"), 125)
             Logging.AddColumn(LoadStr("ID"), 125)
             Logging.AddColumn(LoadStr("Channel"), 125)
@@ -529,16 +530,18 @@ Public Class pgLogHarmony
     ' Reading Complete
     Private Sub bgwDataRead_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwDataRead.RunWorkerCompleted
         Device.MBComms.LockFeedback(TxRxState.Idle)
-        Dim log As HarmonyLog = CType(e.Result, HarmonyLog)
-        Dim hasData As Boolean = False
+        Dim log As HarmonyLog = If(e.Error Is Nothing, CType(e.Result, HarmonyLog), Nothing)
+        Dim hasData As Boolean = e.Error IsNot Nothing
         ' Only raw item counts decide whether the "no logs" message is shown. Sections that the
         ' processing workers later drop still count as data.
-        For Each sect In log.Sections
-            If sect.ItemCount > 0 Then
-                hasData = True
-                Exit For
-            End If
-        Next
+        If log IsNot Nothing Then
+            For Each sect In log.Sections
+                If sect.ItemCount > 0 Then
+                    hasData = True
+                    Exit For
+                End If
+            Next
+        End If
         prgData.Mode = ProgressBar.ProgressBarMode.Percentage
         prgData.Value = prgData.Max
         ReadingGas = False
@@ -561,8 +564,11 @@ Public Class pgLogHarmony
         ' AddDataSection run at a time, so two workers never build sections or call Logging
         ' together.
         LogReadMutex.WaitOne()
-        e.Result = AddDataSection(e.Argument, Device.Type, Device.Serial, True)
-        LogReadMutex.ReleaseMutex()
+        Try
+            e.Result = AddDataSection(e.Argument, Device.Type, Device.Serial, True)
+        Finally
+            LogReadMutex.ReleaseMutex()
+        End Try
     End Sub
 
     Private Sub bgwDataProcess_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
