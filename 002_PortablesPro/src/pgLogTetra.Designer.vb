@@ -311,7 +311,7 @@ Partial Class pgLogTetra
         Me.tlpGas.SetColumnSpan(Me.tlpDataProg, 2)
         Me.tlpDataProg.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.tlpDataProg.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.tlpDataProg.Controls.Add(Me.lblDataStatus, 0, 0)
+        Me.tlpDataProg.Controls.Add(Me.lblDataStatus, 1, 0)
         Me.tlpDataProg.Controls.Add(Me.lblStatus2, 0, 0)
         Me.tlpDataProg.Controls.Add(Me.prgData, 1, 1)
         Me.tlpDataProg.Controls.Add(Me.lblProgData, 0, 1)
