@@ -23,9 +23,11 @@ Partial Public Class pgLogging
     Public Overrides Sub Init()
         ' The event filter controls are captured here, before any SetMode(False) clears
         ' tpFiltering.
-        For Each ctl As Control In tpFiltering.Controls
-            EventFiltering.Add(ctl)
-        Next
+        If EventFiltering.Count = 0 Then
+            For Each ctl As Control In tpFiltering.Controls
+                EventFiltering.Add(ctl)
+            Next
+        End If
 
         ' Both tabs are emptied first so a repeated Init does not stack pages.
         tpDatabase.Controls.Clear()
