@@ -119,6 +119,10 @@ Public Class pgT3Configuration
         End If
     End Sub
     Private Sub bgwInit_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwInit.RunWorkerCompleted
+        ' The page stays disabled if the configuration could not be read.
+        If e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
+            Exit Sub
+        End If
         Me.SuspendDrawing(Nothing)
         Me.TryInit(General)
         Me.TryInit(Lang)
