@@ -82,6 +82,7 @@ Public Class pgT3Sensors
         ' Modal, so the re-read below only starts once the progress dialog is closed.
         Progress.ShowDialog()
 
+        IsInit = True
         If Not bgwInit.IsBusy Then bgwInit.RunWorkerAsync()
 
         Return True
@@ -266,7 +267,8 @@ Public Class pgT3Sensors
     End Sub
 
     Private Sub bgwWrite_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwWrite.RunWorkerCompleted
-        Progress.SetResult(If(CBool(e.Result), "Completed", "Failed"), CBool(e.Result))
+        Dim ok As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
+        Progress.SetResult(If(ok, "Completed", "Failed"), ok)
     End Sub
 #End Region
 
