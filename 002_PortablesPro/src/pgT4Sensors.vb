@@ -70,8 +70,9 @@ Partial Public Class confT4Chan
 
         ' The last list item is the fallback used when no tag matches the value.
         Dim ix As Integer = cmbFactor.Items.Count() - 1
-        If cmbFactor.ContainsTag(CSng(nudFactor4.Text), True) Then
-            ix = cmbFactor.GetIndexByTag(CSng(nudFactor4.Text))
+        Dim fValue As Single
+        If Single.TryParse(nudFactor4.Text, fValue) AndAlso cmbFactor.ContainsTag(fValue, True) Then
+            ix = cmbFactor.GetIndexByTag(fValue)
         Else
             ix = cmbFactor.Items.Count - 1
         End If
@@ -166,6 +167,7 @@ Public Class pgT4Sensors
         'Result is updated when progress window is closed
 
         If Not bgwInit.IsBusy Then
+            IsInit = True
             bgwInit.RunWorkerAsync()
         End If
 
@@ -372,7 +374,8 @@ Public Class pgT4Sensors
     End Sub
 
     Private Sub bgwWrite_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwWrite.RunWorkerCompleted
-        Progress.SetResult(If(CBool(e.Result), "Completed", "Failed"), e.Result)
+        Dim bOk As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
+        Progress.SetResult(If(bOk, "Completed", "Failed"), bOk)
     End Sub
 
 End Class
