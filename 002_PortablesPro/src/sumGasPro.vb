@@ -261,6 +261,10 @@ Public Class sumGasPro
     Private Sub bgwRefresh_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwRefresh.RunWorkerCompleted
         btnRefresh.Enabled = True
         pnlDevice.BackgroundImage = DeviceImage
+        If e.Error IsNot Nothing Then
+            CrowconMessageBox(LoadStr("Failed"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            Return
+        End If
         PerformInit()
     End Sub
 
