@@ -39,8 +39,10 @@ Public Class sumT3
         cmiCopy.Image = DarkImage(My.Resources.ic_content_copy_black_18dp)
         cmiCopy.Text = LoadStr("Copy")
 
-        DeviceImage = pnlDevice.BackgroundImage
-        DeviceImageDisabled = AppGlobals.GreyScaleImage(DeviceImage)
+        If Not bgwRefresh.IsBusy Then
+            DeviceImage = pnlDevice.BackgroundImage
+            DeviceImageDisabled = AppGlobals.GreyScaleImage(DeviceImage)
+        End If
 
         If Not First Then
             ' The button is disabled even if a read is already running, because that read's
@@ -124,6 +126,10 @@ Public Class sumT3
         ' The button and colour image come back whether or not the read succeeded.
         btnRefresh.Enabled = True
         pnlDevice.BackgroundImage = DeviceImage
+        If e.Error IsNot Nothing Then
+            CrowconMessageBox(LoadStr("Failed"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            Return
+        End If
         PerformInit()
     End Sub
 
