@@ -39,6 +39,8 @@ Public Class sumT4
 
         ' Captured after the company-specific background is chosen, so the greyed copy and the
         ' image restored after a refresh both match it.
+        If DeviceImage IsNot Nothing Then DeviceImage.Dispose()
+        If DeviceImageDisabled IsNot Nothing Then DeviceImageDisabled.Dispose()
         DeviceImage = pnlDevice.BackgroundImage
         DeviceImageDisabled = GreyScaleImage(DeviceImage)
 
@@ -167,6 +169,10 @@ Public Class sumT4
         ' Runs even if GetIDData threw, so the button and the device image always come back.
         btnRefresh.Enabled = True
         pnlDevice.BackgroundImage = DeviceImage
+        If e.Error IsNot Nothing Then
+            CrowconMessageBox(LoadStr("Failed"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            Return
+        End If
         PerformInit()
     End Sub
 
