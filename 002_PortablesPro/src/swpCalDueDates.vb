@@ -450,7 +450,7 @@ Public Class swpCalDueDates
 
         ' Runs on the UI thread. The report is created only after a successful write and before
         ' leaving the page.
-        If CType(e.Result, Boolean) = True Then
+        If e.Error Is Nothing AndAlso CType(e.Result, Boolean) = True Then
             CreateCalReport()
             OnNextPage()
         Else
@@ -507,10 +507,12 @@ Public Class swpCalDueDates
             If gotSensor Then gotSensor = Not chan.Bay Is Nothing
             If gotSensor Then gotSensor = chan.HarmonyBay.SensorType <> Renriren.Device.Harmony.BAY_SENSOR_TYPE.None
 
-            Dim tested As Boolean = Not Wizard.Data.SensorCals(idx) Is Nothing
+            Dim cal As Object = Nothing
+            If gotSensor Then cal = Array.Find(Wizard.Data.SensorCals, Function(x) ((Not x Is Nothing) AndAlso (x.Index = chan.Index)))
+            Dim tested As Boolean = Not cal Is Nothing
 
             If gotSensor Then
-                If tested AndAlso Wizard.Data.SensorCals(idx).CalResult = Renriren.Device.Harmony.CAL_RESULT.CalPassed Then
+                If tested AndAlso cal.CalResult = Renriren.Device.Harmony.CAL_RESULT.CalPassed Then
                     ' Picks the first checked option. With none checked, the label is left as is.
                     Dim choice As Boolean = True
                     If choice = radDefault.Checked Then
