@@ -92,7 +92,8 @@ Public Class swpPerformRemove
     Private Sub bgwRemove_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bgwRemove.RunWorkerCompleted
         ' Home is unlocked whether the write succeeded or failed.
         LockHomeButton(False)
-        If e.Result Then
+        Dim ok As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
+        If ok Then
             prgRemove.Text = LoadStr("Completed")
             btnNext.Text = LoadStr("Next")
             AddWizardEvent(True, "Write")
@@ -101,7 +102,7 @@ Public Class swpPerformRemove
             btnNext.Text = LoadStr("Retry")
             AddWizardEvent(False, "Write")
         End If
-        PageResult = e.Result
+        PageResult = ok
         btnNext.Visible = True
         prgRemove.Value = prgRemove.Max
     End Sub
