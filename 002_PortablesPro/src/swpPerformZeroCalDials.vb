@@ -459,6 +459,8 @@ Public Class swpPerformZeroCalDials
         Wizard.Data.DataContainers(e.Argument).PreCal = ActiveDevice.Operational.Value(e.Argument + 1)
         ActiveDevice.SetProcessValue(Proc, Wizard.Data.SensorCals(e.Argument).Level, CUShort(e.Argument + 1))
         If ActiveDevice.SetProcessState(Proc, CalibrationState.INITIALISE, e.Argument + 1) = False Then
+            Wizard.Data.DataContainers(e.Argument).PostCal = Wizard.Data.DataContainers(e.Argument).PreCal
+            Wizard.Data.DataContainers(e.Argument).Result = se.CalResult
             CalMutex.ReleaseMutex()
             Exit Sub
         End If
