@@ -538,7 +538,9 @@ Public Class swpPerformZeroCalHarmony
     Public Overrides Sub Deinit()
         tmrUpdate.Stop()
         tmrScroll.Stop()
-        bgwFactor.RunWorkerAsync(False)
+        If Not bgwFactor.IsBusy Then
+            bgwFactor.RunWorkerAsync(False)
+        End If
 
     End Sub
 
@@ -625,7 +627,9 @@ Public Class swpPerformZeroCalHarmony
 
                         ' StoredFactor is 1 on every device except RaeHarmony2. Only 1-based
                         ' channel 4 is divided, which matches e.Argument = 3 in bgwCal_DoWork.
-                        reading /= StoredFactor
+                        If StoredFactor <> 0 Then
+                            reading /= StoredFactor
+                        End If
 
                     End If
 
@@ -1045,6 +1049,8 @@ Public Class swpPerformZeroCalHarmony
         ' damping wait, so other channels can start while this one settles. It must be released on
         ' the same worker thread that took it.
         CalMutex.WaitOne()
+        Dim mutexHeld As Boolean = True
+        Try
 
         ActiveDevice.SetProcessValue(Feature, Wizard.Data.SensorCals(e.Argument).Level, channel.Index)
         If ActiveDevice.SetProcessState(Feature, 1, channel.Index) Then
@@ -1058,6 +1064,7 @@ Public Class swpPerformZeroCalHarmony
                 Dim chara As Harmony.CharacterisationData = channel.Characterisation
                 chara.ReadFromDevice()
                 CalMutex.ReleaseMutex()
+                mutexHeld = False
 
                 ' The wait before the post-cal reading grows with damping: 1.5, 3, 6 and 12 s for
                 ' values 0-3. Any other value means no wait.
@@ -1082,6 +1089,7 @@ Public Class swpPerformZeroCalHarmony
                 Wizard.Data.DataContainers(e.Argument).PostCal = postCal
             Else
                 CalMutex.ReleaseMutex()
+                mutexHeld = False
                 Wizard.Data.DataContainers(e.Argument).PostCal = -9999
             End If
 
@@ -1090,6 +1098,11 @@ Public Class swpPerformZeroCalHarmony
             End If
             Wizard.Data.DataContainers(e.Argument).Result = details.CalResult
         End If
+        Finally
+            If mutexHeld Then
+                CalMutex.ReleaseMutex()
+            End If
+        End Try
 
     End Sub
 
@@ -1116,7 +1129,7 @@ Public Class swpPerformZeroCalHarmony
         Calibrating(index - 1) = False
 
         ' Closes the flat dashed segment at completion time.
-        CalibratingSeries(index - 1).Points.AddXY(Date.Now.ToOADate, chrtGas.Series(details.Index - 1).Points.Last().YValues.First)
+        CalibratingSeries(index - 1).Points.AddXY(Date.Now.ToOADate, chrtGas.Series(index - 1).Points.Last().YValues.First)
     End Sub
 
 
@@ -1270,8 +1283,10 @@ Public Class swpPerformZeroCalHarmony
             End If
 
             If CH4index <> -1 Then
-                lblChanState(CH4index).Text = reason
-                lblChanState(CH4index).ForeColor = col
+                Invoke(Sub()
+                           lblChanState(CH4index).Text = reason
+                           lblChanState(CH4index).ForeColor = col
+                       End Sub)
             End If
 
 
@@ -1283,11 +1298,11 @@ Public Class swpPerformZeroCalHarmony
     ''' lblStable and the button offers Retry.
     ''' </summary>
     Private Sub bgwHighRange_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwHighRange.RunWorkerCompleted
-        SuccessContinue = e.Result
+        SuccessContinue = e.Error Is Nothing AndAlso CBool(e.Result)
         btnZero.Enabled = True
         LockHomeButton(False)
 
-        If e.Result = True Then
+        If SuccessContinue Then
             btnZero.Text = LoadStr("Next")
 
             Dim gasPro = TryCast(ActiveDevice, GasPro)
