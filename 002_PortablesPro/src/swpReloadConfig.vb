@@ -223,7 +223,7 @@ Public Class swpReloadConfig
     Private Sub bgwReload_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwReload.RunWorkerCompleted
         ' Unlocks the home button whatever the outcome.
         LockHomeButton(False)
-        If e.Result = True Then
+        If e.Error Is Nothing AndAlso e.Result = True Then
             prgReload.Text() = LoadStr("Completed")
             btnNext.Text = LoadStr("Next")
             Me.PageResult = True
