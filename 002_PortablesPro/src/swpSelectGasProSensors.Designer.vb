@@ -382,7 +382,7 @@ Partial Class swpSelectGasProSensors
         '
         Me.PictureBox1.BackColor = System.Drawing.Color.Transparent
         Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.ImageLocation = "D:\Development\PortablesProV2\PortablesProV2\Resources\ic_warning_amber_18dp.png"
+        Me.PictureBox1.ImageLocation = Nothing
         Me.PictureBox1.Location = New System.Drawing.Point(213, 3)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(32, 27)
