@@ -500,7 +500,7 @@ Public Class swpSelectGasProSensors
                         Wizard.Data.SensorAdditions.Add(pnl)
 
                         Dim cal As New CalSensorDetails
-                        cal.Index = c
+                        cal.Index = c + 1
                         cal.SensorDetailsIndex = i
                         cal.Type = CalType.SetHigh
                         Wizard.Data.SensorCals(c) = cal
@@ -516,7 +516,7 @@ Public Class swpSelectGasProSensors
                             Dim cd As New CalSensorDetails
                             cd.SensorDetailsIndex = i
                             cd.IsDual = True
-                            cd.Index = c
+                            cd.Index = c + 1
                             cd.Type = CalType.SetHigh
                             Wizard.Data.SensorCals(c) = cd
                             c += 1
