@@ -114,14 +114,16 @@ Public Class swpSelectT4Sensors
             prcSensor(idx).DontDraw = True
             Select Case SelectionType
                 Case SelectType.AddSensor
-                    hasAdd = True
-                    ' add select sensor to bay
-                    Dim newItem As New SelectSensorTypeItem
-                    newItem.Dock = DockStyle.Fill
-                    newItem.Init(idx, My.Resources.addsensor)
-                    AddHandler newItem.CheckedChanged, AddressOf ItemChanged
-                    Me.pnlSensor(idx).Controls.Add(newItem)
-                ' Empty bays get no item, so their panel stays blank and is skipped everywhere
+                    If bay.SensorType = 0 Then
+                        hasAdd = True
+                        ' add select sensor to bay
+                        Dim newItem As New SelectSensorTypeItem
+                        newItem.Dock = DockStyle.Fill
+                        newItem.Init(idx, My.Resources.addsensor)
+                        AddHandler newItem.CheckedChanged, AddressOf ItemChanged
+                        Me.pnlSensor(idx).Controls.Add(newItem)
+                    End If
+                ' Occupied bays get no item, so their panel stays blank and is skipped everywhere
                 ' else.
                 Case SelectType.RemoveSensor
                     ' only if we have a sensor installed...
@@ -228,6 +230,8 @@ Public Class swpSelectT4Sensors
                 UpdateSensorType()
                 DualSensorCheck()
             End If
+        ElseIf SelectionType = SelectType.RemoveSensor Then
+            DualSensorCheck()
         End If
         EvaluateNext()
     End Sub
@@ -263,10 +267,10 @@ Public Class swpSelectT4Sensors
                     ' Checking bay 1 when it holds SensorID 1063 also checks bay 3. Checking bay 3
                     ' when it holds 1062 also checks bay 1. Unchecking one side never unchecks the
                     ' other.
-                    If item1 IsNot Nothing AndAlso item1.Checked And Not item4.Checked Then
+                    If item1 IsNot Nothing AndAlso item4 IsNot Nothing AndAlso item1.Checked AndAlso Not item4.Checked Then
                         If item1.SensorID = 1063 Then item4.Checked = True
                     End If
-                    If item4 IsNot Nothing AndAlso item4.Checked And Not item1.Checked Then
+                    If item4 IsNot Nothing AndAlso item1 IsNot Nothing AndAlso item4.Checked AndAlso Not item1.Checked Then
                         If item4.SensorID = 1062 Then item1.Checked = True
                     End If
                     idx += 1
@@ -276,6 +280,7 @@ Public Class swpSelectT4Sensors
                 ' one of which has changed...
                 Dim item1 As SelectSensorTypeItem = If(Me.pnlSensor(1).Controls.Count > 0, Me.pnlSensor(1).Controls(0), Nothing)
                 Dim item4 As SelectSensorTypeItem = If(Me.pnlSensor(3).Controls.Count > 0, Me.pnlSensor(3).Controls(0), Nothing)
+                If item1 Is Nothing OrElse item4 Is Nothing Then Exit Select
                 ' A fitted dual pair is broken up when either side is switched to Leer6. Both bays
                 ' then go back to index 0 and are marked Leer6, and both are checked so they are
                 ' handled together.
@@ -292,10 +297,10 @@ Public Class swpSelectT4Sensors
                     If Not item4.Checked Then item4.Checked = True
                 ElseIf Chan1NewType = Device.Harmony.BAYTYPE.DualPID Or Chan3NewType = Device.Harmony.BAYTYPE.DualPPM Then
                     Dim gasList As List(Of GasDatabaseComms.GasItem) = ActiveDevice.GasDBComms.GetCharacterisationList(2)
-                    Dim gas1062 As Object = From g In gasList Where g.ID = 1062 Select g
-                    Dim gas1063 As Object = From g In gasList Where g.ID = 1063 Select g
-                    item4.cmbSensor.SelectedIndex = 1 : item4.cmbGas.SelectedItem = (From s As Object In item4.cmbGas.Items.Cast(Of Object) Where (s.ToString = gas1062.SensorName)).Select(Of Object)(Function(s) s) : item4.SensorID = 1062
-                    item1.cmbSensor.SelectedIndex = 1 : item1.cmbGas.SelectedItem = (From s As Object In item4.cmbGas.Items.Cast(Of Object) Where (s.ToString = gas1063.SensorName)).Select(Of Object)(Function(s) s) : item1.SensorID = 1063
+                    Dim gas1062 As Object = (From g In gasList Where g.ID = 1062 Select g).FirstOrDefault()
+                    Dim gas1063 As Object = (From g In gasList Where g.ID = 1063 Select g).FirstOrDefault()
+                    item4.cmbSensor.SelectedIndex = 1 : item4.cmbGas.SelectedItem = (From s As Object In item4.cmbGas.Items.Cast(Of Object) Where (s.ToString = gas1062?.SensorName)).Select(Of Object)(Function(s) s).FirstOrDefault() : item4.SensorID = 1062
+                    item1.cmbSensor.SelectedIndex = 1 : item1.cmbGas.SelectedItem = (From s As Object In item1.cmbGas.Items.Cast(Of Object) Where (s.ToString = gas1063?.SensorName)).Select(Of Object)(Function(s) s).FirstOrDefault() : item1.SensorID = 1063
                     Chan1InitialType = Device.Harmony.BAYTYPE.DualPID
                     Chan3InitialType = Device.Harmony.BAYTYPE.DualPPM
                     Chan1NewType = Device.Harmony.BAYTYPE.DualPID
