@@ -244,6 +244,7 @@ Public Partial Class wzdAddReplaceCommon
         If ActiveDevice.IsClandestine Then
             CrowconMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.")
             ServicePage.GoHome()
+            Return
         End If
 
         SelectSensorForCalibration()
