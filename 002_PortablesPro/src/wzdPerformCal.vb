@@ -224,6 +224,12 @@ Public Class wzdPerformCal
     End Sub
 
     Private Sub bgwPosSafety_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwPosSafety.RunWorkerCompleted
+        ' If the safety state could not be written, stay on the current page.
+        If e.Error IsNot Nothing Then
+            CrowconMessageBox(LoadStr("WriteFailed"), "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
+            Return
+        End If
+
         ' Only GasPro and T4 move on from here. Other types keep the current page.
         Select Case ActiveDevice.Type
             Case DeviceType.GasPro
