@@ -304,6 +304,7 @@ Public Class wzdReplaceHarmonyMainBoard : Inherits Renriren.Controls.ServiceWiza
             If ActiveDevice.IsClandestine Then
                 CrowconMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
                 ServicePage.GoHome()
+                Return
             End If
             ReplaceSensorWizard.WizardInit()
             Select Case ActiveDevice.Type
@@ -350,6 +351,7 @@ Public Class wzdReplaceHarmonyMainBoard : Inherits Renriren.Controls.ServiceWiza
         If ActiveDevice.IsClandestine Then
             CrowconMessageBox("Process complete. Please ensure that the zero learn process is performed before calibrating the unit.", "DEFAULT", MessageBoxButtons.OK, Nothing, False, "")
             ServicePage.GoHome()
+            Return
         End If
         T4CalibrateSensorsPage.SelectionType = swpSelectT4Sensors.SelectType.AllFieldCal
         T4CalibrateSensorsPage.InfoText = LoadStr("AllSensorsCalibrate")
