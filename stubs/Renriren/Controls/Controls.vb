@@ -308,14 +308,18 @@ Namespace Renriren.Controls
     Public Class TableLayoutPanel
         Inherits System.Windows.Forms.TableLayoutPanel
 
-        ''' <summary>A control whose span runs past the last column moves back to the column where the span fits, as
-        ''' WinForms does (Mono's layout would throw). With no percent row, the space left over goes to the last row
-        ''' even when it has an absolute height, as WinForms does (Mono gives it to the last row that has none, so a
-        ''' control in an absolute last row gets no height).</summary>
+        ''' <summary>A control whose span runs past the last column moves to the first column of the next row, its span
+        ''' cut to the column count, and the table grows a row when it needs one, as WinForms does (Mono's layout would
+        ''' throw). With no percent row, the space left over goes to the last row even when it has an absolute height, as
+        ''' WinForms does (Mono gives it to the last row that has none, so a control in an absolute last row gets no
+        ''' height).</summary>
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
             For Each c As Control In Controls
-                Dim col As Integer = GetColumn(c), span = Math.Min(GetColumnSpan(c), ColumnCount)
-                If ColumnCount > 0 AndAlso col >= 0 AndAlso col + span > ColumnCount Then SetColumnSpan(c, span) : SetColumn(c, ColumnCount - span)
+                Dim col As Integer = GetColumn(c), span = GetColumnSpan(c)
+                If ColumnCount > 0 AndAlso col >= 0 AndAlso col + span > ColumnCount Then
+                    SetColumnSpan(c, Math.Min(span, ColumnCount))
+                    If col > 0 Then SetColumn(c, 0) : SetRow(c, GetRow(c) + 1) : RowCount = Math.Max(RowCount, GetRow(c) + 1)
+                End If
             Next
             Dim last = If(RowCount > 0 AndAlso RowStyles.Count >= RowCount, RowStyles(RowCount - 1), Nothing)
             Dim expand = last IsNot Nothing AndAlso last.SizeType = SizeType.Absolute AndAlso Not RowStyles.Cast(Of RowStyle).Any(Function(s) s.SizeType = SizeType.Percent)
