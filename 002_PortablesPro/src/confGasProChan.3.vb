@@ -185,9 +185,8 @@ Partial Public Class confGasProChan
                     nudPIDCorrection(i).Value = devChan.PIDCorrectionFactor
                     nudThreshold(i).Value = devChan.LogThreshold
                     Dim dCalInterval As Double = devChan.CalInterval
-                    ' Same conversion as in cmbGas_SelectedIndexChanged, so loaded and default
-                    ' intervals display alike.
-                    If dCalInterval > 720 Then
+                    ' Values above the 730 day box maximum are seconds.
+                    If dCalInterval > 2 * 365 Then
                         'convert to days for display
                         nudCalInterval(i).Value = dCalInterval / (60 * 60 * 24)
                     Else

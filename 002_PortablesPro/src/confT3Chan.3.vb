@@ -506,6 +506,7 @@ Partial Public Class confT3Chan
 
         If nudBumpHigh(i).IsChanged Then result = True
         If nudBumpLow(i).IsChanged Then result = True
+        If chkCalEnable(i).IsChanged Then result = True
 
         Return result
     End Function

@@ -154,7 +154,7 @@ Partial Class confT3General
         Me.chkPellRestart.Location = New System.Drawing.Point(203, 62)
         Me.chkPellRestart.Name = "chkPellRestart"
         Me.chkPellRestart.Padding = New System.Windows.Forms.Padding(0, 5, 0, 4)
-        Me.chkPellRestart.PartnerLabel = Me.lblA
+        Me.chkPellRestart.PartnerLabel = Me.lblPellRestart
         Me.chkPellRestart.Prefix = Nothing
         Me.chkPellRestart.Size = New System.Drawing.Size(144, 23)
         Me.chkPellRestart.Suffix = Nothing

@@ -197,7 +197,7 @@ Partial Public Class confT4Chan
             ' device values untouched.
             Dim chan As HarmonyChannel = Harmony.Channels(i - 1)
             If cmbGas(i).Visible Then
-                CType(chan, Channel).SensorID = CType(cmbGas(i).SelectedItem, ComboGasItem).ID
+                If cmbGas(i).SelectedItem IsNot Nothing Then CType(chan, Channel).SensorID = CType(cmbGas(i).SelectedItem, ComboGasItem).ID
                 chan.LogThreshold = nudThreshold(i).Value
                 chan.CalInterval = nudCalInterval(i).Value
                 CType(chan, Channel).Alarm1Level = nudOneLevel(i).Value
@@ -399,8 +399,6 @@ Partial Public Class confT4Chan
 
         If bSuppressGasCombo Then Exit Sub
 
-        If Not IsInit Then MyBase.SuspendDrawing(Nothing)
-
         ' Alarm, TWA, threshold and factor values come from device defaults for this channel
         ' index. Only the range, units and cal interval come from the characterisation.
         Dim defT4 As New T4
@@ -416,6 +414,7 @@ Partial Public Class confT4Chan
         End Select
 
         If Not cmbGas(idx).Visible Then Exit Sub
+        If Not IsInit Then MyBase.SuspendDrawing(Nothing)
         Dim cgi As ComboGasItem = cmbGas(idx).SelectedItem
 
         'Load the details from the charfile
