@@ -63,9 +63,10 @@ Public Class swpBatteryAction
 
     Private Sub bgwAction_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwAction.RunWorkerCompleted
         prgAction.Value = prgAction.Max
-        prgAction.Text = LoadStr(If(CType(e.Result, Boolean), "Success", "Failed"))
-        PageResult = CType(e.Result, Boolean)
-        If CType(e.Result, Boolean) Then
+        Dim ok As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
+        prgAction.Text = LoadStr(If(ok, "Success", "Failed"))
+        PageResult = ok
+        If ok Then
             ' Only a successful Extract adds a database record. Restore and Initialise go straight
             ' to Finish.
             If PageAction = wzdGasProBattery.BatteryAction.Extract Then

@@ -425,7 +425,7 @@ Public Class swpCalDueDatesTetra
         LockHomeButton(False)
         ' The report is created and the page moves on only when every write has succeeded.
         ' Otherwise the button becomes a retry.
-        If CBool(e.Result) = True Then
+        If e.Error Is Nothing AndAlso CBool(e.Result) = True Then
             CreateCalReport()
             OnNextPage()
         Else

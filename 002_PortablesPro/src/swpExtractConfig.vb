@@ -136,7 +136,7 @@ Public Class swpExtractConfig
         ' Released on both success and failure so the technician is never left locked on this
         ' page.
         LockHomeButton(False)
-        If e.Result = True Then
+        If e.Error Is Nothing AndAlso e.Result = True Then
             prgExtract.Text = LoadStr("Completed")
             btnNext.Text = LoadStr("Next")
         Else
@@ -144,7 +144,7 @@ Public Class swpExtractConfig
             btnNext.Text = LoadStr("Retry")
         End If
 
-        PageResult = e.Result
+        PageResult = e.Error Is Nothing AndAlso CBool(e.Result)
         ' The number of reports depends on the bay and channel counts, so the bar is filled on
         ' completion whether the reads succeeded or not.
         prgExtract.Value = prgExtract.Max

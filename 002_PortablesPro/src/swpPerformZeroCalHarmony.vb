@@ -994,7 +994,7 @@ Public Class swpPerformZeroCalHarmony
     Private Sub bgwZero_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwZero.RunWorkerCompleted
 
         Dim success As Boolean = True
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             For Each details As Crowcon.Controls.ServiceWizard.CalSensorDetails In Wizard.Data.SensorCals
                 If details IsNot Nothing AndAlso details.Index <> CO2Channel Then
                     If details.ZeroResult <> 0 And details.ZeroResult <> 9 Then
@@ -1356,7 +1356,7 @@ Public Class swpPerformZeroCalHarmony
         End If
     End Sub
     Private Sub bgwHighRangeInit_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwHighRangeInit.RunWorkerCompleted
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             btnZero.Enabled = True
         End If
     End Sub
@@ -1487,7 +1487,7 @@ Public Class swpPerformZeroCalHarmony
     Private Sub bgwZeroCO2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwZeroCO2.RunWorkerCompleted
         Dim success As Boolean = True
         Dim Igp As Harmony = CType(ActiveDevice, Harmony)
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             For Each details As Crowcon.Controls.ServiceWizard.CalSensorDetails In Wizard.Data.SensorCals
                 If details IsNot Nothing Then
                     Dim channel As HarmonyChannel = Igp.HarmonyChannelPhysical(details.Index - 1)

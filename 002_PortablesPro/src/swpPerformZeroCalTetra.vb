@@ -477,7 +477,7 @@ Public Class swpPerformZeroCalTetra
     Public Overrides Sub Deinit()
         tmrUpdate.Stop()
         tmrScroll.Stop()
-        bgwFactor.RunWorkerAsync(False)
+        If Not bgwFactor.IsBusy Then bgwFactor.RunWorkerAsync(False)
     End Sub
 
     Private Sub tmrUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUpdate.Tick
@@ -784,7 +784,7 @@ Public Class swpPerformZeroCalTetra
 
     Private Sub bgwZero_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwZero.RunWorkerCompleted
         Dim AllGood As Boolean = True
-        If CType(e.Result, Boolean) = True Then
+        If e.Error Is Nothing AndAlso CType(e.Result, Boolean) = True Then
             For Each item As Crowcon.Controls.ServiceWizard.CalSensorDetails In Wizard.Data.SensorCals
                 If item IsNot Nothing Then
                     If item.Index <> CO2Channel AndAlso item.ZeroResult <> 0 Then AllGood = False
@@ -1041,7 +1041,7 @@ Public Class swpPerformZeroCalTetra
     Private Sub bgwZeroCO2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwZeroCO2.RunWorkerCompleted
         Dim AllGood As Boolean = True
         Dim dev As TetraBase = ActiveDevice
-        If CType(e.Result, Boolean) = True Then
+        If e.Error Is Nothing AndAlso CType(e.Result, Boolean) = True Then
             For Each item As Crowcon.Controls.ServiceWizard.CalSensorDetails In Wizard.Data.SensorCals
                 If item IsNot Nothing Then
                     If dev.TetraChannel(item.Index - 1).Index = CO2Channel AndAlso item.ZeroResult <> 0 Then AllGood = False
