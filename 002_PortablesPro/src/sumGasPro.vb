@@ -32,6 +32,8 @@ Public Class sumGasPro
 
         ' Captured after the company-specific image is chosen, so a refresh restores the same
         ' image. The greyscale copy is shown while the worker runs.
+        If DeviceImage IsNot Nothing Then DeviceImage.Dispose()
+        If DeviceImageDisabled IsNot Nothing Then DeviceImageDisabled.Dispose()
         DeviceImage = pnlDevice.BackgroundImage
         DeviceImageDisabled = Renriren.Controls.AppGlobals.GreyScaleImage(DeviceImage)
 

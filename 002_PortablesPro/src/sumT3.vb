@@ -40,6 +40,7 @@ Public Class sumT3
         cmiCopy.Text = LoadStr("Copy")
 
         If Not bgwRefresh.IsBusy Then
+            If DeviceImageDisabled IsNot Nothing Then DeviceImageDisabled.Dispose()
             DeviceImage = pnlDevice.BackgroundImage
             DeviceImageDisabled = AppGlobals.GreyScaleImage(DeviceImage)
         End If
