@@ -572,7 +572,7 @@ Public Class pgLogHarmony
     End Sub
 
     Private Sub bgwDataProcess_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
-        If e.Result IsNot Nothing Then
+        If e.Error Is Nothing AndAlso e.Result IsNot Nothing Then
             Dim sect As LogSection = CType(e.Result, LogSection)
             ' Runs on the UI thread because the worker was started from the UI thread.
             AddSection(sect)

@@ -49,6 +49,7 @@ Public Class pgLogTetra
 
             Logging.SetMode(True)
             Me.Logging.Clear()
+            Me.CurrentGroup = Nothing
             Logging.AddColumn(LoadStr("Time"), 125)
             Logging.AddColumn(LoadStr("ID"), 125)
             Logging.AddColumn(LoadStr("Channel"), 125)
@@ -477,17 +478,19 @@ Public Class pgLogTetra
         'Release the feedback.
         Device.MBComms.LockFeedback(TxRxState.None)
 
-        Dim log As TetraBase.LoggingData.TetraLog = e.Result
+        Dim log As TetraBase.LoggingData.TetraLog = If(e.Error Is Nothing, e.Result, Nothing)
 
         'Test for no logs.
-        Dim anyLogs As Boolean = False
+        Dim anyLogs As Boolean = e.Error IsNot Nothing
         ' The device counts as holding logs if any section has at least one item.
-        For Each sect As TetraBase.LoggingData.TetraLogSection In log.Sections
-            If sect.ItemCount > 0 Then
-                anyLogs = True
-                Exit For
-            End If
-        Next
+        If log IsNot Nothing Then
+            For Each sect As TetraBase.LoggingData.TetraLogSection In log.Sections
+                If sect.ItemCount > 0 Then
+                    anyLogs = True
+                    Exit For
+                End If
+            Next
+        End If
 
         Me.prgData.Mode = ProgressBar.ProgressBarMode.Progress
         Me.prgData.Value = Me.prgData.Max
@@ -516,13 +519,16 @@ Public Class pgLogTetra
         ' WaitOne and ReleaseMutex stay in the same DoWork because a Mutex must be released by the
         ' thread that acquired it.
         LogReadMutex.WaitOne()
-        e.Result = AddDataSection(e.Argument, Device.Type, Device.Serial, True)
-        LogReadMutex.ReleaseMutex()
+        Try
+            e.Result = AddDataSection(e.Argument, Device.Type, Device.Serial, True)
+        Finally
+            LogReadMutex.ReleaseMutex()
+        End Try
     End Sub
 
     Private Sub bgwDataProcess_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
 
-        If e.Result IsNot Nothing Then
+        If e.Error Is Nothing AndAlso e.Result IsNot Nothing Then
             Dim result As pgLogging.LogSection = e.Result
             AddSection(result)
             Logging.AddDataSection(CType(result, pgLogging.LogSection))
