@@ -526,7 +526,7 @@ Public Class pgCalibrate
             If Device Is Nothing Then Throw New NullReferenceException("Cannot update the graph with no device.")
             If Device.Operational Is Nothing Then Throw New NullReferenceException("Cannot update the graph with no operational data.")
 
-            If CBool(e.Result) = False Then
+            If e.Error IsNot Nothing OrElse CBool(e.Result) = False Then
                 AppGlobals.OutMsg("Failed retrieving output values.", False)
 
                 ' RunWorkerAsync throws while the worker is still busy, so this spins the message

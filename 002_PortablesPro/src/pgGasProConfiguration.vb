@@ -159,6 +159,10 @@ Public Class pgGasProConfiguration
 
     Private Sub bgwInit_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) _
     Handles bgwInit.RunWorkerCompleted
+        ' The page stays disabled if the configuration could not be read.
+        If e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
+            Exit Sub
+        End If
         ' All sections are re-initialised with drawing suspended, and the page is enabled only
         ' after they have loaded.
         Me.SuspendDrawing(Nothing)
@@ -232,12 +236,13 @@ Public Class pgGasProConfiguration
 
     Private Sub bgwWrite_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) _
     Handles bgwWrite.RunWorkerCompleted
-        Progress.SetResult(If(e.Result, "Completed", "Failed"), e.Result)
+        Dim ok As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
+        Progress.SetResult(If(ok, "Completed", "Failed"), ok)
     End Sub
 
     Private Sub bgwTime_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) _
     Handles bgwTime.RunWorkerCompleted
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             If Not bgwLang.IsBusy Then bgwLang.RunWorkerAsync()
         Else
             WriteComplete(Harmony.CONFIG_RESULT.FAIL_SYNC)
@@ -246,7 +251,7 @@ Public Class pgGasProConfiguration
 
     Private Sub bgwLang_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) _
     Handles bgwLang.RunWorkerCompleted
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             If Not bgwWrite.IsBusy Then bgwWrite.RunWorkerAsync()
         Else
             WriteComplete(Harmony.CONFIG_RESULT.FAIL_LANG)

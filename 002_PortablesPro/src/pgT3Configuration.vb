@@ -193,11 +193,12 @@ Public Class pgT3Configuration
     End Sub
 
     Private Sub bgwWrite_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwWrite.RunWorkerCompleted
-        Me.Progress.SetResult(If(e.Result, "Completed", "Failed"), e.Result)
+        Dim ok As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
+        Me.Progress.SetResult(If(ok, "Completed", "Failed"), ok)
     End Sub
 
     Private Sub bgwTime_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwTime.RunWorkerCompleted
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             If Not Me.bgwLang.IsBusy Then
                 Me.bgwLang.RunWorkerAsync()
             End If
@@ -209,7 +210,7 @@ Public Class pgT3Configuration
     End Sub
 
     Private Sub bgwLang_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwLang.RunWorkerCompleted
-        If e.Result Then
+        If e.Error Is Nothing AndAlso e.Result Then
             If Not Me.bgwWrite.IsBusy Then
                 Me.bgwWrite.RunWorkerAsync()
             End If

@@ -130,6 +130,10 @@ Partial Public Class pgT4Configuration
     End Sub
 
     Private Sub bgwInit_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwInit.RunWorkerCompleted
+        ' The page stays disabled if the configuration could not be read.
+        If e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
+            Exit Sub
+        End If
 
         SuspendDrawing(Nothing)
 
@@ -217,11 +221,12 @@ Partial Public Class pgT4Configuration
     End Sub
 
     Private Sub bgwWrite_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwWrite.RunWorkerCompleted
-        Progress.SetResult(If(CBool(e.Result), "Completed", "Failed"), CBool(e.Result))
+        Dim ok As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
+        Progress.SetResult(If(ok, "Completed", "Failed"), ok)
     End Sub
 
     Private Sub bgwTime_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwTime.RunWorkerCompleted
-        If CBool(e.Result) Then
+        If e.Error Is Nothing AndAlso CBool(e.Result) Then
             If Not bgwLang.IsBusy Then bgwLang.RunWorkerAsync()
         Else
             WriteComplete(Harmony.CONFIG_RESULT.TimeFailed)
@@ -230,7 +235,7 @@ Partial Public Class pgT4Configuration
     End Sub
 
     Private Sub bgwLang_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwLang.RunWorkerCompleted
-        If CBool(e.Result) Then
+        If e.Error Is Nothing AndAlso CBool(e.Result) Then
             If Not bgwWrite.IsBusy Then bgwWrite.RunWorkerAsync()
         Else
             WriteComplete(Harmony.CONFIG_RESULT.LanguageFailed)
