@@ -311,6 +311,11 @@ Public Class ConfigurationTests
             WaitFor(Function() Not page.Sounder.bgwPreview.IsBusy)
             page.Sounder.btnPlayback.PerformClick()
             WaitFor(Function() d.Instrument.@Tones = "0")
+            ' Pressed twice at once: the second press is sent when the first is done, and stops it.
+            d.Instrument.@Tones = "-"
+            page.Sounder.btnPlayback.PerformClick()
+            page.Sounder.btnPlayback.PerformClick()
+            WaitFor(Function() d.Instrument.@Tones = "0")
         End Using
     End Sub
     ''' <summary>Answers the next file dialog with path, as a user typing it and pressing Open.</summary>

@@ -245,6 +245,11 @@ Public Class LoggingTests
         page.SetMode(True)
         Assert.IsType(Of ListViewEx)(pnlLog.Controls.Cast(Of Control).Single())
         Assert.IsType(Of CheckedListBox)(filterTab.Controls.Cast(Of Control).Single())
+        ' Shown again in data mode, the page still swaps its own filters back.
+        page.SetMode(False)
+        page.Init()
+        page.SetMode(True)
+        Assert.IsType(Of CheckedListBox)(filterTab.Controls.Cast(Of Control).Single())
     End Sub
 
     <Fact>

@@ -158,6 +158,7 @@ Public Class SensorsTests
         Dim d = MakeT4()
         Dim pg = Open(Of pgT4Sensors)(d)
         pg.ChanSection.nudOne1.Value = 9D
+        pg.ChanSection.nudCalInterval1.Value = 725D
         Assert.True(pg.WriteCopyToDatabase("T4 copy"))
         Dim copy = DeviceFactory.Open("T4 copy")
         Assert.Equal(9.0F, copy.Channels(0).Alarm1Level)
@@ -167,6 +168,7 @@ Public Class SensorsTests
         Dim other = Open(Of pgT4Sensors)(MakeT4())
         other.LoadConfig(copy)
         Assert.Equal(9D, other.ChanSection.nudOne1.Value)
+        Assert.Equal(725D, other.ChanSection.nudCalInterval1.Value)
         Assert.True(other.ChanSection.IsChanged)
     End Sub
 
@@ -209,6 +211,7 @@ Public Class SensorsTests
         Dim pg = Open(Of pgGasProSensors)(d)
         Assert.Equal(20D, pg.ChanSection.nudOne1.Value)
         Assert.False(pg.BaySection.cmbBay(1).Enabled) ' a real unit keeps its bays
+        Assert.True(pg.BaySection.TryToDataStructure()) ' bay types its lists do not offer are kept
         Assert.True(pg.WriteCopyToDatabase("GP copy"))
         Dim copy = DeviceFactory.Open("GP copy")
         Dim v = Open(Of pgGasProSensors)(copy)
@@ -253,6 +256,7 @@ Public Class SensorsTests
         Assert.Equal(30D, pg.ChanSection.nudOne1.Value)
         pg.ChanSection.nudOne1.Value = 35D
         pg.ChanSection.txtGas2.Text = "SO2"
+        pg.ChanSection.chkBumpEnable1.Checked = Not pg.ChanSection.chkBumpEnable1.Checked
         Assert.True(pg.ChanSection.IsCharacterisationChanged(2))
         pg.ChanSection.TryToDataStructure()
         Assert.True(d.SetGasCharacterisation(2, 0, Nothing))
@@ -260,6 +264,7 @@ Public Class SensorsTests
             Assert.True(ch.WriteToDevice())
         Next
         Assert.Equal("35", Node(d, "Channel", 1).@Alarm1)
+        Assert.Equal(pg.ChanSection.chkBumpEnable1.Checked.ToString(), Node(d, "Channel", 1).@BumpEnable)
         Assert.Equal("1005", Node(d, "Channel", 2).@SensorID)
         Assert.Equal("20", Node(d, "Channel", 2).@Range)
         Dim n As New T3 With {.Type = DeviceType.T3, .Instrument = d.Instrument}

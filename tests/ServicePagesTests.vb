@@ -183,6 +183,7 @@ Public Class ServicePagesTests
         Using Host(page)
             page.Init()
             Assert.False(page.btnNext.Enabled)
+            Assert.Empty(page.pnl1.Controls) ' only the empty bay is offered
             Dim it = TypeItem(page.pnl3)
             Assert.Equal("CO 0-500ppm", it.cmbGas.Text)
             page.btnNext.PerformClick()

@@ -649,6 +649,7 @@ Public Class ServiceWizardsTests
             Scan(pg)
             Dim sel = CType(Page(pg), PortablesPro.swpSelectTetraSensors)
             Dim item = FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 1)
+            Assert.StartsWith("0-25 %VOL" & Environment.NewLine, FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 3).lblInfo.Text)
             item.Checked = True
             item.nudLevel.Value = 100
             FindAll(Of PortablesPro.CalSensorItem)(sel).Single(Function(i) i.Index = 2).Checked = True

@@ -53,6 +53,12 @@ Public Class ShellTests
             Assert.Equal("5.0 ppm ▲", v.pnlBay4.lblLine2.Text)
             Assert.True(v.pnlBay3.lblLine6.Visible)
             Assert.False(v.pnlBay1.lblLine6.Visible)
+            ' Shown again while a refresh runs, the page still gets its colour image back.
+            Dim colour = v.pnlDevice.BackgroundImage
+            v.btnRefresh.PerformClick()
+            v.Init()
+            WaitFor(Function() v.btnRefresh.Enabled)
+            Assert.Same(colour, v.pnlDevice.BackgroundImage)
         End Using
     End Sub
 
