@@ -1,4 +1,0 @@
-Partial Class confGasProChan
-    Inherits Crowcon.Controls.ConfigSection
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class dlgSettings
-    Inherits Renriren.Controls.Dialog
-
-End Class
