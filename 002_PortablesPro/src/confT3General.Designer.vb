@@ -23,7 +23,7 @@ Partial Class confT3General
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.lblCalInterval = New Crowcon.Controls.Label()
-        Me.lblaaa = New Crowcon.Controls.Label()
+        Me.lblDataLoggingEnable = New Crowcon.Controls.Label()
         Me.nudBumpStabTime = New Crowcon.Controls.NumericUpDown()
         Me.tlpConfig1 = New Crowcon.Controls.TableLayoutPanel()
         Me.chkPellRestart = New Crowcon.Controls.CheckBox()
@@ -74,22 +74,22 @@ Partial Class confT3General
         Me.lblCalInterval.Text = "Calibration Interval"
         Me.lblCalInterval.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'lblaaa
+        'lblDataLoggingEnable
         '
-        Me.lblaaa.AutoSize = True
-        Me.lblaaa.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.lblaaa.Identifier = "DATALOGGING"
-        Me.lblaaa.LicenseAction = Crowcon.Controls.LicenseManager.LicenseAction.Enhanced
-        Me.lblaaa.LicenseType = Crowcon.Controls.LicenseManager.LicenseType.None
-        Me.lblaaa.Location = New System.Drawing.Point(3, 146)
-        Me.lblaaa.Name = "lblaaa"
-        Me.lblaaa.OverrideColor = True
-        Me.lblaaa.Prefix = Nothing
-        Me.lblaaa.Size = New System.Drawing.Size(194, 29)
-        Me.lblaaa.Suffix = Nothing
-        Me.lblaaa.TabIndex = 1
-        Me.lblaaa.Text = "Enable Data Logging"
-        Me.lblaaa.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lblDataLoggingEnable.AutoSize = True
+        Me.lblDataLoggingEnable.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblDataLoggingEnable.Identifier = "DATALOGGING"
+        Me.lblDataLoggingEnable.LicenseAction = Crowcon.Controls.LicenseManager.LicenseAction.Enhanced
+        Me.lblDataLoggingEnable.LicenseType = Crowcon.Controls.LicenseManager.LicenseType.None
+        Me.lblDataLoggingEnable.Location = New System.Drawing.Point(3, 146)
+        Me.lblDataLoggingEnable.Name = "lblDataLoggingEnable"
+        Me.lblDataLoggingEnable.OverrideColor = True
+        Me.lblDataLoggingEnable.Prefix = Nothing
+        Me.lblDataLoggingEnable.Size = New System.Drawing.Size(194, 29)
+        Me.lblDataLoggingEnable.Suffix = Nothing
+        Me.lblDataLoggingEnable.TabIndex = 1
+        Me.lblDataLoggingEnable.Text = "Enable Data Logging"
+        Me.lblDataLoggingEnable.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'nudBumpStabTime
         '
@@ -121,7 +121,7 @@ Partial Class confT3General
         Me.tlpConfig1.Controls.Add(Me.lblConfSounder, 0, 1)
         Me.tlpConfig1.Controls.Add(Me.cmbStartup, 1, 0)
         Me.tlpConfig1.Controls.Add(Me.lblStartup, 0, 0)
-        Me.tlpConfig1.Controls.Add(Me.lblaaa, 0, 5)
+        Me.tlpConfig1.Controls.Add(Me.lblDataLoggingEnable, 0, 5)
         Me.tlpConfig1.Controls.Add(Me.lblCalInterval, 0, 4)
         Me.tlpConfig1.Controls.Add(Me.lblCalEnable, 0, 3)
         Me.tlpConfig1.Controls.Add(Me.chkConfSounder, 1, 1)
@@ -564,7 +564,7 @@ Partial Class confT3General
     End Sub
     Friend WithEvents tlpConfig1 As Crowcon.Controls.TableLayoutPanel
     Friend WithEvents lblCalInterval As Crowcon.Controls.Label
-    Friend WithEvents lblaaa As Crowcon.Controls.Label
+    Friend WithEvents lblDataLoggingEnable As Crowcon.Controls.Label
     Friend WithEvents nudBumpStabTime As Crowcon.Controls.NumericUpDown
     Friend WithEvents lblCalEnable As Crowcon.Controls.Label
     Friend WithEvents cmbStartup As Crowcon.Controls.ComboBox

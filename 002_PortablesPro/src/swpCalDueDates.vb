@@ -158,9 +158,9 @@ Public Class swpCalDueDates
             prcSensor(idx).DontDraw = True
         Next
 
-        Dim d5 As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
+        Dim harm As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
         For idx As Integer = 0 To ActiveDevice.ChannelCount - 1
-            Dim chan As Renriren.Device.HarmonyChannel = d5.HarmonyChannelPhysical(idx)
+            Dim chan As Renriren.Device.HarmonyChannel = harm.HarmonyChannelPhysical(idx)
             Dim cal As Object = Nothing
 
             ' Matches calibrations by channel Index, not by array position.
@@ -319,9 +319,9 @@ Public Class swpCalDueDates
         '''Read cal data.
         For idx As Integer = 0 To ActiveDevice.ChannelCount - 1
 
-            Dim d5 As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
+            Dim harm As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
             ' Containers are indexed by channel Index - 1.
-            Dim ci As Renriren.Controls.CalDataContainer = Wizard.Data.DataContainers(d5.HarmonyChannelPhysical(idx).Index - 1)
+            Dim ci As Renriren.Controls.CalDataContainer = Wizard.Data.DataContainers(harm.HarmonyChannelPhysical(idx).Index - 1)
 
             If Not ci Is Nothing Then
                 ' A Result of -1 marks an untested channel. It is filled from the latest stored
@@ -405,9 +405,9 @@ Public Class swpCalDueDates
         ' failure keep their new dates.
         e.Result = False '''Default to error on write.
 
-        Dim d5 As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
-        For idx As Integer = 0 To d5.ChannelCount - 1
-            Dim chan As Renriren.Device.HarmonyChannel = d5.HarmonyChannelPhysical(idx)
+        Dim harm As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
+        For idx As Integer = 0 To harm.ChannelCount - 1
+            Dim chan As Renriren.Device.HarmonyChannel = harm.HarmonyChannelPhysical(idx)
             Dim cal As Object = Nothing
 
             cal = Array.Find(Wizard.Data.SensorCals, Function(x) ((Not x Is Nothing) AndAlso (x.Index = chan.Index)))
@@ -498,9 +498,9 @@ Public Class swpCalDueDates
     End Sub
 
     Private Sub UpdateDates()
-        Dim d5 As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
-        For idx As Integer = 0 To d5.ChannelCount - 1
-            Dim chan As Renriren.Device.HarmonyChannel = d5.HarmonyChannelPhysical(idx)
+        Dim harm As Renriren.Device.Harmony = CType(ActiveDevice, Renriren.Device.Harmony)
+        For idx As Integer = 0 To harm.ChannelCount - 1
+            Dim chan As Renriren.Device.HarmonyChannel = harm.HarmonyChannelPhysical(idx)
 
             Dim gotSensor As Boolean = (Not chan Is Nothing) AndAlso (chan.SensorID <> 0)
             ' A fitted sensor also needs a bay with a sensor type before its date is shown.

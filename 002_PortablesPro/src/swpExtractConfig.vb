@@ -45,25 +45,25 @@ Public Class swpExtractConfig
         ' offers Retry.
         e.Result = False
 
-        Dim mbtComms As Harmony = DirectCast(ActiveDevice, Harmony)
+        Dim harm As Harmony = DirectCast(ActiveDevice, Harmony)
 
-        If mbtComms.Identification.ReadFromDevice = True Then
+        If harm.Identification.ReadFromDevice = True Then
             '1
             bgwExtract.ReportProgress(0)
 
-            If mbtComms.Configuration.ReadFromDevice = True Then
+            If harm.Configuration.ReadFromDevice = True Then
                 '2
                 bgwExtract.ReportProgress(0)
 
-                If mbtComms.IsClandestine = True Then
-                    If mbtComms.IRTempLearn.ReadFromDevice = False Then
+                If harm.IsClandestine = True Then
+                    If harm.IRTempLearn.ReadFromDevice = False Then
                         Exit Sub '2a
                     Else
                         bgwExtract.ReportProgress(0)
                     End If
                 End If
 
-                For Each bay As HarmonyBay In mbtComms.Bays
+                For Each bay As HarmonyBay In harm.Bays
                     '3
                     If bay.ReadFromDevice = False Then
                         Exit Sub
@@ -72,7 +72,7 @@ Public Class swpExtractConfig
                     End If
                 Next
 
-                For Each channel As HarmonyChannel In mbtComms.Channels
+                For Each channel As HarmonyChannel In harm.Channels
                     '4
                     If channel.ReadFromDevice = False Then
                         Exit Sub
@@ -89,9 +89,9 @@ Public Class swpExtractConfig
                             Else
                                 bgwExtract.ReportProgress(0)
 
-                                If mbtComms.Type = DeviceType.Harmony4 Then
+                                If harm.Type = DeviceType.Harmony4 Then
 
-                                    If (mbtComms.HarmonyIdentification.SoftwareVersion >= 1.25 And channel.SensorID = 1004) _
+                                    If (harm.HarmonyIdentification.SoftwareVersion >= 1.25 And channel.SensorID = 1004) _
                                     Or channel.SensorID = 1026 Then
                                         ' This read reports no progress, but a failure still
                                         ' aborts the whole extraction.
@@ -108,14 +108,14 @@ Public Class swpExtractConfig
 
                 If ActiveDevice.Type = DeviceType.Harmony4 Then
                     ' Only set for Harmony4; on other types it keeps its previous value.
-                    BatteryAgeScaler = CSng(mbtComms.GetProcessValue(FeatureType.BatterySoH))
+                    BatteryAgeScaler = CSng(harm.GetProcessValue(FeatureType.BatterySoH))
                     If BatteryAgeScaler <= 50.0 Then
                         MessageBox.Show("The current battery has depreciated and should be replaced.", "Battery Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
 
                     ' A failed splash image read fails the page even after the battery warning has
                     ' been shown.
-                    If mbtComms.HarmonyConfiguration.ReadSplashImages = False Then
+                    If harm.HarmonyConfiguration.ReadSplashImages = False Then
                         Exit Sub
                     End If
                 End If

@@ -984,12 +984,12 @@ Public Class swpPerformZeroCalTetra
                         Dim calDetail As Crowcon.Controls.ServiceWizard.CalSensorDetails = Wizard.Data.SensorCals(idx)
                         Dim crsReading As Single = dev.Operational.Value(chan.Index)
                         Dim calLvl As Single = calDetail.Level
-                        Dim upThrb As Single = calLvl * 0.9
+                        Dim appliedThreshold As Single = calLvl * 0.9
                         If chan.SensorType = Crowcon.Device.GasType.Sensor_Oxygen Then
-                            upThrb = calLvl + ((20.9 - calLvl) / 10)
-                            If crsReading < upThrb Then applied = True
+                            appliedThreshold = calLvl + ((20.9 - calLvl) / 10)
+                            If crsReading < appliedThreshold Then applied = True
                         Else
-                            If crsReading > upThrb Then applied = True
+                            If crsReading > appliedThreshold Then applied = True
                         End If
                         If applied Then Exit For
                     End If

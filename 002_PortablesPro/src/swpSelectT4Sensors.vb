@@ -391,7 +391,6 @@ Public Class swpSelectT4Sensors
         Select Case SelectionType
             Case SelectType.AddSensor, SelectType.ReplaceSensor
                 Dim had As Boolean = False
-                Dim changedd As Boolean = False
                 Dim idx As Integer = 1
                 Do While idx <= 4
                     Dim item As SelectSensorTypeItem = If(Me.pnlSensor(idx).Controls.Count > 0, Me.pnlSensor(idx).Controls(0), Nothing)
