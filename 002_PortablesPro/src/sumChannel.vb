@@ -35,7 +35,7 @@ Public Class sumChannel
     InitStrings()
     ' A missing channel, or a SensorID of zero or less, hides the whole panel.
     If chan IsNot Nothing AndAlso chan.SensorID > 0 Then
-      ' Fixed issue 31953 - We need to show the 'Sensor Details' page of the selected sensor
+      ' We need to show the 'Sensor Details' page of the selected sensor
       Visible = True
 
       Dim Unit As String = AppGlobalsModule.LoadStr(Device.Unit(chan.Index))
@@ -89,23 +89,23 @@ Public Class sumChannel
         lblLine5.ForeColor = AppGlobalsModule.ActiveColourTheme.ErrorText
       End If
 
-      ' #22243 If the device is virtual, hide the cal due date.
+      ' If the device is virtual, hide the cal due date.
       lblCal.Visible = Not Device.IsVirtual
 
-      ' #23666 If the PID bay is virtual hide the Bump Due.
-      ' #25784 If the PID bay is clandestine hide the Bump Due.
+      ' If the PID bay is virtual hide the Bump Due.
+      ' If the PID bay is clandestine hide the Bump Due.
       lblBump.Visible = Not Device.IsVirtual And Not Device.IsClandestine
 
       lblLine3.Visible = Not Device.IsClandestine
 
-      ' #22243 If the device is virtual, hide the cal due date.
+      ' If the device is virtual, hide the cal due date.
       lblLine4.Visible = Not Device.IsVirtual
 
-      ' #23666 If the PID bay is virtual hide the Bump Due.
-      ' #25784 If the PID bay is clandestine hide the Bump Due.
+      ' If the PID bay is virtual hide the Bump Due.
+      ' If the PID bay is clandestine hide the Bump Due.
       lblLine5.Visible = Not Device.IsVirtual And Not Device.IsClandestine
 
-      ' #32346 Hide Alarm 2 for Clandestines
+      ' Hide Alarm 2 for Clandestines
       lblA2.Visible = Not Device.IsClandestine
 
       ' Exposure rows appear only for the listed bay types, and only when their limit is above
