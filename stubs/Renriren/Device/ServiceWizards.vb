@@ -144,8 +144,7 @@ Namespace Renriren.Device
                 Case FeatureType.PumpCommand : Return New Single() {CSng(Sim.Num(Instrument, "PumpLength")), CSng(Sim.Num(Instrument, "PumpRate"))}
                 Case FeatureType.TxPortableBattery, FeatureType.BatteryAgeScaler, FeatureType.BatterySoH : Return CSng(Sim.Num(Instrument, "BatteryScaler", 100))
             End Select
-            Dim v As Single = 0
-            Return v
+            Return 0F
         End Function
 
         Public Overloads Function SetProcessValue(feature As FeatureType, value As Single(), Optional ch As Integer = 0) As Boolean
