@@ -21,6 +21,11 @@ Public Class ServicePagesTests
     <Fact>
     Public Sub AlarmLevelsStartFromTheSensorDefaultsAndAreWrittenToTheInstrument()
         Dim d = MakeT4()
+        ' Bay 3 is fitted with no sensor: its hidden channel keeps its stored levels.
+        Node(d, "Channel", 3).SetAttributeValue("Bay", 3)
+        Node(d, "Channel", 3).SetAttributeValue("Alarm1", 12)
+        d.Channels(2).ReadFromDevice()
+        d.Bays(2).ReadFromDevice()
         Dim page As New PortablesPro.swpAlarmLevels(New ServiceWizard)
         Dim moved As Boolean = False
         AddHandler page.NextPage, Sub() moved = True
@@ -38,6 +43,7 @@ Public Class ServicePagesTests
         Assert.Equal("1", Node(d, "Channel", 1).@Alarm1Type)
         Assert.Equal("23.5", Node(d, "Channel", 2).@Alarm2)
         Assert.Equal("1", d.Instrument.@Measure)
+        Assert.Equal("12", Node(d, "Channel", 3).@Alarm1)
     End Sub
 
     Private Shared Function Container(d As Portable, ch As Integer, level As Single, result As Integer) As CalDataContainer

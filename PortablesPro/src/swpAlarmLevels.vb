@@ -424,7 +424,8 @@ Public Class swpAlarmLevels
 
         For channel = 1 To ActiveDevice.ChannelCount
             Dim chan As Renriren.Device.HarmonyChannel = ActiveDevice.Channels(channel - 1)
-            If chan.Bay IsNot Nothing Then
+            ' Only the channels InitChannelData loaded are written; hidden ones keep their stored levels.
+            If chan.Bay IsNot Nothing AndAlso chan.Bay.SensorType <> Renriren.Device.Harmony.BAYTYPE.None AndAlso chan.SensorID <> 0 Then
                 chan.Alarm1Level = nudOneLevel(channel).Value
                 chan.Alarm1Type = cmbOneDirection(channel).SelectedIndex
                 chan.Alarm1Latching = cmbOneLatching(channel).SelectedIndex
