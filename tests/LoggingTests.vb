@@ -133,6 +133,10 @@ Public Class LoggingTests
         Assert.Equal("Channel 2", list.Items(4).SubItems(2))  ' the fault's channel, not the event's
         Assert.Equal("Time: 01:02:05", list.Items(5).SubItems(3))
         Assert.Equal({pnlDataLog.DataEventType.EventStart, pnlDataLog.DataEventType.EventEnd, pnlDataLog.DataEventType.Marker}, page.DataEvents.Select(Function(e) e.Type).ToArray())
+        ' A STEL alarm's span closes as the other alarms' do.
+        page = OpenPage(Instrument("T3", "T3-7", T3Log.Replace("Alarm1O", "StelAlarmO")))
+        ReadEvents(Find(Of PortablesPro.pgLogTetra)(page).btnEvtRead)
+        Assert.Equal({pnlDataLog.DataEventType.EventStart, pnlDataLog.DataEventType.EventEnd, pnlDataLog.DataEventType.Marker}, page.DataEvents.Select(Function(e) e.Type).ToArray())
     End Sub
 
     <Fact>

@@ -170,7 +170,7 @@ Public Class pgLogTetra
             Case TetraEventType.Alarm1On, TetraEventType.Alarm2On, TetraEventType.StelAlarmOn, TetraEventType.TwaAlarmOn
                 Dim startEvent As New pgLogging.DataEvent(CInt(logItem.Channel), logItem.Time, pnlDataLog.DataEventType.EventStart)
                 Logging.DataEvents.Add(startEvent)
-            Case TetraEventType.OverRangeOff, TetraEventType.Alarm1Off, TetraEventType.Alarm2Off, TetraEventType.TwaAlarmOff, TetraEventType.Alarm3Off, TetraEventType.Alarm4Off
+            Case TetraEventType.OverRangeOff, TetraEventType.Alarm1Off, TetraEventType.Alarm2Off, TetraEventType.StelAlarmOff, TetraEventType.TwaAlarmOff, TetraEventType.Alarm3Off, TetraEventType.Alarm4Off
                 data = logItem.FloatData.ToString("F2")
                 Dim endEvent As New pgLogging.DataEvent(CInt(logItem.Channel), logItem.Time, pnlDataLog.DataEventType.EventEnd)
                 Logging.DataEvents.Add(endEvent)
